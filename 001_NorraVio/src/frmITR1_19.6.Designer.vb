@@ -1,0 +1,60 @@
+Partial Class frmITR1_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtTotIntrstPayable As System.Windows.Forms.TextBox
+    Friend WithEvents txtBalanceTaxPayable As System.Windows.Forms.TextBox
+    Friend WithEvents txtRelief89 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTaxPlusSCEduCess As System.Windows.Forms.TextBox
+    Friend WithEvents txtEducationCess As System.Windows.Forms.TextBox
+    Friend WithEvents txtTaxPayableIncome As System.Windows.Forms.TextBox
+    Friend WithEvents sprTDS16ggg As FarPoint.Win.Spread.FpSpread
+
+    Friend WithEvents txtFatherName As TextBox
+    Friend WithEvents Label68 As Label
+    Friend WithEvents txtFullName As TextBox
+    Friend WithEvents Label67 As Label
+    Friend WithEvents mskFormDate As MaskedTextBox
+    Friend WithEvents txtFormPlace As TextBox
+    Friend WithEvents Label73 As Label
+    Friend WithEvents Label72 As Label
+    Friend WithEvents Label71 As Label
+    Friend WithEvents Label78 As Label
+    Friend WithEvents Label77 As Label
+    Friend WithEvents Label76 As Label
+    Friend WithEvents txtTRPAmount As TextBox
+    Friend WithEvents txtNameOfTRP As TextBox
+    Friend WithEvents txtTRPIDNo As TextBox
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents Label84 As Label
+    Friend WithEvents Label83 As Label
+    Friend WithEvents Label82 As Label
+    Friend WithEvents Label81 As Label
+    Friend WithEvents Label80 As Label
+    Friend WithEvents spr80GA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80GA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents spr80GD As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80GD_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents spr80GC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80GC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents spr80GB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80GB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtAmtDonationC As TextBox
+    Friend WithEvents txtAmtDonationB As TextBox
+    Friend WithEvents txtAmtDonationA As TextBox
+    Friend WithEvents txtTotalDonat80G As TextBox
+    Friend WithEvents txtAmtDonationD As TextBox
+    Friend WithEvents cboEmployerCategory As ComboBox
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents txtAddress2 As TextBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label41 As Label
+    Friend WithEvents txtELgAmtDonationB As TextBox
+    Friend WithEvents txtELgAmtDonationA As TextBox
+    Friend WithEvents txtELgAmtDonationD As TextBox
+    Friend WithEvents txtELgAmtDonationC As TextBox
+    Friend WithEvents txtTotEligibleDonat80G As TextBox
+    Friend WithEvents mnuOption As ContextMenuStrip
+    Friend WithEvents mnuInsertRow As ToolStripMenuItem
+    Friend WithEvents mnuDeleteRow As ToolStripMenuItem
+End Class

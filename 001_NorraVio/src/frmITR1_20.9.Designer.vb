@@ -1,0 +1,57 @@
+Partial Class frmITR1_20
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PicPrint As System.Windows.Forms.PictureBox
+    Friend WithEvents txtSalLieu As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents sprTCS As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTCS_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalTCS As System.Windows.Forms.TextBox
+    Friend WithEvents Label172 As System.Windows.Forms.Label
+    Friend WithEvents txtExemptOth As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents sprTDS26QC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTDS26QC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTDS26QC As System.Windows.Forms.TextBox
+    Friend WithEvents Label158 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents cboCapacity As System.Windows.Forms.ComboBox
+    Friend WithEvents btnSaveToComputation As System.Windows.Forms.Button
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents txtSal16iiDed As System.Windows.Forms.TextBox
+    Friend WithEvents txtSal16iiiDed As System.Windows.Forms.TextBox
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents txtSalNet As System.Windows.Forms.TextBox
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents txtHPUnrealiseRent As System.Windows.Forms.TextBox
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents txtDed57iia As System.Windows.Forms.TextBox
+    Friend WithEvents sprSalAllowance As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSalAllowance_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprOS As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOS_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtOthDonationA As System.Windows.Forms.TextBox
+    Friend WithEvents txtCashDonationA As System.Windows.Forms.TextBox
+    Friend WithEvents txtCashDonationB As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthDonationB As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthDonationC As System.Windows.Forms.TextBox
+    Friend WithEvents txtCashDonationC As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalOthDonat80G As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalCashDonat80G As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthDonationD As System.Windows.Forms.TextBox
+    Friend WithEvents txtCashDonationd As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Friend WithEvents spr80GGA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80GGA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents txt80GGAOthMode As System.Windows.Forms.TextBox
+    Friend WithEvents txt80GGACash As System.Windows.Forms.TextBox
+    Friend WithEvents txt80GGAEligibleDon As System.Windows.Forms.TextBox
+    Friend WithEvents txt80GGADonation As System.Windows.Forms.TextBox
+End Class

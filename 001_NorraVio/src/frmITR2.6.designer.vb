@@ -1,0 +1,56 @@
+Partial Class frmITR2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlLTCG2 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG2 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG31 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG31 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct31 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct31_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG53 As System.Windows.Forms.Panel
+    Friend WithEvents pnlLTCG6 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG6 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct6 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct6_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnLTCG53 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct53 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct53_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG51 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG51 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct51 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct51_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG4 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG4 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct4 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct4_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalLTCG As System.Windows.Forms.TextBox
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalCGSTCG As System.Windows.Forms.TextBox
+    Friend WithEvents Label127 As System.Windows.Forms.Label
+    Friend WithEvents Label128 As System.Windows.Forms.Label
+    Friend WithEvents txtTCSPaid As System.Windows.Forms.TextBox
+    Friend WithEvents Label162 As System.Windows.Forms.Label
+    Friend WithEvents txTownedPropertyValue As System.Windows.Forms.TextBox
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents sprTCS As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTCS_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalTCS As System.Windows.Forms.TextBox
+    Friend WithEvents Label172 As System.Windows.Forms.Label
+    Friend WithEvents Label173 As System.Windows.Forms.Label
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents txtSITAXTotal As System.Windows.Forms.TextBox
+    Friend WithEvents sprValidation As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprValidation_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label199 As System.Windows.Forms.Label
+    Friend WithEvents sprTDS26QB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTDS26QB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtSellerTDS As System.Windows.Forms.TextBox
+    Friend WithEvents Label197 As System.Windows.Forms.Label
+    Friend WithEvents picValidateXML As System.Windows.Forms.PictureBox
+    Friend WithEvents PicPrint As System.Windows.Forms.PictureBox
+    Friend WithEvents PicFillFrmComputation As System.Windows.Forms.PictureBox
+    Friend WithEvents PicValidateData As System.Windows.Forms.PictureBox
+    Friend WithEvents PicUploadReturn As System.Windows.Forms.PictureBox
+End Class

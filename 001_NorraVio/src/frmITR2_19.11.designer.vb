@@ -1,0 +1,63 @@
+Partial Class frmITR2_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txt80GAmt As System.Windows.Forms.TextBox
+    Friend WithEvents Label341 As System.Windows.Forms.Label
+    Friend WithEvents txt80GGCAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txt80GGCAmt As System.Windows.Forms.TextBox
+    Friend WithEvents Label344 As System.Windows.Forms.Label
+    Friend WithEvents txt80GGAAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txt80GGAAmt As System.Windows.Forms.TextBox
+    Friend WithEvents Label343 As System.Windows.Forms.Label
+    Friend WithEvents Label347 As System.Windows.Forms.Label
+    Friend WithEvents txt80QQBAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txt80QQBAmt As System.Windows.Forms.TextBox
+    Friend WithEvents Label346 As System.Windows.Forms.Label
+    Friend WithEvents Label345 As System.Windows.Forms.Label
+    Friend WithEvents txt80RRBAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txt80RRBAmt As System.Windows.Forms.TextBox
+    Friend WithEvents txt80UAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txt80UAmt As System.Windows.Forms.TextBox
+    Friend WithEvents cbo80UType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label349 As System.Windows.Forms.Label
+    Friend WithEvents txt80TTAAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txt80TTAAmt As System.Windows.Forms.TextBox
+    Friend WithEvents Label348 As System.Windows.Forms.Label
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents sprOtherExemptDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOtherExemptDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cboCapacity As System.Windows.Forms.ComboBox
+
+    Friend WithEvents Label350 As System.Windows.Forms.Label
+    Friend WithEvents Label297 As System.Windows.Forms.Label
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents Label138 As System.Windows.Forms.Label
+    Friend WithEvents txtOSotherinterest As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSTaxRefund As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSTermDeposit As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSbnksaving As System.Windows.Forms.TextBox
+    Friend WithEvents txtSIincTot As System.Windows.Forms.TextBox
+    Friend WithEvents btnSaveToComputation As System.Windows.Forms.Button
+    Friend WithEvents cboSubResident As System.Windows.Forms.ComboBox
+    Friend WithEvents Label351 As System.Windows.Forms.Label
+    Friend WithEvents Label352 As System.Windows.Forms.Label
+    Friend WithEvents Label354 As System.Windows.Forms.Label
+    Friend WithEvents txtNonResTIN As System.Windows.Forms.TextBox
+    Friend WithEvents Label353 As System.Windows.Forms.Label
+    Friend WithEvents grbnonResident As System.Windows.Forms.GroupBox
+    Friend WithEvents txtNonResPeriod As System.Windows.Forms.TextBox
+    Friend WithEvents Label355 As System.Windows.Forms.Label
+    Friend WithEvents Label356 As System.Windows.Forms.Label
+    Friend WithEvents txtNonResTIN2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label357 As System.Windows.Forms.Label
+    Friend WithEvents sprDirector As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDirector_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label358 As System.Windows.Forms.Label
+    Friend WithEvents Label359 As System.Windows.Forms.Label
+    Friend WithEvents sprUnlisted As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprUnlisted_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label360 As Label
+    Friend WithEvents Label361 As Label
+    Friend WithEvents Label368 As Label
+    Friend WithEvents Label367 As Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmITR2_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprSchITR2FA3_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label393 As System.Windows.Forms.Label
+    Friend WithEvents sprSchITR2FA4 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchITR2FA4_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprLTCGBuyer As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprLTCGBuyer_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grbLTCGBuyer As System.Windows.Forms.GroupBox
+    Friend WithEvents btnCGBuyer As System.Windows.Forms.Button
+    Friend WithEvents grbSTCGBuyer As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSTCGLand As System.Windows.Forms.Button
+    Friend WithEvents sprSTCGBuyer As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSTCGBuyer_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalGrossSalary As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtNetSalary As System.Windows.Forms.TextBox
+    Friend WithEvents Label396 As System.Windows.Forms.Label
+    Friend WithEvents Label395 As System.Windows.Forms.Label
+    Friend WithEvents Label394 As System.Windows.Forms.Label
+    Friend WithEvents Label231 As System.Windows.Forms.Label
+    Friend WithEvents txtDeductionUS16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSal16ii As System.Windows.Forms.TextBox
+    Friend WithEvents txtSal16iii As System.Windows.Forms.TextBox
+    Friend WithEvents txtSal16ia As System.Windows.Forms.TextBox
+    Friend WithEvents grbSal171 As System.Windows.Forms.GroupBox
+    Friend WithEvents sprsal171 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprsal171_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnSal171 As System.Windows.Forms.Button
+    Friend WithEvents grbSal172 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSal172 As System.Windows.Forms.Button
+    Friend WithEvents sprSal172 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSal172_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grbSal173 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSal173 As System.Windows.Forms.Button
+    Friend WithEvents sprSal173 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSal173_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSTCGLand As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSTCGLand_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprLTCGLand As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprLTCGLand_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG1 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG1 As System.Windows.Forms.Button
+    Friend WithEvents sprLTCGDeduct1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprLTCGDeduct1_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label130 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54EE As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54EE As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54EE_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label131 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmITR2_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprTDS26QB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTDS26QB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtSellerTDS As System.Windows.Forms.TextBox
+    Friend WithEvents Label197 As System.Windows.Forms.Label
+    Friend WithEvents picValidateXML As System.Windows.Forms.PictureBox
+    Friend WithEvents PicPrint As System.Windows.Forms.PictureBox
+    Friend WithEvents PicFillFrmComputation As System.Windows.Forms.PictureBox
+    Friend WithEvents PicValidateData As System.Windows.Forms.PictureBox
+    Friend WithEvents PicUploadReturn As System.Windows.Forms.PictureBox
+    Friend WithEvents PicImportXML As System.Windows.Forms.PictureBox
+    Friend WithEvents PicGenerateXML As System.Windows.Forms.PictureBox
+    Friend WithEvents PicPreview As System.Windows.Forms.PictureBox
+    Friend WithEvents PicSave As System.Windows.Forms.PictureBox
+    Friend WithEvents txtIntermediaryCity As System.Windows.Forms.TextBox
+    Friend WithEvents txtIntemediaryName As System.Windows.Forms.TextBox
+    Friend WithEvents chkERI As System.Windows.Forms.CheckBox
+    Friend WithEvents mskNoticeDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label204 As System.Windows.Forms.Label
+    Friend WithEvents sprCGSetOffLOsses As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGSetOffLOsses_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents PicNonEReturnAckno As System.Windows.Forms.PictureBox
+    Friend WithEvents txtAadharNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label206 As System.Windows.Forms.Label
+    Friend WithEvents Label207 As System.Windows.Forms.Label
+    Friend WithEvents sprSchBA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchBA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprOS2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOS2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label209 As System.Windows.Forms.Label
+    Friend WithEvents Label234 As Label
+    Friend WithEvents txtDTAA As TextBox
+    Friend WithEvents txtNetAgriIncome As TextBox
+    Friend WithEvents txtUnabsorbedAgriIncome As TextBox
+    Friend WithEvents Label210 As Label
+    Friend WithEvents txtExpenditureIncome As TextBox
+    Friend WithEvents Label211 As Label
+    Friend WithEvents Label212 As Label
+    Friend WithEvents Label189 As Label
+    Friend WithEvents sprSTCG As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSTCG_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprLTCG As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprLTCG_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlSTCG1 As Panel
+    Friend WithEvents btnSTCG1 As Button
+    Friend WithEvents sprSTCG1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSTCG1_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlSTCG2 As Panel
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmITR2_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label142 As System.Windows.Forms.Label
+    Friend WithEvents Label164 As System.Windows.Forms.Label
+    Friend WithEvents txtOSDed59 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSDed58 As System.Windows.Forms.TextBox
+    Friend WithEvents Label165 As System.Windows.Forms.Label
+    Friend WithEvents txtOSDed59RaceHor As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSDed58RaceHor As System.Windows.Forms.TextBox
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents txtMobileNoCountryCode1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMobileNoCountryCode2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSTCGSpecialRateDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label169 As System.Windows.Forms.Label
+    Friend WithEvents txtLTCGSpecialRateDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents sprOtherAllowanceDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOtherAllowanceDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalOtherAllowance As System.Windows.Forms.TextBox
+    Friend WithEvents Label201 As System.Windows.Forms.Label
+    Friend WithEvents txtSTCGSpecialRateIndiaDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents txtSTCGNotChargeableToTaxDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label205 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalSTCGDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label305 As System.Windows.Forms.Label
+    Friend WithEvents Label306 As System.Windows.Forms.Label
+    Friend WithEvents txtLTCGSpecialRateIndiaDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label308 As System.Windows.Forms.Label
+    Friend WithEvents txtLTCGNotChargeableTaxDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label307 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalLTCGDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label309 As System.Windows.Forms.Label
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54 As System.Windows.Forms.TextBox
+    Friend WithEvents Label311 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54B As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54B_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalDeduction54B As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54EC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54EC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label313 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54EC As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54F As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54F_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label317 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54F As System.Windows.Forms.TextBox
+    Friend WithEvents Label319 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54GB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54GB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalDeduction54GB As System.Windows.Forms.TextBox
+    Friend WithEvents Label321 As System.Windows.Forms.Label
+End Class

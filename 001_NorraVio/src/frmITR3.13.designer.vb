@@ -1,0 +1,52 @@
+Partial Class frmITR3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label189 As System.Windows.Forms.Label
+    Friend WithEvents txtExpenditureIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label201 As System.Windows.Forms.Label
+    Friend WithEvents txtGrossAgri As System.Windows.Forms.TextBox
+    Friend WithEvents Label290 As System.Windows.Forms.Label
+    Friend WithEvents s As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITR2SchFAG_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label291 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeductionAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuditorName As System.Windows.Forms.ComboBox
+    Friend WithEvents btnTenantDetails As System.Windows.Forms.Button
+    Friend WithEvents grbTenant As System.Windows.Forms.GroupBox
+    Friend WithEvents sprTenantDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTenantDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grpITR2CoOwnProperty As System.Windows.Forms.GroupBox
+    Friend WithEvents sprITR2CoOwnerProp As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITR2CoOwnerProp_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprITR2SchFAG As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITR2SchdFSI As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITR2SchdFSI_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents mnuOption As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuInsertRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeleteRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents sprSchBA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchBA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprHouseProperty As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprHouseProperty_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents PicDSC As System.Windows.Forms.PictureBox
+    Friend WithEvents lblDSCUseManual As System.Windows.Forms.Label
+    Friend WithEvents Label112 As System.Windows.Forms.Label
+    Friend WithEvents sprSchAMTC16 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchAMTC16_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents sprSchICDS As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchICDS_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label238 As System.Windows.Forms.Label
+    Friend WithEvents txtSchICDSTotal As System.Windows.Forms.TextBox
+    Friend WithEvents Label253 As System.Windows.Forms.Label
+    Friend WithEvents txtSchPTIIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtSchPTITDS As System.Windows.Forms.TextBox
+    Friend WithEvents sprPTI As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPTI_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label292 As System.Windows.Forms.Label
+    Friend WithEvents Label287 As System.Windows.Forms.Label
+    Friend WithEvents Label286 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+End Class

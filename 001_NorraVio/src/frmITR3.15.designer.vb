@@ -1,0 +1,62 @@
+Partial Class frmITR3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label308 As System.Windows.Forms.Label
+    Friend WithEvents txtOSDed59RaceHor As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSDed58RaceHor As System.Windows.Forms.TextBox
+    Friend WithEvents Label309 As System.Windows.Forms.Label
+    Friend WithEvents Label310 As System.Windows.Forms.Label
+    Friend WithEvents Label311 As System.Windows.Forms.Label
+    Friend WithEvents txtSchICDSTotalNegative As System.Windows.Forms.TextBox
+    Friend WithEvents btnBussMaster As System.Windows.Forms.Button
+    Friend WithEvents txtSTCGDTAARate As System.Windows.Forms.TextBox
+    Friend WithEvents Label312 As System.Windows.Forms.Label
+    Friend WithEvents Label313 As System.Windows.Forms.Label
+    Friend WithEvents txtLTCGDTAARate As System.Windows.Forms.TextBox
+    Friend WithEvents txtCountryCodeMobileNo2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCountryCodeMobileNo1 As System.Windows.Forms.TextBox
+    Friend WithEvents sprOtherAllowanceDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOtherAllowanceDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalSTCGDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label314 As System.Windows.Forms.Label
+    Friend WithEvents txtSTCGSpecialRateIndiaDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents txtSTCGNotChargeableToTaxDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label315 As System.Windows.Forms.Label
+    Friend WithEvents Label316 As System.Windows.Forms.Label
+    Friend WithEvents txtLTCGSpecialRateIndiaDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label317 As System.Windows.Forms.Label
+    Friend WithEvents txtLTCGNotChargeableTaxDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label318 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalLTCGDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label319 As System.Windows.Forms.Label
+    Friend WithEvents Label320 As System.Windows.Forms.Label
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54 As System.Windows.Forms.TextBox
+    Friend WithEvents Label321 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label322 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54B As System.Windows.Forms.TextBox
+    Friend WithEvents Label323 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54B As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54B_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label324 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54D As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54D_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label326 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54D As System.Windows.Forms.TextBox
+    Friend WithEvents Label325 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54EC As System.Windows.Forms.TextBox
+    Friend WithEvents Label327 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54EC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54EC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label328 As System.Windows.Forms.Label
+    Friend WithEvents Label330 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54EE As System.Windows.Forms.TextBox
+    Friend WithEvents Label329 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54EE As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54EE_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalDeduction54F As System.Windows.Forms.TextBox
+    Friend WithEvents Label331 As System.Windows.Forms.Label
+
+End Class

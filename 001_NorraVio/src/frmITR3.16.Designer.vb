@@ -1,0 +1,57 @@
+Partial Class frmITR3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprCGDeduction54F As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54F_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalDeduction54G As System.Windows.Forms.TextBox
+    Friend WithEvents Label333 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54G As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54G_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label332 As System.Windows.Forms.Label
+    Friend WithEvents Label334 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54GA As System.Windows.Forms.TextBox
+    Friend WithEvents Label335 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54GA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54GA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalDeduction115F As System.Windows.Forms.TextBox
+    Friend WithEvents Label337 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction115F As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents Label345 As System.Windows.Forms.Label
+    Friend WithEvents txtPartCDeductionAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txtPartCDeduction As System.Windows.Forms.TextBox
+    Friend WithEvents Label346 As System.Windows.Forms.Label
+    Friend WithEvents txtPartBDeductionAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txtPartBDeduction As System.Windows.Forms.TextBox
+    Friend WithEvents Label348 As System.Windows.Forms.Label
+    Friend WithEvents txtPartCAandDDeductionAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txtPartCAandDDeduction As System.Windows.Forms.TextBox
+    Friend WithEvents Label347 As System.Windows.Forms.Label
+    Friend WithEvents Label266 As System.Windows.Forms.Label
+    Friend WithEvents txtTotal80DDeduction As System.Windows.Forms.TextBox
+    Friend WithEvents txt80DMedical As System.Windows.Forms.TextBox
+    Friend WithEvents txt80DPreventive As System.Windows.Forms.TextBox
+    Friend WithEvents txt80DHealth As System.Windows.Forms.TextBox
+    Friend WithEvents cbo80DPreventive As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo80DMedical As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo80DHealth As System.Windows.Forms.ComboBox
+    Friend WithEvents Label268 As System.Windows.Forms.Label
+    Friend WithEvents Label340 As System.Windows.Forms.Label
+    Friend WithEvents Label341 As System.Windows.Forms.Label
+    Friend WithEvents Label342 As System.Windows.Forms.Label
+    Friend WithEvents sprDeduction As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduction_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label343 As System.Windows.Forms.Label
+    Friend WithEvents Label344 As System.Windows.Forms.Label
+    Friend WithEvents sprOtherExemptDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOtherExemptDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprCGDeduction115F_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label336 As Label
+    Friend WithEvents Label338 As Label
+    Friend WithEvents Label339 As Label
+    Friend WithEvents Label349 As Label
+    Friend WithEvents txtTotalOtherAllowance As TextBox
+    Friend WithEvents grbOtherInc As GroupBox
+    Friend WithEvents txtBPOther As TextBox
+    Friend WithEvents txtBPInterest As TextBox
+    Friend WithEvents txtBPCommission As TextBox
+End Class

@@ -1,0 +1,62 @@
+Partial Class frmITR3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprDeduct7_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG6 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG6 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct6 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct6_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG51 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG51 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct51 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct51_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG4 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG4 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct4 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct4_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG31 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG31 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct31 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct31_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG2 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG2 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents pnlLTCG1 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG1 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct1_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TabPage16 As System.Windows.Forms.TabPage
+    Friend WithEvents sprSetOffCY As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSetOffCY_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label108 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalCG As System.Windows.Forms.TextBox
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents txtDeductPAN As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalDeductClaim As System.Windows.Forms.TextBox
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents txtOtherSourceIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtBalanceOtherSources As System.Windows.Forms.TextBox
+    Friend WithEvents txtBalanceRaceHorseIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents txtDeductionSec57RaceHorse As System.Windows.Forms.TextBox
+    Friend WithEvents txtIncChrgAtSpecialRate As System.Windows.Forms.TextBox
+    Friend WithEvents txtReceiptRaceHorse As System.Windows.Forms.TextBox
+    Friend WithEvents txtOtherIncomeOthSource As System.Windows.Forms.TextBox
+    Friend WithEvents Label161 As System.Windows.Forms.Label
+    Friend WithEvents txtOthIncomeUndXIIA As System.Windows.Forms.TextBox
+    Friend WithEvents Label160 As System.Windows.Forms.Label
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents Label159 As System.Windows.Forms.Label
+    Friend WithEvents txtWinningFromLotteries As System.Windows.Forms.TextBox
+    Friend WithEvents Label158 As System.Windows.Forms.Label
+    Friend WithEvents Label236 As System.Windows.Forms.Label
+    Friend WithEvents Label157 As System.Windows.Forms.Label
+    Friend WithEvents txtDividendsIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label156 As System.Windows.Forms.Label
+    Friend WithEvents Label235 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmITR3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label230 As System.Windows.Forms.Label
+    Friend WithEvents Label228 As System.Windows.Forms.Label
+    Friend WithEvents Label209 As System.Windows.Forms.Label
+    Friend WithEvents sprSch80IA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSch80IA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label263 As System.Windows.Forms.Label
+    Friend WithEvents Label264 As System.Windows.Forms.Label
+    Friend WithEvents TabPage23 As System.Windows.Forms.TabPage
+    Friend WithEvents Label265 As System.Windows.Forms.Label
+    Friend WithEvents sprSchUD As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchUD_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label267 As System.Windows.Forms.Label
+    Friend WithEvents sprSch10AA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSch10AA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalSch10AA As System.Windows.Forms.TextBox
+    Friend WithEvents Label269 As System.Windows.Forms.Label
+    Friend WithEvents sprSetoffBfLosses As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSetoffBfLosses_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtUD5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUD6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUD4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUD3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUD2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUD1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label174 As System.Windows.Forms.Label
+    Friend WithEvents pnlSTCG2 As System.Windows.Forms.Panel
+    Friend WithEvents btnSTCG2 As System.Windows.Forms.Button
+    Friend WithEvents sprSTCG2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSTCG2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlSTCG1 As System.Windows.Forms.Panel
+    Friend WithEvents btnSTCG1 As System.Windows.Forms.Button
+    Friend WithEvents sprSTCG1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSTCG1_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprPLAccount As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents pnlPLDetails3 As System.Windows.Forms.Panel
+    Friend WithEvents btnPLDetails3 As System.Windows.Forms.Button
+    Friend WithEvents sprPLDetails3 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPLDetails3_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlPLDetails2 As System.Windows.Forms.Panel
+    Friend WithEvents btnPLDetails2 As System.Windows.Forms.Button
+    Friend WithEvents sprPLDetails2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPLDetails2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlPLDetails1 As System.Windows.Forms.Panel
+    Friend WithEvents btnPLDetails1 As System.Windows.Forms.Button
+    Friend WithEvents sprPLDetails1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPLDetails1_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlPLDetails4 As System.Windows.Forms.Panel
+    Friend WithEvents btnPLDetails4 As System.Windows.Forms.Button
+    Friend WithEvents sprPLDetails4 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPLDetails4_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtDeduction10A As System.Windows.Forms.TextBox
+    Friend WithEvents txtDeductionChapVIA As System.Windows.Forms.TextBox
+    Friend WithEvents txtDeductVIAII As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,73 @@
+Partial Class frmITR3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents lblFillFrom As System.Windows.Forms.Label
+    Friend WithEvents PicPrint As System.Windows.Forms.PictureBox
+    Friend WithEvents PicFillFrmComputation As System.Windows.Forms.PictureBox
+    Friend WithEvents PicNonEReturnAckno As System.Windows.Forms.PictureBox
+    Friend WithEvents PicValidateData As System.Windows.Forms.PictureBox
+    Friend WithEvents PicUploadReturn As System.Windows.Forms.PictureBox
+    Friend WithEvents PicImportXML As System.Windows.Forms.PictureBox
+    Friend WithEvents PicGenerateXML As System.Windows.Forms.PictureBox
+    Friend WithEvents PicPreview As System.Windows.Forms.PictureBox
+    Friend WithEvents PicSave As System.Windows.Forms.PictureBox
+    Friend WithEvents Label155 As System.Windows.Forms.Label
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents btnPrev As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+
+    Friend WithEvents rdoNo As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoYes As System.Windows.Forms.RadioButton
+    Friend WithEvents cboCountry As System.Windows.Forms.ComboBox
+    Friend WithEvents txtEmail2 As System.Windows.Forms.TextBox
+    Friend WithEvents cboCivilCode As System.Windows.Forms.ComboBox
+    Friend WithEvents Label231 As System.Windows.Forms.Label
+    Friend WithEvents Label192 As System.Windows.Forms.Label
+    Friend WithEvents mskReprPAN As System.Windows.Forms.TextBox
+    Friend WithEvents txtReprAddress As System.Windows.Forms.TextBox
+    Friend WithEvents Label191 As System.Windows.Forms.Label
+    Friend WithEvents txtReprName As System.Windows.Forms.TextBox
+    Friend WithEvents Label190 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents cboReturnCode As System.Windows.Forms.ComboBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtFirstName As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtMobileNo2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents mskDOB As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtMiddleName As System.Windows.Forms.TextBox
+    Friend WithEvents txtLastName As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents cboStatus As System.Windows.Forms.ComboBox
+    Friend WithEvents cboResStatus As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtPAN As System.Windows.Forms.TextBox
+    Friend WithEvents mskRetDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents txtAddress1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtReceiptNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtAddress2 As System.Windows.Forms.TextBox
+    Friend WithEvents cboReturnType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents txtAddress3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAssDesignation As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents cboState As System.Windows.Forms.ComboBox
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmITR3_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprIncChargebleIT3 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprIncChargebleIT3_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprTCS As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTCS_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTaxReliefAY As System.Windows.Forms.TextBox
+    Friend WithEvents txtSellerTDS As System.Windows.Forms.TextBox
+    Friend WithEvents Label277 As System.Windows.Forms.Label
+    Friend WithEvents Label278 As System.Windows.Forms.Label
+    Friend WithEvents sprTDS26QB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTDS26QB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents picValidateXML As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents txtAY As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtIntermediaryCity As System.Windows.Forms.TextBox
+    Friend WithEvents txtIntemediaryName As System.Windows.Forms.TextBox
+    Friend WithEvents chkERI As System.Windows.Forms.CheckBox
+    Friend WithEvents cboPEIndiaYes As System.Windows.Forms.ComboBox
+    Friend WithEvents mskNoticeDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents sprCGSetOffLOsses As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGSetOffLOsses_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtAadharNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label229 As System.Windows.Forms.Label
+    Friend WithEvents Label255 As System.Windows.Forms.Label
+    Friend WithEvents Label258 As System.Windows.Forms.Label
+    Friend WithEvents Label259 As System.Windows.Forms.Label
+    Friend WithEvents Label260 As System.Windows.Forms.Label
+    Friend WithEvents cboYNOutsideIndia As System.Windows.Forms.ComboBox
+    Friend WithEvents Label261 As System.Windows.Forms.Label
+    Friend WithEvents pnlSTCG4 As System.Windows.Forms.Panel
+    Friend WithEvents sprSTCG4 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct9 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSTCG4_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnSTCG4 As System.Windows.Forms.Button
+    Friend WithEvents pnlLTCG9 As System.Windows.Forms.Panel
+    Friend WithEvents sprDeduct9_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnLTCG9 As System.Windows.Forms.Button
+    Friend WithEvents sprOS2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOS2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents txtNetAgriIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label111 As System.Windows.Forms.Label
+    Friend WithEvents txtUnabsorbedAgriIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label189 As System.Windows.Forms.Label
+    Friend WithEvents txtExpenditureIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label201 As System.Windows.Forms.Label
+    Friend WithEvents txtGrossAgri As System.Windows.Forms.TextBox
+    Friend WithEvents Label290 As System.Windows.Forms.Label
+    Friend WithEvents s As FarPoint.Win.Spread.FpSpread
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmITR3_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label318 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalLTCGDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label319 As System.Windows.Forms.Label
+    Friend WithEvents Label320 As System.Windows.Forms.Label
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54 As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label322 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54B As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54B As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54B_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label324 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54D As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54D_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label326 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54D As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalDeduction54EC As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54EC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54EC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label330 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54F As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54F As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54F_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalDeduction54G As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54G As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54G_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label332 As System.Windows.Forms.Label
+    Friend WithEvents Label334 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54GA As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54GA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54GA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalDeduction115F As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction115F As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents Label345 As System.Windows.Forms.Label
+    Friend WithEvents txtPartCDeductionAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txtPartCDeduction As System.Windows.Forms.TextBox
+    Friend WithEvents Label346 As System.Windows.Forms.Label
+    Friend WithEvents txtPartBDeductionAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txtPartBDeduction As System.Windows.Forms.TextBox
+    Friend WithEvents Label348 As System.Windows.Forms.Label
+    Friend WithEvents txtPartCAandDDeductionAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents txtPartCAandDDeduction As System.Windows.Forms.TextBox
+    Friend WithEvents Label347 As System.Windows.Forms.Label
+    Friend WithEvents Label266 As System.Windows.Forms.Label
+    Friend WithEvents txtTotal80DDeduction As System.Windows.Forms.TextBox
+End Class

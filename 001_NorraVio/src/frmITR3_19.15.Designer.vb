@@ -1,0 +1,52 @@
+Partial Class frmITR3_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtIncChrgAtSpecialRate As System.Windows.Forms.TextBox
+    Friend WithEvents txtWinningFromLotteries As System.Windows.Forms.TextBox
+    Friend WithEvents Label233 As System.Windows.Forms.Label
+    Friend WithEvents Label232 As System.Windows.Forms.Label
+    Friend WithEvents Label149 As System.Windows.Forms.Label
+    Friend WithEvents Label154 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalOthDonat80G As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalCashDonat80G As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthDonationD As System.Windows.Forms.TextBox
+    Friend WithEvents txtCashDonationd As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthDonationC As System.Windows.Forms.TextBox
+    Friend WithEvents txtCashDonationC As System.Windows.Forms.TextBox
+    Friend WithEvents txtCashDonationB As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthDonationB As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthDonationA As System.Windows.Forms.TextBox
+    Friend WithEvents txtCashDonationA As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalElgDonation As System.Windows.Forms.TextBox
+    Friend WithEvents txtELgAmtDonationD As System.Windows.Forms.TextBox
+    Friend WithEvents txtELgAmtDonationA As System.Windows.Forms.TextBox
+    Friend WithEvents txtELgAmtDonationC As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalDonations As System.Windows.Forms.TextBox
+    Friend WithEvents txtELgAmtDonationB As System.Windows.Forms.TextBox
+    Friend WithEvents txtAmtDonationD As System.Windows.Forms.TextBox
+    Friend WithEvents txtAmtDonationC As System.Windows.Forms.TextBox
+    Friend WithEvents txtAmtDonationA As System.Windows.Forms.TextBox
+    Friend WithEvents txtAmtDonationB As System.Windows.Forms.TextBox
+    Friend WithEvents spr80RA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80RA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txt80GGAOthMode As System.Windows.Forms.TextBox
+    Friend WithEvents txt80GGACash As System.Windows.Forms.TextBox
+    Friend WithEvents txt80GGAEligibleDon As System.Windows.Forms.TextBox
+    Friend WithEvents txt80GGADonation As System.Windows.Forms.TextBox
+    Friend WithEvents Label235 As System.Windows.Forms.Label
+    Friend WithEvents txtExemptDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents sprEmtDTAA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprEmtDTAA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label236 As System.Windows.Forms.Label
+    Friend WithEvents sprEIagri As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprEIagri_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label188 As System.Windows.Forms.Label
+    Friend WithEvents txtExemptPass As System.Windows.Forms.TextBox
+    Friend WithEvents Label296 As System.Windows.Forms.Label
+    Friend WithEvents Label349 As System.Windows.Forms.Label
+    Friend WithEvents Label306 As System.Windows.Forms.Label
+    Friend WithEvents Label297 As System.Windows.Forms.Label
+    Friend WithEvents sprSchITR2FA4 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchITR2FA4_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchITR2FA3 As FarPoint.Win.Spread.FpSpread
+End Class

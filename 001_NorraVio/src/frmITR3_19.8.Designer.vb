@@ -1,0 +1,63 @@
+Partial Class frmITR3_19
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Friend WithEvents sprSetoffBfLosses_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtUD5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUD6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUD4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUD3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUD2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUD1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label174 As System.Windows.Forms.Label
+    Friend WithEvents sprPLAccount As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents txtDeduction10A As System.Windows.Forms.TextBox
+    Friend WithEvents txtDeductionChapVIA As System.Windows.Forms.TextBox
+    Friend WithEvents txtDeductVIAII As System.Windows.Forms.TextBox
+    Friend WithEvents txtDeductVIAI As System.Windows.Forms.TextBox
+    Friend WithEvents txtBusinessIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents txtPFFromSpecifiedBusiness As System.Windows.Forms.TextBox
+    Friend WithEvents txtPFFromSpeculativeBusiness As System.Windows.Forms.TextBox
+    Friend WithEvents txtPGFromBusiness As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents sprSchBP As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchBP_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+    Friend WithEvents sprBPSetOff As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBPSetOff_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtNetTotalFromBP As System.Windows.Forms.TextBox
+    Friend WithEvents Label270 As System.Windows.Forms.Label
+    Friend WithEvents sprDPM As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDPM_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents sprDOA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDOA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TabPage17 As System.Windows.Forms.TabPage
+    Friend WithEvents Label169 As System.Windows.Forms.Label
+    Friend WithEvents sprDEP As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDEP_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents sprDCG As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDCG_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label271 As System.Windows.Forms.Label
+    Friend WithEvents sprDeduction35 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduction35_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprLTCG As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprLTCG_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTaxPayable115JD As System.Windows.Forms.TextBox
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents txtTaxPaid115JD As System.Windows.Forms.TextBox
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents txtGrossTaxPayable As System.Windows.Forms.TextBox
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents txtdeemedTax As System.Windows.Forms.TextBox
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents txtdeemedEducation As System.Windows.Forms.TextBox
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents txtDeemedSurcharge As System.Windows.Forms.TextBox
+    Friend WithEvents txtdeemedIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label254 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+#End Region
+End Class

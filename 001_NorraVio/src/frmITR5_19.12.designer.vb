@@ -1,0 +1,56 @@
+Partial Class frmITR5_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlLTCG9 As System.Windows.Forms.Panel
+    Friend WithEvents Label376 As System.Windows.Forms.Label
+    Friend WithEvents TextBox30 As System.Windows.Forms.TextBox
+    Friend WithEvents Label377 As System.Windows.Forms.Label
+    Friend WithEvents TextBox31 As System.Windows.Forms.TextBox
+    Friend WithEvents Label378 As System.Windows.Forms.Label
+    Friend WithEvents btnLTCG9 As System.Windows.Forms.Button
+    Friend WithEvents Label352 As System.Windows.Forms.Label
+    Friend WithEvents txtSchICDSTotalNegative As System.Windows.Forms.TextBox
+    Friend WithEvents Label384 As System.Windows.Forms.Label
+    Friend WithEvents txtSchICDSTotal As System.Windows.Forms.TextBox
+    Friend WithEvents spr80P As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80P_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label266 As System.Windows.Forms.Label
+    Friend WithEvents txt80PTotal As System.Windows.Forms.TextBox
+    Friend WithEvents Label268 As System.Windows.Forms.Label
+    Friend WithEvents Label385 As System.Windows.Forms.Label
+    Friend WithEvents txtInt234F As System.Windows.Forms.TextBox
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54GA As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54GA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54GA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label388 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54G As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54G As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54G_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label390 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54EE As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54EE As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54EE_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label394 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54D As System.Windows.Forms.TextBox
+    Friend WithEvents Label397 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54D As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54D_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label398 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54B As System.Windows.Forms.TextBox
+    Friend WithEvents Label399 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54B As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54B_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label400 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeductClaim As System.Windows.Forms.TextBox
+    Friend WithEvents sprDeduct9 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct9_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnSavePL As System.Windows.Forms.Button
+    Friend WithEvents chkAutoCalculatrDEM As System.Windows.Forms.CheckBox
+    Friend WithEvents btnSaveToComputation As System.Windows.Forms.Button
+    Friend WithEvents TabPage28 As System.Windows.Forms.TabPage
+    Friend WithEvents sprTrading As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTrading_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprManuAc As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprManuAc_Sheet1 As FarPoint.Win.Spread.SheetView
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmITR5_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprUnlisted As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprUnlisted_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label401 As System.Windows.Forms.Label
+    Friend WithEvents Label139 As System.Windows.Forms.Label
+    Friend WithEvents txtHPArrears As System.Windows.Forms.TextBox
+    Friend WithEvents sprSTCGLand As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSTCGLand_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprLTCGLand As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprLTCGLand_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtOSOthers As System.Windows.Forms.TextBox
+    Friend WithEvents Label150 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherGrossIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents sprOSOther As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOSOther_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtanyotherpropinadeqcons562x As System.Windows.Forms.TextBox
+    Friend WithEvents txtanyotherpropwithoutcons562x As System.Windows.Forms.TextBox
+    Friend WithEvents txtimmovpropinadeqcons562x As System.Windows.Forms.TextBox
+    Friend WithEvents txtimmovpropwithoutcons562x As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSaggrtvaluewithoutcons562x As System.Windows.Forms.TextBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents Label138 As System.Windows.Forms.Label
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents txtTot562x As System.Windows.Forms.TextBox
+    Friend WithEvents Label146 As System.Windows.Forms.Label
+    Friend WithEvents txtOSPassInc As System.Windows.Forms.TextBox
+    Friend WithEvents Label147 As System.Windows.Forms.Label
+    Friend WithEvents txtOSotherinterest As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSTaxRefund As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSTermDeposit As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSbnksaving As System.Windows.Forms.TextBox
+    Friend WithEvents Label148 As System.Windows.Forms.Label
+    Friend WithEvents Label149 As System.Windows.Forms.Label
+    Friend WithEvents Label151 As System.Windows.Forms.Label
+    Friend WithEvents txtDividendsIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label152 As System.Windows.Forms.Label
+    Friend WithEvents txtInterestIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtRentalIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label153 As System.Windows.Forms.Label
+    Friend WithEvents Label154 As System.Windows.Forms.Label
+    Friend WithEvents Label156 As System.Windows.Forms.Label
+    Friend WithEvents Label157 As System.Windows.Forms.Label
+    Friend WithEvents txtOS_SI_PassIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtOS69D As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSTotSI As System.Windows.Forms.TextBox
+    Friend WithEvents txtOS68 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOS69 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOS69A As System.Windows.Forms.TextBox
+    Friend WithEvents txtOS69B As System.Windows.Forms.TextBox
+    Friend WithEvents txtOS69C As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmITR5_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtELgAmtDonationA As System.Windows.Forms.TextBox
+    Friend WithEvents txtAmtDonationA As System.Windows.Forms.TextBox
+    Friend WithEvents txtCashDonationB As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthDonationB As System.Windows.Forms.TextBox
+    Friend WithEvents txtELgAmtDonationB As System.Windows.Forms.TextBox
+    Friend WithEvents txtAmtDonationB As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthDonationC As System.Windows.Forms.TextBox
+    Friend WithEvents txtCashDonationC As System.Windows.Forms.TextBox
+    Friend WithEvents txtELgAmtDonationC As System.Windows.Forms.TextBox
+    Friend WithEvents txtAmtDonationC As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalOthDonat80G As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalCashDonat80G As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthDonationD As System.Windows.Forms.TextBox
+    Friend WithEvents txtCashDonationd As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalElgDonation As System.Windows.Forms.TextBox
+    Friend WithEvents txtELgAmtDonationD As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalDonations As System.Windows.Forms.TextBox
+    Friend WithEvents txtAmtDonationD As System.Windows.Forms.TextBox
+    Friend WithEvents Label185 As System.Windows.Forms.Label
+    Friend WithEvents txt80GGAOthMode As System.Windows.Forms.TextBox
+    Friend WithEvents txt80GGACash As System.Windows.Forms.TextBox
+    Friend WithEvents txt80GGAEligibleDon As System.Windows.Forms.TextBox
+    Friend WithEvents txt80GGADonation As System.Windows.Forms.TextBox
+    Friend WithEvents Label411 As System.Windows.Forms.Label
+    Friend WithEvents spr80GGA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80GGA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents spr80RA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80RA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txt80RAOthMode As System.Windows.Forms.TextBox
+    Friend WithEvents txt80RACash As System.Windows.Forms.TextBox
+    Friend WithEvents txt80RAEligibleDon As System.Windows.Forms.TextBox
+    Friend WithEvents txt80RADonation As System.Windows.Forms.TextBox
+    Friend WithEvents Label412 As System.Windows.Forms.Label
+    Friend WithEvents sprEIagri As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprEIagri_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label188 As System.Windows.Forms.Label
+    Friend WithEvents txtExemptDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents sprEmtDTAA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprEmtDTAA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label413 As System.Windows.Forms.Label
+    Friend WithEvents txtExemptPass As System.Windows.Forms.TextBox
+    Friend WithEvents sprSchITR2FA4 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchITR2FA4_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchITR2FA3 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchITR2FA3_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchITR2FA2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchITR2FA2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label415 As System.Windows.Forms.Label
+    Friend WithEvents Label416 As System.Windows.Forms.Label
+    Friend WithEvents Label417 As System.Windows.Forms.Label
+    Friend WithEvents cboBusinessTrustFlag As System.Windows.Forms.ComboBox
+    Friend WithEvents Label418 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmITR5_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalLTCG As System.Windows.Forms.TextBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents txtISchEITotal As System.Windows.Forms.TextBox
+    Friend WithEvents txtOtherExemptIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtGrossAgri As System.Windows.Forms.TextBox
+    Friend WithEvents txtDividendExmptIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtInterestExmptIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalTDS2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalTDS3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label163 As System.Windows.Forms.Label
+    Friend WithEvents txtOSLoss As System.Windows.Forms.TextBox
+    Friend WithEvents txtBPLoss As System.Windows.Forms.TextBox
+    Friend WithEvents txtHPLoss As System.Windows.Forms.TextBox
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents sprPLAccount As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPLAccount_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprOI As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOI_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprFinishedProduct As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprFinishedProduct_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprRawmaterial As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprRawmaterial_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprGoodsTraded As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprGoodsTraded_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grpITR2CoOwnProperty As System.Windows.Forms.GroupBox
+    Friend WithEvents sprITR2CoOwnerProp As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITR2CoOwnerProp_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprBPSetOff As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBPSetOff_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchBP As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchBP_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprDOA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDOA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprDPM As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDPM_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprDeduction35 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduction35_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprDCG As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDCG_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprDEP As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDEP_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtNetAgriIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents txtUnabsorbedAgriIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents txtExpenditureIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label122 As Label
+    Friend WithEvents Label290 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,65 @@
+Partial Class frmITR6
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SheetView8 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSTCG3_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TextBox48 As System.Windows.Forms.TextBox
+    Friend WithEvents Label354 As System.Windows.Forms.Label
+    Friend WithEvents FpSpread9 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SheetView9 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlSTCG3 As System.Windows.Forms.Panel
+    Friend WithEvents btnSTCG3 As System.Windows.Forms.Button
+    Friend WithEvents sprSTCG3 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSTCG4 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SheetView12 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlstcg4 As System.Windows.Forms.Panel
+    Friend WithEvents txtTotalDTA As System.Windows.Forms.TextBox
+    Friend WithEvents Label379 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalAmtTaxUsDTAAStcg As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalAmtNotTaxUsDTAAStcg As System.Windows.Forms.TextBox
+    Friend WithEvents Label385 As System.Windows.Forms.Label
+    Friend WithEvents Label386 As System.Windows.Forms.Label
+    Friend WithEvents sprSTCG4_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnSTCG4 As System.Windows.Forms.Button
+    Friend WithEvents pnlLTCG9 As System.Windows.Forms.Panel
+    Friend WithEvents sprDeduct9 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct9_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalAmtTaxUsDTAALtcg As System.Windows.Forms.TextBox
+    Friend WithEvents Label387 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalAmtNotTaxUsDTAALtcg As System.Windows.Forms.TextBox
+    Friend WithEvents Label388 As System.Windows.Forms.Label
+    Friend WithEvents TextBox54 As System.Windows.Forms.TextBox
+    Friend WithEvents btnLTCG9 As System.Windows.Forms.Button
+    Protected WithEvents pnlLTCG8 As System.Windows.Forms.Panel
+    Friend WithEvents sprDeduct8 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct8_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnLTCG8 As System.Windows.Forms.Button
+    Friend WithEvents sprLTCG As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprLTCG_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG3 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG3 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct3 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct3_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG7 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG7 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct7 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct7_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG4 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG4 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct4 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct4_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG5 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG5 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct5 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct5_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG6 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG6 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct6 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct6_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG2 As System.Windows.Forms.Panel
+    Friend WithEvents btnLTCG2 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlLTCG1 As System.Windows.Forms.Panel
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmITR6
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnLTCG1 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct1_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54GA As System.Windows.Forms.TextBox
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54GA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54GA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalDeduction54G As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54G As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54G_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label390 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54EE As System.Windows.Forms.TextBox
+    Friend WithEvents Label393 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54EE As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54EE_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label394 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54EC As System.Windows.Forms.TextBox
+    Friend WithEvents Label395 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54EC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54EC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label396 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54D As System.Windows.Forms.TextBox
+    Friend WithEvents Label397 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54D As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54D_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label398 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54B As System.Windows.Forms.TextBox
+    Friend WithEvents Label399 As System.Windows.Forms.Label
+    Friend WithEvents sprCGDeduction54B As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54B_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label400 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeductClaim As System.Windows.Forms.TextBox
+    Friend WithEvents Label391 As System.Windows.Forms.Label
+    Friend WithEvents sprOtherGross As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOtherGross_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtOS115BBG As System.Windows.Forms.TextBox
+    Friend WithEvents Label392 As System.Windows.Forms.Label
+    Friend WithEvents sprOS2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOS2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtOSDed59 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSDed58 As System.Windows.Forms.TextBox
+    Friend WithEvents Label401 As System.Windows.Forms.Label
+    Friend WithEvents Label402 As System.Windows.Forms.Label
+    Friend WithEvents txtOSDed59RaceHor As System.Windows.Forms.TextBox
+    Friend WithEvents txtOSDed58RaceHor As System.Windows.Forms.TextBox
+    Friend WithEvents Label403 As System.Windows.Forms.Label
+    Friend WithEvents Label404 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents txtSchICDSTotalNegative As System.Windows.Forms.TextBox
+    Friend WithEvents Label266 As System.Windows.Forms.Label
+    Friend WithEvents txtSchICDSTotal As System.Windows.Forms.TextBox
+End Class

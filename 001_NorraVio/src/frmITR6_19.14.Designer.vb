@@ -1,0 +1,57 @@
+Partial Class frmITR6_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprCGDeduction54GA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54GA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalDeduction54G As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54G As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54G_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label390 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54EE As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54EE As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54EE_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label394 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54EC As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54EC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54EC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label396 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeduction54D As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGDeduction54D As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGDeduction54D_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label398 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDeductClaim As System.Windows.Forms.TextBox
+    Friend WithEvents Label391 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents txtSchICDSTotalNegative As System.Windows.Forms.TextBox
+    Friend WithEvents Label266 As System.Windows.Forms.Label
+    Friend WithEvents txtSchICDSTotal As System.Windows.Forms.TextBox
+    Friend WithEvents sprTDS16A As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTDS16A_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprTDS26QB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTDS26QB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TabPage19 As System.Windows.Forms.TabPage
+    Friend WithEvents Label268 As System.Windows.Forms.Label
+    Friend WithEvents Label405 As System.Windows.Forms.Label
+    Friend WithEvents Label408 As System.Windows.Forms.Label
+    Friend WithEvents txtRevenueReceipts As System.Windows.Forms.TextBox
+    Friend WithEvents Label409 As System.Windows.Forms.Label
+    Friend WithEvents txtCapitalReceipts As System.Windows.Forms.TextBox
+    Friend WithEvents Label407 As System.Windows.Forms.Label
+    Friend WithEvents txtRevenuePayments As System.Windows.Forms.TextBox
+    Friend WithEvents Label406 As System.Windows.Forms.Label
+    Friend WithEvents txtCapitalPayments As System.Windows.Forms.TextBox
+    Friend WithEvents txt115BBG As System.Windows.Forms.TextBox
+    Friend WithEvents Label410 As System.Windows.Forms.Label
+    Friend WithEvents Label411 As System.Windows.Forms.Label
+    Friend WithEvents txtSTCGDTAARate As System.Windows.Forms.TextBox
+    Friend WithEvents Label412 As System.Windows.Forms.Label
+    Friend WithEvents txtLTCGDTAARate As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage28 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage30 As System.Windows.Forms.TabPage
+    Friend WithEvents pnlBS As System.Windows.Forms.Panel
+    Friend WithEvents Label420 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalAssets As System.Windows.Forms.TextBox
+    Friend WithEvents sprBSAsset As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBSAsset_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprBSLiability As FarPoint.Win.Spread.FpSpread
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmITR6_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents spr80GGA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80GGA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label186 As System.Windows.Forms.Label
+    Friend WithEvents Label187 As System.Windows.Forms.Label
+    Friend WithEvents txtNetAgriIncRelateToRule7 As System.Windows.Forms.TextBox
+    Friend WithEvents Label188 As System.Windows.Forms.Label
+    Friend WithEvents txtExemptPass As System.Windows.Forms.TextBox
+    Friend WithEvents txtExemptDTAA As System.Windows.Forms.TextBox
+    Friend WithEvents sprEmtDTAA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprEmtDTAA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label189 As System.Windows.Forms.Label
+    Friend WithEvents sprEIagri As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprEIagri_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label193 As System.Windows.Forms.Label
+    Friend WithEvents sprOtherExemptDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOtherExemptDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtNetAgriIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label194 As System.Windows.Forms.Label
+    Friend WithEvents txtUnabsorbedAgriIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label359 As System.Windows.Forms.Label
+    Friend WithEvents txtExpenditureIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label360 As System.Windows.Forms.Label
+    Friend WithEvents Label361 As System.Windows.Forms.Label
+    Friend WithEvents Label437 As System.Windows.Forms.Label
+    Friend WithEvents Label438 As System.Windows.Forms.Label
+    Friend WithEvents txtISchEITotal As TextBox
+    Friend WithEvents txtOtherExemptIncome As TextBox
+    Friend WithEvents txtGrossAgri As TextBox
+    Friend WithEvents txtDividendExmptIncome As TextBox
+    Friend WithEvents txtInterestExmptIncome As TextBox
+    Friend WithEvents Label439 As Label
+    Friend WithEvents grbITRDetails As GroupBox
+    Friend WithEvents txtSalRemrtnToPartnerFirm As TextBox
+    Friend WithEvents lbl44AESal As Label
+    Friend WithEvents btnITRDetails As Button
+    Friend WithEvents txtITRDetails As TextBox
+    Friend WithEvents sprITRDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITRDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchITR2FA4 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchITR2FA4_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchITR2FA3 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchITR2FA3_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchITR2FA2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchITR2FA2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label440 As Label
+    Friend WithEvents Label441 As Label
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmITR6_19
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtTaxUs115JBCurrAssYr As System.Windows.Forms.TextBox
+    Friend WithEvents Label134 As System.Windows.Forms.Label
+    Friend WithEvents Label135 As System.Windows.Forms.Label
+    Friend WithEvents Label136 As System.Windows.Forms.Label
+    Friend WithEvents Label163 As System.Windows.Forms.Label
+    Friend WithEvents Label164 As System.Windows.Forms.Label
+    Friend WithEvents txtAmtMATLiabAllAssYrAvailSubseqYr As System.Windows.Forms.TextBox
+    Friend WithEvents txtAmtTaxCredUs115JAA As System.Windows.Forms.TextBox
+    Friend WithEvents Label165 As System.Windows.Forms.Label
+    Friend WithEvents Label197 As System.Windows.Forms.Label
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents sprBBS As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBBS_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label124 As System.Windows.Forms.Label
+    Friend WithEvents sprDDT As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDDT_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label128 As System.Windows.Forms.Label
+    Friend WithEvents sprDDTDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDDTDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlDDTDetail As System.Windows.Forms.Panel
+    Friend WithEvents pnlBBSDetail As System.Windows.Forms.Panel
+    Friend WithEvents btnBBSDetailClose As System.Windows.Forms.Button
+    Friend WithEvents btnDDTDetailClose As System.Windows.Forms.Button
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+    Friend WithEvents txtIncChargeableNormalRate As System.Windows.Forms.TextBox
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents sprBBSDetail As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBBSDetail_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSetoffBfLosses As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSetoffBfLosses_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprCurrYearSetoff As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCurrYearSetoff_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents txtAY As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblFillFrom As System.Windows.Forms.Label
+    Friend WithEvents PicPrint As System.Windows.Forms.PictureBox
+    Friend WithEvents PicFillFrmComputation As System.Windows.Forms.PictureBox
+    Friend WithEvents PicValidateData As System.Windows.Forms.PictureBox
+    Friend WithEvents PicUploadReturn As System.Windows.Forms.PictureBox
+    Friend WithEvents PicImportXML As System.Windows.Forms.PictureBox
+    Friend WithEvents PicGenerateXML As System.Windows.Forms.PictureBox
+    Friend WithEvents PicPreview As System.Windows.Forms.PictureBox
+    Friend WithEvents PicSave As System.Windows.Forms.PictureBox
+    Friend WithEvents Label195 As System.Windows.Forms.Label
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents btnPrev As System.Windows.Forms.Button
+    Friend WithEvents txtTotalDeduction As System.Windows.Forms.TextBox
+    Friend WithEvents sprDeduction As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduction_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label217 As System.Windows.Forms.Label
+    Friend WithEvents txtSchdSITotal As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmITR6_Oth
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,9 @@
+namespace BriteRex.API21
+{
+    public partial class ITR7_23MainJson
+    {
+        public partial class ITR7Json
+        {
+        }
+    }
+}

@@ -1,0 +1,2 @@
+namespace ElveTra.My {
+}

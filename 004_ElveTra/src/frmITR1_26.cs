@@ -1,0 +1,581 @@
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+using Microsoft.Office.Interop.Word;
+using MySql.Data.MySqlClient;
+using Newtonsoft.Json;
+using OpenQA.Selenium;
+using OpenQA.Selenium.Interactions;
+using OpenQA.Selenium.Support.UI;
+using Syncfusion.DocIO.DLS;
+using Syncfusion.DocToPDFConverter;
+using Syncfusion.Pdf;
+using System.ComponentModel;
+using System.Data;
+using System.Runtime.CompilerServices;
+using System.Security;
+using System.Security.Cryptography;
+using System.Windows.Forms;
+
+namespace ElveTra
+{
+    [DesignerGenerated]
+    public partial class frmITR1_26 : System.Windows.Forms.Form
+    {
+        /// <summary>
+        /// Container for designer-created components such as the tool tip and the context menu.
+        /// </summary>
+        private IContainer components;
+        /// <summary>
+        /// The fields from here through the PRAN grid are designer-created controls. The
+        /// DesignerGenerated attribute on the class marks them as such, so rename them only through
+        /// the designer.
+        /// </summary>
+        private Panel _Panel1;
+        private Panel _Panel2;
+        private TabControl _ITRTab;
+        private TabPage _TabPage1;
+        private TabPage _TabPage2;
+        private TabPage _TabPage3;
+        private TabPage _TabPage4;
+        private TabPage _TabPage5;
+        private TabPage _TabPage6;
+        private MaskedTextBox _mskDOB;
+        private Label _Label8;
+        private TextBox _txtLastName;
+        private TextBox _txtMiddleName;
+        private TextBox _txtFirstName;
+        private Label _Label6;
+        private Label _Label5;
+        private Label _Label13;
+        private Label _Label12;
+        private Label _Label11;
+        private Label _Label10;
+        private Label _Label9;
+        private Label _Label17;
+        private Label _Label14;
+        private ComboBox _cboState;
+        private TextBox _txtAddress4;
+        private TextBox _txtEmail;
+        private TextBox _txtPIN;
+        private TextBox _txtCity;
+        private TextBox _txtAddress3;
+        private TextBox _txtAddress1;
+        private TextBox _txtMobileNo1;
+        private Label _Label24;
+        private Label _Label23;
+        private MaskedTextBox _txtRetDate;
+        private TextBox _txtAcknowNo;
+        private System.Windows.Forms.CheckBox _chkERI;
+        private ComboBox _cboReturnCode;
+        private Label _Label28;
+        private TextBox _txtIntermediaryCity;
+        private TextBox _txtIntemediaryName;
+        private Label _Label35;
+        private Label _Label34;
+        private Label _Label33;
+        private Label _Label29;
+        private TextBox _txtTotalDeduction;
+        private TextBox _txtSalIncome;
+        /// <summary>
+        /// Each FpSpread here is declared next to the SheetView it shows. The grid and its Sheet1
+        /// field name one grid, so renaming or removing one without the other leaves the pair
+        /// mismatched.
+        /// </summary>
+        private FarPoint.Win.Spread.FpSpread _sprDeduction;
+        private FarPoint.Win.Spread.SheetView _sprDeduction_Sheet1;
+        private TextBox _txtTotalIncome;
+        private Label _Label39;
+        private Label _Label38;
+        private Label _Label37;
+        private Label _Label36;
+        private Label _Label46;
+        private Label _Label44;
+        private Label _Label43;
+        private Label _Label42;
+        private TextBox _txtInterest234C;
+        private TextBox _txtInterest234B;
+        private TextBox _txtInterest234A;
+        private TextBox _txtTotTxplsIntrst;
+        private TextBox _txtTotIntrstPayable;
+        private TextBox _txtBalanceTaxPayable;
+        private TextBox _txtRelief89;
+        private TextBox _txtTaxPlusSCEduCess;
+        private TextBox _txtEducationCess;
+        private TextBox _txtTaxPayableIncome;
+        private FarPoint.Win.Spread.FpSpread _sprTDS16ggg;
+        private TextBox _txtFatherName;
+        private Label _Label68;
+        private TextBox _txtFullName;
+        private Label _Label67;
+        private MaskedTextBox _mskFormDate;
+        private TextBox _txtFormPlace;
+        private Label _Label73;
+        private Label _Label72;
+        private Label _Label71;
+        private Label _Label78;
+        private Label _Label77;
+        private Label _Label76;
+        private TextBox _txtTRPAmount;
+        private TextBox _txtNameOfTRP;
+        private TextBox _txtTRPIDNo;
+        private GroupBox _GroupBox1;
+        private Label _Label84;
+        private Label _Label83;
+        private Label _Label82;
+        private Label _Label81;
+        private Label _Label80;
+        private FarPoint.Win.Spread.FpSpread _spr80GA;
+        private FarPoint.Win.Spread.SheetView _spr80GA_Sheet1;
+        private FarPoint.Win.Spread.FpSpread _spr80GD;
+        private FarPoint.Win.Spread.SheetView _spr80GD_Sheet1;
+        private FarPoint.Win.Spread.FpSpread _spr80GC;
+        private FarPoint.Win.Spread.SheetView _spr80GC_Sheet1;
+        private FarPoint.Win.Spread.FpSpread _spr80GB;
+        private FarPoint.Win.Spread.SheetView _spr80GB_Sheet1;
+        private TextBox _txtAmtDonationC;
+        private TextBox _txtAmtDonationB;
+        private TextBox _txtAmtDonationA;
+        private TextBox _txtTotalDonat80G;
+        private TextBox _txtAmtDonationD;
+        private ToolTip _ToolTip1;
+        private TextBox _txtAddress2;
+        private Label _Label16;
+        private Label _Label40;
+        private Label _Label41;
+        private TextBox _txtELgAmtDonationB;
+        private TextBox _txtELgAmtDonationA;
+        private TextBox _txtELgAmtDonationD;
+        private TextBox _txtELgAmtDonationC;
+        private TextBox _txtTotEligibleDonat80G;
+        /// <summary>
+        /// Menu with row insert, row delete, preview and print entries.
+        /// </summary>
+        private ContextMenuStrip _mnuOption;
+        private ToolStripMenuItem _mnuInsertRow;
+        private ToolStripMenuItem _mnuDeleteRow;
+        private Label _Label2;
+        private Label _Label3;
+        private Label _Label48;
+        private FarPoint.Win.Spread.FpSpread _sprTDS16AB;
+        private FarPoint.Win.Spread.SheetView _sprTDS16AB_Sheet1;
+        private TextBox _txtTaxPayable;
+        private TextBox _txtTotalTaxPaid;
+        private TextBox _txtSATaxPaid;
+        private TextBox _txtTDSPaid;
+        private TextBox _txtAdvTaxPaid;
+        private Label _Label56;
+        private Label _Label55;
+        private Label _Label54;
+        private Label _Label53;
+        private Label _Label52;
+        private TextBox _txtTotAmtClaimed;
+        private TextBox _txtTotTaxDctdOthThanSal;
+        private Label _Label49;
+        private FarPoint.Win.Spread.FpSpread _sprTDS16A;
+        private FarPoint.Win.Spread.SheetView _sprTDS16A_Sheet1;
+        private TextBox _txtRefund;
+        private Label _Label58;
+        private TextBox _txtTotAdvTxAmt;
+        private Label _Label50;
+        private TextBox _txtTotTaxDeductedFrmSal;
+        private MaskedTextBox _mskNoticeDate;
+        private Label _Label86;
+        private Label _Label89;
+        private Label _Label88;
+        private TextBox _txtTaxPayableAfterRebate;
+        private TextBox _txt87A;
+        private Label _lblFillFrom;
+        private MaskedTextBox _txtPAN;
+        private Panel _Panel4;
+        private TabPage _TabPage7;
+        private MaskedTextBox _txtVerificationPAN;
+        private Label _Label4;
+        private Label _Label20;
+        private Label _Label57;
+        private Label _Label45;
+        private Label _Label51;
+        private Label _Label47;
+        private Label _Label60;
+        private Label _Label289;
+        private Label _Label287;
+        private Label _Label286;
+        private Label _Label284;
+        private Label _Label283;
+        private Label _Label282;
+        private Label _Label281;
+        private Label _Label280;
+        private Label _Label279;
+        private PictureBox _picValidateJson;
+        private PictureBox _PicFillFrmComputation;
+        private PictureBox _PicNonEReturnAckno;
+        private PictureBox _PicValidateData;
+        private PictureBox _PicUploadReturn;
+        private PictureBox _PicImportJson;
+        private PictureBox _PicGenerateJson;
+        private PictureBox _PicPreview;
+        private PictureBox _PicSave;
+        private FarPoint.Win.Spread.FpSpread _sprValidation;
+        private FarPoint.Win.Spread.SheetView _sprValidation_Sheet1;
+        private Label _Label125;
+        private Label _lblAdhar;
+        private TextBox _txtAadharNo;
+        private FarPoint.Win.Spread.FpSpread _sprSchBA;
+        private FarPoint.Win.Spread.SheetView _sprSchBA_Sheet1;
+        private Label _Label66;
+        private TextBox _txtNoticeNumber;
+        private ToolStripMenuItem _mnuPreview;
+        private ToolStripMenuItem _mnuPrint;
+        private Label _Label92;
+        private Button _btnNext;
+        private Button _btnPrev;
+        private TextBox _txtTCSPaid;
+        private Label _Label94;
+        private Label _lblDITLogin;
+        private FarPoint.Win.Spread.FpSpread _sprExemptIncome;
+        private FarPoint.Win.Spread.SheetView _sprExemptIncome_Sheet1;
+        private FarPoint.Win.Spread.FpSpread _sprPreviewTDS;
+        private FarPoint.Win.Spread.SheetView _sprPreviewTDS_Sheet1;
+        private TextBox _txtInterest234F;
+        private Label _Label90;
+        private TabPage _TabPage8;
+        private Label _Label105;
+        private Label _Label104;
+        private Label _Label102;
+        private Label _Label101;
+        private Label _Label106;
+        private TextBox _txtSalAllow;
+        private TextBox _txtSalPer;
+        private TextBox _txtSal16iaDed;
+        private TextBox _txtSal;
+        private Label _lblHeader;
+        private Label _Label285;
+        private PictureBox _PicPrint;
+        private TextBox _txtSalLieu;
+        private Label _Label69;
+        private FarPoint.Win.Spread.FpSpread _sprTCS;
+        private FarPoint.Win.Spread.SheetView _sprTCS_Sheet1;
+        private TextBox _txtTotalTCS;
+        private Label _Label172;
+        private TextBox _txtExemptOth;
+        private Label _Label7;
+        private Label _Label21;
+        private Label _Label18;
+        private FarPoint.Win.Spread.FpSpread _sprTDS26QC;
+        private FarPoint.Win.Spread.SheetView _sprTDS26QC_Sheet1;
+        private TextBox _txtTDS26QC;
+        private Label _Label158;
+        private Label _Label25;
+        private Label _Label26;
+        private ComboBox _cboCapacity;
+        private Button _btnSaveToComputation;
+        private Label _Label30;
+        private Label _Label85;
+        private TextBox _txtSal16iiDed;
+        private TextBox _txtSal16iiiDed;
+        private Label _Label95;
+        private TextBox _txtSalNet;
+        private FarPoint.Win.Spread.FpSpread _sprSalAllowance;
+        private FarPoint.Win.Spread.SheetView _sprSalAllowance_Sheet1;
+        private TextBox _txtOthDonationA;
+        private TextBox _txtCashDonationA;
+        private TextBox _txtCashDonationB;
+        private TextBox _txtOthDonationB;
+        private TextBox _txtOthDonationC;
+        private TextBox _txtCashDonationC;
+        private TextBox _txtTotalOthDonat80G;
+        private TextBox _txtTotalCashDonat80G;
+        private TextBox _txtOthDonationD;
+        private TextBox _txtCashDonationd;
+        private TabPage _TabPage9;
+        private FarPoint.Win.Spread.FpSpread _spr80GGA;
+        private FarPoint.Win.Spread.SheetView _spr80GGA_Sheet1;
+        private Label _Label65;
+        private TextBox _txt80GGAOthMode;
+        private TextBox _txt80GGACash;
+        private TextBox _txt80GGAEligibleDon;
+        private TextBox _txt80GGADonation;
+        private ComboBox _cboReturnType;
+        private Label _Label22;
+        private LinkLabel _LinkLabel1;
+        private Label _Label75;
+        private ComboBox _cboElectric;
+        private ComboBox _cboTravelExpenses;
+        private TextBox _txtElectric;
+        private TextBox _txtTravelExpenses;
+        private Label _Label103;
+        private Label _Label27;
+        private Label _Label91;
+        private ComboBox _cboSevenProvo;
+        private Label _Label87;
+        private Label _Label70;
+        private Label _Label113;
+        private Label _Label114;
+        private Label _Label107;
+        private Label _Label79;
+        private Label _Label74;
+        private Label _Label115;
+        private Label _Label116;
+        private Label _Label117;
+        private Label _Label118;
+        private Label _Label119;
+        private Label _Label120;
+        private Label _Label121;
+        private Label _Label122;
+        private Label _Label123;
+        private TextBox _txtMedicalExpParentsSrCtzn;
+        private TextBox _txtPrevHlthChckUpParentsSrCtzn;
+        private TextBox _txtHlthInsPremParentsSrCtzn;
+        private TextBox _txtPrevHlthChckUpParents;
+        private TextBox _txtHlthInsPremParents;
+        private TextBox _txtMedicalExpSlfFamSrCtzn;
+        private TextBox _txtPrevHlthChckUpSlfFamSrCtzn;
+        private TextBox _txtHlthInsPremSlfFamSrCtzn;
+        private TextBox _txtPrevHlthChckUpSlfFam;
+        private TextBox _txtHealthInsPremSlfFam;
+        private TextBox _txtEligibleAmountOfDedn;
+        private ComboBox _cboParentsSeniorCitizenFlag;
+        private ComboBox _cboSeniorCitizenFlag;
+        private TextBox _txtSelfAndFamily;
+        private TextBox _txtSelfAndFamilySeniorCitizen;
+        private TextBox _txtParentsSeniorCitizen;
+        private TextBox _txtParents;
+        private TextBox _txtDeduction;
+        private ComboBox _cboNewTaxRegime;
+        private Label _Label62;
+        private Label _Label315;
+        private FarPoint.Win.Spread.FpSpread _sprOSAccruDtls;
+        private FarPoint.Win.Spread.SheetView _sprOSAccruDtls_Sheet1;
+        private FarPoint.Win.Spread.FpSpread _sprTxPayment;
+        private FarPoint.Win.Spread.SheetView _sprTxPayment_Sheet1;
+        private ComboBox _cboclauseiv7provisio139i;
+        private Label _Label93;
+        private FarPoint.Win.Spread.FpSpread _sprclauseiv7provisio139iType;
+        private FarPoint.Win.Spread.SheetView _sprclauseiv7provisio139iType_Sheet1;
+        private Label _lblITR1;
+        private ComboBox _cboNewregmOUT;
+        private Label _Label1;
+        private PictureBox _piclocknewregime;
+        private Label _Label474;
+        private FarPoint.Win.Spread.FpSpread _spr80DD;
+        private FarPoint.Win.Spread.SheetView _spr80DD_Sheet1;
+        private TextBox _txt80GGCOther;
+        private TextBox _txt80GGCCash;
+        private TextBox _txt80GGCeligibleamt;
+        private TextBox _txt80GGCTotal;
+        private Label _Label473;
+        private FarPoint.Win.Spread.FpSpread _spr80GGC;
+        private FarPoint.Win.Spread.SheetView _spr80GGC_Sheet1;
+        private Label _Label480;
+        private FarPoint.Win.Spread.FpSpread _spr80U;
+        private FarPoint.Win.Spread.SheetView _spr80U_Sheet1;
+        private ComboBox _cboITRDueDate;
+        private Label _Label466;
+        private System.Windows.Forms.CheckBox _chkprintdate;
+        private System.Windows.Forms.CheckBox _ChkuploadITR;
+        private System.Windows.Forms.CheckBox _chkPDF;
+        private Label _Label129;
+        private TextBox _txtLTCG112A;
+        private TextBox _txtCGCost;
+        private TextBox _txtCGSale;
+        private Label _Label61;
+        private Label _Label99;
+        private Label _Label128;
+        private Label _Label193;
+        private FarPoint.Win.Spread.FpSpread _sprHRACalculation;
+        private FarPoint.Win.Spread.SheetView _sprHRACalculation_Sheet1;
+        private Label _Label212;
+        private TabPage _TabPage10;
+        private Label _Label208;
+        private TextBox _txtTot80EE;
+        private Label _Label207;
+        private TextBox _txtTot80E;
+        private Label _Label205;
+        private Label _Label204;
+        private FarPoint.Win.Spread.FpSpread _sprInt80EE;
+        private FarPoint.Win.Spread.SheetView _sprInt80EE_Sheet1;
+        private FarPoint.Win.Spread.FpSpread _sprInt80E;
+        private FarPoint.Win.Spread.SheetView _sprInt80E_Sheet1;
+        private Label _Label209;
+        private TextBox _txtTot80EEB;
+        private Label _Label206;
+        private Label _Label203;
+        private FarPoint.Win.Spread.FpSpread _sprInt80EEA;
+        private FarPoint.Win.Spread.SheetView _sprInt80EEA_Sheet1;
+        private TextBox _txt80EEAStampValue;
+        private Label _lbl80EEA;
+        private Label _Label202;
+        private TextBox _txtTot80EEA;
+        private FarPoint.Win.Spread.FpSpread _sprInt80EEB;
+        private FarPoint.Win.Spread.SheetView _sprInt80EEB_Sheet1;
+        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns2a;
+        private FarPoint.Win.Spread.SheetView _spr80DHealthIns2a_Sheet1;
+        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns1a;
+        private FarPoint.Win.Spread.SheetView _spr80DHealthIns1a_Sheet1;
+        private Label _Label130;
+        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns1b;
+        private FarPoint.Win.Spread.SheetView _spr80DHealthIns1b_Sheet1;
+        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns2b;
+        private FarPoint.Win.Spread.SheetView _spr80DHealthIns2b_Sheet1;
+        private TextBox _txtTot80C;
+        private Label _Label131;
+        private FarPoint.Win.Spread.FpSpread _spr80CDetails;
+        private FarPoint.Win.Spread.SheetView _spr80CDetails_Sheet1;
+        private Label _Label144;
+        private Label _Label143;
+        private Label _Label133;
+        private TextBox _txtSecAddress2;
+        private Label _Label134;
+        private TextBox _txtMobileNo2;
+        private ComboBox _cboState1;
+        private TextBox _txtSecAddress4;
+        private TextBox _txtEmail1;
+        private TextBox _txtPIN1;
+        private TextBox _txtCity1;
+        private TextBox _txtSecAddress3;
+        private TextBox _txtSecAddress1;
+        private Label _Label135;
+        private Label _Label137;
+        private Label _Label138;
+        private Label _Label139;
+        private Label _Label140;
+        private Label _Label141;
+        private Label _Label142;
+        private ComboBox _cboEmployerCategory;
+        private Label _Label15;
+        private ComboBox _cboRep;
+        private TextBox _txtReprName;
+        private Label _Label98;
+        private Label _Label146;
+        private Label _Label147;
+        private Label _Label145;
+        private TextBox _txtReprMobile;
+        private Label _Label136;
+        private TextBox _txtReprEmail;
+        private TabPage _TabPage11;
+        private FarPoint.Win.Spread.FpSpread _sprHouseProperty;
+        private FarPoint.Win.Spread.SheetView _sprHouseProperty_Sheet1;
+        private GroupBox _grbTenant;
+        private FarPoint.Win.Spread.FpSpread _sprTenantDetails;
+        private FarPoint.Win.Spread.SheetView _sprTenantDetails_Sheet1;
+        private TextBox _txtHPArrears;
+        private Button _btnTenantDetails;
+        private TextBox _txTownedPropertyValue;
+        private Label _Label148;
+        private Button _cmdDetailsOfCoOwner;
+        private TextBox _txtTotalInterestPayable;
+        private TextBox _txtTotalAnnualLetableValue;
+        private TextBox _txtTotal30Perct;
+        private TextBox _txtRentUnrealised;
+        private TextBox _txtTotalBalance;
+        private TextBox _txtTaxesPaidToLA;
+        private TextBox _txtTotalHousePropIncome;
+        private TextBox _txtTotalBPlusC;
+        private TextBox _txtTotalHPIncome;
+        private GroupBox _grbCoOwnProperty;
+        private FarPoint.Win.Spread.FpSpread _sprITR2CoOwnerProp;
+        private FarPoint.Win.Spread.SheetView _sprITR2CoOwnerProp_Sheet1;
+        private Label _Label489;
+        private Label _Label149;
+        private TextBox _txtHousePropIncome;
+        private TextBox _txtGrossTotalIncomeinLTCG112a;
+        private Label _Label132;
+        private FarPoint.Win.Spread.FpSpread _sprOS;
+        private FarPoint.Win.Spread.SheetView _sprOS_Sheet1;
+        private TextBox _txtDed57iia;
+        private Label _Label97;
+        private TextBox _txtGrossTotalIncome;
+        private TextBox _txtOtherIncome;
+        private Label _Label32;
+        private Label _Label31;
+        private FarPoint.Win.Spread.FpSpread _sprHPInterest;
+        private FarPoint.Win.Spread.SheetView _sprHPInterest_Sheet1;
+        private Label _Label210;
+        private TextBox _txttotHPInt;
+        private Label _Label19;
+        private TextBox _txtInterest234I;
+        private ComboBox _cboCountry1;
+        private Label _Label96;
+        private ComboBox _cboCountry;
+        private Label _Label64;
+        private TextBox _txtRepCode;
+        private ComboBox _cboSecAdd;
+        private Label _Label163;
+        private TextBox _txtTot80CCC;
+        private Label _Label180;
+        private FarPoint.Win.Spread.FpSpread _spr80cccPensionfund;
+        private FarPoint.Win.Spread.SheetView _spr80cccPensionfund_Sheet1;
+        private Label _Label178;
+        private TextBox _txtZipCode1;
+        private Label _Label100;
+        private TextBox _txtZipCode;
+        private Label _Label59;
+        private Label _Label108;
+        private TextBox _txtHPTotalIncome;
+        private Label _Label63;
+        private Label _Label500;
+        private FarPoint.Win.Spread.FpSpread _sprPRANNo;
+        private FarPoint.Win.Spread.SheetView _sprPRANNo_Sheet1;
+
+        /// <summary>
+        /// Public flags, so any class holding this form can set or read them directly.
+        /// </summary>
+        public bool bln80EDetails;
+
+        public bool bln80EEDetails;
+        public bool bln80EEADetails;
+        public bool bln80EEBDetails;
+        /// <summary>
+        /// Public and writable from outside the form, like the assessment year and e-return file
+        /// fields below.
+        /// </summary>
+        public string filePath;
+
+        public string strAssessmentYear;
+        public string streReturnFile;
+        public string streReturnFileRevised;
+        public string streReturnFileIntimation;
+        public string streReturnFileDefective;
+        /// <summary>
+        /// State flags for the form; none of them has an initial value here, so each starts as
+        /// false.
+        /// </summary>
+        private bool blnSaveReturn;
+        private bool blnLoadFormITR;
+        private bool blnNewTaxRegime;
+        /// <summary>
+        /// These strings start as null until assigned, so code that reads them must allow for null.
+        /// </summary>
+        private string strITRtoolTip;
+        private string strResStatus;
+        private string strAckNo;
+        private string strAckDate;
+        private string strefilingPwd;
+        private string strVerDate;
+        /// <summary>
+        /// Tables held for the life of the form. They are null until assigned.
+        /// </summary>
+        private DataTable dtTaxDetails;
+        private DataTable dtAssesseeInfo;
+        private bool blnFormLoad;
+        private bool blnNonAck;
+        private string textpattern;
+        /// <summary>
+        /// Class-level loop counters, shared by every method that uses them. A method that changes
+        /// i or j while a caller is still looping on the same field alters the caller's count.
+        /// </summary>
+        private int i;
+        private int j;
+        /// <summary>
+        /// BackgroundWorker raises DoWork on a thread-pool thread, so work there must not touch the
+        /// form's controls directly. ProgressChanged and RunWorkerCompleted are raised on the
+        /// thread that called RunWorkerAsync, which is the UI thread when it is started from the
+        /// form.
+        /// </summary>
+        private BackgroundWorker bw;
+        private DataTable dt1;
+        /// <summary>
+        /// A short holds -32768 to 32767, so counts beyond that range overflow this field.
+        /// </summary>
+        private short intM;
+    }
+}

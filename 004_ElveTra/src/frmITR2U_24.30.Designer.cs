@@ -1,0 +1,11 @@
+#pragma warning disable 1591
+
+namespace ElveTra
+{
+    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
+    public partial class frmITR2U_24 : System.Windows.Forms.Form
+    {
+    
+    }
+}
+#pragma warning restore 1591

@@ -1,0 +1,8 @@
+using FarPoint.Win.Spread;
+
+namespace ElveTra
+{
+    partial class frmITR2_24
+    {
+    }
+}

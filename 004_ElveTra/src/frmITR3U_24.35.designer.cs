@@ -1,0 +1,370 @@
+namespace ElveTra
+{
+    public partial class frmITR3U_24 : System.Windows.Forms.Form
+    {
+        public void SaveITRDetailsMySQL()
+        {
+            TPITRMod1.strsql = "Delete from IT_TablePrint where AssesseeNo=@AssesseeNo and AY=@AY and ITRType='ITR-3'";
+            if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+            {
+                TPITRMod1.cnTPITMysql.Open();
+            }
+            MySql.Data.MySqlClient.MySqlCommand delcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+            delcmd.Parameters.AddWithValue("AssesseeNo", TPITRMod1.intAssesseeNo);
+            delcmd.Parameters.AddWithValue("AY", TPITRMod1.strAY);
+            delcmd.ExecuteNonQuery();
+
+            
+            for (i = 0; i <= dtLTCG_2dDed.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtLTCG_2dDed.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtLTCG_2dDed.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtLTCG_2dDed.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtLTCG_2dDed.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtLTCG_2dDed.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtLTCG_2dDed.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtLTCG_10dDed.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtLTCG_10dDed.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtLTCG_10dDed.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtLTCG_10dDed.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtLTCG_10dDed.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtLTCG_10dDed.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtLTCG_10dDed.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtSTCG_6FDed.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtSTCG_6FDed.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtSTCG_6FDed.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtSTCG_6FDed.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtSTCG_6FDed.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtSTCG_6FDed.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtSTCG_6FDed.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtSTCG_LandDed.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,Col3,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@Col3,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtSTCG_LandDed.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtSTCG_LandDed.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtSTCG_LandDed.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtSTCG_LandDed.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtSTCG_LandDed.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col3", dtSTCG_LandDed.Rows[i]["Col3"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtSTCG_LandDed.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            
+
+            for (i = 0; i <= dtLTCG_LandDed.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,col3,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@col3,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtLTCG_LandDed.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtLTCG_LandDed.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtLTCG_LandDed.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtLTCG_LandDed.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtLTCG_LandDed.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col3", dtLTCG_LandDed.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtLTCG_LandDed.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtLTCG_DeemedInc.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,Col3,Col4,Col5,Col6,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@Col3,@Col4,@Col5,@Col6,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtLTCG_DeemedInc.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtLTCG_DeemedInc.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtLTCG_DeemedInc.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtLTCG_DeemedInc.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtLTCG_DeemedInc.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col3", dtLTCG_DeemedInc.Rows[i]["Col3"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col4", dtLTCG_DeemedInc.Rows[i]["Col4"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col5", dtLTCG_DeemedInc.Rows[i]["Col5"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col6", dtLTCG_DeemedInc.Rows[i]["Col6"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtLTCG_DeemedInc.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtSTCG_DeemedCG.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,Col3,Col4,Col5,Col6,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@Col3,@Col4,@Col5,@Col6,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtSTCG_DeemedCG.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtSTCG_DeemedCG.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtSTCG_DeemedCG.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtSTCG_DeemedCG.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtSTCG_DeemedCG.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col3", dtSTCG_DeemedCG.Rows[i]["Col3"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col4", dtSTCG_DeemedCG.Rows[i]["Col4"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col5", dtSTCG_DeemedCG.Rows[i]["Col5"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col6", dtSTCG_DeemedCG.Rows[i]["Col6"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtSTCG_DeemedCG.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtLTCG_Land.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,Col3,Col4,Col5,Col6,Col7,Col8,Col9,Col10,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@Col3,@Col4,@Col5,@Col6,@Col7,@Col8,@Col9,@Col10,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtLTCG_Land.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtLTCG_Land.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtLTCG_Land.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtLTCG_Land.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtLTCG_Land.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col3", dtLTCG_Land.Rows[i]["Col3"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col4", dtLTCG_Land.Rows[i]["Col4"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col5", dtLTCG_Land.Rows[i]["Col5"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col6", dtLTCG_Land.Rows[i]["Col6"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col7", dtLTCG_Land.Rows[i]["Col7"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col8", dtLTCG_Land.Rows[i]["Col8"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col9", dtLTCG_Land.Rows[i]["Col9"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col10", dtLTCG_Land.Rows[i]["Col10"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtLTCG_Land.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtSTCG_Land.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,Col3,Col4,Col5,Col6,Col7,Col8,Col9,Col10,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@Col3,@Col4,@Col5,@Col6,@Col7,@Col8,@Col9,@Col10,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtSTCG_Land.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtSTCG_Land.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtSTCG_Land.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtSTCG_Land.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtSTCG_Land.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col3", dtSTCG_Land.Rows[i]["Col3"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col4", dtSTCG_Land.Rows[i]["Col4"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col5", dtSTCG_Land.Rows[i]["Col5"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col6", dtSTCG_Land.Rows[i]["Col6"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col7", dtSTCG_Land.Rows[i]["Col7"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col8", dtSTCG_Land.Rows[i]["Col8"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col9", dtSTCG_Land.Rows[i]["Col9"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col10", dtSTCG_Land.Rows[i]["Col10"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtSTCG_Land.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtPL_TR_OOR.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtPL_TR_OOR.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtPL_TR_OOR.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtPL_TR_OOR.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtPL_TR_OOR.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtPL_TR_OOR.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtPL_TR_OOR.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtPL_TR_ODE.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtPL_TR_ODE.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtPL_TR_ODE.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtPL_TR_ODE.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtPL_TR_ODE.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtPL_TR_ODE.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtPL_TR_ODE.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtPL_AOI.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtPL_AOI.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtPL_AOI.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtPL_AOI.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtPL_AOI.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtPL_AOI.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtPL_AOI.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtPL_OthEx.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtPL_OthEx.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtPL_OthEx.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtPL_OthEx.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtPL_OthEx.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtPL_OthEx.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtPL_OthEx.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtPL_BadD.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtPL_BadD.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtPL_BadD.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtPL_BadD.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtPL_BadD.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtPL_BadD.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtPL_BadD.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtBP_Exempt.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtBP_Exempt.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtBP_Exempt.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtBP_Exempt.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtBP_Exempt.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtBP_Exempt.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtBP_Exempt.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtBP_IncCredited.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtBP_IncCredited.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtBP_IncCredited.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtBP_IncCredited.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtBP_IncCredited.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtBP_IncCredited.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtBP_IncCredited.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtPL_OthBadD.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,Col3,Col4,Col5,Col6,Col7,Col8,Col9,Col10,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@Col3,@Col4,@Col5,@Col6,@Col7,@Col8,@Col9,@Col10,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtPL_OthBadD.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtPL_OthBadD.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtPL_OthBadD.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtPL_OthBadD.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtPL_OthBadD.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col3", dtPL_OthBadD.Rows[i]["Col3"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col4", dtPL_OthBadD.Rows[i]["Col4"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col5", dtPL_OthBadD.Rows[i]["Col5"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col6", dtPL_OthBadD.Rows[i]["Col6"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col7", dtPL_OthBadD.Rows[i]["Col7"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col8", dtPL_OthBadD.Rows[i]["Col8"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col9", dtPL_OthBadD.Rows[i]["Col9"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col10", dtPL_OthBadD.Rows[i]["Col10"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtPL_OthBadD.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+            for (i = 0; i <= dtPL_44AE.Rows.Count - 1; i += 1)
+            {
+                TPITRMod1.strsql = "Insert into IT_TablePrint (AssesseeNo,AY,Description,Col1,Col2,Col3,Col4,Col5,Col6,Col7,Col8,Col9,Col10,ITRType) values(@AssesseeNo,@AY,@Description,@Col1,@Col2,@Col3,@Col4,@Col5,@Col6,@Col7,@Col8,@Col9,@Col10,@ITRType)";
+                if ((TPITRMod1.cnTPITMysql.State != System.Data.ConnectionState.Open))
+                {
+                    TPITRMod1.cnTPITMysql.Open();
+                }
+                MySql.Data.MySqlClient.MySqlCommand sqlcmd = new MySql.Data.MySqlClient.MySqlCommand(TPITRMod1.strsql, TPITRMod1.cnTPITMysql);
+                sqlcmd.Parameters.AddWithValue("AssesseeNo", dtPL_44AE.Rows[i]["AssesseeNo"].ToString());
+                sqlcmd.Parameters.AddWithValue("AY", dtPL_44AE.Rows[i]["AY"].ToString());
+                sqlcmd.Parameters.AddWithValue("Description", dtPL_44AE.Rows[i]["Description"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col1", dtPL_44AE.Rows[i]["Col1"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col2", dtPL_44AE.Rows[i]["Col2"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col3", dtPL_44AE.Rows[i]["Col3"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col4", dtPL_44AE.Rows[i]["Col4"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col5", dtPL_44AE.Rows[i]["Col5"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col6", dtPL_44AE.Rows[i]["Col6"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col7", dtPL_44AE.Rows[i]["Col7"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col8", dtPL_44AE.Rows[i]["Col8"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col9", dtPL_44AE.Rows[i]["Col9"].ToString());
+                sqlcmd.Parameters.AddWithValue("Col10", dtPL_44AE.Rows[i]["Col10"].ToString());
+                sqlcmd.Parameters.AddWithValue("ITRType", dtPL_44AE.Rows[i]["ITRType"].ToString());
+                sqlcmd.ExecuteNonQuery();
+            }
+
+        }
+    }
+}

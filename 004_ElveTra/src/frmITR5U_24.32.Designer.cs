@@ -1,0 +1,6 @@
+namespace ElveTra
+{
+    partial class frmITR5U_24
+    {
+    }
+}

@@ -1,0 +1,1222 @@
+namespace ElveTra
+{
+	public partial class frmITR5U_25 : global::System.Windows.Forms.Form
+	{
+        private global::System.Windows.Forms.Label _Label482;
+
+        internal virtual global::System.Windows.Forms.Label Label482
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label482;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label482 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtCGC3;
+
+        internal virtual global::System.Windows.Forms.TextBox txtCGC3
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtCGC3;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtCGC3 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label459;
+
+        internal virtual global::System.Windows.Forms.Label Label459
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label459;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label459 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtTotalCGTI;
+
+        internal virtual global::System.Windows.Forms.TextBox txtTotalCGTI
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtTotalCGTI;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                global::System.EventHandler obj = txtHPIncome_TextChanged;
+                global::System.Windows.Forms.TextBox tmp = _txtTotalCGTI;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged -= obj;
+                }
+
+                _txtTotalCGTI = value;
+                tmp = _txtTotalCGTI;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged += obj;
+                }
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label484;
+
+        internal virtual global::System.Windows.Forms.Label Label484
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label484;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label484 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtVDACG;
+
+        internal virtual global::System.Windows.Forms.TextBox txtVDACG
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtVDACG;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                global::System.EventHandler obj = txtHPIncome_TextChanged;
+                global::System.EventHandler obj1 = txtVDACG_TextChanged;
+                global::System.Windows.Forms.TextBox tmp = _txtVDACG;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged -= obj;
+                    tmp.TextChanged -= obj1;
+                }
+
+                _txtVDACG = value;
+                tmp = _txtVDACG;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged += obj;
+                    tmp.TextChanged += obj1;
+                }
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label483;
+
+        internal virtual global::System.Windows.Forms.Label Label483
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label483;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label483 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _lblITR5;
+
+        internal virtual global::System.Windows.Forms.Label lblITR5
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _lblITR5;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _lblITR5 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.CheckBox _CBBFLAEditFlag;
+
+        internal virtual global::System.Windows.Forms.CheckBox CBBFLAEditFlag
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _CBBFLAEditFlag;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _CBBFLAEditFlag = value;
+            }
+        }
+
+        private global::System.Windows.Forms.CheckBox _CBCYLAEditFlag;
+
+        internal virtual global::System.Windows.Forms.CheckBox CBCYLAEditFlag
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _CBCYLAEditFlag;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _CBCYLAEditFlag = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label155;
+
+        internal virtual global::System.Windows.Forms.Label Label155
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label155;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label155 = value;
+            }
+        }
+
+        private global::FarPoint.Win.Spread.FpSpread _sprTPSAPaymentDetails;
+
+        internal virtual global::FarPoint.Win.Spread.FpSpread sprTPSAPaymentDetails
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _sprTPSAPaymentDetails;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                global::FarPoint.Win.Spread.EditorNotifyEventHandler obj = sprTPSAPaymentDetails_EditChange;
+                global::FarPoint.Win.Spread.AdvanceEventHandler obj1 = sprTPSAPaymentDetails_Advance;
+                global::FarPoint.Win.Spread.FpSpread tmp = _sprTPSAPaymentDetails;
+                if ((tmp != null))
+                {
+                    tmp.EditChange -= obj;
+                    tmp.Advance -= obj1;
+                }
+
+                _sprTPSAPaymentDetails = value;
+                tmp = _sprTPSAPaymentDetails;
+                if ((tmp != null))
+                {
+                    tmp.EditChange += obj;
+                    tmp.Advance += obj1;
+                }
+            }
+        }
+
+        private global::FarPoint.Win.Spread.SheetView _sprTPSAPaymentDetails_Sheet1;
+
+        internal virtual global::FarPoint.Win.Spread.SheetView sprTPSAPaymentDetails_Sheet1
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _sprTPSAPaymentDetails_Sheet1;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _sprTPSAPaymentDetails_Sheet1 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _lblDDTPayment;
+
+        internal virtual global::System.Windows.Forms.Label lblDDTPayment
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _lblDDTPayment;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _lblDDTPayment = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtNetTaxPayable;
+
+        internal virtual global::System.Windows.Forms.TextBox txtNetTaxPayable
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtNetTaxPayable;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtNetTaxPayable = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtTaxesPaid;
+
+        internal virtual global::System.Windows.Forms.TextBox txtTaxesPaid
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtTaxesPaid;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtTaxesPaid = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtTotalAdditionalTax;
+
+        internal virtual global::System.Windows.Forms.TextBox txtTotalAdditionalTax
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtTotalAdditionalTax;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                global::System.EventHandler obj = txtAmtPrimaryAdjUs92CE_2A_TextChanged;
+                global::System.Windows.Forms.TextBox tmp = _txtTotalAdditionalTax;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged -= obj;
+                }
+
+                _txtTotalAdditionalTax = value;
+                tmp = _txtTotalAdditionalTax;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged += obj;
+                }
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtHealthEducationCess;
+
+        internal virtual global::System.Windows.Forms.TextBox txtHealthEducationCess
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtHealthEducationCess;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                global::System.EventHandler obj = txtAmtPrimaryAdjUs92CE_2A_TextChanged;
+                global::System.Windows.Forms.TextBox tmp = _txtHealthEducationCess;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged -= obj;
+                }
+
+                _txtHealthEducationCess = value;
+                tmp = _txtHealthEducationCess;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged += obj;
+                }
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtSurcharge12Perc;
+
+        internal virtual global::System.Windows.Forms.TextBox txtSurcharge12Perc
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtSurcharge12Perc;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                global::System.EventHandler obj = txtAmtPrimaryAdjUs92CE_2A_TextChanged;
+                global::System.Windows.Forms.TextBox tmp = _txtSurcharge12Perc;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged -= obj;
+                }
+
+                _txtSurcharge12Perc = value;
+                tmp = _txtSurcharge12Perc;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged += obj;
+                }
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtAdditionalIncTax18PercAbove;
+
+        internal virtual global::System.Windows.Forms.TextBox txtAdditionalIncTax18PercAbove
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtAdditionalIncTax18PercAbove;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                global::System.EventHandler obj = txtAmtPrimaryAdjUs92CE_2A_TextChanged;
+                global::System.Windows.Forms.TextBox tmp = _txtAdditionalIncTax18PercAbove;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged -= obj;
+                }
+
+                _txtAdditionalIncTax18PercAbove = value;
+                tmp = _txtAdditionalIncTax18PercAbove;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged += obj;
+                }
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label485;
+
+        internal virtual global::System.Windows.Forms.Label Label485
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label485;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label485 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label486;
+
+        internal virtual global::System.Windows.Forms.Label Label486
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label486;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label486 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label487;
+
+        internal virtual global::System.Windows.Forms.Label Label487
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label487;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label487 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label488;
+
+        internal virtual global::System.Windows.Forms.Label Label488
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label488;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label488 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label489;
+
+        internal virtual global::System.Windows.Forms.Label Label489
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label489;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label489 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label490;
+
+        internal virtual global::System.Windows.Forms.Label Label490
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label490;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label490 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtAmtPrimaryAdjUs92CE_2A;
+
+        internal virtual global::System.Windows.Forms.TextBox txtAmtPrimaryAdjUs92CE_2A
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtAmtPrimaryAdjUs92CE_2A;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                global::System.EventHandler obj = txtAmtPrimaryAdjUs92CE_2A_TextChanged;
+                global::System.Windows.Forms.TextBox tmp = _txtAmtPrimaryAdjUs92CE_2A;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged -= obj;
+                }
+
+                _txtAmtPrimaryAdjUs92CE_2A = value;
+                tmp = _txtAmtPrimaryAdjUs92CE_2A;
+                if ((tmp != null))
+                {
+                    tmp.TextChanged += obj;
+                }
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label491;
+
+        internal virtual global::System.Windows.Forms.Label Label491
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label491;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label491 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label494;
+
+        internal virtual global::System.Windows.Forms.Label Label494
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label494;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label494 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.ComboBox _cboSection115BADAY;
+
+        internal virtual global::System.Windows.Forms.ComboBox cboSection115BADAY
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _cboSection115BADAY;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _cboSection115BADAY = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label493;
+
+        internal virtual global::System.Windows.Forms.Label Label493
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label493;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label493 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label492;
+
+        internal virtual global::System.Windows.Forms.Label Label492
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label492;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label492 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtForm10IEAckNo1;
+
+        internal virtual global::System.Windows.Forms.TextBox txtForm10IEAckNo1
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtForm10IEAckNo1;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtForm10IEAckNo1 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.MaskedTextBox _mskForm10IEDate1;
+
+        internal virtual global::System.Windows.Forms.MaskedTextBox mskForm10IEDate1
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _mskForm10IEDate1;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _mskForm10IEDate1 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label495;
+
+        internal virtual global::System.Windows.Forms.Label Label495
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label495;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label495 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtTotalRenumeration2;
+
+        internal virtual global::System.Windows.Forms.TextBox txtTotalRenumeration2
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtTotalRenumeration2;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtTotalRenumeration2 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtIntermediaryCity;
+
+        internal virtual global::System.Windows.Forms.TextBox txtIntermediaryCity
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtIntermediaryCity;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtIntermediaryCity = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtIntemediaryName;
+
+        internal virtual global::System.Windows.Forms.TextBox txtIntemediaryName
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtIntemediaryName;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtIntemediaryName = value;
+            }
+        }
+
+        private global::System.Windows.Forms.CheckBox _chkERI;
+
+        internal virtual global::System.Windows.Forms.CheckBox chkERI
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _chkERI;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _chkERI = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtFormPlace;
+
+        internal virtual global::System.Windows.Forms.TextBox txtFormPlace
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtFormPlace;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtFormPlace = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label496;
+
+        internal virtual global::System.Windows.Forms.Label Label496
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label496;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label496 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.CheckBox _chksec160;
+
+        internal virtual global::System.Windows.Forms.CheckBox chksec160
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _chksec160;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                global::System.EventHandler obj = chksec160_CheckedChanged;
+                global::System.Windows.Forms.CheckBox tmp = _chksec160;
+                if ((tmp != null))
+                {
+                    tmp.CheckedChanged -= obj;
+                }
+
+                _chksec160 = value;
+                tmp = _chksec160;
+                if ((tmp != null))
+                {
+                    tmp.CheckedChanged += obj;
+                }
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtMSMERegNo;
+
+        internal virtual global::System.Windows.Forms.TextBox txtMSMERegNo
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtMSMERegNo;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtMSMERegNo = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label504;
+
+        internal virtual global::System.Windows.Forms.Label Label504
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label504;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label504 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.ComboBox _cboWhetherMSME;
+
+        internal virtual global::System.Windows.Forms.ComboBox cboWhetherMSME
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _cboWhetherMSME;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _cboWhetherMSME = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label505;
+
+        internal virtual global::System.Windows.Forms.Label Label505
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label505;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label505 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label500;
+
+        internal virtual global::System.Windows.Forms.Label Label500
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label500;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label500 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtForm10IFAAckNo;
+
+        internal virtual global::System.Windows.Forms.TextBox txtForm10IFAAckNo
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtForm10IFAAckNo;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtForm10IFAAckNo = value;
+            }
+        }
+
+        private global::System.Windows.Forms.MaskedTextBox _mskForm10IFADate;
+
+        internal virtual global::System.Windows.Forms.MaskedTextBox mskForm10IFADate
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _mskForm10IFADate;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _mskForm10IFADate = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label502;
+
+        internal virtual global::System.Windows.Forms.Label Label502
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label502;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label502 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.ComboBox _cboNewtax115BAE;
+
+        internal virtual global::System.Windows.Forms.ComboBox cboNewtax115BAE
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _cboNewtax115BAE;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _cboNewtax115BAE = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label503;
+
+        internal virtual global::System.Windows.Forms.Label Label503
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label503;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label503 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.ComboBox _cboPartnerinFirm;
+
+        internal virtual global::System.Windows.Forms.ComboBox cboPartnerinFirm
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _cboPartnerinFirm;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _cboPartnerinFirm = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label509;
+
+        internal virtual global::System.Windows.Forms.Label Label509
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label509;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label509 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label506;
+
+        internal virtual global::System.Windows.Forms.Label Label506
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label506;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label506 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label507;
+
+        internal virtual global::System.Windows.Forms.Label Label507
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label507;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label507 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.MaskedTextBox _mskLEIDate;
+
+        internal virtual global::System.Windows.Forms.MaskedTextBox mskLEIDate
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _mskLEIDate;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _mskLEIDate = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtLEINumber;
+
+        internal virtual global::System.Windows.Forms.TextBox txtLEINumber
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtLEINumber;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtLEINumber = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label508;
+
+        internal virtual global::System.Windows.Forms.Label Label508
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label508;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label508 = value;
+            }
+        }
+
+        private global::FarPoint.Win.Spread.FpSpread _sprPartnerInFirm;
+
+        internal virtual global::FarPoint.Win.Spread.FpSpread sprPartnerInFirm
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _sprPartnerInFirm;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                global::FarPoint.Win.Spread.AdvanceEventHandler obj = sprPartnerInFirm_Advance;
+                global::System.Windows.Forms.MouseEventHandler obj1 = sprPartnerInFirm_MouseDown;
+                global::FarPoint.Win.Spread.FpSpread tmp = _sprPartnerInFirm;
+                if ((tmp != null))
+                {
+                    tmp.Advance -= obj;
+                    tmp.MouseDown -= obj1;
+                }
+
+                _sprPartnerInFirm = value;
+                tmp = _sprPartnerInFirm;
+                if ((tmp != null))
+                {
+                    tmp.Advance += obj;
+                    tmp.MouseDown += obj1;
+                }
+            }
+        }
+
+        private global::FarPoint.Win.Spread.SheetView _sprPartnerInFirm_Sheet1;
+
+        internal virtual global::FarPoint.Win.Spread.SheetView sprPartnerInFirm_Sheet1
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _sprPartnerInFirm_Sheet1;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _sprPartnerInFirm_Sheet1 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.ComboBox _cboITRDueDate;
+
+        internal virtual global::System.Windows.Forms.ComboBox cboITRDueDate
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _cboITRDueDate;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _cboITRDueDate = value;
+            }
+        }
+
+        private global::System.Windows.Forms.Label _Label510;
+
+        internal virtual global::System.Windows.Forms.Label Label510
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _Label510;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _Label510 = value;
+            }
+        }
+
+        private global::System.Windows.Forms.TextBox _txtAuditReportUDIN;
+
+        internal virtual global::System.Windows.Forms.TextBox txtAuditReportUDIN
+        {
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            get
+            {
+                return _txtAuditReportUDIN;
+            }
+            [global::System.Diagnostics.DebuggerNonUserCode()]
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+            set
+            {
+                _txtAuditReportUDIN = value;
+            }
+        }
+    }
+}

@@ -1,0 +1,172 @@
+using System.Drawing;
+using System.Windows.Forms;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+namespace ElveTra
+{
+    public partial class frmITR5U_25 : System.Windows.Forms.Form
+    {
+        private void sprPLAccount_Change(object sender, FarPoint.Win.Spread.ChangeEventArgs e)
+        {
+
+            // Recomputes every derived P&L total in column 6 on each change. Conversion.Val reads
+            // an empty, null or non-numeric cell as 0 and reads only a leading number, so "12abc"
+            // counts as 12. Rows are written top-down because later totals read earlier results:
+            // row 14 needs row 13, and row 90 needs the subtotals that follow.
+            sprPLAccount_Sheet1.Cells[13, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[2, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[3, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[4, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[5, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[6, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[7, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[8, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[9, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[10, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[11, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[12, 6].Value));
+            // Row 14 adds row 0 to the row 13 total just written. For example, 500 + 120 = 620.
+            sprPLAccount_Sheet1.Cells[14, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[0, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[13, 6].Value));
+            sprPLAccount_Sheet1.Cells[32, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[22, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[23, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[24, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[25, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[26, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[27, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[28, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[29, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[30, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[31, 6].Value));
+            sprPLAccount_Sheet1.Cells[40, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[36, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[37, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[38, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[39, 6].Value));
+            sprPLAccount_Sheet1.Cells[50, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[48, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[49, 6].Value));
+            sprPLAccount_Sheet1.Cells[54, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[52, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[53, 6].Value));
+            sprPLAccount_Sheet1.Cells[58, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[56, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[57, 6].Value));
+
+            sprPLAccount_Sheet1.Cells[80, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[71, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[72, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[73, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[74, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[75, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[76, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[77, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[78, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[79, 6].Value));
+            sprPLAccount_Sheet1.Cells[87, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[84, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[85, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[86, 6].Value));
+
+            // Row 90 subtracts the subtotal rows 32, 40, 50, 54, 58, 80 and 87 rather than their
+            // detail rows, so those subtotals must be refreshed above this line. Otherwise the
+            // result uses stale figures, and listing their detail rows here as well would count
+            // them twice.
+            sprPLAccount_Sheet1.Cells[90, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[14, 6].Value) - (Conversion.Val(sprPLAccount_Sheet1.Cells[15, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[16, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[17, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[18, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[19, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[20, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[32, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[40, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[41, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[42, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[43, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[44, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[45, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[46, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[50, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[54, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[58, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[59, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[60, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[61, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[62, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[63, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[64, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[65, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[66, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[67, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[68, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[69, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[80, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[81, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[82, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[83, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[87, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[88, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[89, 6].Value)));
+
+            // Row 95 is not part of this sum. Only rows 93, 94, 96 and 97 are added.
+            sprPLAccount_Sheet1.Cells[98, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[93, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[94, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[96, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[97, 6].Value));
+            // Depends on rows 90 and 98 already being refreshed above. For example, 1000 - 200 -
+            // 50 = 750.
+            sprPLAccount_Sheet1.Cells[100, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[90, 6].Value) - Conversion.Val(sprPLAccount_Sheet1.Cells[98, 6].Value) - Conversion.Val(sprPLAccount_Sheet1.Cells[99, 6].Value));
+            // Rows 100 to 107 form a chain, and each line reads the result of the previous one, so
+            // this order must stay.
+            sprPLAccount_Sheet1.Cells[103, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[100, 6].Value) - Conversion.Val(sprPLAccount_Sheet1.Cells[101, 6].Value) - Conversion.Val(sprPLAccount_Sheet1.Cells[102, 6].Value));
+            sprPLAccount_Sheet1.Cells[105, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[103, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[104, 6].Value));
+            sprPLAccount_Sheet1.Cells[107, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[105, 6].Value) - Conversion.Val(sprPLAccount_Sheet1.Cells[106, 6].Value));
+
+            sprPLAccount_Sheet1.Cells[112, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[109, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[110, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[111, 6].Value));
+            sprPLAccount_Sheet1.Cells[116, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[114, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[115, 6].Value));
+            sprPLAccount_Sheet1.Cells[121, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[118, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[119, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[120, 6].Value));
+            // Row 125 totals rows 126 and 127, which sit below it on the sheet.
+            sprPLAccount_Sheet1.Cells[125, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[126, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[127, 6].Value));
+            sprPLAccount_Sheet1.Cells[130, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[128, 6].Value) - Conversion.Val(sprPLAccount_Sheet1.Cells[129, 6].Value));
+            // A negative difference is shown as 0. For example, 100 - 150 = -50 is stored as "0",
+            // and row 138 then adds the clamped figure.
+            if (Conversion.Val(sprPLAccount_Sheet1.Cells[130, 6].Value) < 0)
+            {
+                sprPLAccount_Sheet1.Cells[130, 6].Text = Conversions.ToString(0);
+            }
+            sprPLAccount_Sheet1.Cells[132, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[133, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[134, 6].Value));
+            sprPLAccount_Sheet1.Cells[137, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[135, 6].Value) - Conversion.Val(sprPLAccount_Sheet1.Cells[136, 6].Value));
+            if (Conversion.Val(sprPLAccount_Sheet1.Cells[137, 6].Value) < 0)
+            {
+                sprPLAccount_Sheet1.Cells[137, 6].Text = Conversions.ToString(0);
+            }
+
+            // This must run after both clamps above, so that a loss in row 130 or row 137 cannot
+            // reduce the sum.
+            sprPLAccount_Sheet1.Cells[138, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[130, 6].Value) + Conversion.Val(sprPLAccount_Sheet1.Cells[137, 6].Value));
+
+            sprPLAccount_Sheet1.Cells[143, 6].Text = Conversions.ToString(Conversion.Val(sprPLAccount_Sheet1.Cells[141, 6].Value) - Conversion.Val(sprPLAccount_Sheet1.Cells[142, 6].Value));
+            if (blnAutoCalculate == true)
+            {
+                // The schedule cell receives the numeric value of P&L row 99, not a computed
+                // total. When auto-calculation is off, the schedule cell keeps whatever it already
+                // holds.
+                sprSchBP_Sheet1.Cells[45, 5].Value = Conversion.Val(sprPLAccount_Sheet1.Cells[99, 6].Value);
+            }
+
+        }
+        private void sprTrading_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
+        {
+            // The one shared grbITRDetails group is moved onto whichever tab was clicked. Adding
+            // it to this tab's Controls takes it off the tab it was on before. BringToFront keeps
+            // it above the grid on the new tab.
+            TabPage28.Controls.Add(grbITRDetails);
+            grbITRDetails.BringToFront();
+            grbITRDetails.Visible = true;
+            // The Tag in column 5 of the clicked row decides which details ITRDetailsSheet shows,
+            // so it must be set before that call.
+            ITRDetailsTag = Conversions.ToString(sprTrading_Sheet1.Cells[e.Row, 5].Tag);
+            ITRDetailsSheet();
+        }
+        private void sprPLAccount_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
+        {
+            TabPage25.Controls.Add(grbITRDetails);
+            grbITRDetails.BringToFront();
+            grbITRDetails.Visible = true;
+            ITRDetailsTag = Conversions.ToString(sprPLAccount_Sheet1.Cells[e.Row, 5].Tag);
+            ITRDetailsSheet();
+        }
+        private void sprSchBP_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
+        {
+            TabPage8.Controls.Add(grbITRDetails);
+            grbITRDetails.BringToFront();
+            grbITRDetails.Visible = true;
+            // Row 6 keeps its tag in column 4, while every other row uses column 3.
+            if (e.Row == 6)
+            {
+                ITRDetailsTag = Conversions.ToString(sprSchBP_Sheet1.Cells[e.Row, 4].Tag);
+            }
+            else
+            {
+                ITRDetailsTag = Conversions.ToString(sprSchBP_Sheet1.Cells[e.Row, 3].Tag);
+            }
+            ITRDetailsSheet();
+        }
+        private void sprSTCGLand_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
+        {
+            TabPage6.Controls.Add(grbITRDetails);
+            grbITRDetails.BringToFront();
+            grbITRDetails.Visible = true;
+            // A click on any row other than 12 or 14 leaves ITRDetailsTag as it was, so
+            // ITRDetailsSheet runs with the tag from the last click.
+            if (e.Row == 12)
+            {
+                ITRDetailsTag = "STCG_LandDed";
+            }
+            else if (e.Row == 14)
+            {
+                ITRDetailsTag = "STCG_Land";
+            }
+            ITRDetailsSheet();
+        }
+        private void sprSTCG_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
+        {
+            // A cell tagged "STCG_DTAA" opens its own panel instead of the shared details group.
+            // The comparison is case-sensitive, and a null Tag does not match. The return skips
+            // the details group completely.
+            if (Operators.ConditionalCompareObjectEqual(sprSTCG_Sheet1.Cells[e.Row, e.Column].Tag, "STCG_DTAA", false))
+            {
+                pnlSTCG4.BringToFront();
+                pnlSTCG4.Visible = true;
+                pnlSTCG4.Size = new Size(879, 196);
+                pnlSTCG4.Location = new Point(119, 271);
+                return;
+            }
+            TabPage6.Controls.Add(grbITRDetails);
+            grbITRDetails.BringToFront();
+            grbITRDetails.Visible = true;
+            // This uses the Tag of the exact clicked cell, so every button cell needs its own Tag.
+            ITRDetailsTag = Conversions.ToString(sprSTCG_Sheet1.Cells[e.Row, e.Column].Tag);
+            ITRDetailsSheet();
+        }
+        private void sprLTCG_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
+        {
+            // A cell tagged "LTCG_DTAA" opens pnlLTCG9 at a fixed size and position, then returns
+            // without showing the details group.
+            if (Operators.ConditionalCompareObjectEqual(sprLTCG_Sheet1.Cells[e.Row, e.Column].Tag, "LTCG_DTAA", false))
+            {
+                pnlLTCG9.Visible = true;
+                pnlLTCG9.Size = new Size(879, 196);
+                pnlLTCG9.Location = new Point(119, 271);
+                pnlLTCG9.BringToFront();
+                return;
+            }
+            TabPage15.Controls.Add(grbITRDetails);
+            grbITRDetails.BringToFront();
+            grbITRDetails.Visible = true;
+            // The Tag is read from the clicked cell itself, as in the STCG handler.
+            ITRDetailsTag = Conversions.ToString(sprLTCG_Sheet1.Cells[e.Row, e.Column].Tag);
+            ITRDetailsSheet();
+        }
+    }
+}

@@ -1,0 +1,368 @@
+namespace ElveTra
+{
+    public partial class frmITR6_24
+    {
+        private void PopulateWord_112A(ref Syncfusion.DocIO.DLS.BookmarksNavigator bookmarkNavigator, ref Syncfusion.DocIO.DLS.WCharacterFormat characterformat, ref Syncfusion.DocIO.DLS.WordDocument document)
+        {
+            Syncfusion.DocIO.DLS.IWTable table112A;
+            int rowCount, _ardhom, psingamt;
+            rowCount = sprCG112A_Sheet1.NonEmptyRowCount - 1;
+            for (_ardhom = 0; _ardhom <= rowCount; _ardhom++)
+            {
+                psingamt = _ardhom + 3;
+                table112A = document.Sections[1].Tables[60];
+                if (_ardhom < (sprCG112A_Sheet1.NonEmptyRowCount - 1))
+                {
+                    table112A.AddRow(true, true);
+                }
+
+
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 0]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 0].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 1]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 1].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 2]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 2].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 3]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 3].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 4]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 4].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 5]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 5].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 6]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 6].Text).ApplyCharacterFormat(characterformat);
+
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 7]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 7].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 8]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 8].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 9]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 9].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 10]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 10].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 11]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 11].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 12]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 12].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 13]).AddParagraph().AppendText(sprCG112A_Sheet1.Cells[_ardhom, 13].Text).ApplyCharacterFormat(characterformat);
+
+            }
+
+            bookmarkNavigator.MoveToBookmark("B1");
+            bookmarkNavigator.InsertText(txtSaleValue112A.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("B2");
+            bookmarkNavigator.InsertText(txtCostAcqWithoutIndx112A.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("B3");
+            bookmarkNavigator.InsertText(txtAcquisitionCost112A.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("B4");
+            bookmarkNavigator.InsertText(txtLTCGBeforelowerB1B2112A.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("B5");
+            bookmarkNavigator.InsertText(txtFMV112A.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("B6");
+            bookmarkNavigator.InsertText(txtFairMktValueCapAst112A.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("B7");
+            bookmarkNavigator.InsertText(txtExpExclCnctTransfer112A.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("B8");
+            bookmarkNavigator.InsertText(txtDeductions112A.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("B9");
+            bookmarkNavigator.InsertText(txtBalance112A.Text).ApplyCharacterFormat(characterformat);
+
+            ////Schdule-115AD
+            rowCount = sprCG115AD_Sheet1.NonEmptyRowCount - 1;
+            for (_ardhom = 0; _ardhom <= rowCount; _ardhom++)
+            {
+                psingamt = _ardhom + 3;
+                table112A = document.Sections[1].Tables[62];
+                if (_ardhom < (sprCG115AD_Sheet1.NonEmptyRowCount - 1))
+                {
+                    table112A.AddRow(true, true);
+                }
+
+
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 0]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 0].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 1]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 1].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 2]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 2].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 3]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 3].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 4]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 4].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 5]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 5].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 6]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 6].Text).ApplyCharacterFormat(characterformat);
+
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 7]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 7].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 8]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 8].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 9]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 9].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 10]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 10].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 11]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 11].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 12]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 12].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 13]).AddParagraph().AppendText(sprCG115AD_Sheet1.Cells[_ardhom, 13].Text).ApplyCharacterFormat(characterformat);
+
+            }
+
+            bookmarkNavigator.MoveToBookmark("A1");
+            bookmarkNavigator.InsertText(txtSaleValue115AD.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("A2");
+            bookmarkNavigator.InsertText(txtCostAcqWithoutIndx115AD.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("A3");
+            bookmarkNavigator.InsertText(txtAcquisitionCost115AD.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("A4");
+            bookmarkNavigator.InsertText(txtLTCGBeforelowerB1B2115AD.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("A5");
+            bookmarkNavigator.InsertText(txtFMV115AD.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("A6");
+            bookmarkNavigator.InsertText(txtFairMktValueCapAst115AD.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("A7");
+            bookmarkNavigator.InsertText(txtExpExclCnctTransfer115AD.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("A8");
+            bookmarkNavigator.InsertText(txtDeductions115AD.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("A9");
+            bookmarkNavigator.InsertText(txtBalance115AD.Text).ApplyCharacterFormat(characterformat);
+
+            ////VDA - Virtual Digital Asset
+            rowCount = sprVDA_Sheet1.NonEmptyRowCount - 1;
+            for (_ardhom = 0; _ardhom <= rowCount; _ardhom++)
+            {
+                psingamt = _ardhom + 3;
+                table112A = document.Sections[1].Tables[64];
+                if (_ardhom < (sprVDA_Sheet1.NonEmptyRowCount - 1))
+                {
+                    table112A.AddRow(true, true);
+                }
+
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 0]).AddParagraph().AppendText((_ardhom + 1).ToString()).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 1]).AddParagraph().AppendText(sprVDA_Sheet1.Cells[_ardhom, 0].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 2]).AddParagraph().AppendText(sprVDA_Sheet1.Cells[_ardhom, 1].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 3]).AddParagraph().AppendText(sprVDA_Sheet1.Cells[_ardhom, 2].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 4]).AddParagraph().AppendText(sprVDA_Sheet1.Cells[_ardhom, 3].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 5]).AddParagraph().AppendText(sprVDA_Sheet1.Cells[_ardhom, 4].Text).ApplyCharacterFormat(characterformat);
+                ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 6]).AddParagraph().AppendText(sprVDA_Sheet1.Cells[_ardhom, 5].Text).ApplyCharacterFormat(characterformat);
+            }
+
+
+            bookmarkNavigator.MoveToBookmark("SchVDATotalBP");
+            bookmarkNavigator.InsertText(txtTotalVDABP.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("SchVDATotalCG");
+            bookmarkNavigator.InsertText(txtTotalVDACG.Text).ApplyCharacterFormat(characterformat);
+
+            ////Schedule-TPSA Additional Income Tax and Surcharge
+
+            bookmarkNavigator.MoveToBookmark("SchTPSA1");
+            bookmarkNavigator.InsertText(txtAmtPrimaryAdjUs92CE_2A.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("SchTPSA2");
+            bookmarkNavigator.InsertText(txtAdditionalIncTax18PercAbove.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("SchTPSA3");
+            bookmarkNavigator.InsertText(txtSurcharge12Perc.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("SchTPSA4");
+            bookmarkNavigator.InsertText(txtHealthEducationCess.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("SchTPSA5");
+            bookmarkNavigator.InsertText(txtTotalAdditionalTax.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("SchTPSA6");
+            bookmarkNavigator.InsertText(txtTaxesPaid.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("SchTPSA7");
+            bookmarkNavigator.InsertText(txtNetTaxPayable.Text).ApplyCharacterFormat(characterformat);
+
+
+            if (sprTPSAPaymentDetails_Sheet1.NonEmptyRowCount > 0)
+            {
+                bookmarkNavigator.MoveToBookmark("SchTPSA5D1");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[0, 2].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA6D1");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[0, 1].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA7D1");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[0, 0].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA8D1");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[0, 3].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA9D1");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[0, 4].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA5D2");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[1, 2].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA6D2");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[1, 1].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA7D2");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[1, 0].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA8D2");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[1, 3].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA9D2");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[1, 4].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA5D3");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[2, 2].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA6D3");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[2, 1].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA7D3");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[2, 0].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA8D3");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[2, 3].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA9D3");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[2, 4].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA5D4");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[3, 2].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA6D4");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[3, 1].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA7D4");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[3, 0].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA8D4");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[3, 3].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA9D4");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[3, 4].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA5D5");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[4, 2].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA6D5");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[4, 1].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA7D5");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[4, 0].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA8D5");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[4, 3].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA9D5");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[4, 4].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA5D6");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[5, 2].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA6D6");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[5, 1].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA7D6");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[5, 0].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA8D6");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[5, 3].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("SchTPSA9D6");
+                bookmarkNavigator.InsertText(sprTPSAPaymentDetails_Sheet1.Cells[5, 4].Text).ApplyCharacterFormat(characterformat);
+            }
+
+            ////80GGC
+            if (spr80GGC_Sheet1.NonEmptyRowCount > 0)
+            {
+                rowCount = spr80GGC_Sheet1.NonEmptyRowCount - 1;
+                for (_ardhom = 0; _ardhom <= rowCount; _ardhom++)
+                {
+                    psingamt = _ardhom + 4;
+                    table112A = document.Sections[1].Tables[67];
+                    if (_ardhom < (spr80GGC_Sheet1.NonEmptyRowCount - 1))
+                    {
+                        table112A.AddRow(true, true);
+                    }
+
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 0]).AddParagraph().AppendText((_ardhom + 1).ToString()).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 1]).AddParagraph().AppendText(spr80GGC_Sheet1.Cells[_ardhom, 0].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 2]).AddParagraph().AppendText(spr80GGC_Sheet1.Cells[_ardhom, 1].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 3]).AddParagraph().AppendText(spr80GGC_Sheet1.Cells[_ardhom, 2].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 4]).AddParagraph().AppendText(spr80GGC_Sheet1.Cells[_ardhom, 3].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 5]).AddParagraph().AppendText(spr80GGC_Sheet1.Cells[_ardhom, 4].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 6]).AddParagraph().AppendText(spr80GGC_Sheet1.Cells[_ardhom, 5].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 7]).AddParagraph().AppendText(spr80GGC_Sheet1.Cells[_ardhom, 6].Text).ApplyCharacterFormat(characterformat);
+                }
+                bookmarkNavigator.MoveToBookmark("txt80GGCCash");
+                bookmarkNavigator.InsertText(txt80GGCCash.Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt80GGCOther");
+                bookmarkNavigator.InsertText(txt80GGCOther.Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt80GGCTotal");
+                bookmarkNavigator.InsertText(txt80GGCTotal.Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt80GGCeligibleamt");
+                bookmarkNavigator.InsertText(txt80GGCeligibleamt.Text).ApplyCharacterFormat(characterformat);
+            }
+
+            ////80IAC
+            if (sprSch80IAC_Sheet1.NonEmptyRowCount > 0)
+            {
+                rowCount = sprSch80IAC_Sheet1.NonEmptyRowCount - 1;
+                for (_ardhom = 0; _ardhom <= rowCount; _ardhom++)
+                {
+                    psingamt = _ardhom + 3;
+                    table112A = document.Sections[1].Tables[69];
+                    if (_ardhom < (sprSch80IAC_Sheet1.NonEmptyRowCount - 1))
+                    {
+                        table112A.AddRow(true, true);
+                    }
+
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 0]).AddParagraph().AppendText((_ardhom + 1).ToString()).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 1]).AddParagraph().AppendText(sprSch80IAC_Sheet1.Cells[_ardhom, 0].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 2]).AddParagraph().AppendText(sprSch80IAC_Sheet1.Cells[_ardhom, 1].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 3]).AddParagraph().AppendText(sprSch80IAC_Sheet1.Cells[_ardhom, 2].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 4]).AddParagraph().AppendText(sprSch80IAC_Sheet1.Cells[_ardhom, 3].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 5]).AddParagraph().AppendText(sprSch80IAC_Sheet1.Cells[_ardhom, 4].Text).ApplyCharacterFormat(characterformat);
+                }
+            }
+
+            ////80LA - Offshore Banking Unit (OBU), International Financial Services Centre (IFSC)
+            if (sprsch80LA_Sheet1.NonEmptyRowCount > 0)
+            {
+                rowCount = sprsch80LA_Sheet1.NonEmptyRowCount - 1;
+                for (_ardhom = 0; _ardhom <= rowCount; _ardhom++)
+                {
+                    psingamt = _ardhom + 3;
+                    table112A = document.Sections[1].Tables[70];
+                    if (_ardhom < (sprsch80LA_Sheet1.NonEmptyRowCount - 1))
+                    {
+                        table112A.AddRow(true, true);
+                    }
+
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 0]).AddParagraph().AppendText((_ardhom + 1).ToString()).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 1]).AddParagraph().AppendText(sprsch80LA_Sheet1.Cells[_ardhom, 0].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 2]).AddParagraph().AppendText(sprsch80LA_Sheet1.Cells[_ardhom, 1].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 3]).AddParagraph().AppendText(sprsch80LA_Sheet1.Cells[_ardhom, 2].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 4]).AddParagraph().AppendText(sprsch80LA_Sheet1.Cells[_ardhom, 3].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 5]).AddParagraph().AppendText(sprsch80LA_Sheet1.Cells[_ardhom, 4].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 6]).AddParagraph().AppendText(sprsch80LA_Sheet1.Cells[_ardhom, 5].Text).ApplyCharacterFormat(characterformat);
+                    ((Syncfusion.DocIO.DLS.WTextBody)table112A[psingamt, 7]).AddParagraph().AppendText(sprsch80LA_Sheet1.Cells[_ardhom, 6].Text).ApplyCharacterFormat(characterformat);
+                }
+
+                bookmarkNavigator.MoveToBookmark("txtsch80LATotal");
+                bookmarkNavigator.InsertText(txtsch80LATotal.Text).ApplyCharacterFormat(characterformat);
+            }
+
+            ////115TD - Tax on accreted income of trust mentioned 115TD
+            bookmarkNavigator.MoveToBookmark("txt115TD_1");
+            bookmarkNavigator.InsertText(txt115TD_1.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_2");
+            bookmarkNavigator.InsertText(txt115TD_2.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_3");
+            bookmarkNavigator.InsertText(txt115TD_3.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_4i");
+            bookmarkNavigator.InsertText(txt115TD_4i.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_4ii");
+            bookmarkNavigator.InsertText(txt115TD_4ii.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_4iii");
+            bookmarkNavigator.InsertText(txt115TD_4iii.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_4iv");
+            bookmarkNavigator.InsertText(txt115TD_4iv.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_5");
+            bookmarkNavigator.InsertText(txt115TD_5.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_6");
+            bookmarkNavigator.InsertText(txt115TD_6.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_7");
+            bookmarkNavigator.InsertText(txt115TD_7.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_8");
+            bookmarkNavigator.InsertText(txt115TD_8.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_9");
+            bookmarkNavigator.InsertText(txt115TD_9.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_10");
+            bookmarkNavigator.InsertText(txt115TD_10.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_11");
+            bookmarkNavigator.InsertText(txt115TD_11.Text).ApplyCharacterFormat(characterformat);
+            bookmarkNavigator.MoveToBookmark("txt115TD_12");
+            bookmarkNavigator.InsertText(txt115TD_12.Text).ApplyCharacterFormat(characterformat);
+
+            if (spr115TDPaymentDetails_Sheet1.NonEmptyRowCount > 0)
+            {
+                bookmarkNavigator.MoveToBookmark("txt115TD_13Date1");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[0, 2].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13BankName1");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[0, 1].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13BSR1");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[0, 0].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13SRN1");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[0, 3].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13Amt1");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[0, 4].Text).ApplyCharacterFormat(characterformat);
+
+                bookmarkNavigator.MoveToBookmark("txt115TD_13Date2");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[1, 2].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13BankName2");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[1, 1].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13BSR2");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[1, 0].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13SRN2");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[1, 3].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13Amt2");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[1, 4].Text).ApplyCharacterFormat(characterformat);
+
+                bookmarkNavigator.MoveToBookmark("txt115TD_13Date3");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[2, 2].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13BankName3");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[2, 1].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13BSR3");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[2, 0].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13SRN3");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[2, 3].Text).ApplyCharacterFormat(characterformat);
+                bookmarkNavigator.MoveToBookmark("txt115TD_13Amt3");
+                bookmarkNavigator.InsertText(spr115TDPaymentDetails_Sheet1.Cells[2, 4].Text).ApplyCharacterFormat(characterformat);
+            }
+
+
+
+           
+        }
+    }
+}

@@ -1,0 +1,486 @@
+using System;
+using System.Data;
+using System.Drawing;
+using System.Runtime.CompilerServices;
+using System.CodeDom.Compiler;
+using System.Security.Cryptography;
+using System.Windows.Forms;
+using BriteRexR2023;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+namespace ElveTra
+{
+	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
+	public partial class frmITR7U_25 : System.Windows.Forms.Form
+	{
+		private string ITRDetailsTag;
+
+		internal virtual System.Windows.Forms.TextBox txtIncChrgbleUS13A { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtIncChagbleUS113 { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtNetAgriculturalIncome { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtLongTerm { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtShortTerm { get; set; }
+
+		internal virtual System.Windows.Forms.TabPage TabPage20 { get; set; }
+
+		internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1 { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtTotClosingBlc { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtIncChrgbleUS13B { get; set; }
+
+		internal virtual System.Windows.Forms.GroupBox grbITRDetails { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtSchJBTot { get; set; }
+
+		internal virtual FarPoint.Win.Spread.SheetView sprschJB_Sheet1 { get; set; }
+
+		internal virtual FarPoint.Win.Spread.SheetView sprSchjA2_Sheet1 { get; set; }
+
+		internal virtual System.Windows.Forms.TabPage TabPage16 { get; set; }
+
+		internal virtual FarPoint.Win.Spread.SheetView sprBalanceSheet_Sheet1 { get; set; }
+
+		internal virtual System.Windows.Forms.TabPage TabPage21 { get; set; }
+
+		internal virtual FarPoint.Win.Spread.SheetView sprLTCGLand_Sheet1 { get; set; }
+
+		internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1 { get; set; }
+
+		internal virtual FarPoint.Win.Spread.SheetView sprCGSetOffLOsses_Sheet1 { get; set; }
+
+		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54GA_Sheet1 { get; set; }
+
+		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54G_Sheet1 { get; set; }
+
+		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54EC_Sheet1 { get; set; }
+
+		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54D_Sheet1 { get; set; }
+
+		internal virtual System.Windows.Forms.Panel pnlLTCG9 { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtTISTCGDTAA { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtTISTCGApp { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtTISTCG30Per { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtTISTCG15Per { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtTILTCGDTAA { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtTILTCG20Per { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtTILTCG10Per { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2LTCGDTAA { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2LTCG20Per { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2LTCG10Per { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2STCGDTAA { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2STCGApp { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2STCG30Per { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2STCG15Per { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtt2GrossIncome { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtt2TotIncNotPart7And11Abv { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtt2AggregateIncome { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtt2IncChargeableTaxSplRates { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtt2CurrentYearLoss { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtt2GrossTotalIncome { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2OS { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2STCG { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtBt2IncomeFromHP { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2LTCG { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2CG { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtt2ProfBusGain { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtt2VoluntaryContributions { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtA2TotClosingBlc { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtA2TotRepayment { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtA2TotAppliedPY { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtA2TotLoanBorrow { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtA2TotOpeningBlc { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtRepaymentOfLoan { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtCorpusDonationUS80G { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtCorpusOtherThan80G { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtVoluntryCorpus { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtPartB2CGe { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtA2TotInvestment_11_5 { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtTISTCG20Per { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtTILTCG125Per { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2LTCG125Per { get; set; }
+
+		internal virtual System.Windows.Forms.TextBox txtT2STCG20Per { get; set; }
+
+		private void CGIntraSetoff()
+		{
+			TPITRMod1.strsql = "select * from CGSetoff where AssesseeNo='" + Conversions.ToString(TPITRMod1.intAssesseeNo) + "' and AY='" + (TPITRMod1.strAY ?? "").Replace("'", "''") + "'";
+			DataTable dt = new DataTable();
+			dt = Connect.GetTable(TPITRMod1.strsql);
+			string type = "";
+			short i = 0;
+
+			for (int j = 1; j <= 9; j++)
+			{
+				sprCGSetOffLOsses_Sheet1.Cells[j, 3].Text = "";
+				sprCGSetOffLOsses_Sheet1.Cells[j, 4].Text = "";
+				sprCGSetOffLOsses_Sheet1.Cells[j, 5].Text = "";
+				sprCGSetOffLOsses_Sheet1.Cells[j, 7].Text = "";
+				sprCGSetOffLOsses_Sheet1.Cells[j, 8].Text = "";
+				sprCGSetOffLOsses_Sheet1.Cells[j, 9].Text = "";
+				sprCGSetOffLOsses_Sheet1.Cells[j, 10].Text = "";
+				sprCGSetOffLOsses_Sheet1.Cells[j, 11].Text = "";
+			}
+
+			if (dt.Rows.Count > 0)
+			{
+				for (short k = 0; k <= dt.Rows.Count - 1; k++)
+				{
+					type = Conversions.ToString(Interaction.IIf(Information.IsDBNull(dt.Rows[k]["TypeOfCapital"].ToString()), "", dt.Rows[k]["TypeOfCapital"].ToString()));
+					switch (type)
+					{
+						case "Long Term Capital Gain @ 12.5 %":
+							{
+								i = 7;
+								break;
+							}
+
+						case "Loss to be set off":
+							{
+								i = 0;
+								break;
+							}
+
+						case "Short Term Capital Gain @ 15 %":
+							{
+								i = 1;
+								break;
+							}
+
+						case "Long Term Capital Gain @20%":
+							{
+								i = 8;
+								break;
+							}
+
+						case "Short Term Capital Gain @ 30 %":
+							{
+								i = 3;
+								break;
+							}
+
+						case "Short Term Capital Gain @ App.":
+							{
+								i = 4;
+								break;
+							}
+
+						case "Total Loss set off ":
+							{
+								i = 10;
+								break;
+							}
+
+						case "Long Term Capital Gain @ 10%":
+							{
+								i = 6;
+								break;
+							}
+
+						case "Short Term Capital Gain @ 20 %":
+							{
+								i = 2;
+								break;
+							}
+
+						case "Loss remaining after set off ":
+							{
+								i = 11;
+								break;
+							}
+					}
+
+					sprCGSetOffLOsses_Sheet1.Cells[i, 2].Value = Conversion.Val(dt.Rows[k]["Income"].ToString());
+					sprCGSetOffLOsses_Sheet1.Cells[i, 3].Value = Conversion.Val(dt.Rows[k]["STCG15"].ToString());
+					sprCGSetOffLOsses_Sheet1.Cells[i, 4].Value = Conversion.Val(dt.Rows[k]["STCG20"].ToString());
+					sprCGSetOffLOsses_Sheet1.Cells[i, 5].Value = Conversion.Val(dt.Rows[k]["STCG30"].ToString());
+					sprCGSetOffLOsses_Sheet1.Cells[i, 6].Value = Conversion.Val(dt.Rows[k]["STCGApp"].ToString());
+					sprCGSetOffLOsses_Sheet1.Cells[i, 8].Value = Conversion.Val(dt.Rows[k]["LTCG10"].ToString());
+					sprCGSetOffLOsses_Sheet1.Cells[i, 9].Value = Conversion.Val(dt.Rows[k]["LTCG125"].ToString());
+					sprCGSetOffLOsses_Sheet1.Cells[i, 10].Value = Conversion.Val(dt.Rows[k]["LTCG20"].ToString());
+					sprCGSetOffLOsses_Sheet1.Cells[i, 12].Value = Conversion.Val(dt.Rows[k]["CGafterSetOff"].ToString());
+				}
+			}
+		}
+
+		private void sprLTCGLand_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
+		{
+			TabPage21.Controls.Add(grbITRDetails);
+			grbITRDetails.BringToFront();
+			grbITRDetails.Visible = true;
+			if (e.Row == 12)
+			{
+				ITRDetailsTag = "LTCG_LandDed";
+			}
+			else if (e.Row == 8)
+			{
+				ITRDetailsTag = Conversions.ToString(sprLTCGLand_Sheet1.Cells[e.Row, 3].Tag);
+				ITRDetailsSheet();
+			}
+			else
+			{
+				ITRDetailsTag = "LTCG_Land";
+			}
+
+			ITRDetailsSheet();
+		}
+
+		private void sprLTCG_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
+		{
+			if (Operators.ConditionalCompareObjectEqual(sprLTCG_Sheet1.Cells[e.Row, e.Column].Tag, "LTCG_DTAA", false))
+			{
+				pnlLTCG9.Visible = true;
+				pnlLTCG9.Size = new Size(908, 213);
+				pnlLTCG9.Location = new Point(6, 426);
+			}
+			else
+			{
+				TabPage21.Controls.Add(grbITRDetails);
+				grbITRDetails.BringToFront();
+				grbITRDetails.Visible = true;
+				ITRDetailsTag = Conversions.ToString(sprLTCG_Sheet1.Cells[e.Row, e.Column].Tag);
+				ITRDetailsSheet();
+			}
+		}
+
+		private void sprCGDeduction54D_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
+		{
+			if (e.AdvanceNext)
+			{
+				sprCGDeduction54D_Sheet1.RowCount += 1;
+			}
+
+		}
+
+		private void sprCGDeduction54EC_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
+		{
+			if (e.AdvanceNext)
+			{
+				sprCGDeduction54EC_Sheet1.RowCount += 1;
+			}
+
+		}
+
+		private void sprCGDeduction54G_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
+		{
+			if (e.AdvanceNext)
+			{
+				sprCGDeduction54G_Sheet1.RowCount += 1;
+			}
+
+		}
+
+		private void sprCGDeduction54GA_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
+		{
+			if (e.AdvanceNext)
+			{
+				sprCGDeduction54GA_Sheet1.RowCount += 1;
+			}
+
+		}
+
+		private void sprBalanceSheet_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
+		{
+			TabPage16.Controls.Add(grbITRDetails);
+			grbITRDetails.BringToFront();
+			grbITRDetails.Visible = true;
+			ITRDetailsTag = Conversions.ToString(sprBalanceSheet_Sheet1.Cells[e.Row, e.Column].Tag);
+			ITRDetailsSheet();
+		}
+
+		private void sprSchBP_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
+		{
+			TabPage20.Controls.Add(grbITRDetails);
+			grbITRDetails.BringToFront();
+			grbITRDetails.Visible = true;
+			ITRDetailsTag = Conversions.ToString(sprSchBP_Sheet1.Cells[e.Row, e.Column].Tag);
+			ITRDetailsSheet();
+		}
+
+		private void txtTotClosingBlc_TextChanged(object sender, EventArgs e)
+		{
+			sprBalanceSheet_Sheet1.Cells[2, 6].Value = Conversion.Val(txtTotClosingBlc.Text);
+		}
+
+		private void sprSchjA2_Change(object sender, FarPoint.Win.Spread.ChangeEventArgs e)
+		{
+			txtA2TotOpeningBlc.Text = Conversions.ToString(0);
+			txtA2TotLoanBorrow.Text = Conversions.ToString(0);
+			txtA2TotAppliedPY.Text = Conversions.ToString(0);
+			txtA2TotRepayment.Text = Conversions.ToString(0);
+			txtA2TotClosingBlc.Text = Conversions.ToString(0);
+			txtA2TotInvestment_11_5.Text = Conversions.ToString(0);
+
+			for (short j = 0; j <= sprSchjA2_Sheet1.NonEmptyRowCount - 1; j++)
+			{
+				if (Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 0].Value)) + Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 1].Value)) - Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 5].Value)) < 0d)
+				{
+					sprSchjA2_Sheet1.Cells[j, 6].Value = 0;
+				}
+				else
+				{
+					sprSchjA2_Sheet1.Cells[j, 6].Value = Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 0].Value)) + Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 1].Value)) - Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 5].Value));
+				}
+
+				txtA2TotOpeningBlc.Text = Conversions.ToString(Conversion.Val(txtA2TotOpeningBlc.Text) + Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 0].Value)));
+				txtA2TotLoanBorrow.Text = Conversions.ToString(Conversion.Val(txtA2TotLoanBorrow.Text) + Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 1].Value)));
+				txtA2TotAppliedPY.Text = Conversions.ToString(Conversion.Val(txtA2TotAppliedPY.Text) + Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 2].Value)));
+				txtA2TotRepayment.Text = Conversions.ToString(Conversion.Val(txtA2TotRepayment.Text) + Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 3].Value)));
+				txtA2TotClosingBlc.Text = Conversions.ToString(Conversion.Val(txtA2TotClosingBlc.Text) + Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 5].Value)));
+				txtA2TotInvestment_11_5.Text = Conversions.ToString(Conversion.Val(txtA2TotInvestment_11_5.Text) + Conversion.Val(RuntimeHelpers.GetObjectValue(sprSchjA2_Sheet1.Cells[j, 6].Value)));
+			}
+
+			txtRepaymentOfLoan.Text = Conversions.ToString(Conversion.Val(txtA2TotRepayment.Text));
+		}
+
+		private void txtCorpusDonationUS80G_TextChanged(object sender, EventArgs e)
+		{
+			txtVoluntryCorpus.Text = Conversions.ToString(Conversion.Val(txtCorpusDonationUS80G.Text) + Conversion.Val(txtCorpusOtherThan80G.Text));
+		}
+
+		private void txtT2STCG30Per_TextChanged(object sender, EventArgs e)
+		{
+			txtT2STCG.Text = Conversions.ToString(Conversion.Val(txtT2STCG15Per.Text) + Conversion.Val(txtT2STCG30Per.Text) + Conversion.Val(txtT2STCGDTAA.Text) + Conversion.Val(txtT2STCGApp.Text) + Conversion.Val(txtT2STCG20Per.Text));
+			if (Conversion.Val(txtT2STCG.Text) < 0d)
+			{
+				txtT2STCG.Text = Conversions.ToString(0);
+			}
+		}
+
+		private void txtTISTCG30Per_TextChanged(object sender, EventArgs e)
+		{
+			txtShortTerm.Text = Conversions.ToString(Conversion.Val(txtTISTCG15Per.Text) + Conversion.Val(txtTISTCG30Per.Text) + Conversion.Val(txtTISTCGDTAA.Text) + Conversion.Val(txtTISTCGApp.Text) + Conversion.Val(txtTISTCG20Per.Text));
+			if (Conversion.Val(txtShortTerm.Text) < 0d)
+			{
+				txtShortTerm.Text = Conversions.ToString(0);
+			}
+		}
+
+		private void txtTILTCG10Per_TextChanged(object sender, EventArgs e)
+		{
+			txtLongTerm.Text = Conversions.ToString(Conversion.Val(txtTILTCG10Per.Text) + Conversion.Val(txtTILTCG20Per.Text) + Conversion.Val(txtTILTCGDTAA.Text) + Conversion.Val(txtTILTCG125Per.Text));
+			if (Conversion.Val(txtLongTerm.Text) < 0d)
+			{
+				txtLongTerm.Text = Conversions.ToString(0);
+			}
+		}
+
+		private void txtT2LTCGDTAA_TextChanged(object sender, EventArgs e)
+		{
+			txtT2LTCG.Text = Conversions.ToString(Conversion.Val(txtT2LTCG10Per.Text) + Conversion.Val(txtT2LTCG20Per.Text) + Conversion.Val(txtT2LTCGDTAA.Text) + Conversion.Val(txtT2LTCG125Per.Text));
+			if (Conversion.Val(txtT2LTCG.Text) < 0d)
+			{
+				txtT2LTCG.Text = Conversions.ToString(0);
+			}
+		}
+
+		private void txtT2STCG_TextChanged(object sender, EventArgs e)
+		{
+			txtT2CG.Text = Conversions.ToString(Conversion.Val(txtT2STCG.Text) + Conversion.Val(txtT2LTCG.Text));
+
+			if (Conversion.Val(txtT2CG.Text) < 0d)
+			{
+				txtT2CG.Text = Conversions.ToString(0);
+			}
+		}
+
+		private void txtBt2IncomeFromHP_TextChanged(object sender, EventArgs e)
+		{
+			txtt2TotIncNotPart7And11Abv.Text = Conversions.ToString(Conversion.Val(txtBt2IncomeFromHP.Text) + Conversion.Val(txtt2ProfBusGain.Text) + Conversion.Val(txtPartB2CGe.Text) + Conversion.Val(txtT2OS.Text));
+		}
+
+		private void txtt2TotIncNotPart7And11Abv_TextChanged(object sender, EventArgs e)
+		{
+			txtt2GrossIncome.Text = Conversions.ToString(Conversion.Val(txtt2VoluntaryContributions.Text) + Conversion.Val(txtt2TotIncNotPart7And11Abv.Text) - Conversion.Val(txtIncChrgbleUS13A.Text) - Conversion.Val(txtIncChrgbleUS13B.Text) + Conversion.Val(txtIncChagbleUS113.Text));
+		}
+
+		private void txtt2GrossIncome_TextChanged(object sender, EventArgs e)
+		{
+			txtt2GrossTotalIncome.Text = Conversions.ToString(Conversion.Val(txtt2GrossIncome.Text) - Conversion.Val(txtt2CurrentYearLoss.Text));
+		}
+
+		private void txtt2GrossTotalIncome_TextChanged(object sender, EventArgs e)
+		{
+			if (Conversion.Val(txtt2GrossTotalIncome.Text) - Conversion.Val(txtt2IncChargeableTaxSplRates.Text) + Conversion.Val(txtNetAgriculturalIncome.Text) > 250000d)
+			{
+				txtt2AggregateIncome.Text = Conversions.ToString(Conversion.Val(txtt2GrossTotalIncome.Text) - Conversion.Val(txtt2IncChargeableTaxSplRates.Text) + Conversion.Val(txtNetAgriculturalIncome.Text));
+			}
+			else
+			{
+				txtt2AggregateIncome.Text = Conversions.ToString(0);
+			}
+		}
+
+		private void sprschJB_Change(object sender, FarPoint.Win.Spread.ChangeEventArgs e)
+		{
+			txtSchJBTot.Text = Conversions.ToString(0);
+			double tot30 = default, tot0 = default, other = default;
+			for (short j = 0; j <= sprschJB_Sheet1.NonEmptyRowCount - 1; j++)
+			{
+				txtSchJBTot.Text = Conversions.ToString(Conversion.Val(txtSchJBTot.Text) + Conversion.Val(RuntimeHelpers.GetObjectValue(sprschJB_Sheet1.Cells[j, 3].Value)));
+
+				if (Operators.ConditionalCompareObjectEqual(sprschJB_Sheet1.Cells[j, 0].Value, "(CO80G)", false))
+				{
+					tot30 += Conversion.Val(RuntimeHelpers.GetObjectValue(sprschJB_Sheet1.Cells[j, 3].Value));
+				}
+				else if (Operators.ConditionalCompareObjectEqual(sprschJB_Sheet1.Cells[j, 0].Value, "(COOT)", false))
+				{
+					tot0 += Conversion.Val(RuntimeHelpers.GetObjectValue(sprschJB_Sheet1.Cells[j, 3].Value));
+				}
+				else
+				{
+					other += Conversion.Val(RuntimeHelpers.GetObjectValue(sprschJB_Sheet1.Cells[j, 3].Value));
+				}
+			}
+		}
+
+		private void txtTotInvestment_11_5_Other_TextChanged(object sender, EventArgs e)
+		{
+		}
+	}
+}

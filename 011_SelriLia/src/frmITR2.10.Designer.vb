@@ -1,0 +1,57 @@
+Partial Class frmITR2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnLTCG7 As System.Windows.Forms.Button
+    Friend WithEvents pnlLTCG8 As System.Windows.Forms.Panel
+    Friend WithEvents Panel41 As System.Windows.Forms.Panel
+    Friend WithEvents Button39 As System.Windows.Forms.Button
+    Friend WithEvents FpSpread41 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents btnLTCG8 As System.Windows.Forms.Button
+    Friend WithEvents Panel51 As System.Windows.Forms.Panel
+    Friend WithEvents Button50 As System.Windows.Forms.Button
+    Friend WithEvents FpSpread50 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents Panel52 As System.Windows.Forms.Panel
+    Friend WithEvents Button51 As System.Windows.Forms.Button
+    Friend WithEvents FpSpread51 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents txtExpenditureIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents txtNetAgriIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label197 As System.Windows.Forms.Label
+    Friend WithEvents txtUnabsorbedAgriIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents sprITR2SchFAG As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITR2SchFAG_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label199 As System.Windows.Forms.Label
+    Friend WithEvents txtAadharNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label109 As System.Windows.Forms.Label
+    Friend WithEvents txtPassport As System.Windows.Forms.TextBox
+    Friend WithEvents cboAadhar As System.Windows.Forms.ComboBox
+    Friend WithEvents txtBankName As System.Windows.Forms.TextBox
+    Friend WithEvents txtNoofBankAcc As System.Windows.Forms.TextBox
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents Label202 As System.Windows.Forms.Label
+    Friend WithEvents sprSchBA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchBA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label203 As System.Windows.Forms.Label
+    Friend WithEvents btnTenantDetails As System.Windows.Forms.Button
+    Friend WithEvents sprTenantDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTenantDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grbTenant As System.Windows.Forms.GroupBox
+    Friend WithEvents sprBfCfLosses As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBfCfLosses_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents mnuOption As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuInsertRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeleteRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents sprDeduct7 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct7_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprDeduct8 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct8_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprDTAA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprOS2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOS2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalDeductionAllowable As System.Windows.Forms.TextBox
+    Friend WithEvents chkOldStyle As System.Windows.Forms.CheckBox
+    Friend WithEvents lblDSCUseManual As System.Windows.Forms.Label
+End Class

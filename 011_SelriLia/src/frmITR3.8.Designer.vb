@@ -1,0 +1,57 @@
+Partial Class frmITR3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprDetailsofInvfrmPartener As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDetailsofInvfrmPartener_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents txtNetTotalFromBP As System.Windows.Forms.TextBox
+    Friend WithEvents txtDeduction35AC As System.Windows.Forms.TextBox
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents Label169 As System.Windows.Forms.Label
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents sprTCS As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTCS_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalTCS As System.Windows.Forms.TextBox
+    Friend WithEvents Label172 As System.Windows.Forms.Label
+    Friend WithEvents Label173 As System.Windows.Forms.Label
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents txtShareProfitFirm As System.Windows.Forms.TextBox
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents txtSITAXTotal As System.Windows.Forms.TextBox
+    Friend WithEvents sprValidation As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprValidation_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label199 As System.Windows.Forms.Label
+    Friend WithEvents sprTDS26QB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTDS26QB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtSellerTDS As System.Windows.Forms.TextBox
+    Friend WithEvents Label197 As System.Windows.Forms.Label
+    Friend WithEvents picValidateXML As System.Windows.Forms.PictureBox
+    Friend WithEvents PicPrint As System.Windows.Forms.PictureBox
+    Friend WithEvents PicFillFrmComputation As System.Windows.Forms.PictureBox
+    Friend WithEvents PicValidateData As System.Windows.Forms.PictureBox
+    Friend WithEvents PicUploadReturn As System.Windows.Forms.PictureBox
+    Friend WithEvents PicImportXML As System.Windows.Forms.PictureBox
+    Friend WithEvents PicGenerateXML As System.Windows.Forms.PictureBox
+    Friend WithEvents PicPreview As System.Windows.Forms.PictureBox
+    Friend WithEvents PicSave As System.Windows.Forms.PictureBox
+    Friend WithEvents txtIntermediaryCity As System.Windows.Forms.TextBox
+    Friend WithEvents txtIntemediaryName As System.Windows.Forms.TextBox
+    Friend WithEvents chkERI As System.Windows.Forms.CheckBox
+    Friend WithEvents cboFormType As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo94AYes As System.Windows.Forms.ComboBox
+    Friend WithEvents Label203 As System.Windows.Forms.Label
+    Friend WithEvents txtNoticeNo As System.Windows.Forms.TextBox
+    Friend WithEvents mskNoticeDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label204 As System.Windows.Forms.Label
+    Friend WithEvents txtIFSC As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankAcNumber As System.Windows.Forms.TextBox
+    Friend WithEvents sprCGSetOffLOsses As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCGSetOffLOsses_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents PicNonEReturnAckno As System.Windows.Forms.PictureBox
+    Friend WithEvents txtPassport As System.Windows.Forms.TextBox
+    Friend WithEvents Label205 As System.Windows.Forms.Label
+    Friend WithEvents cboAadhar As System.Windows.Forms.ComboBox
+    Friend WithEvents txtAadharNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label206 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmITR516
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprITR2SchFAF As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITR2SchFAF_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprITR2SchFAE As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITR2SchFAE_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprITR2SchFAD As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITR2SchFAD_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprITR2SchFAC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITR2SchFAC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprITR2SchFAB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITR2SchFAB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchITR2FAA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchITR2FAA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents Label120 As System.Windows.Forms.Label
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents Label118 As System.Windows.Forms.Label
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents pnlLTCG2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents FpSpread3 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents btnLTCG2 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents FpSpread5 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents FpSpread6 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents FpSpread7 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents FpSpread8 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents pnlLTCG1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents FpSpread16 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents btnLTCG1 As System.Windows.Forms.Button
+    Friend WithEvents sprDeduct1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeduct1_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents FpSpread15 As FarPoint.Win.Spread.FpSpread
+End Class

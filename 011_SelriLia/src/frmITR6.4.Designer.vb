@@ -1,0 +1,64 @@
+Partial Class frmITR6
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtAgriIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents txtSchSITotalIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtHPIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtBalanceTotalIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtSTCG15Per As System.Windows.Forms.TextBox
+    Friend WithEvents txtSTCG30Per As System.Windows.Forms.TextBox
+    Friend WithEvents txtSplIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalSTCG As System.Windows.Forms.TextBox
+    Friend WithEvents txtGrossTotalIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtLTCG15Per As System.Windows.Forms.TextBox
+    Friend WithEvents txtBfLossesSetOff As System.Windows.Forms.TextBox
+    Friend WithEvents txtLTCG20Per As System.Windows.Forms.TextBox
+    Friend WithEvents txtBalanceAftSetOff As System.Windows.Forms.TextBox
+    Friend WithEvents txtLTCG As System.Windows.Forms.TextBox
+    Friend WithEvents txtLossesOfCurrentYear As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalOtherSourceIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtRaceHorseIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtCGIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtIncSplRate As System.Windows.Forms.TextBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents txtTaxPayable115JD As System.Windows.Forms.TextBox
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents txtTaxPaid115JD As System.Windows.Forms.TextBox
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents txtGrossTaxPayable As System.Windows.Forms.TextBox
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents txtdeemedTax As System.Windows.Forms.TextBox
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents txtdeemedEducation As System.Windows.Forms.TextBox
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents txtDeemedSurcharge As System.Windows.Forms.TextBox
+    Friend WithEvents txtdeemedIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label254 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents txtTCSPaid As System.Windows.Forms.TextBox
+    Friend WithEvents Label162 As System.Windows.Forms.Label
+    Friend WithEvents txtNormalRateTax As System.Windows.Forms.TextBox
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents txtSurcharge As System.Windows.Forms.TextBox
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label227 As System.Windows.Forms.Label
+
+End Class

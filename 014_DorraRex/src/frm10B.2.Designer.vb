@@ -1,0 +1,64 @@
+Partial Class frm10B
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprError As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprError_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lbl1 As System.Windows.Forms.Label
+    Friend WithEvents txtPAN As System.Windows.Forms.TextBox
+    Friend WithEvents CboCAName As System.Windows.Forms.ComboBox
+    Friend WithEvents txtdate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtCAaddr As System.Windows.Forms.TextBox
+    Friend WithEvents txtPlace As System.Windows.Forms.TextBox
+    Friend WithEvents txtmembership As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents lblPart21 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents lblPart22 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents lblPart23 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents lblPart25 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents lblPart24 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents lblPart27 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents lblPart28 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents lblPart26 As System.Windows.Forms.Label
+    Friend WithEvents cboPart28 As System.Windows.Forms.ComboBox
+    Friend WithEvents sprPart28 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPart28_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cboPart21 As System.Windows.Forms.ComboBox
+    Friend WithEvents sprPart21 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPart21_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cboPart23 As System.Windows.Forms.ComboBox
+    Friend WithEvents sprPart23 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPart23_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cboPart22 As System.Windows.Forms.ComboBox
+    Friend WithEvents sprPart22 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPart22_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cboPart26 As System.Windows.Forms.ComboBox
+    Friend WithEvents sprPart26 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPart26_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cboPart25 As System.Windows.Forms.ComboBox
+    Friend WithEvents sprPart25 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPart25_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cboPart24 As System.Windows.Forms.ComboBox
+    Friend WithEvents sprPart24 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPart24_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cboPart27 As System.Windows.Forms.ComboBox
+    Friend WithEvents sprPart27 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPart27_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents sprPart3 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPart3_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtPart1Total4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents txtPart2Total1 As System.Windows.Forms.TextBox
+
+End Class

@@ -1,0 +1,32 @@
+Partial Public Class frm10BBAY2023
+    Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+
+#Region "Global Variables"
+    Dim DistrictCodeList As New List(Of String)
+    Dim StateCodeList As New List(Of String)
+    Dim LocalityCodeList As New List(Of String)
+    Dim PostOfficeCodeList As New List(Of String)
+#End Region
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            ' Skipped on finalizer calls and when no components were ever created.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            ' In Finally so the base form still releases its resources even if disposing the
+            ' components throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+End Class

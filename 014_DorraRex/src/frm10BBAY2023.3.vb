@@ -1,0 +1,4 @@
+Partial Public Class frm10BBAY2023
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmBalanceSheet_PL
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents btnSavePL As System.Windows.Forms.Button
+    Friend WithEvents btnDeletePL As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cboFY As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents sprDepChart As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDepChart_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtProfitAfterTaxBS As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtDepName As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents cboDep2FY As System.Windows.Forms.ComboBox
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents sprHorizontal1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprHoriZontal As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents grbBSDetail As System.Windows.Forms.GroupBox
+    Friend WithEvents lblHD As System.Windows.Forms.Label
+    Friend WithEvents sprBSDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBSDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtBSTotal As System.Windows.Forms.TextBox
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents cboBusinessBS As System.Windows.Forms.ComboBox
+    Friend WithEvents btnDepreciationSave As System.Windows.Forms.Button
+    Friend WithEvents txtDepDate As System.Windows.Forms.TextBox
+    Friend WithEvents sprDepChart2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDepChart2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlHoriBSPL As System.Windows.Forms.Panel
+    Friend WithEvents pnlDepreciation1 As System.Windows.Forms.Panel
+    Friend WithEvents pnlDepreciation2 As System.Windows.Forms.Panel
+    Friend WithEvents pnlPL As System.Windows.Forms.Panel
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents btnPLAccount As System.Windows.Forms.Button
+    Friend WithEvents btnFinalAccount2 As System.Windows.Forms.Button
+    Friend WithEvents btnFinalAccount1 As System.Windows.Forms.Button
+    Friend WithEvents btnDepreciation As System.Windows.Forms.Button
+    Friend WithEvents btnBalanceSheet As System.Windows.Forms.Button
+    Friend WithEvents pnlBS As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents pnlDepreciation As System.Windows.Forms.Panel
+    Friend WithEvents btnSaveBS As System.Windows.Forms.Button
+    Friend WithEvents btnDeleteBS As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmBalanceSheet_PL
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtProfitAfterTaxPL As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents cboBusinessPL As System.Windows.Forms.ComboBox
+    Friend WithEvents btnViolet As System.Windows.Forms.Button
+    Friend WithEvents btnGreen As System.Windows.Forms.Button
+    Friend WithEvents sprBalSheetInd As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBalSheetInd_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprBSComp As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBSComp_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprBSFirm As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBSFirm_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprPLAccountInd1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPLComp_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprPLAccountInd As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPLAccountInd_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprPLFirm As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPLFirm_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grbGrossBlock As System.Windows.Forms.GroupBox
+    Friend WithEvents txtGorssExit As System.Windows.Forms.Button
+    Friend WithEvents btnGrossSave As System.Windows.Forms.Button
+    Friend WithEvents sprGrossBlock As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprGrossBlock_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtLessDepr As System.Windows.Forms.TextBox
+    Friend WithEvents txtClosingWDV As System.Windows.Forms.TextBox
+    Friend WithEvents txtOpeningWDV As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents lblTemp As System.Windows.Forms.Label
+    Friend WithEvents btnBSImport As System.Windows.Forms.Button
+    Friend WithEvents btnPLImport As System.Windows.Forms.Button
+    Friend WithEvents txtClosingBal As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalDepriciation As System.Windows.Forms.TextBox
+    Friend WithEvents txtHalfRate2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalValue As System.Windows.Forms.TextBox
+    Friend WithEvents txtSTCG As System.Windows.Forms.TextBox
+    Friend WithEvents txtFullRate2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHalfRate1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFullRate1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSalesConsideration As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtComNetBlock As System.Windows.Forms.TextBox
+    Friend WithEvents txtComDep As System.Windows.Forms.TextBox
+    Friend WithEvents txtComSalvage As System.Windows.Forms.TextBox
+    Friend WithEvents txtComSale As System.Windows.Forms.TextBox
+    Friend WithEvents txtComAddition As System.Windows.Forms.TextBox
+    Friend WithEvents txtComWDV As System.Windows.Forms.TextBox
+    Friend WithEvents txtComPurchase As System.Windows.Forms.TextBox
+    Friend WithEvents sprAccount3 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
+End Class

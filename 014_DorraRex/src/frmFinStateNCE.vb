@@ -1,0 +1,77 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class frmFinStateNCE
+    Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' WithEvents lets handlers bind with Handles; assigning a new control to a field moves those
+    ''' handlers to it.
+    ''' </summary>
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PnlBSPL As System.Windows.Forms.Panel
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents sprBalanceSheet As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBalanceSheet_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnDeleteBS As System.Windows.Forms.Button
+    Friend WithEvents sprPL As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPL_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lblFY As System.Windows.Forms.Label
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeletePLDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents btnPreview As System.Windows.Forms.Button
+    Friend WithEvents btnDeletePL As System.Windows.Forms.Button
+    Friend WithEvents txtbscol2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtbscol1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents PicPDF As System.Windows.Forms.PictureBox
+    Friend WithEvents PicWord As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents txtPL1Total As System.Windows.Forms.TextBox
+    Friend WithEvents txtPL2Total As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents btnCopyBS As System.Windows.Forms.Button
+    Friend WithEvents btnCopyPL As System.Windows.Forms.Button
+
+    ''' <summary>
+    ''' Class-level Dim fields are Private and start as False.
+    ''' </summary>
+    Dim blnChangeBS As Boolean
+    Dim blnChangePL As Boolean
+    Dim blnPDF As Boolean
+
+    ''' <summary>
+    ''' InitializeComponent must run first; until then every control field is Nothing and no
+    ''' Handles-based handler is attached.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            ' Disposing is False when called from the finalizer, where other managed objects may
+            ' already be finalized, so the container is disposed only on an explicit Dispose.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            ' Runs in Finally so the base form still releases its window handle and child controls
+            ' even if disposing the component container throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmFinalAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents picFinWord As System.Windows.Forms.PictureBox
+    Friend WithEvents tsFinalAcc As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbLess As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbBold As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbItalic As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbUnderline As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbIndentIn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbOut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbDecimal As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbCalculation As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbHide As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbOneAcc As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnParticulars2 As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents fpcboAccountList1 As System.Windows.Forms.ComboBox
+    Friend WithEvents btnSaveAcc3 As System.Windows.Forms.Button
+    Friend WithEvents cboFYAcc2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents txtRHSTotal1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLHSTotal2 As System.Windows.Forms.TextBox
+    Friend WithEvents sprFinancialAccount_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprFinancialAccount As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents txtLHSDifference2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLHSDifference1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRHSDifference2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRHSDifference1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRHSTotal2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLHSTotal1 As System.Windows.Forms.TextBox
+    Friend WithEvents cboSavedFA2 As System.Windows.Forms.ComboBox
+    Friend WithEvents fpcboAccount2 As System.Windows.Forms.ComboBox
+    Friend WithEvents sprAccount1_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprAccount1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+End Class

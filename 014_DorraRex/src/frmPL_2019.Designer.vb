@@ -1,0 +1,49 @@
+Partial Class frmPL_2019
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprPLAccountInd As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPLAccountInd_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents sprPLComp As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPLComp_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprPLFirm As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPLFirm_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtProfitAfterTaxPL As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents picUpdateBussName As System.Windows.Forms.PictureBox
+    Friend WithEvents picAddBussName As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPLPrint As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents cboBusinessPL19 As System.Windows.Forms.ComboBox
+    Friend WithEvents btnSavePL As System.Windows.Forms.Button
+    Friend WithEvents btnDeletePL As System.Windows.Forms.Button
+    Friend WithEvents pnlMain As System.Windows.Forms.Panel
+    Friend WithEvents sprManu_Ac_Ind As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprManu_Ac_Ind_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents spr_Trading_Ind As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr_Trading_Ind_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents rdoTrading As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoPL As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoManufacturing As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents grbBSDetail As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents txtBSTotal As System.Windows.Forms.TextBox
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents sprBSDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBSDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lblHD As System.Windows.Forms.Label
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuDeleteRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnImport As System.Windows.Forms.Button
+    Friend WithEvents mnuExportExcel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExportPDF As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExportWord As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportHtmlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InsertRowAboveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportToWordIfAmountGreaterThanZeroToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportToWordIncludePreviousYearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewPreviousYearPLDataForIndividualToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,61 @@
+Partial Class frmAssesseeIndex
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnSearch As System.Windows.Forms.Button
+    Friend WithEvents chkOS As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCG As System.Windows.Forms.CheckBox
+    Friend WithEvents chkBP As System.Windows.Forms.CheckBox
+    Friend WithEvents chkHP As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSalary As System.Windows.Forms.CheckBox
+    Friend WithEvents chkWealthTax As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAuditReport As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFinancial As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAgriculture As System.Windows.Forms.CheckBox
+    Friend WithEvents lblPlus As System.Windows.Forms.Label
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+    Friend WithEvents txtEfiligpwd As System.Windows.Forms.TextBox
+    Friend WithEvents picSaveAckR As System.Windows.Forms.PictureBox
+    Friend WithEvents picSaveAckO As System.Windows.Forms.PictureBox
+
+    Friend WithEvents txtPhone As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents txtEmail As System.Windows.Forms.TextBox
+    Friend WithEvents lblDOB As System.Windows.Forms.Label
+    Friend WithEvents ClearLockAssesseeLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuShowAssesseeLog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn26AS As System.Windows.Forms.Button
+    Friend WithEvents ReturnShifted As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnAssesseeDied As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnNotInterested As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAddAssesseeeTDS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnCustom As System.Windows.Forms.Button
+    Friend WithEvents mnuSmstoSelectedAssessee As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSendSMSToAllInList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bgWorkShowUpdateMsg As System.ComponentModel.BackgroundWorker
+    Friend WithEvents btnSave154 As System.Windows.Forms.Button
+    Friend WithEvents txtFatherName As System.Windows.Forms.TextBox
+    Friend WithEvents lblFatherName As System.Windows.Forms.Label
+    Friend WithEvents rdoBank As System.Windows.Forms.RadioButton
+    Friend WithEvents grbBank As System.Windows.Forms.GroupBox
+    Friend WithEvents sprSchBA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchBA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents lblIFSC As System.Windows.Forms.Label
+    Friend WithEvents sprBank As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBank_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnBankSave As System.Windows.Forms.Button
+    Friend WithEvents lblBSR As System.Windows.Forms.Label
+    Friend WithEvents grbOther As System.Windows.Forms.GroupBox
+    Friend WithEvents btnOther As System.Windows.Forms.Button
+    Friend WithEvents txtDSCValid As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents txtOfficeName As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents txtCity As System.Windows.Forms.TextBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents pnlDetails As System.Windows.Forms.Panel
+    Friend WithEvents SMS As System.Windows.Forms.ColumnHeader
+    Friend WithEvents mnuMarkCalling As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmAssesseeIndex
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuMarkSMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picITR As System.Windows.Forms.PictureBox
+    Friend WithEvents lblBankName As System.Windows.Forms.Label
+    Friend WithEvents pnlITR As System.Windows.Forms.Panel
+    Friend WithEvents mnuAddAllinTDS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblPreValBank As System.Windows.Forms.Label
+    Friend WithEvents chkMMR As System.Windows.Forms.CheckBox
+    Friend WithEvents chk30 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSlabRate As System.Windows.Forms.CheckBox
+    Friend WithEvents txtRemark As System.Windows.Forms.TextBox
+    Friend WithEvents grbReturnDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents lblIDS As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblIncomeTaxRules As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblIncomeTaxAct As System.Windows.Forms.LinkLabel
+    Friend WithEvents PicAuditor As System.Windows.Forms.PictureBox
+    Friend WithEvents picReturnFileDetails As System.Windows.Forms.PictureBox
+    Friend WithEvents sprReturnDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprReturnDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents mnuUnmarkAllAssessee As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtAadharNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents lblLinkAadhar As System.Windows.Forms.LinkLabel
+    Friend WithEvents chkAAdharlink As System.Windows.Forms.CheckBox
+    Friend WithEvents lblReturnInfo As System.Windows.Forms.Label
+    Friend WithEvents mnuReturnInfoFill As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picPANDOB As System.Windows.Forms.PictureBox
+    Friend WithEvents mnuAllAssesseeReturnDetails As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtStickyNote As System.Windows.Forms.TextBox
+    Friend WithEvents mnuXML As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteAssesseeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuditReportPrinted As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu80DList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picEmail As System.Windows.Forms.PictureBox
+    Friend WithEvents PicWealthTax As System.Windows.Forms.PictureBox
+    Friend WithEvents mnuFilteredAssesseeList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSOI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAadhaarLinkedStatus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnRes As System.Windows.Forms.Button
+    Friend WithEvents mnuChallanSoftware As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picSOI As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents TimerHighlight As System.Windows.Forms.Timer
+    Friend WithEvents picNotifier As System.Windows.Forms.PictureBox
+    Friend WithEvents picBulkSMS As System.Windows.Forms.PictureBox
+    Friend WithEvents picSigner As System.Windows.Forms.PictureBox
+    Friend WithEvents picXBRL As System.Windows.Forms.PictureBox
+    Friend WithEvents picPayRoll As System.Windows.Forms.PictureBox
+    Friend WithEvents picGST As System.Windows.Forms.PictureBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmAssesseeIndex
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents picTDS As System.Windows.Forms.PictureBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents mnuForm16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRemoveDuplicateReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cboSubGroup As System.Windows.Forms.ComboBox
+    Friend WithEvents picSave154Multiple As System.Windows.Forms.PictureBox
+    Friend WithEvents txtMobAadharLink As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents ReturnYettoStarted As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picDeleteAck As System.Windows.Forms.PictureBox
+    Friend WithEvents chkNewTaxRegime As System.Windows.Forms.CheckBox
+    Friend WithEvents picRenewal As System.Windows.Forms.PictureBox
+    Friend WithEvents picWapro As System.Windows.Forms.PictureBox
+    Friend WithEvents WhatsAppSelectedRowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUpdateReturnStatus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReturnStatusSelectedAssessee As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fswtds As System.IO.FileSystemWatcher
+    Friend WithEvents fswAck As System.IO.FileSystemWatcher
+    Friend WithEvents picPANDOB2 As System.Windows.Forms.PictureBox
+    Friend WithEvents bgWorkReturnFileDtls As System.ComponentModel.BackgroundWorker
+    Friend WithEvents mnuOnlineStatusUpdatedDate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPaymentDetails As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAuditReportStatus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lnkAadrStatus As System.Windows.Forms.LinkLabel
+    Friend WithEvents picSave143Multiple As System.Windows.Forms.PictureBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents lblwhatsnew As System.Windows.Forms.LinkLabel
+    Friend WithEvents Timer4WhatsNew As System.Windows.Forms.Timer
+    Friend WithEvents picDITLogin As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnFiledProceed As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picdeleteAudit As System.Windows.Forms.PictureBox
+    Friend WithEvents picsaveauditack As System.Windows.Forms.PictureBox
+    Friend WithEvents btnSaveAuditAck As System.Windows.Forms.Button
+    Friend WithEvents fswAuditAck As System.IO.FileSystemWatcher
+    Friend WithEvents ReturnVerificationPending As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnSaveITRUAck As System.Windows.Forms.Button
+    Friend WithEvents picdelITRUack As System.Windows.Forms.PictureBox
+    Friend WithEvents picSaveITRUack As System.Windows.Forms.PictureBox
+    Friend WithEvents fswITRUAck As System.IO.FileSystemWatcher
+    Friend WithEvents picdeleteAckR As System.Windows.Forms.PictureBox
+End Class

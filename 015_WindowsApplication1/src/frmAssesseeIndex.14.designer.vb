@@ -1,0 +1,51 @@
+Partial Class frmAssesseeIndex
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DownloadAISPdfFilesForAllAssesseeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents bgWorkerAISFiles As System.ComponentModel.BackgroundWorker
+    Friend WithEvents fswAISPDF As System.IO.FileSystemWatcher
+    Friend WithEvents Label58 As Label
+    Friend WithEvents bgWorkAutoUpdateChrome As System.ComponentModel.BackgroundWorker
+    Friend WithEvents DeleteAssesseeToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents pnlded As Panel
+    Friend WithEvents PicDeduction As PictureBox
+    Friend WithEvents PnlLinks As Panel
+    Friend WithEvents LinkUpdateChrome As LinkLabel
+    Friend WithEvents Label60 As Label
+    Friend WithEvents linkDueDateReminder As LinkLabel
+    Friend WithEvents lblReconciliation As LinkLabel
+    Friend WithEvents lblAISReport As LinkLabel
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents Label61 As Label
+    Friend WithEvents Label59 As Label
+    Friend WithEvents lblForn10IEA_10IFA As LinkLabel
+    Friend WithEvents lblTaxTutorial As LinkLabel
+    Friend WithEvents LinkTaxProUserGuide As LinkLabel
+    Friend WithEvents LinkPaymentDetails As LinkLabel
+    Friend WithEvents lblForm10BD As LinkLabel
+    Friend WithEvents linkForm10IE10IF As LinkLabel
+    Friend WithEvents lblEProceeding As LinkLabel
+    Friend WithEvents lnkDTVSV As LinkLabel
+    Friend WithEvents lblForm16 As LinkLabel
+    Friend WithEvents lblUDInDtls As LinkLabel
+    Friend WithEvents lnkOutStandingTM As LinkLabel
+    Friend WithEvents lblAckFileAssessee As LinkLabel
+    Friend WithEvents lnkFileManager As LinkLabel
+    Friend WithEvents lblAckFile As LinkLabel
+    Friend WithEvents lnkSOI As LinkLabel
+    Friend WithEvents lblchallan281 As LinkLabel
+    Friend WithEvents lblchallan280 As LinkLabel
+    Friend WithEvents pnlHighlight As Panel
+    Friend WithEvents LinkLabel1 As LinkLabel
+    Friend WithEvents picNewIT As PictureBox
+    Friend WithEvents LinkLabel5 As LinkLabel
+    Friend WithEvents Label65 As Label
+    Friend WithEvents Label67 As Label
+    Friend WithEvents Timer4 As Timer
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents lblscrolltext As Label
+    Friend WithEvents ProcessedWithRefundDue As ToolStripMenuItem
+    Friend WithEvents ProcessedWithDemandDue As ToolStripMenuItem
+    Friend WithEvents Timerscroll As Timer
+    Friend WithEvents LabelLastSeen As Label
+End Class

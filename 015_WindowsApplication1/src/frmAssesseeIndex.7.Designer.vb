@@ -1,0 +1,63 @@
+Partial Class frmAssesseeIndex
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlAssesseeList As System.Windows.Forms.Panel
+    Friend WithEvents cboReturnFileStatus As System.Windows.Forms.ComboBox
+    Friend WithEvents cboStatus As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents btnUpdate As System.Windows.Forms.Button
+    Friend WithEvents btnAddAssessee As System.Windows.Forms.Button
+    Friend WithEvents txtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents btnComputation As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents grbAssessee As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cboGroup As System.Windows.Forms.ComboBox
+    Friend WithEvents grbMaster As System.Windows.Forms.GroupBox
+    Friend WithEvents txtMiddleName As System.Windows.Forms.TextBox
+    Friend WithEvents txtFirstName As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtPAN As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtDOB As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents lblSenior As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtFileNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents pnl2 As System.Windows.Forms.Panel
+    Friend WithEvents picHP As System.Windows.Forms.PictureBox
+    Friend WithEvents PicOS As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCG As System.Windows.Forms.PictureBox
+    Friend WithEvents PicBP As System.Windows.Forms.PictureBox
+    Friend WithEvents grbCrtl As System.Windows.Forms.GroupBox
+    Friend WithEvents grbNormal As System.Windows.Forms.GroupBox
+    Friend WithEvents PicFinancial As System.Windows.Forms.PictureBox
+    Friend WithEvents PicAgriculture As System.Windows.Forms.PictureBox
+    Friend WithEvents PnlAssesseeUtility As System.Windows.Forms.Panel
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents btnCopyData As System.Windows.Forms.Button
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents PicOptions As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents txtPANStatus As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents txtResStatus As System.Windows.Forms.TextBox
+    Friend WithEvents txtGender As System.Windows.Forms.TextBox
+    Friend WithEvents txtPin As System.Windows.Forms.TextBox
+    Friend WithEvents txtDistrict As System.Windows.Forms.TextBox
+    Friend WithEvents PicAssesseeSerach As System.Windows.Forms.PictureBox
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuSearchByName As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSearchByPAN As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSearchByFileNo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSearchByMobileNo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSearchByMICR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSearchByIFSC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtPrefix As System.Windows.Forms.TextBox
+
+End Class

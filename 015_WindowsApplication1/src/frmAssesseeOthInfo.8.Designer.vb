@@ -1,0 +1,4 @@
+Partial Class frmAssesseeOthInfo
+    Inherits System.Windows.Forms.Form
+
+End Class

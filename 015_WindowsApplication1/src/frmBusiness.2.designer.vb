@@ -1,0 +1,4 @@
+Partial Class frmBusiness
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,64 @@
+Imports FarPoint.Win.Spread
+Partial Class frmBusinessOtherDetails
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprDemergedCpy As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDemergedCpy_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprAmalgamatingDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprAmalgamatingDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lblResultingCpy As System.Windows.Forms.Label
+    Friend WithEvents lblDemergedCpy As System.Windows.Forms.Label
+    Friend WithEvents lblAmalgamatingDetails As System.Windows.Forms.Label
+    Friend WithEvents lblAmalgamatedCpy As System.Windows.Forms.Label
+    Friend WithEvents TStButom As System.Windows.Forms.ToolStrip
+    Friend WithEvents TsbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbNext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents sprAuditSec As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprAuditSec_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label216 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents lblSaveData As System.Windows.Forms.Label
+    Friend WithEvents btnCopyShare As System.Windows.Forms.Button
+    Friend WithEvents btnCopyKeyPerson As System.Windows.Forms.Button
+    Friend WithEvents btnCopyHolding As System.Windows.Forms.Button
+    Friend WithEvents TsbBack As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents sprAuditReport As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprAuditReport_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label364 As System.Windows.Forms.Label
+    Friend WithEvents txtTradingClosing As System.Windows.Forms.TextBox
+    Friend WithEvents txtTradingSales As System.Windows.Forms.TextBox
+    Friend WithEvents txtTradingPurchase As System.Windows.Forms.TextBox
+    Friend WithEvents txtTradingOpening As System.Windows.Forms.TextBox
+    Friend WithEvents txtTradingShortage As System.Windows.Forms.TextBox
+    Friend WithEvents txtRawPurchase As System.Windows.Forms.TextBox
+    Friend WithEvents txtRawOpening As System.Windows.Forms.TextBox
+    Friend WithEvents txtRawShortage As System.Windows.Forms.TextBox
+    Friend WithEvents txtRawYield As System.Windows.Forms.TextBox
+    Friend WithEvents txtRawClosing As System.Windows.Forms.TextBox
+    Friend WithEvents txtRawSales As System.Windows.Forms.TextBox
+    Friend WithEvents txtRawConsumption As System.Windows.Forms.TextBox
+    Friend WithEvents txtFinishedShortage As System.Windows.Forms.TextBox
+    Friend WithEvents txtFinishedClosing As System.Windows.Forms.TextBox
+    Friend WithEvents txtFinishedSales As System.Windows.Forms.TextBox
+    Friend WithEvents txtFinishedQuantity As System.Windows.Forms.TextBox
+    Friend WithEvents txtFinishedPurchase As System.Windows.Forms.TextBox
+    Friend WithEvents txtFinishedOpening As System.Windows.Forms.TextBox
+    Friend WithEvents btnCopyQDetails As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmCapitalGain
+    Inherits System.Windows.Forms.Form
+
+End Class

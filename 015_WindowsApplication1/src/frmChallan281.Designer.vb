@@ -1,0 +1,67 @@
+Partial Class frmChallan281
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtChallanSrNo As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaymentDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtBSRCode As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents cboBankName As System.Windows.Forms.ComboBox
+    Friend WithEvents cboTown As System.Windows.Forms.ComboBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtFeeUs234E As System.Windows.Forms.TextBox
+    Friend WithEvents txtOther As System.Windows.Forms.TextBox
+    Friend WithEvents txtPenalty As System.Windows.Forms.TextBox
+    Friend WithEvents txtInterest As System.Windows.Forms.TextBox
+    Friend WithEvents txtEducationCess As System.Windows.Forms.TextBox
+    Friend WithEvents txtSurcharge As System.Windows.Forms.TextBox
+    Friend WithEvents txtIncomeTax As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents cboAY As System.Windows.Forms.ComboBox
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblPAN As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents cboPaymentNature As System.Windows.Forms.ComboBox
+    Friend WithEvents txtTotal As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtPAN As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents rdoTDS2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoTDS1 As System.Windows.Forms.RadioButton
+    Friend WithEvents cboBranch As System.Windows.Forms.ComboBox
+    Friend WithEvents FormChangedComponent1 As WindowsApplication1.FormChangedComponent
+    Friend WithEvents txtTAN As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoNonComp As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoCompany As System.Windows.Forms.RadioButton
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cboAssessList As System.Windows.Forms.ComboBox
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents btnPreview As System.Windows.Forms.Button
+    Friend WithEvents btnNew As System.Windows.Forms.Button
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+
+End Class

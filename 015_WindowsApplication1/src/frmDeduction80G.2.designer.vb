@@ -1,0 +1,56 @@
+Partial Class frmDeduction80G
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents spr80GDtls As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80GDtls_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtTotalAmount As System.Windows.Forms.TextBox
+    Friend WithEvents txtDeductibleAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents pnl80G As System.Windows.Forms.Panel
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents FormChangedComponent1 As WindowsApplication1.FormChangedComponent
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents PicReferesh As System.Windows.Forms.PictureBox
+    Friend WithEvents pnl80GGA As System.Windows.Forms.Panel
+    Friend WithEvents spr80GGA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80GGA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btn80GGAClose As System.Windows.Forms.Button
+    Friend WithEvents btn80GGASave As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Pnl80GGC As System.Windows.Forms.Panel
+    Friend WithEvents txtEligAmtCont80GGC As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtTotCont80GGC As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotContOth80GGC As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotContCash80GGC As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents btnclose80GGC As System.Windows.Forms.Button
+    Friend WithEvents btnSave80GGC As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents spr80GGC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80GGC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lbl80GLink As System.Windows.Forms.Label
+    Friend WithEvents Pnl80GGB As System.Windows.Forms.Panel
+    Friend WithEvents txtEligAmtCont80GGB As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtTotCont80GGB As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotContOth80GGB As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotContCash80GGB As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents btnclose80GGB As System.Windows.Forms.Button
+    Friend WithEvents btnSave80GGB As System.Windows.Forms.Button
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents spr80GGB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr80GGB_Sheet1 As FarPoint.Win.Spread.SheetView
+End Class

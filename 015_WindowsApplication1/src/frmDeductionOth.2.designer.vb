@@ -1,0 +1,51 @@
+Partial Class frmDeductionOth
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlMain As System.Windows.Forms.Panel
+    Friend WithEvents grb80CCE As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl80CNote As System.Windows.Forms.Label
+    Friend WithEvents btn80CSave As System.Windows.Forms.Button
+    Friend WithEvents btn80Close As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtInvestment80CAmtTotal As System.Windows.Forms.TextBox
+    Friend WithEvents btnCustomise As System.Windows.Forms.Button
+    Friend WithEvents sprInvestment As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprInvestment_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grbSec80IA As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSave80IA As System.Windows.Forms.Button
+    Friend WithEvents btnClose80IA As System.Windows.Forms.Button
+    Friend WithEvents sprDeductionSec80IA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeductionSec80IA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grbSec80IC As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSave80IC As System.Windows.Forms.Button
+    Friend WithEvents btnClose80IC As System.Windows.Forms.Button
+    Friend WithEvents sprDeductionSec80IC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeductionSec80IC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grbSec80IB As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSave80IB As System.Windows.Forms.Button
+    Friend WithEvents btnClose80IB As System.Windows.Forms.Button
+    Friend WithEvents sprDeductionSec80IB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDeductionSec80IB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtParentsSeniorCitizen As System.Windows.Forms.TextBox
+    Friend WithEvents txtParents As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelfAndFamilySeniorCitizen As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelfAndFamily As System.Windows.Forms.TextBox
+    Friend WithEvents cboParentsSeniorCitizenFlag As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSeniorCitizenFlag As System.Windows.Forms.ComboBox
+    Friend WithEvents txtEligibleAmountOfDedn As System.Windows.Forms.TextBox
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents txtMedicalExpParentsSrCtzn As System.Windows.Forms.TextBox
+    Friend WithEvents txtPrevHlthChckUpParentsSrCtzn As System.Windows.Forms.TextBox
+    Friend WithEvents txtHlthInsPremParentsSrCtzn As System.Windows.Forms.TextBox
+    Friend WithEvents txtPrevHlthChckUpParents As System.Windows.Forms.TextBox
+    Friend WithEvents txtHlthInsPremParents As System.Windows.Forms.TextBox
+    Friend WithEvents txtMedicalExpSlfFamSrCtzn As System.Windows.Forms.TextBox
+    Friend WithEvents txtPrevHlthChckUpSlfFamSrCtzn As System.Windows.Forms.TextBox
+    Friend WithEvents txtHlthInsPremSlfFamSrCtzn As System.Windows.Forms.TextBox
+    Friend WithEvents txtPrevHlthChckUpSlfFam As System.Windows.Forms.TextBox
+    Friend WithEvents txtHealthInsPremSlfFam As System.Windows.Forms.TextBox
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents Label118 As System.Windows.Forms.Label
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+End Class

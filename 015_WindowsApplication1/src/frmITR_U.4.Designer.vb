@@ -1,0 +1,65 @@
+Partial Class frmITR_U
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents picCloseITRU As System.Windows.Forms.PictureBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtITRURelifamt As System.Windows.Forms.TextBox
+    Friend WithEvents txtITRU140B As System.Windows.Forms.TextBox
+    Friend WithEvents txtITRU140B2 As System.Windows.Forms.TextBox
+    Friend WithEvents sprITRUTxPayment2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITRUTxPayment2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprITRUTxPayment As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITRUTxPayment_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents lbl1 As System.Windows.Forms.Label
+    Friend WithEvents lbl2 As System.Windows.Forms.Label
+    Friend WithEvents lblAY As System.Windows.Forms.Label
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents sprITRUReport As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprITRUReport_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnITRUReport As System.Windows.Forms.Button
+    Friend WithEvents btnexporttoexcel As System.Windows.Forms.Button
+    Friend WithEvents chkAllAYReport As System.Windows.Forms.CheckBox
+    Friend WithEvents lblAddTax As System.Windows.Forms.Label
+    Friend WithEvents lbl3 As System.Windows.Forms.Label
+    Friend WithEvents lbl4 As System.Windows.Forms.Label
+
+    Friend WithEvents pic234B As System.Windows.Forms.PictureBox
+    Friend WithEvents grb234C As System.Windows.Forms.GroupBox
+    Friend WithEvents txtTot234B As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents mskITRUFilingDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblNote As System.Windows.Forms.Label
+    Friend WithEvents btnInt234B As System.Windows.Forms.Button
+    Friend WithEvents txtTDBalTaxPay As System.Windows.Forms.TextBox
+    Friend WithEvents txtRefundByDIT As System.Windows.Forms.TextBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents sprValidation As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprValidation_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents chkPdf As System.Windows.Forms.CheckBox
+    Friend WithEvents txtDIN148 As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents MskDate148 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Chk148 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLossNotReported As CheckBox
+    Friend WithEvents Label32 As Label
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmOtherSource
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents sprOthIncome As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOthIncome_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnCustomise As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtRaceHorsesProfit As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenses As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthIncTotalTaxableIncome As System.Windows.Forms.TextBox
+    Friend WithEvents btnCommonExpenses As System.Windows.Forms.Button
+    Friend WithEvents txtOthIncomeCommonExpences As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents grbExpenses As System.Windows.Forms.GroupBox
+    Friend WithEvents sprOthIncomeCommonExpences As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOthIncomeCommonExpences_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grbClubbing As System.Windows.Forms.GroupBox
+    Friend WithEvents sprMinorIncome As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprMinorIncome_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtOthPerTaxableIncomeTotal As System.Windows.Forms.TextBox
+    Friend WithEvents txtAssetToSunsWife As System.Windows.Forms.TextBox
+    Friend WithEvents txtAssetToSpouce As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpouceIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents grbAINSC As System.Windows.Forms.GroupBox
+    Friend WithEvents txtNSCAccruedInt As System.Windows.Forms.TextBox
+    Friend WithEvents sprAINSC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprAINSC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnAINSCSave As System.Windows.Forms.Button
+    Friend WithEvents grbNote As System.Windows.Forms.GroupBox
+    Friend WithEvents lblNote As System.Windows.Forms.Label
+    Friend WithEvents lblCloseMinorIncome As System.Windows.Forms.Label
+    Friend WithEvents TStButom As System.Windows.Forms.ToolStrip
+    Friend WithEvents TsbComputation As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbReturn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbTDS As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbBack As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbNext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbHome As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnAINSCCancel As System.Windows.Forms.Button
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmTaxDetail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LinkLabel5 As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnAdvTaxfromChallan As System.Windows.Forms.Button
+    Friend WithEvents LinkLabel6 As System.Windows.Forms.LinkLabel
+    Friend WithEvents grbSTIncome As System.Windows.Forms.GroupBox
+    Friend WithEvents picWapro As System.Windows.Forms.PictureBox
+    Friend WithEvents PicOptions As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnCG3 As System.Windows.Forms.Button
+    Friend WithEvents btnCG1 As System.Windows.Forms.Button
+    Friend WithEvents btnCG2 As System.Windows.Forms.Button
+    Friend WithEvents btnSetoffB1 As System.Windows.Forms.Button
+    Friend WithEvents btnB As System.Windows.Forms.Button
+    Friend WithEvents btnM As System.Windows.Forms.Button
+    Friend WithEvents btnE As System.Windows.Forms.Button
+    Friend WithEvents btnA As System.Windows.Forms.Button
+    Friend WithEvents btnComp3 As System.Windows.Forms.Button
+    Friend WithEvents btnU As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents btnL As System.Windows.Forms.Button
+    Friend WithEvents btnV As System.Windows.Forms.Button
+    Friend WithEvents btnP As System.Windows.Forms.Button
+    Friend WithEvents btnS As System.Windows.Forms.Button
+    Friend WithEvents btnComp1 As System.Windows.Forms.Button
+    Friend WithEvents btnComp2 As System.Windows.Forms.Button
+    Friend WithEvents btnArrears3 As System.Windows.Forms.Button
+    Friend WithEvents btnArrears1 As System.Windows.Forms.Button
+    Friend WithEvents btnArrears2 As System.Windows.Forms.Button
+    Friend WithEvents btnUn3 As System.Windows.Forms.Button
+    Friend WithEvents btnUn1 As System.Windows.Forms.Button
+    Friend WithEvents btnUn2 As System.Windows.Forms.Button
+    Friend WithEvents btnSetoffB3 As System.Windows.Forms.Button
+    Friend WithEvents btnSetoffB2 As System.Windows.Forms.Button
+    Friend WithEvents btnSetoff3 As System.Windows.Forms.Button
+    Friend WithEvents btnSetoff1 As System.Windows.Forms.Button
+    Friend WithEvents btnSetoff2 As System.Windows.Forms.Button
+    Friend WithEvents btnPartner3 As System.Windows.Forms.Button
+    Friend WithEvents btnPartner1 As System.Windows.Forms.Button
+    Friend WithEvents btnPartner2 As System.Windows.Forms.Button
+    Friend WithEvents btnStatementOfIncomeExport As System.Windows.Forms.Button
+    Friend WithEvents btnStatementOfIncome As System.Windows.Forms.Button
+    Friend WithEvents btnStatementOfIncomePrint As System.Windows.Forms.Button
+    Friend WithEvents sprPrintConsole As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPrintConsole_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents picSI As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnPt7 As System.Windows.Forms.Button
+    Friend WithEvents btnITRU As System.Windows.Forms.Button
+    Friend WithEvents btnTaxCredit As System.Windows.Forms.Button
+End Class

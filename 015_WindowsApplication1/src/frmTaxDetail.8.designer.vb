@@ -1,0 +1,57 @@
+Partial Class frmTaxDetail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents txtSC As System.Windows.Forms.TextBox
+    Friend WithEvents labSC As System.Windows.Forms.Label
+    Friend WithEvents txtTaxAftRebate As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents txtRebate88 As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents txtRelief As System.Windows.Forms.TextBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents btnInterest As System.Windows.Forms.Button
+    Friend WithEvents txtIntOnTax As System.Windows.Forms.TextBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents lblTaxorRefund As System.Windows.Forms.Label
+    Friend WithEvents txtTaxOrRefund As System.Windows.Forms.TextBox
+    Friend WithEvents btnSAPaid As System.Windows.Forms.Button
+    Friend WithEvents txtSAPaid As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents txtSAPayable As System.Windows.Forms.TextBox
+    Friend WithEvents btnAdvanceTax As System.Windows.Forms.Button
+    Friend WithEvents grbSA As System.Windows.Forms.GroupBox
+    Friend WithEvents grb234A As System.Windows.Forms.GroupBox
+    Friend WithEvents txtTaxPlusCess As System.Windows.Forms.TextBox
+    Friend WithEvents txtTaxAftReliefAndCredit As System.Windows.Forms.TextBox
+    Friend WithEvents btnLTCG As System.Windows.Forms.Button
+    Friend WithEvents btnMAT As System.Windows.Forms.Button
+    Friend WithEvents grbLTCG As System.Windows.Forms.GroupBox
+    Friend WithEvents sprLTCG As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprLTCG_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprTaxCredit115JAA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTaxCredit115JAA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents chk115JAAAutoCalc As System.Windows.Forms.CheckBox
+    Friend WithEvents grbTaxCredit115JAA As System.Windows.Forms.GroupBox
+    Friend WithEvents chkAOPMaxMarginalRate As System.Windows.Forms.CheckBox
+    Friend WithEvents txtMaxMarginalIncome As System.Windows.Forms.TextBox
+    Friend WithEvents sprTaxDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTaxDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grbInterest As System.Windows.Forms.GroupBox
+    Friend WithEvents txt234C As System.Windows.Forms.TextBox
+    Friend WithEvents txt234B As System.Windows.Forms.TextBox
+    Friend WithEvents txt234A As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents btn234A As System.Windows.Forms.Button
+    Friend WithEvents btn234B As System.Windows.Forms.Button
+    Friend WithEvents btn234C As System.Windows.Forms.Button
+    Friend WithEvents txt234CUser As System.Windows.Forms.TextBox
+    Friend WithEvents txt234BUser As System.Windows.Forms.TextBox
+    Friend WithEvents txt234AUser As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents btnRebate As System.Windows.Forms.Button
+    Friend WithEvents grbRebate As System.Windows.Forms.GroupBox
+End Class

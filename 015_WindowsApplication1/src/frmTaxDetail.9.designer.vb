@@ -1,0 +1,54 @@
+Partial Class frmTaxDetail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprRebate As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprRebate_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnRelief As System.Windows.Forms.Button
+    Friend WithEvents grbRelief As System.Windows.Forms.GroupBox
+    Friend WithEvents sprReliefDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprReliefDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents chk234C As System.Windows.Forms.CheckBox
+    Friend WithEvents chk234B As System.Windows.Forms.CheckBox
+    Friend WithEvents chk234A As System.Windows.Forms.CheckBox
+    Friend WithEvents spr234A As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr234A_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents txtTaxPaidBeforeSA As System.Windows.Forms.TextBox
+    Friend WithEvents grbSelfAS As System.Windows.Forms.GroupBox
+    Friend WithEvents sprTaxPaidBeforeSA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprTaxPaidBeforeSA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnSelfAssessment As System.Windows.Forms.Button
+    Friend WithEvents sprSATax As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSATax_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lblInterestAsOnDate As System.Windows.Forms.Label
+    Friend WithEvents txtSTCGNormal As System.Windows.Forms.TextBox
+    Friend WithEvents txtSTCG30 As System.Windows.Forms.TextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents TStButom As System.Windows.Forms.ToolStrip
+    Friend WithEvents TsbBack As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TsbHome As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtAllowableDeduction As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalLossSetOff As System.Windows.Forms.TextBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents grbCrtl As System.Windows.Forms.GroupBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents btnSalary As System.Windows.Forms.Button
+    Friend WithEvents btnHP As System.Windows.Forms.Button
+    Friend WithEvents btnBusiness As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,62 @@
+Partial Class frmUDIN
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtMembershipNo As System.Windows.Forms.TextBox
+    Friend WithEvents rdoCertificates As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoGST As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoAuditAssurance As System.Windows.Forms.RadioButton
+    Friend WithEvents lblvar1 As System.Windows.Forms.Label
+    Friend WithEvents cboCetificateType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents sprFinParticulars As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprFinParticulars_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtDocumentDescription As System.Windows.Forms.TextBox
+    Friend WithEvents lblVar2 As System.Windows.Forms.Label
+    Friend WithEvents cboUnderAct As System.Windows.Forms.ComboBox
+    Friend WithEvents btnGenerateUDINN As System.Windows.Forms.Button
+    Friend WithEvents sprUdinGenerate As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents mskSigningDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents pnlGenerate As System.Windows.Forms.Panel
+    Friend WithEvents txtPwd As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents cboCAName As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents btnSearchUdin As System.Windows.Forms.Button
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnUdinListOnline As System.Windows.Forms.Button
+    Friend WithEvents sprUdin As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprUdin_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents txtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents txtRemarks As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents PicPanSearch As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents btnSaveGebUdin As System.Windows.Forms.Button
+    Friend WithEvents mnuRenameGroup As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuDeleteSelectedRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnGroup As System.Windows.Forms.Button
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents btnValidateUDIN As System.Windows.Forms.Button
+    Friend WithEvents chkPwd As System.Windows.Forms.CheckBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents picExportExcel As System.Windows.Forms.PictureBox
+    Friend WithEvents picExport As System.Windows.Forms.PictureBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+
+    Friend WithEvents mnuDeleteAllRows As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportToExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents btnAppend As System.Windows.Forms.Button
+    Friend WithEvents sprICAIUDIN As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprICAIUDIN_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnImportData As System.Windows.Forms.Button
+End Class

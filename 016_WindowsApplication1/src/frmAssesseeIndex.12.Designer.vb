@@ -1,0 +1,52 @@
+Partial Class frmAssesseeIndex
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents picPayRoll As System.Windows.Forms.PictureBox
+    Friend WithEvents picGST As System.Windows.Forms.PictureBox
+    Friend WithEvents picTDS As System.Windows.Forms.PictureBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents lblchallan280 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblchallan281 As System.Windows.Forms.LinkLabel
+    Friend WithEvents picNewIT As System.Windows.Forms.PictureBox
+    Friend WithEvents lnkSOI As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblAckFile As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkFileManager As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblAckFileAssessee As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkOutStandingTM As System.Windows.Forms.LinkLabel
+    Friend WithEvents mnuForm16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRemoveDuplicateReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblForm16 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblUDInDtls As System.Windows.Forms.LinkLabel
+    Friend WithEvents cboSubGroup As System.Windows.Forms.ComboBox
+    Friend WithEvents lnkDTVSV As System.Windows.Forms.LinkLabel
+    Friend WithEvents picSave154Multiple As PictureBox
+    Friend WithEvents txtMobAadharLink As TextBox
+    Friend WithEvents Label56 As Label
+    Friend WithEvents lblEProceeding As LinkLabel
+    Friend WithEvents ReturnYettoStarted As ToolStripMenuItem
+    Friend WithEvents picDeleteAck As PictureBox
+    Friend WithEvents chkNewTaxRegime As CheckBox
+    Friend WithEvents picRenewal As PictureBox
+    Friend WithEvents picWapro As PictureBox
+    Friend WithEvents WhatsAppSelectedRowToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuUpdateReturnStatus As ToolStripMenuItem
+    Friend WithEvents mnuReturnStatusSelectedAssessee As ToolStripMenuItem
+    Friend WithEvents lnkUpdateReturnStatus As LinkLabel
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents fswtds As IO.FileSystemWatcher
+    Friend WithEvents fswAck As IO.FileSystemWatcher
+    Friend WithEvents picPANDOB2 As PictureBox
+    Friend WithEvents bgWorkReturnFileDtls As System.ComponentModel.BackgroundWorker
+    Friend WithEvents mnuOnlineStatusUpdatedDate As ToolStripMenuItem
+    Friend WithEvents lblForm10BD As LinkLabel
+    Friend WithEvents mnuPaymentDetails As ToolStripMenuItem
+    Friend WithEvents mnuAuditReportStatus As ToolStripMenuItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmAssesseeIndex
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtPrefix As System.Windows.Forms.TextBox
+    Friend WithEvents rdoAuditReport As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoReturn As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoIncome As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbTax As System.Windows.Forms.RadioButton
+    Friend WithEvents PicAuditReport As System.Windows.Forms.PictureBox
+    Friend WithEvents txtPANDOB As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents txtLastName As System.Windows.Forms.TextBox
+    Friend WithEvents PicPanSearch As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlAssesseeMaster As System.Windows.Forms.Panel
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents mnuAuditReport As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents AuditChecked As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuditFinalised As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuditChages As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuditInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuditRevised As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuditFiled As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuditNotFiled As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReturn As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ReturnCheck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnFinalised As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnChanges As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnRevised As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnFiled As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnNotFiled As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnIssue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuditIssue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnViolet As System.Windows.Forms.Button
+    Friend WithEvents btnGreen As System.Windows.Forms.Button
+    Friend WithEvents lstAssessee As System.Windows.Forms.ListView
+    Friend WithEvents AssesseeNo As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PnlPartI As System.Windows.Forms.Panel
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents pnlPartII As System.Windows.Forms.Panel
+    Friend WithEvents btnView As System.Windows.Forms.Button
+    Friend WithEvents btnAOPTrust As System.Windows.Forms.Button
+    Friend WithEvents btnRegisterPAN As System.Windows.Forms.Button
+    Friend WithEvents ReturnNone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuditNone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnWhatsNew As System.Windows.Forms.Button
+    Friend WithEvents btnSaveIntimation As System.Windows.Forms.Button
+    Friend WithEvents btnSaveAckR As System.Windows.Forms.Button
+    Friend WithEvents btnSaveAckO As System.Windows.Forms.Button
+End Class

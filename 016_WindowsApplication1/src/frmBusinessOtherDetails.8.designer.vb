@@ -1,0 +1,4 @@
+Partial Class frmBusinessOtherDetails
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmCapitalGain19
+    Inherits System.Windows.Forms.Form
+
+End Class

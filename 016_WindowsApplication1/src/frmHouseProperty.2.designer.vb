@@ -1,0 +1,54 @@
+Partial Class frmHouseProperty
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents sprHP As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprHP_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cboNoOfProperty As System.Windows.Forms.ComboBox
+    Friend WithEvents sprCoOwner As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprCoOwner_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnCoOwnerClose As System.Windows.Forms.Button
+    Friend WithEvents btnCoOwnerSave As System.Windows.Forms.Button
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblUnrialisedRent As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtArrearsRent As System.Windows.Forms.TextBox
+    Friend WithEvents txtHPShareFromAOPDesc As System.Windows.Forms.TextBox
+    Friend WithEvents txtUnrealisedRent As System.Windows.Forms.TextBox
+    Friend WithEvents txtHPShareFromAOP As System.Windows.Forms.TextBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents btnOtherDetails As System.Windows.Forms.Button
+    Friend WithEvents btnCompute As System.Windows.Forms.Button
+    Friend WithEvents txtHPIncome As System.Windows.Forms.TextBox
+    Friend WithEvents btnPre As System.Windows.Forms.Button
+    Friend WithEvents TStButom As System.Windows.Forms.ToolStrip
+    Friend WithEvents TsbComputation As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbReturn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbTDS As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbBack As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbNext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsbHome As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuAddRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeleteRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DelMnu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuDeleteMnu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents grbCrtl As System.Windows.Forms.GroupBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents btnSalary As System.Windows.Forms.Button
+    Friend WithEvents btnHP As System.Windows.Forms.Button
+    Friend WithEvents btnBusiness As System.Windows.Forms.Button
+    Friend WithEvents btnCG As System.Windows.Forms.Button
+End Class

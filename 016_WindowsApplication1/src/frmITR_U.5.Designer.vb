@@ -1,0 +1,4 @@
+Partial Class frmITR_U
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmSalary
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents grbForm16 As System.Windows.Forms.GroupBox
+    Friend WithEvents sprSalaryForm16 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSalaryForm16_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSalaryDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSalaryDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grbSalaryDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlMain As System.Windows.Forms.Panel
+    Friend WithEvents grbEmployer As System.Windows.Forms.GroupBox
+    Friend WithEvents txtAddress As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtPIN As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents cboState As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtTown As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents sprAllowance As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprAllowance_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents grbPension As System.Windows.Forms.GroupBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents grbNonTaxableSal As System.Windows.Forms.GroupBox
+    Friend WithEvents txtNonTaxableSalary As System.Windows.Forms.TextBox
+    Friend WithEvents txtNonTaxableSalaryDesc As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtPenTotal As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtPenGratuity As System.Windows.Forms.TextBox
+    Friend WithEvents txtPenCommutedGovt As System.Windows.Forms.TextBox
+    Friend WithEvents txtPenUncommuted As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalForm16 As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents grbLeave As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoLeaveSalNonGovt As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoLeaveSalGovt As System.Windows.Forms.RadioButton
+    Friend WithEvents txtRetireLeaveSal As System.Windows.Forms.TextBox
+    Friend WithEvents lblNonGovt As System.Windows.Forms.Label
+    Friend WithEvents txtSalFor10MBefRet1 As System.Windows.Forms.TextBox
+    Friend WithEvents btnPerk As System.Windows.Forms.Button
+    Friend WithEvents btnPerquisite As System.Windows.Forms.Button
+    Friend WithEvents btnDeferred As System.Windows.Forms.Button
+    Friend WithEvents btnCompensation As System.Windows.Forms.Button
+    Friend WithEvents btnBasic As System.Windows.Forms.Button
+    Friend WithEvents sprHRA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprHRA_Sheet1 As FarPoint.Win.Spread.SheetView
+End Class

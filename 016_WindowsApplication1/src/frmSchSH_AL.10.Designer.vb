@@ -1,0 +1,4 @@
+Partial Class frmSchSH_AL
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmTaxDetail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnHP As System.Windows.Forms.Button
+    Friend WithEvents btnBusiness As System.Windows.Forms.Button
+    Friend WithEvents btnCG As System.Windows.Forms.Button
+    Friend WithEvents btnF12 As System.Windows.Forms.Button
+    Friend WithEvents btnDeduction As System.Windows.Forms.Button
+    Friend WithEvents btnOS As System.Windows.Forms.Button
+    Friend WithEvents txtAdvTotalInstall As System.Windows.Forms.TextBox
+    Friend WithEvents txtAdvTotalInte As System.Windows.Forms.TextBox
+    Friend WithEvents grb234BDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents spr234BDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr234BDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprAdvanceTax As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprAdvanceTax_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lblSecRate As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents btnAOPBOI As System.Windows.Forms.Button
+    Friend WithEvents picNext As System.Windows.Forms.PictureBox
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmnuView As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnuExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PicOptions As System.Windows.Forms.PictureBox
+    Friend WithEvents lblITR As System.Windows.Forms.Label
+    Friend WithEvents btnUtilisationFund As System.Windows.Forms.Button
+    Friend WithEvents txtAOPTrustTotalAdjustment As System.Windows.Forms.TextBox
+    Friend WithEvents grbTaxCreditDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents picSI As System.Windows.Forms.PictureBox
+    Friend WithEvents btnSAFillFromChallan As System.Windows.Forms.Button
+    Friend WithEvents txtNotes As System.Windows.Forms.RichTextBox
+    Friend WithEvents picSATax1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picSATax2 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblRemark As System.Windows.Forms.Label
+    Friend WithEvents txtTaxAfterTDS44AD As System.Windows.Forms.TextBox
+    Friend WithEvents txtTaxExcluding44AD As System.Windows.Forms.TextBox
+    Friend WithEvents btnCG3 As System.Windows.Forms.Button
+    Friend WithEvents btnCG1 As System.Windows.Forms.Button
+    Friend WithEvents btnCG2 As System.Windows.Forms.Button
+    Friend WithEvents lblAdvMsg As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents txtSpecifiedBuss As System.Windows.Forms.TextBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents txtUnabAgriLoss As System.Windows.Forms.TextBox
+    Friend WithEvents btnCopy115JAA As System.Windows.Forms.Button
+    Friend WithEvents btnPt6 As System.Windows.Forms.Button
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents txtSurcharge115BBE As System.Windows.Forms.TextBox
+    Friend WithEvents chk234F As System.Windows.Forms.CheckBox
+    Friend WithEvents txt234FUser As System.Windows.Forms.TextBox
+    Friend WithEvents txt234F As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents lnk234F As System.Windows.Forms.LinkLabel
+End Class

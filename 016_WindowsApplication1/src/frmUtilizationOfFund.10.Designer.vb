@@ -1,0 +1,53 @@
+Partial Class frmUtilizationOfFund
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprDtl As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprDtl_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprVC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprVC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents sprSchLA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchLA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents sprET As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprET_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents sprProjectDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprProjectDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents sprOtherDetails2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOtherDetails2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cboClaimUs10 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAggregate As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCommercialUs215 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCharitable As System.Windows.Forms.ComboBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents pnlInvestment As System.Windows.Forms.Panel
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents sprSchK_PointD As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchK_PointD_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchK_PointC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchK_PointC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchK_PointB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchK_PointB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchK_PointA As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchK_PointA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents sprPartD As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPartD_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents sprPartC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPartC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprPartB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPartB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents sprPartA As FarPoint.Win.Spread.FpSpread
+End Class

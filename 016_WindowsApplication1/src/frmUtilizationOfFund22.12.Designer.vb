@@ -1,0 +1,57 @@
+Partial Class frmUtilizationOfFund22
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sprPartC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPartC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprPartB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPartB_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents sprSchJB As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprPartA_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents cboReturnFurnished As System.Windows.Forms.ComboBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents btnImportXML As System.Windows.Forms.Button
+    Friend WithEvents sprOtherDetails1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprOtherDetails1_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents btnCopyPartC As System.Windows.Forms.Button
+    Friend WithEvents Label216 As System.Windows.Forms.Label
+    Friend WithEvents txtPercntNatOfTrade As System.Windows.Forms.TextBox
+    Friend WithEvents Label623 As System.Windows.Forms.Label
+    Friend WithEvents txtPercntAnyTrade As System.Windows.Forms.TextBox
+    Friend WithEvents pnl115TD As System.Windows.Forms.Panel
+    Friend WithEvents spr115TD As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr115TD_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents spr115TDDetails As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr115TDDetails_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lblRegApprUnderITADtls As System.Windows.Forms.Label
+    Friend WithEvents sprRegApprUnderITADtls As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprRegApprUnderITADtls_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprRegApprUnderOthITADtls As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprRegApprUnderOthITADtls_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cboSecExemptionClaimed As System.Windows.Forms.ComboBox
+    Friend WithEvents Label710 As System.Windows.Forms.Label
+    Friend WithEvents lblDSCUseManual As System.Windows.Forms.Label
+    Friend WithEvents lblInstruction As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents lblSave As System.Windows.Forms.Label
+    Friend WithEvents Label394 As System.Windows.Forms.Label
+    Friend WithEvents sprSchduleIE4 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchduleIE4_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprSchduleIE3 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSchduleIE3_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label716 As System.Windows.Forms.Label
+    Friend WithEvents cboIE2AnyIncomeTaxable As System.Windows.Forms.ComboBox
+    Friend WithEvents txtIE2IncomeFromOS As System.Windows.Forms.TextBox
+    Friend WithEvents Label395 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmUtilizationOfFund23
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtTotAmountAllowedApplication As TextBox
+    Friend WithEvents txtAmountPaidPY As TextBox
+    Friend WithEvents txtAmountNotPaidPY As TextBox
+    Friend WithEvents txtECIncAccumulatedEarlierYr As TextBox
+    Friend WithEvents Label380 As Label
+    Friend WithEvents txtECCorpusFund As TextBox
+    Friend WithEvents Label48 As Label
+    Friend WithEvents txtTotAmtAppDrngYrCapAcc As TextBox
+    Friend WithEvents Label381 As Label
+    Friend WithEvents btnEC_OthInc As Button
+    Friend WithEvents btnEC_CapitalExp As Button
+    Friend WithEvents txtECTotOthInc As TextBox
+    Friend WithEvents txtECBorrowedFund As TextBox
+    Friend WithEvents txtECEarlierYrIncUpto15Per As TextBox
+    Friend WithEvents txtECIncDeemdPrcdngYr As TextBox
+    Friend WithEvents txtECIncDerFrmPrprty As TextBox
+    Friend WithEvents txtECTotofOthCapExp As TextBox
+    Friend WithEvents txtECOtherCapitalExp As TextBox
+    Friend WithEvents txtECExetnus111A As TextBox
+    Friend WithEvents txtECAcqtFixAsst As TextBox
+    Friend WithEvents Label711 As Label
+    Friend WithEvents Label81 As Label
+    Friend WithEvents Label88 As Label
+    Friend WithEvents Label669 As Label
+    Friend WithEvents Label670 As Label
+    Friend WithEvents Label673 As Label
+    Friend WithEvents Label674 As Label
+    Friend WithEvents Label675 As Label
+    Friend WithEvents Label543 As Label
+    Friend WithEvents txtSchECCapitalWork19 As TextBox
+    Friend WithEvents btnEC19Close As Button
+    Friend WithEvents btnSchD As Button
+    Friend WithEvents grbAI As GroupBox
+    Friend WithEvents lblAICapAsset As Label
+    Friend WithEvents txtSchAINetConsdrnTrnsfrCapAsst As TextBox
+    Friend WithEvents btnAIClose As Button
+    Friend WithEvents txtSchAITot As TextBox
+    Friend WithEvents btnSchAI As Button
+    Friend WithEvents txtSchAIOtherInc As TextBox
+    Friend WithEvents txtSchAIAgri As TextBox
+    Friend WithEvents txtSchAIInterest As TextBox
+    Friend WithEvents txtSchAIDivident As TextBox
+    Friend WithEvents txtSchAIComm As TextBox
+    Friend WithEvents txtSchAIRent As TextBox
+    Friend WithEvents txtSchAIIncidental As TextBox
+    Friend WithEvents txtSchAIRec As TextBox
+    Friend WithEvents Label87 As Label
+    Friend WithEvents Label86 As Label
+    Friend WithEvents Label85 As Label
+    Friend WithEvents Label84 As Label
+    Friend WithEvents Label83 As Label
+    Friend WithEvents Label82 As Label
+    Friend WithEvents Label80 As Label
+End Class

@@ -5,7 +5,7 @@ using System.Data;
 using System.Management;
 using Microsoft.Win32;
 using System.Security.Cryptography;
-using MySql.Data.MySqlClient;
+using MySqlConnector;
 
 namespace BriteRexMySQLBackup
 {
@@ -110,12 +110,10 @@ namespace BriteRexMySQLBackup
                     if (blnClientInstallation == false)
                     {
                         string PathName = "";
-                        // File.Exists is case-insensitive on Windows, so this finds the file that
-                        // CreateBackSettingFile writes with different casing.
-                        if (File.Exists(AppDomain.CurrentDomain.BaseDirectory + "taxpro it 2015 auto backup.xml"))
+                        if (File.Exists(AppDomain.CurrentDomain.BaseDirectory + "TaxPro IT 2015 Auto Backup.xml"))
                         {
                             DataSet ds1 = new DataSet();
-                            ds1.ReadXml(AppDomain.CurrentDomain.BaseDirectory + "taxpro it 2015 auto backup.xml");
+                            ds1.ReadXml(AppDomain.CurrentDomain.BaseDirectory + "TaxPro IT 2015 Auto Backup.xml");
                             if (ds1.Tables[0].Rows.Count > 0)
                             {
                                 PathName = ds1.Tables[0].Rows[0]["path"].ToString();

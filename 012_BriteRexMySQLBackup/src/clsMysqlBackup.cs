@@ -2,7 +2,7 @@ using System;
 using System.IO;
 using System.Diagnostics;
 using System.Management;
-using MySql.Data.MySqlClient;
+using MySqlConnector;
 using System.Data.SqlClient;
 using System.IO.Compression;
 using System.Text;

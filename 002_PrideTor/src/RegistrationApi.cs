@@ -8,8 +8,10 @@ namespace PrideTor
     public class RegistrationApi
     {
 
-        public static string ApiBaseUrl = "https://products.licensing.example/api";
-        public static string AuthApiBaseUrl = "https://crm.licensing.example/api";
+        // The servers' base addresses come from the appSettings keys PrideTor.ApiBaseUrl and
+        // PrideTor.AuthApiBaseUrl of the program's config file when it sets them.
+        public static string ApiBaseUrl = System.Configuration.ConfigurationManager.AppSettings["PrideTor.ApiBaseUrl"] ?? "https://products.licensing.example/api";
+        public static string AuthApiBaseUrl = System.Configuration.ConfigurationManager.AppSettings["PrideTor.AuthApiBaseUrl"] ?? "https://crm.licensing.example/api";
         public static string CrmAuthToken;
 
         public static TxnRespWithObj<RegistrationDetails> GetLicenseByTPCRN(string TPCRN, string SiteKey, string Location, string ProductName, string ComputerName, bool IsCloudHosted = false)

@@ -1463,8 +1463,9 @@ namespace DradaRio
             //Calculation of Advance Tax
             response.IncomeWiseAdvTaxBreakup = new List<AdvTaxDetail>();
 
-            foreach (var income in response.IncomeBreakupWithTaxDetail)
+            foreach (var incomeRow in response.IncomeBreakupWithTaxDetail)
             {
+                income = incomeRow;
                 // TaxAfterTDS is recomputed from TotalTaxSCAndCess and TDSAdjusted for every row.
                 // The schedule therefore depends only on those two fields, not on whatever
                 // TaxAfterTDS held after the set-off passes.

@@ -10,7 +10,8 @@ Public Class frmBackUp
     ''' Closing this form ends the whole application, not just the window.
     ''' </summary>
     Private Sub frmBackUp_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Application.Exit()
+        ' Application.Exit closes this form again; that closing must not call it once more.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub
     Sub TextBackColor(ByRef Text As Control)
         Text.BackColor = Color.FromArgb(236, 229, 255)
@@ -465,27 +466,27 @@ L1:
         ' single task and only changes its time.
         taskFolder.RegisterTaskDefinition("BriteRexAutoBackup", taskDefinition, _TASK_CREATION_TYPE.TASK_CREATE_OR_UPDATE, "", "", _TASK_LOGON_TYPE.TASK_LOGON_NONE)
 
-        ' Release COM objects
-        While System.Runtime.InteropServices.Marshal.ReleaseComObject(taskFolder)
+        ' Release COM objects (the scheduler here may be a plain .NET object, which has none to release)
+        While System.Runtime.InteropServices.Marshal.IsComObject(taskFolder) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(taskFolder)
             ' ReleaseComObject returns the remaining reference count. Each loop repeats until it
             ' reaches 0 so the COM object is fully released.
             Application.DoEvents()
         End While
         taskFolder = Nothing
 
-        While System.Runtime.InteropServices.Marshal.ReleaseComObject(trigger)
+        While System.Runtime.InteropServices.Marshal.IsComObject(trigger) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(trigger)
             Application.DoEvents()
         End While
         trigger = Nothing
-        While System.Runtime.InteropServices.Marshal.ReleaseComObject(action)
+        While System.Runtime.InteropServices.Marshal.IsComObject(action) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(action)
             Application.DoEvents()
         End While
         action = Nothing
-        While System.Runtime.InteropServices.Marshal.ReleaseComObject(taskDefinition)
+        While System.Runtime.InteropServices.Marshal.IsComObject(taskDefinition) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(taskDefinition)
             Application.DoEvents()
         End While
         taskDefinition = Nothing
-        While System.Runtime.InteropServices.Marshal.ReleaseComObject(BriteRexService)
+        While System.Runtime.InteropServices.Marshal.IsComObject(BriteRexService) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(BriteRexService)
             Application.DoEvents()
         End While
         BriteRexService = Nothing

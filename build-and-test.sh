@@ -4,4 +4,4 @@ set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 dotnet build Enterprise.sln -nologo -v q -clp:ErrorsOnly
-dotnet test Enterprise.sln --no-build -nologo -v q
+xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test Enterprise.sln --no-build -nologo -v q

@@ -67,7 +67,7 @@ Public Class DriverforAutomation
             ioption.IgnoreZoomLevel = True
             ' Unexpected page alerts are accepted automatically rather than raising an error on
             ' the next command.
-            ioption.UnexpectedAlertBehavior = InternetExplorerUnexpectedAlertBehavior.Accept
+            ioption.UnhandledPromptBehavior = UnhandledPromptBehavior.Accept
             ' Lets IE start even when Protected Mode is not set the same for every zone.
             ioption.IntroduceInstabilityByIgnoringProtectedModeSettings = True
             ieservice.HideCommandPromptWindow = True

@@ -40,6 +40,7 @@ Public Class clsLogin
         Dim driver As New DriverforAutomation(strWebBrowser)
 
         Thread.Sleep(1000)
+        driver.Navigate(url)
         driver.WaitForElementById("panAdhaarUserId", 30)
         Thread.Sleep(100)
         driver.ClickById("panAdhaarUserId")
@@ -161,8 +162,8 @@ Public Class clsLogin
 
     End Sub
     ''' <summary>
-    ''' Same sign-in as DIT_Upload_Return, but it navigates to the login URL first and checks no
-    ''' account messages. It ends on the Authorised Partners page.
+    ''' Same sign-in as DIT_Upload_Return, but it checks no account messages. It ends on the
+    ''' Authorised Partners page.
     ''' </summary>
     Public Sub FinancialDesktopLogin()
         Dim url As String = "https://eportal.incometax.gov.in/iec/foservices/#/login"

@@ -127,8 +127,6 @@ Partial Public Class frmERValidator
         x.Add(Nothing, New XmlTextReader(txtSchema.Text))
         treader = New XmlTextReader(txtInputFile.Text)
         reader = New XmlValidatingReader(treader)
-        ' With no resolver, external resources referenced from the input are not fetched.
-        reader.XmlResolver = Nothing
         reader.Schemas.Add(x)
         reader.ValidationType = ValidationType.Schema
         AddHandler reader.ValidationEventHandler, AddressOf ValidationCallback

@@ -1,6 +1,5 @@
 using System.Collections.Generic;
 using System.Linq;
-using BriteRex.API21.Common.JsonObjects;
 
 namespace BriteRex.API21
 {

@@ -3,8 +3,6 @@ using Newtonsoft.Json.Linq;
 using Newtonsoft.Json.Serialization;
 using Newtonsoft.Json.Schema;
 using System.Collections.Generic;
-using BriteRex.DAL;
-using BriteRex.BAL;
 using System.Runtime.ExceptionServices;
 using System.Xml.Serialization;
 

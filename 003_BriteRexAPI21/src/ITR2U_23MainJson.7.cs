@@ -1,5 +1,3 @@
-using J2CS.Converter;
-using J2CS.Extensions;
 using System;
 using System.Collections.Generic;
 using System.ComponentModel.DataAnnotations;

@@ -37,7 +37,6 @@ namespace BriteRex.API21
 		public string StateCode{ get; set; }
 			[JsonProperty("PinCode")]
 		public int PinCode{ get; set; }
-			[JsonIgnore]
 		public bool ShouldSerializePinCode()
 		{
 		// Newtonsoft.Json finds ShouldSerializePinCode by its name. When it returns false,
@@ -46,7 +45,6 @@ namespace BriteRex.API21
 		}
 			[JsonProperty("ZipCode")]
 		public string ZipCode{ get; set; }
-			[JsonIgnore]
 		public bool ShouldSerializeZipCode()
 		{
 		// Null and "" both drop "ZipCode". A foreign address can then carry a ZipCode while a
@@ -71,14 +69,12 @@ namespace BriteRex.API21
 		public string CountryCode{ get; set; }
 			[JsonProperty("PinCode")]
 		public long PinCode{ get; set; }
-			[JsonIgnore]
 		public bool ShouldSerializePinCode()
 		{
 		if (PinCode == 0) return false; else return true;
 		}
 			[JsonProperty("ZipCode")]
 		public string ZipCode{ get; set; }
-			[JsonIgnore]
 		public bool ShouldSerializeZipCode()
 		{
 		if (string.IsNullOrEmpty(ZipCode)) return false; else return true;
@@ -105,7 +101,6 @@ namespace BriteRex.API21
 		public long TaxClaimedTDS{ get; set; }
 			[JsonProperty("TaxClaimedSpouseOthPrsnPAN")]
 		public string TaxClaimedSpouseOthPrsnPAN{ get; set; }
-			[JsonIgnore]
 		public bool ShouldSerializeTaxClaimedSpouseOthPrsnPAN()
 		{
 		// A null or empty PAN omits the key entirely. The key is not written with an empty value.
@@ -113,7 +108,6 @@ namespace BriteRex.API21
 		}
 			[JsonProperty("SpouseOthPrsnAadhaar")]
 		public string SpouseOthPrsnAadhaar{ get; set; }
-			[JsonIgnore]
 		public bool ShouldSerializeSpouseOthPrsnAadhaar()
 		{
 		// Same rule as the PAN: the key is written only for a non-empty Aadhaar.

@@ -1,6 +1,5 @@
 using System;
 using System.Collections.Generic;
-using Schemas.ITR2U_25Main.ITRJson;
 using System.Xml.Serialization;
 using System.Xml.Schema;
 using Newtonsoft.Json.Linq;

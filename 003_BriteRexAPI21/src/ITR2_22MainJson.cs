@@ -1,10 +1,8 @@
 using Newtonsoft.Json;
 using System.Collections.Generic; 
 using System.Linq; 
-using BriteRex.API21.Master;
 using BriteRex.API21;
 using System.Security.Cryptography;
-using BriteRex.API21.JSON;
 
 #region Main JSON class
 namespace BriteRex.API21

@@ -9,13 +9,13 @@ namespace BriteRex.API21
         public partial class ITRJson
         {
             #region Schedule CG
-            public class ScheduleCGFor23Json
+            public partial class ScheduleCGFor23Json
             {
-                public class LongTermCapGain23Json
+                public partial class LongTermCapGain23Json
                 {
-                    public class SaleofLandBuildJson
+                    public partial class SaleofLandBuildJson
                     {
-                        public class SaleofLandBuildDtlsJson
+                        public partial class SaleofLandBuildDtlsJson
                         {
                             /// <summary>
                             /// Dates are kept as strings, so no format is checked here. Whatever

@@ -531,8 +531,6 @@ namespace BriteRex.API21
                 [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
                 public IncCYLAHeadJson Salary { get; set; }
                 [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
-                public HPJson HP { get; set; }
-                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
                 public IncCYLAHeadJson STCG15Per { get; set; }
                 [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
                 public IncCYLAHeadJson STCG30Per { get; set; }
@@ -547,15 +545,7 @@ namespace BriteRex.API21
                 [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
                 public IncCYLAHeadJson LTCGDTAARate { get; set; }
                 [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
-                public OthSrcExclRaceHorseJson OthSrcExclRaceHorse { get; set; }
-                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
                 public IncCYLAHeadJson OthSrcRaceHorse { get; set; }
-                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
-                public TotalCurYrJson TotalCurYr { get; set; }
-                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
-                public TotalLossSetOffJson TotalLossSetOff { get; set; }
-                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
-                public LossRemAftSetOffJson LossRemAftSetOff { get; set; }
                 /// <summary>
                 /// The values sit one level down under IncCYLA. A head that is non-null with a null
                 /// IncCYLA is written as an empty object {}.

@@ -1,6 +1,5 @@
 using System.Collections.Generic;
 using Newtonsoft.Json;
-using NJsonSchema.CodeGeneration.CSharp;
 using NJsonSchema;
 
 using Newtonsoft.Json.Converters;

@@ -1,7 +1,6 @@
     using System;
     using System.Collections.Generic;
     using Newtonsoft.Json;
-    using e_Filing_CS_Library_For_Return_Common_Utility;
     
     namespace BriteRex.API21
             {

@@ -1,5 +1,4 @@
 using System.Collections.Generic;
-using BriteRex.API21.Data;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Schema;
 using Newtonsoft.Json.Serialization;

@@ -1,5 +1,4 @@
 using System.Collections.Generic;
-using BriteRex.API21.AdapterNameSpace.Utility;
 
 namespace BriteRex.API21
 {
@@ -9,8 +8,9 @@ namespace BriteRex.API21
         {
             public partial class FilingstatusJSon
             {
+                public string NriSEPinIndia { get; set; }
                 /// <summary>
-                /// This property is declared in another part of this partial class. Json.NET finds
+                /// Json.NET finds
                 /// this method by its exact name "ShouldSerialize" + property name, so renaming
                 /// either side without the other silently turns the check off. When it returns
                 /// false, the key is left out entirely rather than written as null or "".

@@ -2,7 +2,6 @@ using System.Collections.Generic;
 using System.ComponentModel.DataAnnotations;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Converters;
-using BriteRex.API21.Common;
 namespace BriteRex.API21
 {
     public partial class ITR3_23MainJson

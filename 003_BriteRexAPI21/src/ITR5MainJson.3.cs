@@ -1,10 +1,7 @@
 using System.Collections.Generic;
-using BriteRexXMLWrapper;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
 using Newtonsoft.Json.Schema;
-using BriteRexXMLWrapper.ITR;
-using GalreRen.DataLayer;
 
 namespace BriteRex.API21
 {

@@ -12,7 +12,7 @@ namespace BriteRex.API21
                     /// Used when no books of account are kept; all five figures are long and are
                     /// always written, so an unset value goes out as 0 rather than being left out.
                     /// </summary>
-                    public class NoBooksOfAccPLJson
+                    public partial class NoBooksOfAccPLJson
                     {
 
                         public long GrsRcptOtherModePrf { get; set; }

@@ -4,7 +4,6 @@ namespace BriteRex.API21
     using Newtonsoft.Json;
     using Newtonsoft.Json.Converters;
 
-    using CrossITR5UJsonClasses;
     using Newtonsoft.Json.Schema;
     using Newtonsoft.Json.Schema.Generation;
     public partial class ITR5UMainJson

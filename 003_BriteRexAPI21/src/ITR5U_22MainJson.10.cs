@@ -8,16 +8,12 @@ using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.UnutilizedCgJson;
 using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.ScheduleFAJson;
 using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.TrnsfImmblPrprtyJson;
 using System.Dynamic;
-using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.DeductionInPartE;
 using System.Linq.Expressions;
-using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.ScheduleFAJson.DetailsSignAuthorityInForeignCoJson;
 using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.ScheduleFAJson.DetailsOfAccntsHvngSigningAuthJson;
 using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.PartB_TTIJson.RefundJSon;
 using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.ScheduleFAJson.DetailsOfTrustOutIndiaTrusteeJson;
 using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.ScheduleFAJson.DetailsOfOthSourcesIncOutsideIndiaJson;
-using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.AssetOutIndiaFlgOrCreatTrustFlgJson;
 using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.PartB_TTIJson;
-using static BriteRex.API21.ITR5U_22MainJson.ITRJson.ITR5Json.ITR5TaxPaymentJson.SelfAssessmentTaxJson;
 
 namespace BriteRex.API21
 {

@@ -1,6 +1,5 @@
 using System.Collections.Generic;
 using Newtonsoft.Json;
-using BriteRex.API21.Models;
 
 namespace BriteRex.API21
 {

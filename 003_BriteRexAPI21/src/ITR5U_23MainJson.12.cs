@@ -1,10 +1,6 @@
 using Newtonsoft.Json;
 using Newtonsoft.Json.Schema;
 using System.Collections.Generic;
-using BriteRex.API4.LogJson;
-using BriteRex.ImportJSON;
-using BriteRex.ITR5U.Validation;
-using BriteRex.LogJSON;
 
 namespace BriteRex.API21
 {

@@ -2,14 +2,7 @@ using System.Collections.Generic;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Converters;
 using Newtonsoft.Json.Linq;
-using BriteRex.API21.DataBase;
-using BriteRex.API21.common;
-using BriteRex.API21.Models;
-using BriteRex.API21.Models.Custom;
-using BriteRex.API21.ValidateModel;
-using DD = BriteRex.API21.DataBase.DBProceduresQueries;
 using System.IO.Compression;
-using BriteRex.API21.Models.XMLModels;
 using Microsoft.CSharp;
 
 

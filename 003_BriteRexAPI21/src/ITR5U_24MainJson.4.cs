@@ -100,12 +100,12 @@ namespace BriteRex.API21
                             /// move changes their qualified names wherever other code refers to
                             /// them.
                             /// </summary>
-                            public class OtherExpensesDtlsJson
+                            public partial class OtherExpensesDtlsJson
                             {
                                 public string ExpenseNature { get; set; }
                                 public long Amount { get; set; }
                             }
-                            public class RatesTaxesPaysJson
+                            public partial class RatesTaxesPaysJson
                             {
                                 /// <summary>
                                 /// ExciseCustomsVATJson resolves to the type nested in
@@ -118,25 +118,25 @@ namespace BriteRex.API21
                             /// CommissionExpdr types are stored values. Nothing here adds
                             /// NonResOtherCompany and Others together, so the caller sets Total.
                             /// </summary>
-                            public class ProfessionalConstDtlsJson
+                            public partial class ProfessionalConstDtlsJson
                             {
                                 public long NonResOtherCompany { get; set; }
                                 public long Others { get; set; }
                                 public long Total { get; set; }
                             }
-                            public class RoyalityDtlsJson
+                            public partial class RoyalityDtlsJson
                             {
                                 public long NonResOtherCompany { get; set; }
                                 public long Others { get; set; }
                                 public long Total { get; set; }
                             }
-                            public class CommissionExpdrDtlsJson
+                            public partial class CommissionExpdrDtlsJson
                             {
                                 public long NonResOtherCompany { get; set; }
                                 public long Others { get; set; }
                                 public long Total { get; set; }
                             }
-                            public class InsurancesJson
+                            public partial class InsurancesJson
                             {
                                 public long MedInsur { get; set; }
                                 public long LifeInsur { get; set; }
@@ -148,7 +148,7 @@ namespace BriteRex.API21
                                 /// </summary>
                                 public long TotInsurances { get; set; }
                             }
-                            public class EmployeeCompJson
+                            public partial class EmployeeCompJson
                             {
                                 public long SalsWages { get; set; }
                                 public long Bonus { get; set; }

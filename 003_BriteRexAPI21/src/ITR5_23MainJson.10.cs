@@ -828,15 +828,6 @@ namespace BriteRex.API21
                     [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
                     public ExcNetAgriIncJson ExcNetAgriInc { get; set; }
 
-                    /// <summary>
-                    /// Both incomes in this object are always written, zeros included, whenever the
-                    /// object is not null.
-                    /// </summary>
-                    public class OthersIncJson
-                    {
-                        public long AgriIncOutIndia { get; set; }
-                        public long OthNonAgriIncOutIndia { get; set; }
-                    }
 
                     /// <summary>
                     /// This object is left out when null, and so is IncNotChrgblAsPerDTAA below.
@@ -849,15 +840,6 @@ namespace BriteRex.API21
                     /// </summary>
                     public long Others { get; set; }
 
-                    /// <summary>
-                    /// Both values inside this object are always written whenever the object itself
-                    /// is present.
-                    /// </summary>
-                    public class IncNotChrgblAsPerDTAAJson
-                    {
-                        public long PassThrIncNotChrgblTax { get; set; }
-                        public long NotChrgblOtherThanPassThrIncTax { get; set; }
-                    }
 
                     [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
                     public IncNotChrgblAsPerDTAAJson IncNotChrgblAsPerDTAA { get; set; }

@@ -2,9 +2,7 @@ using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
 using Newtonsoft.Json.Converters;
 using System.Collections.Generic;
-using GalreRen.API;
 using System.Security.Cryptography;
-using GenerateZip;
 
 
 namespace BriteRex.API21

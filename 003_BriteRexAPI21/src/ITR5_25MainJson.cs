@@ -1,6 +1,5 @@
 using Newtonsoft.Json;
 using Newtonsoft.Json.Schema;
-using BriteRex.Dll;
 using Newtonsoft.Json.Serialization;
 using System.Security.Cryptography;
 

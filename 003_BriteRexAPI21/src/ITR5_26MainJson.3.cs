@@ -518,30 +518,7 @@ namespace BriteRex.API21
 							public long RentExpdr { get; set; }
 							public long RepairsBldg { get; set; }
 							public long RepairMach { get; set; }
-							/// <summary>
-							/// The staff welfare figure appears both here and as
-							/// DebitPlAcntJson.StaffWelfareExp. They are separate keys.
-							/// </summary>
-							public class EmployeeCompJson
-							{
-								public long SalaryWages { get; set; }
-								public long ContriToPF { get; set; }
-								public long ContriToESIC { get; set; }
-								public long StaffWelfareExp { get; set; }
-								public long OthEmpBenefit { get; set; }
-								public long WorkmanBenefit { get; set; }
-								public long TotalEmpCost { get; set; }
-							}
 							public EmployeeCompJson EmployeeComp { get; set; }
-							public class InsurancesJson
-							{
-								public long MedInsurPremium { get; set; }
-								public long LifeInsurPremium { get; set; }
-								public long KeyManInsurPremium { get; set; }
-								public long FireInsurPremium { get; set; }
-								public long OthInsurPremium { get; set; }
-								public long TotalInsurPremium { get; set; }
-							}
 							public InsurancesJson Insurances { get; set; }
 							public long StaffWelfareExp { get; set; }
 							public long Entertainment { get; set; }
@@ -549,33 +526,8 @@ namespace BriteRex.API21
 							public long Conference { get; set; }
 							public long SalePromoExp { get; set; }
 							public long Advertisement { get; set; }
-							public class CommissionExpdrDtlsJson
-							{
-								public long Comission { get; set; }
-								public long BrokerageAfter50B { get; set; }
-								public long BrokerageNot50B { get; set; }
-								public long NonBankingCmsnBrkrg { get; set; }
-								public long DiscountAllowed { get; set; }
-								public long CashDisAllowable182 { get; set; }
-								public long TotalCommissionExp { get; set; }
-							}
 							public CommissionExpdrDtlsJson CommissionExpdrDtls { get; set; }
-							public class RoyalityDtlsJson
-							{
-								public long LicenseFee { get; set; }
-								public long FranchiseFee { get; set; }
-								public long OthRoyalityFee { get; set; }
-								public long TotalRoyalityFee { get; set; }
-							}
 							public RoyalityDtlsJson RoyalityDtls { get; set; }
-							public class ProfessionalConstDtlsJson
-							{
-								public long LegalMatterExp { get; set; }
-								public long VehicleCost { get; set; }
-								public long TravellingCost { get; set; }
-								public long OthProfConstLabCost { get; set; }
-								public long TotalProfConstLabCost { get; set; }
-							}
 							public ProfessionalConstDtlsJson ProfessionalConstDtls { get; set; }
 							public long HotelBoardLodge { get; set; }
 							public long TravelExp { get; set; }
@@ -588,18 +540,6 @@ namespace BriteRex.API21
 							public long Scholarship { get; set; }
 							public long Gift { get; set; }
 							public long Donation { get; set; }
-							/// <summary>
-							/// RatesTaxesPays has its own AuditFee, and DebitPlAcnt has another
-							/// AuditFee. Both are written.
-							/// </summary>
-							public class RatesTaxesPaysJson
-							{
-								public long RentRatesTaxes { get; set; }
-								public long AuditFee { get; set; }
-								public long CERoyalty { get; set; }
-								public long OthAuditFee { get; set; }
-								public long TotalRatesTaxes { get; set; }
-							}
 							public RatesTaxesPaysJson RatesTaxesPays { get; set; }
 							public long AuditFee { get; set; }
 							public long SalRemuneration { get; set; }

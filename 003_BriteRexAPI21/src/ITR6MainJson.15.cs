@@ -5,8 +5,6 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 using BriteRex.API21;
-using BriteRex.API21.General;
-using BriteRex.API21.SysClasses;
 
 namespace BriteRex.API21
 {
@@ -18,11 +16,11 @@ namespace BriteRex.API21
         {
             #region Schedule AL
 
-            public class ScheduleALJSon
+            public partial class ScheduleALJSon
             {
                 #region Asset / Liabilities - Unlisted company
 
-                public class AsstLiabilitiesUnlistedCompanyJSon
+                public partial class AsstLiabilitiesUnlistedCompanyJSon
                 {
                     #region DtlsCapitalContributionOthEntityUCJson -- Mandatory Space filler
 
@@ -30,7 +28,7 @@ namespace BriteRex.API21
                     /// This type has no members, so it always serializes as an empty object, {}.
                     /// That keeps the key present in the filing while carrying no data.
                     /// </summary>
-                    public class DtlsCapitalContributionOthEntityUCJson
+                    public partial class DtlsCapitalContributionOthEntityUCJson
                     {
                         public DtlsCapitalContributionOthEntityUCJson()
                         {

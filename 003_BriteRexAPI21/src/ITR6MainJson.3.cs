@@ -1,18 +1,6 @@
 using Newtonsoft.Json;
-using Schema.AuditReport_Form9_2081;
-using Schema.AuditReport_Form10B_2080;
-using Schema.Form_10BB_2080;
-using Schema.Form10CCA;
-using Schema.Form10CCB;
-using Schema.ITR6_2094;
-using Schema.STATE;
-using Schema.XBRL;
 using System.Collections.Generic;
 using System.Net.Http;
-using XmlValueExtensions;
-using Schema.ITR3_2105;
-using Schema.ITR1_2109;
-using Schema.ITR5_2072;
 namespace BriteRex.API21
 {
     public partial class ITR6MainJson
@@ -697,23 +685,6 @@ namespace BriteRex.API21
                     public partial class CurrentAssetsIAS
                     {
 
-                        #region InventoriesIAS
-                        public class InventoriesIAS
-                        {
-                            public long RawMatCosIAS { get; set; }
-                            public long WorkInProgresIAS { get; set; }
-                            public long FinshdGoodIAS { get; set; }
-                            public long StkInrTradIAS { get; set; }
-                            public long StorSpreIAS { get; set; }
-                            public long LoseTolsIAS { get; set; }
-                            public long OthInvIAS { get; set; }
-                            /// <summary>
-                            /// TotalInv is stored as given. It is not summed from the inventory
-                            /// lines above.
-                            /// </summary>
-                            public long TotalInv { get; set; }
-                        }
-                        #endregion
 
 
                         /// <summary>

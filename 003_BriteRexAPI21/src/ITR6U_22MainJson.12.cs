@@ -1,8 +1,6 @@
 using System.Collections.Generic;
-using QuickType24;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Converters;
-using SchemaValidation24;
 using Newtonsoft.Json.Linq;
 using Newtonsoft.Json.Schema;
 using System.Linq;

@@ -1,10 +1,7 @@
 using System;
 using System.Collections.Generic;
 using System.Windows.Forms;
-using PopupMsg;
-using GalreRenJsonPOCCode;
 using Newtonsoft.Json;
-using BriteRex.API21.Properties;
 
 
 

@@ -1,16 +1,12 @@
 using System.Collections.Generic;
 using System.Net.Http;
 using System.Net.Http.Headers;
-using System.Web.Http;
-using System.Web.Http.Cors;
 using System.Xml.Serialization;
 using System.Xml.XPath;
 using BriteRex.API21;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
 using Newtonsoft.Json.Schema;
-using GalreRenCommon;
-using BriteRex.Common;
 
 namespace BriteRex.API21
 {

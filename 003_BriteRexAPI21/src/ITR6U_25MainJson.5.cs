@@ -1,6 +1,4 @@
 using System.Collections.Generic;
-using BriteRex.API21.Generic;
-using BriteRex.API21.Json2Cpp;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Serialization;
 using JsonSchema = Newtonsoft.Json.Schema.JsonSchema;

@@ -1,12 +1,7 @@
 using Newtonsoft.Json;
 using Newtonsoft.Json.Schema;
-using GalreRen.ITR2.Entities;
-using GalreRen.ITR2.JSon;
-using GalreRen.ITR6.Entities;
 using System;
 using System.Collections.Generic;
-using GalreRen.ITR5.Entities;
-using GalreRen.ITR6.Entities.defn;
 
 namespace BriteRex.API21
 {

@@ -1,6 +1,5 @@
 using System;
 using System.Collections.Generic;
-using BriteRex.Common.API21Generic;
 using Newtonsoft.Json;
 
 

@@ -4,7 +4,6 @@ using Newtonsoft.Json.Schema;
 using System.Web;
 using System.Data.SqlClient;
 using System.Net.Http;
-using System.IdentityModel.Tokens.Jwt;
 using System.Net.Http.Headers;
 using Microsoft.Win32;
 

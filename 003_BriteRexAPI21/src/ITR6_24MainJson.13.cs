@@ -1,12 +1,6 @@
 using System.Collections.Generic;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Schema;
-using BriteRex.API21.JsonClass.Common_Production;
-using BriteRex.API21.JsonClass.Informatics_Production;
-using BriteRex.API21.JsonClass.Informatics_Staging;
-using BriteRex.API21.JsonClass.Signzy;
-using BriteRex.API21.JsonClass.ZohoBooks;
-using BriteRex.API21.JsonClass.TDS_Production;
 using Newtonsoft.Json.Linq;
 using Formatting = Newtonsoft.Json.Formatting;
 using Newtonsoft.Json.Converters;

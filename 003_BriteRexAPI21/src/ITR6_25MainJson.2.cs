@@ -12,7 +12,7 @@ namespace BriteRex.API21
             /// Reclassified profit and loss items. Every long property is always written, with 0
             /// when it is unset; only the OtherIncDtls list is dropped when it is null.
             /// </summary>
-            public class ItemsReclsfdPnLJSon
+            public partial class ItemsReclsfdPnLJSon
             {
                 /// <summary>
                 /// A null list drops the key, but an empty list is still written as []. Leave the
@@ -621,7 +621,7 @@ namespace BriteRex.API21
             /// ProfitLossInclRefrdSec drop out when null; the other nested objects are written as
             /// null when unset.
             /// </summary>
-            public class CorpScheduleBPJSon
+            public partial class CorpScheduleBPJSon
             {
                 public BusinessIncOthThanSpecJSon BusinessIncOthThanSpec { get; set; }
                 public SpecBusinessIncJSon SpecBusinessInc { get; set; }
@@ -635,7 +635,7 @@ namespace BriteRex.API21
                 /// writes properties in declaration order unless an Order is given. Reordering the
                 /// declarations changes the order of keys in the output.
                 /// </summary>
-                public class BusinessIncOthThanSpecJSon
+                public partial class BusinessIncOthThanSpecJSon
                 {
                     public long ProfBfrTaxPL { get; set; }
                     public long NetPLFromSpecBus { get; set; }

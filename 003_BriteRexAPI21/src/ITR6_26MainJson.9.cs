@@ -8,7 +8,6 @@ using Newtonsoft.Json.Linq;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Schema;
 using System.Windows;
-using ITR.GalreRen;
 using BriteRex.API21;
 
 namespace BriteRex.API21

@@ -1,4 +1,3 @@
-using cse.itr.MessageHandler;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
 using Newtonsoft.Json.Serialization;

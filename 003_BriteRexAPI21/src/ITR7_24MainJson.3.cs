@@ -2,7 +2,6 @@ using System;
 using System.Collections.Generic;
 using Newtonsoft.Json.Schema;
 using Newtonsoft.Json;
-using BriteRex.API21.Model;
 
 namespace BriteRex.API21
 {

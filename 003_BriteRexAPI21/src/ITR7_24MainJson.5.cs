@@ -1,5 +1,4 @@
 using System.Collections.Generic;
-using BriteRex.Common.Data;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Schema;
 

@@ -10,12 +10,12 @@ namespace BriteRex.API21
     /// through those outer classes. Newtonsoft writes each public property under its own name, so
     /// renaming a property changes the output key.
     /// </summary>
-    public class ITR7_26MainJson
+    public partial class ITR7_26MainJson
     {
         /// <summary>
         /// Root level class contains only the ITR7PartAB.
         /// </summary>
-        public class ITR7Json
+        public partial class ITR7Json
         {
             /// <summary>
             /// Balance Sheet node. This node contains the Sources of Fund and the Application of Funds.

@@ -14,6 +14,8 @@ namespace BriteRex.API21
             {
                 public partial class TrnsfImmblPrprtyDtlsJson
                 {
+                    public string NameOfBuyer { get; set; }
+                    public string PANofBuyer { get; set; }
                     /// <summary>
                     /// Newtonsoft.Json calls ShouldSerializePANofBuyer by naming convention;
                     /// returning false drops the key from the JSON, so a null or empty buyer PAN is

@@ -59,7 +59,7 @@ Public Class DriverforAutomation
             ' Mode is set the same in every security zone.
             options.IgnoreZoomLevel = True
             ' Leaves unexpected alerts open instead of dismissing them automatically.
-            options.UnexpectedAlertBehavior = InternetExplorerUnexpectedAlertBehavior.Ignore
+            options.UnhandledPromptBehavior = UnhandledPromptBehavior.Ignore
             options.IntroduceInstabilityByIgnoringProtectedModeSettings = True
             iedriverService.HideCommandPromptWindow = True
             driver = New InternetExplorerDriver(iedriverService, options)

@@ -32,7 +32,7 @@ Partial Public Class frm10B
         ' A plain substring test on the raw text, not a parse. The key appearing anywhere, even
         ' inside a value, selects the newer schema.
         If str.Contains("form10bInvestmentDetails") Then
-            myobj = JsonConvert.DeserializeObject(Of Form10B21MainJson)(str)
+            myobj = JsonConvert.DeserializeObject(Of Form10BMainJson)(str)
             Is21 = True
         Else
             myobj = JsonConvert.DeserializeObject(Of Form10BMainJson)(str)
@@ -119,7 +119,7 @@ Partial Public Class frm10B
             ' Each schema has its own nested item type, so each collection needs its own typed
             ' loop even though the cell mapping is identical.
             If Is21 Then
-                For Each item As Form10B21MainJson.form10bApplnIncmEligexmptincmDetailsJson In myobj.form10bApplnIncmEligexmptincmDetails
+                For Each item As Form10BMainJson.form10bApplnIncmEligexmptincmDetailsJson In myobj.form10bApplnIncmEligexmptincmDetails
                     If i >= sprPoint4_Sheet1.RowCount - 1 Then
                         sprPoint4_Sheet1.RowCount = sprPoint4_Sheet1.RowCount + 1
                     End If
@@ -197,7 +197,7 @@ Partial Public Class frm10B
         If Not IsNothing(myobj.form10bApplnIncmPrevlentDetails) Then
             Dim i As Int16 = 0
             If Is21 Then
-                For Each item As Form10B21MainJson.form10bApplnIncmPrevlentDetailsJson In myobj.form10bApplnIncmPrevlentDetails
+                For Each item As Form10BMainJson.form10bApplnIncmPrevlentDetailsJson In myobj.form10bApplnIncmPrevlentDetails
                     If i >= sprPart21_Sheet1.RowCount - 1 Then
                         sprPart21_Sheet1.RowCount = sprPart21_Sheet1.RowCount + 1
                     End If
@@ -237,7 +237,7 @@ Partial Public Class frm10B
         If Not IsNothing(myobj.form10bApplnIncmCompchgDetails) Then
             Dim i As Int16 = 0
             If Is21 Then
-                For Each item As Form10B21MainJson.form10bApplnIncmCompchgDetailsJson In myobj.form10bApplnIncmCompchgDetails
+                For Each item As Form10BMainJson.form10bApplnIncmCompchgDetailsJson In myobj.form10bApplnIncmCompchgDetails
                     If i >= sprPart22_Sheet1.RowCount - 1 Then
                         sprPart22_Sheet1.RowCount = sprPart22_Sheet1.RowCount + 1
                     End If
@@ -267,7 +267,7 @@ Partial Public Class frm10B
         If Not IsNothing(myobj.form10bApplnIncmPymtDetails) Then
             Dim i As Int16 = 0
             If Is21 Then
-                For Each item As Form10B21MainJson.form10bApplnIncmPymtDetailsJson In myobj.form10bApplnIncmPymtDetails
+                For Each item As Form10BMainJson.form10bApplnIncmPymtDetailsJson In myobj.form10bApplnIncmPymtDetails
                     If i >= sprPart23_Sheet1.RowCount - 1 Then
                         sprPart23_Sheet1.RowCount = sprPart23_Sheet1.RowCount + 1
                     End If
@@ -302,7 +302,7 @@ Partial Public Class frm10B
         If Not IsNothing(myobj.form10bApplnIncmRemcompDetails) Then
             Dim i As Int16 = 0
             If Is21 Then
-                For Each item As Form10B21MainJson.form10bApplnIncmRemcompDetailsJson In myobj.form10bApplnIncmRemcompDetails
+                For Each item As Form10BMainJson.form10bApplnIncmRemcompDetailsJson In myobj.form10bApplnIncmRemcompDetails
                     If i >= sprPart24_Sheet1.RowCount - 1 Then
                         sprPart24_Sheet1.RowCount = sprPart24_Sheet1.RowCount + 1
                     End If
@@ -339,7 +339,7 @@ Partial Public Class frm10B
         If Not IsNothing(myobj.form10bApplnIncmConpaidDetails) Then
             Dim i As Int16 = 0
             If Is21 Then
-                For Each item As Form10B21MainJson.form10bApplnIncmConpaidDetailsJson In myobj.form10bApplnIncmConpaidDetails
+                For Each item As Form10BMainJson.form10bApplnIncmConpaidDetailsJson In myobj.form10bApplnIncmConpaidDetails
                     If i >= sprPart25_Sheet1.RowCount - 1 Then
                         sprPart25_Sheet1.RowCount = sprPart25_Sheet1.RowCount + 1
                     End If
@@ -376,7 +376,7 @@ Partial Public Class frm10B
         If Not IsNothing(myobj.form10bApplnIncmConrecvDetails) Then
             Dim i As Int16 = 0
             If Is21 Then
-                For Each item As Form10B21MainJson.form10bApplnIncmConrecvDetailsJson In myobj.form10bApplnIncmConrecvDetails
+                For Each item As Form10BMainJson.form10bApplnIncmConrecvDetailsJson In myobj.form10bApplnIncmConrecvDetails
                     If i >= sprPart26_Sheet1.RowCount - 1 Then
                         sprPart26_Sheet1.RowCount = sprPart26_Sheet1.RowCount + 1
                     End If
@@ -413,7 +413,7 @@ Partial Public Class frm10B
         If Not IsNothing(myobj.form10bApplnIncmDivDetails) Then
             Dim i As Int16 = 0
             If Is21 Then
-                For Each item As Form10B21MainJson.form10bApplnIncmDivDetailsJson In myobj.form10bApplnIncmDivDetails
+                For Each item As Form10BMainJson.form10bApplnIncmDivDetailsJson In myobj.form10bApplnIncmDivDetails
                     If i >= sprPart27_Sheet1.RowCount - 1 Then
                         sprPart27_Sheet1.RowCount = sprPart27_Sheet1.RowCount + 1
                     End If
@@ -450,7 +450,7 @@ Partial Public Class frm10B
         If Not IsNothing(myobj.form10bApplnIncmIncmpropappDetails) Then
             Dim i As Int16 = 0
             If Is21 Then
-                For Each item As Form10B21MainJson.form10bApplnIncmIncmpropappDetailsJson In myobj.form10bApplnIncmIncmpropappDetails
+                For Each item As Form10BMainJson.form10bApplnIncmIncmpropappDetailsJson In myobj.form10bApplnIncmIncmpropappDetails
                     If i >= sprPart28_Sheet1.RowCount - 1 Then
                         sprPart28_Sheet1.RowCount = sprPart28_Sheet1.RowCount + 1
                     End If
@@ -480,7 +480,7 @@ Partial Public Class frm10B
             If Is21 Then
                 ' One grid row per investee concern. Columns 13 to 17 hold either the Indian or
                 ' the foreign address fields, depending on the country text in column 10.
-                For Each item As Form10B21MainJson.form10bInvestmentDetailsJson In myobj.form10bInvestmentDetails
+                For Each item As Form10BMainJson.form10bInvestmentDetailsJson In myobj.form10bInvestmentDetails
                     If i >= sprPart3_Sheet1.RowCount - 1 Then
                         sprPart3_Sheet1.RowCount = sprPart3_Sheet1.RowCount + 1
                     End If

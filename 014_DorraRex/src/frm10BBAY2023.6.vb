@@ -634,7 +634,7 @@ Partial Public Class frm10BBAY2023
         System.IO.File.WriteAllBytes(strFileName, Encoding.UTF8.GetBytes(integrityCheck))
 
 
-        Dim strGovtFilePath = DorraRex.GetSharedFolderPath()
+        DorraRex.GetSharedFolderPath()
         ' blnSave decides the outcome. When True, the finished file is stored in the database
         ' under "Form10BB" and nothing is validated or shown. Otherwise the user is told, then the
         ' file is validated and checked.

@@ -88,8 +88,8 @@ Partial Public Class frm10BBAY2023
         ' The period dates come from strFY and strAY, not from the file. Only their first four
         ' characters are used. If strFY starts "2022" and strAY starts "2023", the period is
         ' 01/04/2022 to 31/03/2023.
-        txtFromdate.Text = "01/04/" & Left(strFY, 4)
-        txttodate.Text = "31/03/" & Left(strAY, 4)
+        txtFromdate.Text = "01/04/" & Strings.Left(strFY, 4)
+        txttodate.Text = "31/03/" & Strings.Left(strAY, 4)
         ' Every "/" is removed from the address, wherever it appears. The value must not be
         ' Nothing, because calling Replace on Nothing throws and stops the import part way.
         txtform10bnewauditeeAddress.Text = Form10Bjson.form10bbnewAnxAddress.Replace("/", "")

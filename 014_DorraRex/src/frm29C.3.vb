@@ -72,7 +72,7 @@ Partial Public Class frm29C
         objMainJson.salutaion2 = txtPoint1.Text
         If txtAY.Text.Contains("-") = True Then
             ' Uses the first four characters of the assessment year, so "2024-25" gives 2024.
-            objMainJson.verFinancialYear = CLng(Left(txtAY.Text, 4))
+            objMainJson.verFinancialYear = CLng(Strings.Left(txtAY.Text, 4))
         End If
         objMainJson.salutaion3 = txtPoint2.Text
         objMainJson.salutaion4 = txtPoint3.Text
@@ -101,7 +101,7 @@ Partial Public Class frm29C
         End If
 
         If txtAY.Text.Contains("-") = True Then
-            objMainJson.assessmentYear = CLng(Left(txtAY.Text, 4))
+            objMainJson.assessmentYear = CLng(Strings.Left(txtAY.Text, 4))
         End If
 
         objMainJson.totalIncomeOfAssessee = Val(txtTotalIncOfAssessee.Text)

@@ -371,14 +371,5 @@ L1:
         End If
     End Sub
 
-    ''' <summary>
-    ''' Doubles every single quote so the value can sit inside a quoted SQL literal or a
-    ''' DataTable.Select filter, e.g. Plant's becomes Plant''s. Nothing comes back as an empty
-    ''' string.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As String) As String
-        If value Is Nothing Then Return ""
-        Return value.Replace("'", "''")
-    End Function
 
 End Class

@@ -31,7 +31,7 @@ Partial Public Class frmBalanceSheet_PL
         ' implicitly, so a strFY that isn't numeric at both ends raises a type mismatch and goes
         ' to ErrHandler. PRFY must match the FY text stored in CompBalanceSheet exactly, or no row
         ' is found.
-        Dim PRFY As String = Int(Left(strFY, 4) - 1).ToString + "-20" + Int(Right(strFY, 2) - 1).ToString
+        Dim PRFY As String = Int(Strings.Left(strFY, 4) - 1).ToString + "-20" + Int(Strings.Right(strFY, 2) - 1).ToString
 
         ' Prior-year rows are matched on OldAssesseeNo, not the current number. Val returns 0 for
         ' empty or non-numeric text, so the query then looks for assessee 0. If dtAssessee has no

@@ -84,7 +84,7 @@ Partial Public Class frmodbc
         sprTB_Sheet1.ColumnHeader.Cells(0, 3).Text = dtAssessee.Rows(0)("AssesseeName").ToString
         ' The first four characters of strFY must be a numeric year Y. The range is built as
         ' 01/04/Y to 31/03/(Y+1).
-        sprTB_Sheet1.ColumnHeader.Cells(1, 3).Text = "01/04/" & Left(strFY, 4).ToString & " To 31/03/" & Val(Left(strFY, 4) + 1).ToString
+        sprTB_Sheet1.ColumnHeader.Cells(1, 3).Text = "01/04/" & Strings.Left(strFY, 4).ToString & " To 31/03/" & Val(Strings.Left(strFY, 4) + 1).ToString
         Dim dtTrialBal As New DataTable
         txtTotDebit.Text = 0
         txtTotCredit.Text = 0

@@ -475,3 +475,316 @@ namespace BriteRex.API21
         }
     }
 }
+
+namespace BriteRex.API21
+{
+    public partial class ITR2U_24MainJson
+    {
+        partial class ITRJson
+        {
+            partial class ScheduleCGFor23Json
+            {
+                // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public ShortTermCapGainFor23Json ShortTermCapGainFor23 { get; set; }
+                // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                public class ShortTermCapGainFor23Json
+                {
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public SaleofLandBuildJson SaleofLandBuild { get; set; }
+                    public class SaleofLandBuildJson
+                    {
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public List<SaleofLandBuildDtlsJson> SaleofLandBuildDtls { get; set; }
+                        public class SaleofLandBuildDtlsJson
+                        {
+                            public string DateofPurchase { get; set; }
+                            /// <summary>
+                            /// Dates are held as plain strings and are not parsed or checked here.
+                            /// The text is written exactly as given, and an empty string drops the
+                            /// property.
+                            /// </summary>
+                            public bool ShouldSerializeDateofPurchase()
+                            {
+                                if (!string.IsNullOrEmpty(DateofPurchase)) return true;
+                                else return false;
+                            }
+                            public string DateofSale { get; set; }
+                            public bool ShouldSerializeDateofSale()
+                            {
+                                if (!string.IsNullOrEmpty(DateofSale)) return true;
+                                else return false;
+                            }
+                            public long FullConsideration { get; set; }
+                            public long PropertyValuation { get; set; }
+                            public long FullConsideration50C { get; set; }
+                            public long AquisitCost { get; set; }
+                            public long ImproveCost { get; set; }
+                            /// <summary>
+                            /// ImproveDate is dropped when empty, while ImproveCost is always
+                            /// written. A zero cost with no date therefore appears as ImproveCost 0
+                            /// and no date at all.
+                            /// </summary>
+                            public string ImproveDate { get; set; }
+                            public bool ShouldSerializeImproveDate()
+                            {
+                                if (!string.IsNullOrEmpty(ImproveDate)) return true;
+                                else return false;
+                            }
+                            public long ExpOnTrans { get; set; }
+                            public long TotalDedn { get; set; }
+                            public long Balance { get; set; }
+                            public long DeductionUs54B { get; set; }
+                            public long STCGonImmvblPrprty { get; set; }
+                            [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                            public TrnsfImmblPrprtyJson TrnsfImmblPrprty { get; set; }
+
+                        }
+                    }
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public List<EquityMFonSTTJson> EquityMFonSTT { get; set; }
+                    public class EquityMFonSTTJson
+                    {
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public EquityOrUnitSec94TypeMFonSTTJson EquityMFonSTTDtls { get; set; }
+                        /// <summary>
+                        /// MFSectionCode is written as null when it is unset, even if
+                        /// EquityMFonSTTDtls is left out because it is null.
+                        /// </summary>
+                        public string MFSectionCode { get; set; }
+                    }
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRITransacSec48DtlJson NRITransacSec48Dtl { get; set; }
+                    public class NRITransacSec48DtlJson
+                    {
+                        public long NRItaxSTTPaid { get; set; }
+                        public long NRItaxSTTNotPaid { get; set; }
+                    }
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityOrUnitSec94TypeJson NRISecur115AD { get; set; }
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityOrUnitSec94TypeJson SaleOnOtherAssets { get; set; }
+                    /// <summary>
+                    /// UnutilizedStcgFlag is written whether or not UnutilizedCg is present,
+                    /// because nothing here links the two.
+                    /// </summary>
+                    public string UnutilizedStcgFlag { get; set; }
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public UnutilizedCgPrvYrStcgJson UnutilizedCg { get; set; }
+                    public long AmtDeemedStcg { get; set; }
+                    public long TotalAmtDeemedStcg { get; set; }
+                    public long PassThrIncNatureSTCG { get; set; }
+                    public long PassThrIncNatureSTCG15Per { get; set; }
+                    public long PassThrIncNatureSTCG30Per { get; set; }
+                    public long PassThrIncNatureSTCGAppRate { get; set; }
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRITaxUsDTAAStcgTypeJson NRICgDTAA { get; set; }
+                    public long TotalAmtNotTaxUsDTAAStcg { get; set; }
+                    public long TotalAmtTaxUsDTAAStcg { get; set; }
+                    public long TotalSTCG { get; set; }
+                }
+                // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public LongTermCapGain23Json LongTermCapGain23 { get; set; }
+                // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                public long SumOfCGIncm { get; set; }
+                // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                /// <summary>
+                /// IncmFromVDATrnsf is always written at the schedule level, apart from the
+                /// short-term and long-term blocks, and is 0 when it is unset.
+                /// </summary>
+                public long IncmFromVDATrnsf { get; set; }
+                // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                public long TotScheduleCGFor23 { get; set; }
+                // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public DeducClaimInfoJson DeducClaimInfo { get; set; }
+                // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public CurrYrLossesJson CurrYrLosses { get; set; }
+                // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public AccruOrRecOfCGJson AccruOrRecOfCG { get; set; }
+                partial class LongTermCapGain23Json
+                {
+                    partial class SaleofLandBuildJson
+                    {
+                        partial class SaleofLandBuildDtlsJson
+                        {
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public long FullConsideration { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public string DateofPurchase { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public string DateofSale { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public long PropertyValuation { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public long FullConsideration50C { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public long AquisitCost { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public long AquisitCostIndex { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public long ImproveCost { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                            public CostOfImprovementsJson CostOfImprovements { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public long ExpOnTrans { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public long TotalDedn { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public long Balance { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                            public ExemptionOrDednUs54SaleLandTypeJson ExemptionOrDednUs54 { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            public long LTCGonImmvblPrprty { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                            public DeductSec48Json DeductSec48 { get; set; }
+                            // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                            [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                            public TrnsfImmblPrprtyJson TrnsfImmblPrprty { get; set; }
+                        }
+                    }
+                }
+            }
+        }
+    }
+}
+
+namespace BriteRex.API21
+{
+    public partial class ITR2U_24MainJson
+    {
+        partial class ITRJson
+        {
+            partial class ScheduleSJson
+            {
+                partial class SalariesJson
+                {
+                    partial class SalarysJson
+                    {
+                        // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public List<IncomeNotified89ATypeJson> IncomeNotified89AType { get; set; }
+                        // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                        public long IncomeNotifiedOther89A { get; set; }
+                    }
+                }
+            }
+            partial class ScheduleCGFor23Json
+            {
+                partial class LongTermCapGain23Json
+                {
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public SaleofLandBuildJson SaleofLandBuild { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    /// <summary>
+                    /// Bonds and debentures use the same shape as each Proviso112Applicable entry,
+                    /// so a change to EquityOrUnitSec54TypeDebn112Json affects both outputs.
+                    /// </summary>
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityOrUnitSec54TypeDebn112Json SaleofBondsDebntr { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public List<Proviso112ApplicableJson> Proviso112Applicable { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    /// <summary>
+                    /// The resident and NRI sales under 112A share EquityShareUs112AJson, so any
+                    /// field added to that class appears in both.
+                    /// </summary>
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityShareUs112AJson SaleOfEquityShareUs112A { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRIProvisoSec48Json NRIProvisoSec48 { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRIOnSec112and115Json NRIOnSec112and115 { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityShareUs112AJson NRISaleOfEquityShareUs112A { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRISaleofForeignAssetJson NRISaleofForeignAsset { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityOrUnitSec54TypeJson SaleofAssetNA { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    /// <summary>
+                    /// UnutilizedLtcgFlag is written whether or not UnutilizedCg is present,
+                    /// because nothing here links the two.
+                    /// </summary>
+                    public string UnutilizedLtcgFlag { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public UnutilizedCgPrvYrLtcgJson UnutilizedCg { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    public long AmtDeemedLtcg { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    public long TotalAmtDeemedLtcg { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    public long PassThrIncNatureLTCG { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    public long PassThrIncNatureLTCGUs112A { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    public long PassThrIncNatureLTCG10Per { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    public long PassThrIncNatureLTCG20Per { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRITaxUsDTAALtcgTypeJson NRICgDTAA { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    public long TotalAmtNotTaxUsDTAALtcg { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    public long TotalAmtTaxUsDTAALtcg { get; set; }
+                    // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                    public long TotalLTCG { get; set; }
+                    partial class SaleofLandBuildJson
+                    {
+                        partial class SaleofLandBuildDtlsJson
+                        {
+                            partial class CostOfImprovementsJson
+                            {
+                                // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                                /// <summary>
+                                /// This list has no NullValueHandling.Ignore, unlike the other
+                                /// lists in this model. A CostOfImprovementsJson whose list is null
+                                /// is written with "CostOfImprovementsDtls": null. The enclosing
+                                /// CostOfImprovements itself is still dropped when it is null.
+                                /// </summary>
+                                public List<CostOfImprovementsDtlsJson> CostOfImprovementsDtls { get; set; }
+                            }
+                        }
+                    }
+                }
+            }
+        }
+    }
+}
+
+namespace BriteRex.API21
+{
+    public partial class ITR2U_24MainJson
+    {
+        partial class ITRJson
+        {
+            partial class ScheduleCGFor23Json
+            {
+                partial class LongTermCapGain23Json
+                {
+                    partial class SaleofLandBuildJson
+                    {
+                        // Taken from ITR2U_23MainJson (ITR2U_23MainJson.2.cs), the nearest year that declares it.
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public List<SaleofLandBuildDtlsJson> SaleofLandBuildDtls { get; set; }
+                    }
+                }
+            }
+        }
+    }
+}

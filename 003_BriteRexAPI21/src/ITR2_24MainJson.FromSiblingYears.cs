@@ -273,3 +273,443 @@ namespace BriteRex.API21
         }
     }
 }
+
+namespace BriteRex.API21
+{
+    public partial class ITR2_24MainJson
+    {
+        partial class ITRJson
+        {
+            partial class ScheduleCGFor23Json
+            {
+                // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                /// <summary>
+                /// The short-term block is omitted entirely when null. Its totals are not
+                /// recomputed here; whatever the caller set is written as is.
+                /// </summary>
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public ShortTermCapGainFor23Json ShortTermCapGainFor23 { get; set; }
+                // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public LongTermCapGain23Json LongTermCapGain23 { get; set; }
+                // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                /// <summary>
+                /// The totals in this class are plain stored values with no link to the child
+                /// blocks. A caller that changes a child must update them itself.
+                /// </summary>
+                public long SumOfCGIncm { get; set; }
+                // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                public long IncmFromVDATrnsf { get; set; }
+                // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                public long TotScheduleCGFor23 { get; set; }
+                // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public DeducClaimInfoJson DeducClaimInfo { get; set; }
+                // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public CurrYrLossesJson CurrYrLosses { get; set; }
+                // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public AccruOrRecOfCGJson AccruOrRecOfCG { get; set; }
+                // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                public class ShortTermCapGainFor23Json
+                {
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public SaleofLandBuildJson SaleofLandBuild { get; set; }
+                    public class SaleofLandBuildJson
+                    {
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public List<SaleofLandBuildDtlsJson> SaleofLandBuildDtls { get; set; }
+                        public class SaleofLandBuildDtlsJson
+                        {
+                            public string DateofPurchase { get; set; }
+                            /// <summary>
+                            /// The date is kept as a string and written verbatim. Its format is not
+                            /// checked here, and null or "" leaves the key out.
+                            /// </summary>
+                            public bool ShouldSerializeDateofPurchase()
+                            {
+                                if (!(String.IsNullOrEmpty(DateofPurchase)))
+                                    return true;
+                                else
+                                    return false;
+                            }
+                            public string DateofSale { get; set; }
+                            public bool ShouldSerializeDateofSale()
+                            {
+
+                                if (!(String.IsNullOrEmpty(DateofSale)))
+                                    return true;
+                                else
+                                    return false;
+                            }
+                            public long FullConsideration { get; set; }
+                            public long PropertyValuation { get; set; }
+                            public long FullConsideration50C { get; set; }
+                            public long AquisitCost { get; set; }
+                            public long ImproveCost { get; set; }
+                            public string ImproveDate { get; set; }
+                            /// <summary>
+                            /// Null or "" leaves the key out, even when ImproveCost is nonzero.
+                            /// </summary>
+                            public bool ShouldSerializeImproveDate()
+                            {
+
+                                if (!(String.IsNullOrEmpty(ImproveDate)))
+                                    return true;
+                                else
+                                    return false;
+                            }
+                            public long ExpOnTrans { get; set; }
+                            public long TotalDedn { get; set; }
+                            public long Balance { get; set; }
+                            public long DeductionUs54B { get; set; }
+                            public long STCGonImmvblPrprty { get; set; }
+                            [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                            public TrnsfImmblPrprtyJson TrnsfImmblPrprty { get; set; }
+                        }
+                    }
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public List<EquityMFonSTTJson> EquityMFonSTT { get; set; }
+                    public class EquityMFonSTTJson
+                    {
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public EquityOrUnitSec94TypeMFonSTTJson EquityMFonSTTDtls { get; set; }
+                        public string MFSectionCode { get; set; }
+                    }
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRITransacSec48DtlJson NRITransacSec48Dtl { get; set; }
+                    public class NRITransacSec48DtlJson
+                    {
+                        public long NRItaxSTTPaid { get; set; }
+
+                        public long NRItaxSTTNotPaid { get; set; }
+                    }
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityOrUnitSec94TypeJson NRISecur115AD { get; set; }
+
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityOrUnitSec94TypeJson SaleOnOtherAssets { get; set; }
+                    /// <summary>
+                    /// This is always written, including as null when unset, unless serializer
+                    /// settings say otherwise. UnutilizedCg beside it is dropped when null.
+                    /// </summary>
+                    public string UnutilizedStcgFlag { get; set; }
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public UnutilizedCgPrvYrStcgJson UnutilizedCg { get; set; }
+                    public long AmtDeemedStcg { get; set; }
+                    public long TotalAmtDeemedStcg { get; set; }
+                    public long PassThrIncNatureSTCG { get; set; }
+                    public long PassThrIncNatureSTCG15Per { get; set; }
+                    public long PassThrIncNatureSTCG30Per { get; set; }
+                    public long PassThrIncNatureSTCGAppRate { get; set; }
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRITaxUsDTAAStcgTypeJson NRICgDTAA { get; set; }
+
+                    public long TotalAmtNotTaxUsDTAAStcg { get; set; }
+                    public long TotalAmtTaxUsDTAAStcg { get; set; }
+                    public long TotalSTCG { get; set; }
+                }
+                partial class LongTermCapGain23Json
+                {
+                    // Taken from ITR2U_24MainJson (ITR2U_24MainJson.2.cs), the same year's other return, which declares it.
+                    public partial class SaleofLandBuildJson
+                    {
+                        public partial class SaleofLandBuildDtlsJson
+                        {
+                            public partial class CostOfImprovementsJson
+                            {
+                                public class CostOfImprovementsDtlsJson
+                                {
+                                    public int slno { get; set; }
+                                    /// <summary>
+                                    /// ImproveCost and CostOfImpIndex are whole amounts held as
+                                    /// Int64; ImproveDate is a string and is passed through
+                                    /// unchanged.
+                                    /// </summary>
+                                    public Int64 ImproveCost { get; set; }
+                                    public string ImproveDate { get; set; }
+                                    public Int64 CostOfImpIndex { get; set; }
+                                }
+                            }
+                        }
+                    }
+                    // Taken from ITR2U_24MainJson (ITR2U_24MainJson.2.cs), the same year's other return, which declares it.
+                    public class EquityOrUnitSec54TypeDebn112Json
+                    {
+                        public Int64 FullConsideration { get; set; }
+
+                        /// <summary>
+                        /// This DeductSec48 has no NullValueHandling attribute, so an unset value
+                        /// is written as "DeductSec48": null, unlike the same property in the other
+                        /// equity types.
+                        /// </summary>
+                        public ITR2U_24MainJson.ITRJson.DeductSec48Json DeductSec48 { get; set; }//s48  
+                        public Int64 BalanceCG { get; set; }
+                        public Int64 DeductionUs54F { get; set; }
+
+                        public Int64 CapgainonAssets { get; set; }
+                    }
+                    // Taken from ITR2U_24MainJson (ITR2U_24MainJson.2.cs), the same year's other return, which declares it.
+                    public class Proviso112ApplicableJson
+                    {
+                        public string Proviso112SectionCode { get; set; }
+                        /// <summary>
+                        /// Reuses the EquityOrUnitSec54TypeDebn112Json shape, whose DeductSec48 is
+                        /// written even when null.
+                        /// </summary>
+                        public ITR2U_24MainJson.ITRJson.ScheduleCGFor23Json.LongTermCapGain23Json.EquityOrUnitSec54TypeDebn112Json Proviso112Applicabledtls { get; set; }
+                    }
+                    // Taken from ITR2U_24MainJson (ITR2U_24MainJson.2.cs), the same year's other return, which declares it.
+                    public class EquityShareUs112AJson
+                    {
+                        public Int64 BalanceCG { get; set; }
+                        public Int64 DeductionUs54F { get; set; }
+                        public Int64 CapgainonAssets { get; set; }
+                    }
+                    // Taken from ITR2U_24MainJson (ITR2U_24MainJson.2.cs), the same year's other return, which declares it.
+                    public class NRIProvisoSec48Json
+                    {
+                        public Int64 LTCGWithoutBenefit { get; set; }
+                        public Int64 DeductionUs54F { get; set; }
+                        public Int64 BalanceCG { get; set; }
+                    }
+                    // Taken from ITR2U_24MainJson (ITR2U_24MainJson.2.cs), the same year's other return, which declares it.
+                    public class NRIOnSec112and115Json
+                    {
+                        /// <summary>
+                        /// The list is dropped when null; assign null rather than an empty list to
+                        /// keep the key out of the JSON.
+                        /// </summary>
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public List<NRIOnSec112and115DtlsJson> NRIOnSec112and115Dtls { get; set; }
+                        public class NRIOnSec112and115DtlsJson
+                        {
+                            public string SectionCode { get; set; }
+                            public Int64 FullValueConsdRecvUnqshr { get; set; }
+                            public Int64 FairMrktValueUnqshr { get; set; }
+                            public Int64 FullValueConsdSec50CA { get; set; }
+                            public Int64 FullValueConsdOthUnqshr { get; set; }
+                            public Int64 FullConsideration { get; set; }
+                            /// <summary>
+                            /// DeductSec48 is omitted when null, while the Int64 amounts around it
+                            /// are always written, even as 0.
+                            /// </summary>
+                            [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                            public ITR2U_24MainJson.ITRJson.DeductSec48Json DeductSec48 { get; set; }
+                            public Int64 BalanceCG { get; set; }
+                            public Int64 DeductionUs54F { get; set; }
+                            public Int64 CapgainonAssets { get; set; }
+                        }
+
+                    }
+                    // Taken from ITR2U_24MainJson (ITR2U_24MainJson.2.cs), the same year's other return, which declares it.
+                    public class NRISaleofForeignAssetJson
+                    {
+                        /// <summary>
+                        /// The specified-asset and other-asset amounts come in three-field groups:
+                        /// sale, deduction under 115, and balance.
+                        /// </summary>
+                        public Int64 SaleonSpecAsset { get; set; }
+                        public Int64 DednSpecAssetus115 { get; set; }
+                        public Int64 BalonSpeciAsset { get; set; }
+                        public Int64 SaleOtherSpecAsset { get; set; }
+                        public Int64 DednOtherSpecAssetus115 { get; set; }
+                        public Int64 BalOtherthanSpecAsset { get; set; }
+                    }
+                    // Taken from ITR2U_24MainJson (ITR2U_24MainJson.2.cs), the same year's other return, which declares it.
+                    public class EquityOrUnitSec54TypeJson
+                    {
+                        /// <summary>
+                        /// The four consideration components sit beside FullConsideration; all are
+                        /// always written, so fields that do not apply go out as 0.
+                        /// </summary>
+                        public Int64 FullValueConsdRecvUnqshr { get; set; }
+                        public Int64 FairMrktValueUnqshr { get; set; }
+                        public Int64 FullValueConsdSec50CA { get; set; }
+                        public Int64 FullValueConsdOthUnqshr { get; set; }
+                        public Int64 FullConsideration { get; set; }
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public ITR2U_24MainJson.ITRJson.DeductSec48Json DeductSec48 { get; set; }
+                        public Int64 BalanceCG { get; set; }
+                        public Int64 DeductionUs54F { get; set; }
+                        public Int64 CapgainonAssets { get; set; }
+                    }
+                }
+            }
+        }
+    }
+}
+
+namespace BriteRex.API21
+{
+    public partial class ITR2_24MainJson
+    {
+        partial class ITRJson
+        {
+            partial class ScheduleCGFor23Json
+            {
+                partial class LongTermCapGain23Json
+                {
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public SaleofLandBuildJson SaleofLandBuild { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityOrUnitSec54TypeDebn112Json SaleofBondsDebntr { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public List<Proviso112ApplicableJson> Proviso112Applicable { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityShareUs112AJson SaleOfEquityShareUs112A { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRIProvisoSec48Json NRIProvisoSec48 { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRIOnSec112and115Json NRIOnSec112and115 { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityShareUs112AJson NRISaleOfEquityShareUs112A { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRISaleofForeignAssetJson NRISaleofForeignAsset { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public EquityOrUnitSec54TypeJson SaleofAssetNA { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    /// <summary>
+                    /// This is always written, including as null when unset, unless serializer
+                    /// settings say otherwise. UnutilizedCg beside it is dropped when null.
+                    /// </summary>
+                    public string UnutilizedLtcgFlag { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public UnutilizedCgPrvYrLtcgJson UnutilizedCg { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    public long AmtDeemedLtcg { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    public long TotalAmtDeemedLtcg { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    public long PassThrIncNatureLTCG { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    public long PassThrIncNatureLTCGUs112A { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    public long PassThrIncNatureLTCG10Per { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    public long PassThrIncNatureLTCG20Per { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public NRITaxUsDTAALtcgTypeJson NRICgDTAA { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    public long TotalAmtNotTaxUsDTAALtcg { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    public long TotalAmtTaxUsDTAALtcg { get; set; }
+                    // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                    public long TotalLTCG { get; set; }
+                    partial class SaleofLandBuildJson
+                    {
+                        partial class SaleofLandBuildDtlsJson
+                        {
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public long FullConsideration { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public string DateofPurchase { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public string DateofSale { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public long PropertyValuation { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public long FullConsideration50C { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public long AquisitCost { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public long AquisitCostIndex { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public long ImproveCost { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                            public CostOfImprovementsJson CostOfImprovements { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public long ExpOnTrans { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public long TotalDedn { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public long Balance { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                            public ExemptionOrDednUs54SaleLandTypeJson ExemptionOrDednUs54 { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            public long LTCGonImmvblPrprty { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                            public DeductSec48Json DeductSec48 { get; set; }
+                            // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                            [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                            public TrnsfImmblPrprtyJson TrnsfImmblPrprty { get; set; }
+                        }
+                    }
+                }
+            }
+            partial class ScheduleSJson
+            {
+                partial class SalariesJson
+                {
+                    partial class SalarysJson
+                    {
+                        // Taken from ITR2_25MainJson (ITR2_25MainJson.2.cs), the nearest year that declares it.
+                        /// <summary>
+                        /// A null list is left out, but an empty list is still written as [].
+                        /// </summary>
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public List<IncomeNotified89ATypeJson> IncomeNotified89AType { get; set; }
+                        // Taken from ITR2_25MainJson (ITR2_25MainJson.2.cs), the nearest year that declares it.
+                        public long IncomeNotifiedOther89A { get; set; }
+                    }
+                }
+            }
+        }
+    }
+}
+
+namespace BriteRex.API21
+{
+    public partial class ITR2_24MainJson
+    {
+        partial class ITRJson
+        {
+            partial class ScheduleCGFor23Json
+            {
+                partial class LongTermCapGain23Json
+                {
+                    partial class UnutilizedCgPrvYrLtcgJson
+                    {
+                        // Taken from ITR2U_24MainJson (ITR2U_24MainJson.2.cs), the same year's other return, which declares it.
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public List<UnutilizedCgPrvYrDtlsJson> UnutilizedCgPrvYrDtls { get; set; }
+                    }
+                    partial class SaleofLandBuildJson
+                    {
+                        // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public List<SaleofLandBuildDtlsJson> SaleofLandBuildDtls { get; set; }
+                        partial class SaleofLandBuildDtlsJson
+                        {
+                            partial class CostOfImprovementsJson
+                            {
+                                // Taken from ITR2_23MainJson (ITR2_23MainJson.cs), the nearest year that declares it.
+                                /// <summary>
+                                /// There is no Ignore attribute here, so a null list is emitted
+                                /// according to the serializer's global NullValueHandling, not
+                                /// dropped as the parent property is.
+                                /// </summary>
+                                public List<CostOfImprovementsDtlsJson> CostOfImprovementsDtls { get; set; }
+                            }
+                        }
+                    }
+                }
+            }
+        }
+    }
+}

@@ -467,7 +467,7 @@ namespace BriteRex.API21
                     public long TotEligibleDon50Percent { get; set; }
                 }
                 // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
-                public class DoneeWithPanJson
+                public partial class DoneeWithPanJson
                 {
                     public string DoneeWithPanName { get; set; }
                     public string DoneePAN { get; set; }
@@ -500,6 +500,148 @@ namespace BriteRex.API21
                     public long DonationAmt { get; set; }
 
                     public long EligibleDonationAmt { get; set; }
+                }
+            }
+        }
+    }
+}
+
+namespace BriteRex.API21
+{
+    public partial class ITR3_26MainJson
+    {
+        partial class ITRJSon
+        {
+            partial class Schedule80GJSon
+            {
+                // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                /// <summary>
+                /// Ignore drops only a null Don50PercentApprReqd. An instance with an empty
+                /// DoneeWithPan list and zero totals is still written in full.
+                /// </summary>
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public Don50PercentApprReqdJson Don50PercentApprReqd { get; set; }
+                // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                /// <summary>
+                /// The long totals are always serialized, so an unset total goes out as 0 rather
+                /// than being left out.
+                /// </summary>
+                public long TotalDonationsUs80GCash { get; set; }
+                // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                public long TotalDonationsUs80GOtherMode { get; set; }
+                // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                public long TotalDonationsUs80G { get; set; }
+                // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                public long TotalEligibleDonationsUs80G { get; set; }
+                // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                public class Don50PercentApprReqdJson
+                {
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public List<DoneeWithPanJson> DoneeWithPan { get; set; }
+                    public long TotDon50PercentApprReqdCash { get; set; }
+                    public long TotDon50PercentApprReqdOtherMode { get; set; }
+                    public long TotDon50PercentApprReqd { get; set; }
+
+                    public long TotEligibleDon50PercentApprReqd { get; set; }
+                }
+            }
+            partial class Schedule80DJson
+            {
+                // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                /// <summary>
+                /// When Sec80DSelfFamSrCtznHealth is null, the whole block is left out of the 80D
+                /// schedule.
+                /// </summary>
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public Sec80DSelfFamSrCtznHealthJson Sec80DSelfFamSrCtznHealth { get; set; }
+            }
+        }
+    }
+}
+
+namespace BriteRex.API21
+{
+    public partial class ITR3_26MainJson
+    {
+        partial class ITRJSon
+        {
+            partial class Schedule80DJson
+            {
+                partial class Sec80DSelfFamSrCtznHealthJson
+                {
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    /// <summary>
+                    /// The flag strings are serialized as given, including null, since they carry
+                    /// no null handling.
+                    /// </summary>
+                    public string SeniorCitizenFlag { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long SelfAndFamily { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long HealthInsPremSlfFam { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    /// <summary>
+                    /// Each insurance detail block is omitted when null. Its TotalPayments is
+                    /// stored, not computed from the Sch80DInsDtls rows.
+                    /// </summary>
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public Sec80DSelfFamHIDtlsJson Sec80DSelfFamHIDtls { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long PrevHlthChckUpSlfFam { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long SelfAndFamilySeniorCitizen { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long HlthInsPremSlfFamSrCtzn { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public Sec80DSelfFamSrCtznHIDtlsJson Sec80DSelfFamSrCtznHIDtls { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long PrevHlthChckUpSlfFamSrCtzn { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long MedicalExpSlfFamSrCtzn { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public string ParentsSeniorCitizenFlag { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long Parents { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long HlthInsPremParents { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public Sec80DParentsHIDtlsJson Sec80DParentsHIDtls { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long PrevHlthChckUpParents { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long ParentsSeniorCitizen { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    public long HlthInsPremParentsSrCtzn { get; set; }
+                    // Taken from ITR3_25MainJson (ITR3_25MainJson.8.cs), the nearest year that declares it.
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public Sec80DParentsSrCtznHIDtlsJson Sec80DParentsSrCtznHIDtls { get; set; }
+                }
+            }
+            partial class DateRangeTypeOSJson
+            {
+                // Taken from ITR3_25MainJson (ITRJSON.2.cs), the nearest year that declares it.
+                public long Up16Of3To31Of3 { get; set; }
+            }
+        }
+    }
+}
+
+namespace BriteRex.API21
+{
+    public partial class ITR3_26MainJson
+    {
+        partial class ITRJSon
+        {
+            partial class Schedule80GJSon
+            {
+                partial class DoneeWithPanJson
+                {
+                    // Taken from ITR6_26MainJson (ITR6_26MainJson.11.cs), the same year's sibling return, where it stands in ITRJSon.DoneeDetailJSon.
+                    public string TransactionRefNum { get; set; }
+                    // Taken from ITR6_26MainJson (ITR6_26MainJson.11.cs), the same year's sibling return, where it stands in ITRJSon.DoneeDetailJSon.
+                    public string IFSCCode { get; set; }
                 }
             }
         }

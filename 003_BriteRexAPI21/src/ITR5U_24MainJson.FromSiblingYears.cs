@@ -732,3 +732,102 @@ namespace BriteRex.API21
         }
     }
 }
+
+namespace BriteRex.API21
+{
+    public partial class ITR5U_24MainJson
+    {
+        partial class ITRJson
+        {
+            partial class ITR5Json
+            {
+                partial class ScheduleFAJson
+                {
+                    partial class DetailsOfAccntsHvngSigningAuthJson
+                    {
+                        // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                        public string IncOfferedSchNo { get; set; }
+                    }
+                }
+                partial class PartB_TIJson
+                {
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long IncomeFromHP { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    /// <summary>
+                    /// Nested sections in PartB_TIJson carry no NullValueHandling. An unset
+                    /// ProfBusGain, CapGain, IncFromOS or DeductionsUndSchVIADtl is written as
+                    /// null.
+                    /// </summary>
+                    public ProfBusGainJson ProfBusGain { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public CapGainJson CapGain { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public IncFromOSJson IncFromOS { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long TotalTI { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long CurrentYearLoss { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long BalanceAfterSetoffLosses { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long BroughtFwdLossesSetoff { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long GrossTotalIncome { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long IncChargeTaxSplRate111A112 { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public DeductionsUndSchVIADtlJson DeductionsUndSchVIADtl { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long DeductionsUnder10Aor10AA { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long TotalIncome { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long IncChargeableTaxSplRates { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long NetAgricultureIncomeOrOtherIncomeForRate { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long AggregateIncome { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long LossesOfCurrentYearCarriedFwd { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public long DeemedTotIncSec115JC { get; set; }
+                    // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                    public class ProfBusGainJson
+                    {
+                        public long ProfGainNoSpecBus { get; set; }
+                        public long ProfGainSpecBus { get; set; }
+                        public long ProfGainSpecifiedBus { get; set; }
+                        public long IncChrgblTaxSplRate { get; set; }
+                        public long TotProfBusGain { get; set; }
+                    }
+                }
+            }
+        }
+    }
+}
+
+namespace BriteRex.API21
+{
+    public partial class ITR5U_24MainJson
+    {
+        partial class ITRJson
+        {
+            partial class ITR5Json
+            {
+                partial class PartB_TIJson
+                {
+                    partial class CapGainJson
+                    {
+                        // Taken from ITR5_24MainJson (ITR5_24MainJson.9.cs), the same year's other return, which declares it.
+                        /// <summary>
+                        /// The ShortTerm sub-object has no skip rule either. When it is unset, it
+                        /// is written as null.
+                        /// </summary>
+                        public ShortTermJson ShortTerm { get; set; }
+                    }
+                }
+            }
+        }
+    }
+}

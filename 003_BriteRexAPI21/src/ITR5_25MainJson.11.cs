@@ -417,7 +417,7 @@ namespace BriteRex.API21
                     public long Up16Of12To15Of3 { get; set; }
                     public long Up16Of3To31Of3 { get; set; }
                 }
-                public class ExciseCustomsVATJson
+                public partial class ExciseCustomsVATJson
                 {
                     public long UnionExciseDuty { get; set; }
                     public long ServiceTax { get; set; }

@@ -650,3 +650,153 @@ namespace BriteRex.API21
         }
     }
 }
+
+namespace BriteRex.API21
+{
+    public partial class ITR5_25MainJson
+    {
+        partial class ITRJson
+        {
+            partial class ITR5Json
+            {
+                partial class ScheduleHPJson
+                {
+                    partial class PropertyDetailsJson
+                    {
+                        partial class RentdetailsJson
+                        {
+                            // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                            /// <summary>
+                            /// This part of the partial class adds IncomeOfHP to the rent details.
+                            /// The nesting of partial classes here must match the other
+                            /// declarations of ITR5U_25MainJson exactly, or the compiler creates a
+                            /// separate type instead of merging them.
+                            /// </summary>
+                            public long IncomeOfHP {
+                                get;
+                                set;
+                            }
+                        }
+                    }
+                }
+                partial class CorpScheduleBPJson
+                {
+                    // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                    public BusinessIncOthThanSpecJson BusinessIncOthThanSpec { get; set; }
+                    // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                    public SpecBusinessIncJson SpecBusinessInc { get; set; }
+                    // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                    public IncSpecifiedBusinessJson IncSpecifiedBusiness { get; set; }
+                    // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                    public long IncChrgUnHdProftGain { get; set; }
+                    // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                    public BusSetoffCurrYrJson BusSetoffCurrYr { get; set; }
+                    // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                    public class BusSetoffCurrYrJson
+                    {
+                        public long LossSetOffOnBusLoss { get; set; }
+                        /// <summary>
+                        /// SpeculativeInc and SpecifiedInc share one shape. A change to
+                        /// BusLossCurrYearSetoffTypeJson changes both the speculative and the
+                        /// specified set-off blocks.
+                        /// </summary>
+                        public BusLossCurrYearSetoffTypeJson SpeculativeInc { get; set; }
+                        public BusLossCurrYearSetoffTypeJson SpecifiedInc { get; set; }
+                        public long TotLossSetOffOnBus { get; set; }
+                        public long LossRemainSetOffOnBus { get; set; }
+                        public class BusLossCurrYearSetoffTypeJson
+                        {
+                            public long IncOfCurYrUnderThatHead { get; set; }
+                            public long BusLossSetoff { get; set; }
+                            public long IncOfCurYrAfterSetOff { get; set; }
+                        }
+                    }
+                }
+            }
+        }
+    }
+}
+
+namespace BriteRex.API21
+{
+    public partial class ITR5_25MainJson
+    {
+        partial class ITRJson
+        {
+            partial class ITR5Json
+            {
+                partial class CorpScheduleBPJson
+                {
+                    partial class BusinessIncOthThanSpecJson
+                    {
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public long ProfBfrTaxPL { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public long NetPLFromSpecBus { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public long NetProfLossSpecifiedBus { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        /// <summary>
+                        /// IncRecCredPLOthHeadDtls has no null-handling attribute, so an unset
+                        /// value is written as null. ExpDebToPLOthHeadDtls below is left out when
+                        /// it is null.
+                        /// </summary>
+                        public SchBpHeadsIncTypeJson IncRecCredPLOthHeadDtls { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public long PLUs44sChapXIIGOthrUs115B { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public ProfitLossInclRefrdSecJson ProfitLossInclRefrdSec { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public long TotalProfitFrmActCvrd { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public ProfitFrmActCvrdJson ProfitFrmActCvrd { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public IncCredPLJSon IncCredPL { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public long BalancePLOthThanSpecBus { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        /// <summary>
+                        /// Left out when it is null. The expense type lacks the Dividend and
+                        /// OtherThanDividend fields that the income type has, so the two types
+                        /// cannot replace each other.
+                        /// </summary>
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public SchBpHeadsIncTypeExpenseJson ExpDebToPLOthHeadDtls { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public long ExpDebToPLExemptInc { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public long ExpDebToPLExemptIncDisAllwUs14A { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public long TotExpDebPL { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public long AdjustedPLOthThanSpecBus { get; set; }
+                        // Taken from ITR5U_25MainJson (ITR5U_25MainJson.5.cs), the same year's other return, which declares it.
+                        public long DepreciationDebPLCosAct { get; set; }
+                    }
+                }
+            }
+        }
+    }
+}
+
+namespace BriteRex.API21
+{
+    public partial class ITR5_25MainJson
+    {
+        partial class ITRJson
+        {
+            partial class ITR5Json
+            {
+                partial class ExciseCustomsVATJson
+                {
+                    // Taken from ITR6_25MainJson (ITR6_25MainJson.11.cs), the same year's sibling return, where it stands in ITRJSon.ExciseCustomsVATWithCess.
+                    public long Cess
+                    {
+                        get;
+                        set;
+                    }
+                }
+            }
+        }
+    }
+}

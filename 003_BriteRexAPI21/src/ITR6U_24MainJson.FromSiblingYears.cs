@@ -839,3 +839,100 @@ namespace BriteRex.API21
         }
     }
 }
+
+namespace BriteRex.API21
+{
+    public partial class ITR6U_24MainJson
+    {
+        partial class ITRJSon
+        {
+            partial class Baddebtdtls1JSon
+            {
+                partial class OthersPANNotAvlblDtlJson
+                {
+                    // Taken from ITR6_24MainJson (ITR6_24MainJson.5.cs), the same year's other return, which declares it.
+                    public string AreaLocality { get; set; }
+                    // Taken from ITR6_24MainJson (ITR6_24MainJson.5.cs), the same year's other return, which declares it.
+                    public string TownCityDistrict { get; set; }
+                    // Taken from ITR6_24MainJson (ITR6_24MainJson.5.cs), the same year's other return, which declares it.
+                    public string StateCode { get; set; }
+                    // Taken from ITR6_24MainJson (ITR6_24MainJson.5.cs), the same year's other return, which declares it.
+                    public string CountryCode { get; set; }
+                    // Taken from ITR6_24MainJson (ITR6_24MainJson.5.cs), the same year's other return, which declares it.
+                    public string ZipCode { get; set; }
+                    // Taken from ITR6_24MainJson (ITR6_24MainJson.5.cs), the same year's other return, which declares it.
+                    public long PinCode { get; set; }
+                    // Taken from ITR6_24MainJson (ITR6_24MainJson.5.cs), the same year's other return, which declares it.
+                    public long Amount { get; set; }
+                }
+            }
+            partial class ItemsReclsfdPnLJSon
+            {
+                // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                /// <summary>
+                /// When the list is null, the OtherIncDtls key is left out. An empty, non-null list
+                /// is still written as [].
+                /// </summary>
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public List<OtherIncDtlsJson> OtherIncDtls { get; set; }
+                // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                public class OtherIncDtlsJson
+                {
+                    public string NatureOfIncome { get; set; }
+                    public long Amount { get; set; }
+                }
+                // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                /// <summary>
+                /// The totals here are set by the caller and are never computed from OtherIncDtls.
+                /// Keep them in step with the list items.
+                /// </summary>
+                public long OthersTotal { get; set; }
+                // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                public long IncomeTaxReclsPnL { get; set; }
+                // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                public long TotalPnL { get; set; }
+            }
+            partial class CorpScheduleBPJSon
+            {
+                // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                /// <summary>
+                /// BusinessIncOthThanSpec has no Ignore setting, so null is written as null.
+                /// </summary>
+                public BusinessIncOthThanSpecJSon BusinessIncOthThanSpec { get; set; }
+                // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                public SpecBusinessIncJSon SpecBusinessInc { get; set; }
+                // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                public IncSpecifiedBusinessJSon IncSpecifiedBusiness { get; set; }
+                // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                public long IncChrgUnHdProftGain { get; set; }
+                // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                /// <summary>
+                /// This block is left out when it is null, while IncChrgUnHdProftGain is always
+                /// written.
+                /// </summary>
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public BusSetoffCurrYrJSon BusSetoffCurrYr { get; set; }
+            }
+        }
+    }
+}
+
+namespace BriteRex.API21
+{
+    public partial class ITR6U_24MainJson
+    {
+        partial class ITRJSon
+        {
+            partial class CorpScheduleBPJSon
+            {
+                partial class BusinessIncOthThanSpecJSon
+                {
+                    // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                    public long ProfBfrTaxPL { get; set; }
+                    // Taken from ITR6_24MainJson (ITR6_24MainJson.6.cs), the same year's other return, which declares it.
+                    public long NetPLFromSpecBus { get; set; }
+                }
+            }
+        }
+    }
+}

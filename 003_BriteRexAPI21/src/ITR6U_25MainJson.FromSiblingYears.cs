@@ -664,3 +664,76 @@ namespace BriteRex.API21
         }
     }
 }
+
+namespace BriteRex.API21
+{
+    public partial class ITR6U_25MainJson
+    {
+        partial class ITRJSon
+        {
+            partial class Baddebtdtls1JSon
+            {
+                partial class OthersPANNotAvlblDtlJson
+                {
+                    // Taken from ITR6_25MainJson (BriteRex.API21.2.cs), the same year's other return, which declares it.
+                    public string AreaLocality { get; set; }
+                    // Taken from ITR6_25MainJson (BriteRex.API21.2.cs), the same year's other return, which declares it.
+                    public string TownCityDistrict { get; set; }
+                    // Taken from ITR6_25MainJson (BriteRex.API21.2.cs), the same year's other return, which declares it.
+                    public string StateCode { get; set; }
+                    // Taken from ITR6_25MainJson (BriteRex.API21.2.cs), the same year's other return, which declares it.
+                    public string CountryCode { get; set; }
+                    // Taken from ITR6_25MainJson (BriteRex.API21.2.cs), the same year's other return, which declares it.
+                    public string ZipCode { get; set; }
+                    // Taken from ITR6_25MainJson (BriteRex.API21.2.cs), the same year's other return, which declares it.
+                    public long PinCode { get; set; }
+                    // Taken from ITR6_25MainJson (BriteRex.API21.2.cs), the same year's other return, which declares it.
+                    public long Amount { get; set; }
+                }
+            }
+            partial class ItemsReclsfdPnLJSon
+            {
+                // Taken from ITR6_25MainJson (ITR6_25MainJson.2.cs), the same year's other return, which declares it.
+                /// <summary>
+                /// A null list drops the key, but an empty list is still written as []. Leave the
+                /// property null when there are no rows, if the key should be absent.
+                /// </summary>
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public List<OtherIncDtlsJson> OtherIncDtls { get; set; }
+                // Taken from ITR6_25MainJson (ITR6_25MainJson.2.cs), the same year's other return, which declares it.
+                /// <summary>
+                /// Json.NET writes OthersTotal, IncomeTaxReclsPnL and TotalPnL exactly as they were
+                /// assigned. Nothing in this class sums the rows, so the caller must keep the
+                /// totals consistent with OtherIncDtls; for example, rows of 100 and 250 need
+                /// OthersTotal 350.
+                /// </summary>
+                public long OthersTotal { get; set; }
+                // Taken from ITR6_25MainJson (ITR6_25MainJson.2.cs), the same year's other return, which declares it.
+                public long IncomeTaxReclsPnL { get; set; }
+                // Taken from ITR6_25MainJson (ITR6_25MainJson.2.cs), the same year's other return, which declares it.
+                public long TotalPnL { get; set; }
+                // Taken from ITR6_25MainJson (ITR6_25MainJson.2.cs), the same year's other return, which declares it.
+                public class OtherIncDtlsJson
+                {
+                    public string NatureOfIncome { get; set; }
+                    public long Amount { get; set; }
+                }
+            }
+            partial class Section24BJSon
+            {
+                // Taken from ITR6_25MainJson (ITR6_25MainJson.2.cs), the same year's other return, which declares it.
+                [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                public List<Section24BDtlsJson> Section24BDtls { get; set; }
+                // Taken from ITR6_25MainJson (ITR6_25MainJson.2.cs), the same year's other return, which declares it.
+                public long TotalInterestUs24B { get; set; }
+                partial class Section24BDtlsJson
+                {
+                    // Taken from ITR6_25MainJson (ITR6_25MainJson.2.cs), the same year's other return, which declares it.
+                    public string LoanTknFrom { get; set; }
+                    // Taken from ITR6_25MainJson (ITR6_25MainJson.2.cs), the same year's other return, which declares it.
+                    public string BankOrInstnName { get; set; }
+                }
+            }
+        }
+    }
+}

@@ -561,3 +561,58 @@ namespace BriteRex.API21
         }
     }
 }
+
+namespace BriteRex.API21
+{
+    public partial class ITR7_25MainJson
+    {
+        partial class ITR7Json
+        {
+            partial class ScheduleCGJson
+            {
+                partial class LongTermCapGainJson
+                {
+                    partial class NRIOnSec112and115Json
+                    {
+                        // Taken from ITR7U_25MainJson (ITR7U_25MainJson.3.cs), the same year's other return, which declares it.
+                        [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                        public List<NRIOnSec115ADDtlsJson> NRIOnSec115ADDtls { get; set; }
+                        // Taken from ITR7U_25MainJson (ITR7U_25MainJson.3.cs), the same year's other return, which declares it.
+                        public class NRIOnSec115ADDtlsJson
+                        {
+                            public string SectionCode { get; set; }
+                            public long FullValueConsdRecvUnqshr { get; set; }
+                            public long FairMrktValueUnqshr { get; set; }
+                            public long FullValueConsdSec50CA { get; set; }
+                            public long FullValueConsdOthUnqshr { get; set; }
+                            public long FullConsideration { get; set; }
+                            public DeductSec48Json DeductSec48 { get; set; }
+                            public long BalanceCG { get; set; }
+                        }
+                    }
+                }
+                partial class AccruOrRecOfCGJson
+                {
+                    partial class DateRangeTypeJson
+                    {
+                        // Taken from ITR7U_25MainJson (ITR7U_25MainJson.4.cs), the same year's other return, which declares it.
+                        /// <summary>
+                        /// Only the last date bucket exists in this partial type; the other buckets
+                        /// come from elsewhere in the partial class.
+                        /// </summary>
+                        public long Up16Of3To31Of3 { get; set; }
+                    }
+                }
+                partial class UnutilizedCgJson
+                {
+                    // Taken from ITR7U_25MainJson (ITR7U_25MainJson.4.cs), the same year's other return, which declares it.
+                    /// <summary>
+                    /// Only a null list is skipped; an empty list serializes as [].
+                    /// </summary>
+                    [JsonProperty(NullValueHandling = NullValueHandling.Ignore)]
+                    public List<UnutilizedCgPrvYrDtlsJson> UnutilizedCgPrvYrDtls { get; set; }
+                }
+            }
+        }
+    }
+}

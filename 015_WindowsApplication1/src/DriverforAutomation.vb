@@ -74,7 +74,7 @@ Public Class DriverforAutomation
                 Dim internetExplorerOptions As New IE.InternetExplorerOptions()
                 internetExplorerOptions.IgnoreZoomLevel = True
                 ' Alerts are accepted automatically instead of making the next command fail.
-                internetExplorerOptions.UnexpectedAlertBehavior = IE.InternetExplorerUnexpectedAlertBehavior.Accept
+                internetExplorerOptions.UnhandledPromptBehavior = UnhandledPromptBehavior.Accept
                 internetExplorerOptions.IntroduceInstabilityByIgnoringProtectedModeSettings = True
                 internetExplorerDriverService.HideCommandPromptWindow = True
                 driver = New IE.InternetExplorerDriver(internetExplorerDriverService, internetExplorerOptions)

@@ -55,30 +55,30 @@ Partial Public Class clsSTIncWord
                             If dblCashRecp > 0.0 Then
                                 ' Amounts are rounded to whole rupees with digit grouping from the
                                 ' current culture, e.g. 125000.6 shows as "125,001" under en-US.
-                                Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                                Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                             End If
                         End If
                         ' In this branch the cash note comes before the gross receipts note.
-                        Call AddRowWithData(ComputationTable, "(Covered u/s 44ADA being more than 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "(Covered u/s 44ADA being more than 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     End If
                 Else
                     If UCase(strAssesseeStatus).EndsWith("FIRM") = True Then
                         ' Text-only rows pass empty strings for the amount columns. This row
                         ' passes the deemed profit as its amount.
-                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     Else
-                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     End If
                     ' Here the cash note sits between the deemed profit row and the gross receipts
                     ' note.
                     If strAY >= "2024-25" Then
                         If dblCashRecp > 0.0 Then
-                            Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                            Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                         End If
                     End If
                     ' Unlike the covered branch, this note is added even when gross receipts are
                     ' 0.
-                    Call AddRowWithData(ComputationTable, "(Being 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                    Call AddRowWithData(ComputationTable, "(Being 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                 End If
             End If
             ' This block gives the same rows as the "Maintained (Not-Audited)" block. Only one of
@@ -88,23 +88,23 @@ Partial Public Class clsSTIncWord
                     If dblTurnOver > 0.0 Then
                         If strAY >= "2024-25" Then
                             If dblCashRecp > 0.0 Then
-                                Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                                Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                             End If
                         End If
-                        Call AddRowWithData(ComputationTable, "(Covered u/s 44ADA being more than 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "(Covered u/s 44ADA being more than 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     End If
                 Else
                     If UCase(strAssesseeStatus).EndsWith("FIRM") = True Then
-                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     Else
-                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     End If
                     If strAY >= "2024-25" Then
                         If dblCashRecp > 0.0 Then
-                            Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                            Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                         End If
                     End If
-                    Call AddRowWithData(ComputationTable, "(Being 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                    Call AddRowWithData(ComputationTable, "(Being 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                 End If
             End If
         Else
@@ -137,23 +137,23 @@ Partial Public Class clsSTIncWord
                     If dblTurnOver > 0.0 Then
                         If strAY >= "2024-25" Then
                             If dblCashRecp > 0.0 Then
-                                Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                                Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                             End If
                         End If
-                        Call AddRowWithData(ComputationTable, "(Covered u/s 44ADA being more than 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "(Covered u/s 44ADA being more than 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     End If
                 Else
                     If UCase(strAssesseeStatus).EndsWith("FIRM") = True Then
-                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     Else
-                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     End If
                     If strAY >= "2024-25" Then
                         If dblCashRecp > 0.0 Then
-                            Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                            Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                         End If
                     End If
-                    Call AddRowWithData(ComputationTable, "(Being 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                    Call AddRowWithData(ComputationTable, "(Being 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                 End If
             End If
             If BookOfAccount = "Not-Maintained" Then
@@ -161,23 +161,23 @@ Partial Public Class clsSTIncWord
                     If dblTurnOver > 0.0 Then
                         If strAY >= "2024-25" Then
                             If dblCashRecp > 0.0 Then
-                                Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                                Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                             End If
                         End If
-                        Call AddRowWithData(ComputationTable, "(Covered u/s 44ADA being more than 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "(Covered u/s 44ADA being more than 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     End If
                 Else
                     If UCase(strAssesseeStatus).EndsWith("FIRM") = True Then
-                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     Else
-                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                        Call AddRowWithData(ComputationTable, "Deemed profit from " & NatureOfBusiness.ToString & " as required u/s 44ADA", "", dblDeemedProfit, "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                     End If
                     If strAY >= "2024-25" Then
                         If dblCashRecp > 0.0 Then
-                            Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                            Call AddRowWithData(ComputationTable, "(Receipts in Cash of Rs." & FormatNumber(dblCashRecp, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                         End If
                     End If
-                    Call AddRowWithData(ComputationTable, "(Being 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
+                    Call AddRowWithData(ComputationTable, "(Being 50% of the Gross Receipts of Rs." & FormatNumber(dblTurnOver, 0, False, False, True) & ")", "", "", "", False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False)
                 End If
             End If
         End If

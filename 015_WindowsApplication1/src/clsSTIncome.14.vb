@@ -74,7 +74,7 @@ Partial Public Class clsSTIncome
     ''' dtReport must already exist with the Sec, AssesseeNo, AY, Description, Col1-3, Und1-3 and
     ''' Encloser columns.
     ''' </summary>
-    Public Shared Sub AddRow(ByVal Description As String, Optional ByVal Col1 As Object = "", Optional ByVal Col2 As Object = "", Optional ByVal Col3 As Object = "", Optional ByVal Und1 As Object = "", Optional ByVal Und2 As Object = "", Optional ByVal Und3 As Object = "", Optional ByVal strEnclosure As Object = "")
+    Public Shared Sub AddRow(Optional ByVal Description As String = "", Optional ByVal Col1 As Object = "", Optional ByVal Col2 As Object = "", Optional ByVal Col3 As Object = "", Optional ByVal Und1 As Object = "", Optional ByVal Und2 As Object = "", Optional ByVal Und3 As Object = "", Optional ByVal strEnclosure As Object = "")
         Dim newRow As DataRow
         newRow = dtReport.NewRow
         ' Sec is shared state, so the caller sets it before each AddRow to place the row in that

@@ -194,7 +194,7 @@ Partial Public Class frm26ASTDSReconcilation
                                                                 If arr1(3) <> "" Then
                                                                     spr26ASCurrentData_Sheet1.Cells(tmpRow, 4).Text = Format(CDate(arr1(3)), "dd/MM/yyyy")
                                                                 End If
-                                                                spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Left(BriteRexMain.strFinancialYear, 4)
+                                                                spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Microsoft.VisualBasic.Left(BriteRexMain.strFinancialYear, 4)
                                                                 spr26ASCurrentData_Sheet1.Cells(tmpRow, 6).Text = arr1(7)
                                                                 ' Val reads only the leading number, so "1,234"
                                                                 ' gives 1. Math.Round rounds halves to even: 2.5
@@ -332,7 +332,7 @@ Partial Public Class frm26ASTDSReconcilation
                                                             spr26ASCurrentData_Sheet1.Cells(tmpRow, 3).Text = arr1(2)
                                                             spr26ASCurrentData_Sheet1.Cells(tmpRow, 4).Text = Format(CDate(arr1(3)), "dd/MM/yyyy")
 
-                                                            spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Left(BriteRexMain.strFinancialYear, 4)
+                                                            spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Microsoft.VisualBasic.Left(BriteRexMain.strFinancialYear, 4)
                                                             spr26ASCurrentData_Sheet1.Cells(tmpRow, 6).Text = arr1(6)
                                                             spr26ASCurrentData_Sheet1.Cells(tmpRow, 7).Text = Math.Round(Val(arr1(7)))
                                                             spr26ASCurrentData_Sheet1.Cells(tmpRow, 8).Text = Math.Round(Val(arr1(8)))
@@ -373,7 +373,7 @@ Partial Public Class frm26ASTDSReconcilation
                                                             spr26ASCurrentData_Sheet1.Cells(tmpRow, 3).Text = arr1(2)
                                                             spr26ASCurrentData_Sheet1.Cells(tmpRow, 4).Text = Format(CDate(arr1(3)), "dd/MM/yyyy")
 
-                                                            spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Left(BriteRexMain.strFinancialYear, 4)
+                                                            spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Microsoft.VisualBasic.Left(BriteRexMain.strFinancialYear, 4)
                                                             spr26ASCurrentData_Sheet1.Cells(tmpRow, 6).Text = arr1(6)
                                                             spr26ASCurrentData_Sheet1.Cells(tmpRow, 7).Text = Math.Round(Val(arr1(7)))
                                                             spr26ASCurrentData_Sheet1.Cells(tmpRow, 8).Text = Math.Round(Val(arr1(8)))
@@ -446,7 +446,7 @@ Partial Public Class frm26ASTDSReconcilation
                                                                 ' whatever section the file lists.
                                                                 spr26ASCurrentData_Sheet1.Cells(tmpRow, 3).Text = "194IA"
                                                                 spr26ASCurrentData_Sheet1.Cells(tmpRow, 4).Text = Format(CDate(arr1(4)), "dd/MM/yyyy")
-                                                                spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Left(BriteRexMain.strFinancialYear, 4)
+                                                                spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Microsoft.VisualBasic.Left(BriteRexMain.strFinancialYear, 4)
                                                                 spr26ASCurrentData_Sheet1.Cells(tmpRow, 6).Text = arr1(5)
                                                                 spr26ASCurrentData_Sheet1.Cells(tmpRow, 7).Text = Math.Round(Val(arr1(6)))
                                                                 ' The same tax value fills both the deducted and
@@ -507,7 +507,7 @@ Partial Public Class frm26ASTDSReconcilation
                                                         spr26ASCurrentData_Sheet1.Cells(tmpRow, 3).Text = arr1(2)
                                                         spr26ASCurrentData_Sheet1.Cells(tmpRow, 4).Text = Format(CDate(arr1(3)), "dd/MM/yyyy")
 
-                                                        spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Left(BriteRexMain.strFinancialYear, 4)
+                                                        spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Microsoft.VisualBasic.Left(BriteRexMain.strFinancialYear, 4)
                                                         spr26ASCurrentData_Sheet1.Cells(tmpRow, 6).Text = arr1(7)
                                                         spr26ASCurrentData_Sheet1.Cells(tmpRow, 7).Text = Math.Round(Val(arr1(8)))
                                                         spr26ASCurrentData_Sheet1.Cells(tmpRow, 8).Text = Math.Round(Val(arr1(9)))
@@ -608,7 +608,7 @@ Partial Public Class frm26ASTDSReconcilation
                                                                 spr26ASCurrentData_Sheet1.Cells(tmpRow, 2).Text = Trim(arr1(3))
                                                                 spr26ASCurrentData_Sheet1.Cells(tmpRow, 3).Text = "194IA"
                                                                 spr26ASCurrentData_Sheet1.Cells(tmpRow, 4).Text = Format(CDate(arr1(4)), "dd/MM/yyyy")
-                                                                spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Left(BriteRexMain.strFinancialYear, 4)
+                                                                spr26ASCurrentData_Sheet1.Cells(tmpRow, 5).Text = Microsoft.VisualBasic.Left(BriteRexMain.strFinancialYear, 4)
                                                                 spr26ASCurrentData_Sheet1.Cells(tmpRow, 6).Text = arr1(5)
                                                                 spr26ASCurrentData_Sheet1.Cells(tmpRow, 7).Text = Math.Round(Val(arr1(6)))
                                                                 spr26ASCurrentData_Sheet1.Cells(tmpRow, 8).Text = Math.Round(Val(arr1(6)))

@@ -33,16 +33,16 @@ Partial Public Class frmAssesseeIndex
         If dsApplicationSetting.Tables(0).Select("KeyName ='DefaultWebBrowser'").Length > 0 Then
             strBrow = dsApplicationSetting.Tables(0).Select("KeyName ='DefaultWebBrowser'")(0)("KeyValue").ToString()
         End If
-        Dim objDA As BriteRex.API21.DriverforAutomation
+        Dim objDA As DriverforAutomation
         Select Case strBrow
             Case "Chrome"
-                objDA = New BriteRex.API21.DriverforAutomation("Chrome", Application.StartupPath + "\Download\")
+                objDA = New DriverforAutomation("Chrome", Application.StartupPath + "\Download\")
             Case "FireFox"
-                objDA = New BriteRex.API21.DriverforAutomation("FireFox", Application.StartupPath + "\Download\")
+                objDA = New DriverforAutomation("FireFox", Application.StartupPath + "\Download\")
             Case "Edge"
-                objDA = New BriteRex.API21.DriverforAutomation("Edge", Application.StartupPath + "\Download\")
+                objDA = New DriverforAutomation("Edge", Application.StartupPath + "\Download\")
             Case Else
-                objDA = New BriteRex.API21.DriverforAutomation("IE", Application.StartupPath + "\Download\")
+                objDA = New DriverforAutomation("IE", Application.StartupPath + "\Download\")
         End Select
 
         objDA.Navigate("https://eportal.incometax.gov.in/iec/foservices/#/login")

@@ -172,11 +172,11 @@ Partial Public Class frmAssesseeIndex
     End Sub
     Private Sub picdeleteAckR_Click(sender As Object, e As EventArgs) Handles picdeleteAckR.Click
         If ShowDialogMSG("Are you sure want to delete Acknowledgement file ") <> DialogResult.Yes Then Exit Sub
-        ' The path is "<shared folder>\e-Return Ack\<AssesseeNo> <stratay> <FileNo>" plus "
+        ' The path is "<shared folder>\e-Return Ack\<AssesseeNo> <strAY> <FileNo>" plus "
         ' Revised.pdf". Trim applies only to the part before the suffix, so an empty file number
         ' leaves no trailing space before " Revised.pdf". File.Delete does not fail when the file
         ' is absent.
-        File.Delete(Trim(strSharedFolderPath & "\e-Return Ack\" & BriteRexMain.intAssesseeNo.ToString & " " & stratay.ToString & " " & txtFileNo.Text.ToString) & " Revised.pdf")
+        File.Delete(Trim(strSharedFolderPath & "\e-Return Ack\" & BriteRexMain.intAssesseeNo.ToString & " " & strAY.ToString & " " & txtFileNo.Text.ToString) & " Revised.pdf")
         Label20.ForeColor = Color.Black
         Label20.Text = "Save Ack (R)"
     End Sub
@@ -380,13 +380,13 @@ Partial Public Class frmAssesseeIndex
         If ShowDialogMSG("Are you sure want to delete 143 Intimation file ") <> DialogResult.Yes Then Exit Sub
 
         ' Same file name rule as the acknowledgement delete, with the suffix " 143Intimation.pdf".
-        File.Delete(Trim(strSharedFolderPath & "\e-Return Ack\" & BriteRexMain.intAssesseeNo.ToString & " " & stratay.ToString & " " & txtFileNo.Text.ToString) & " 143Intimation.pdf")
+        File.Delete(Trim(strSharedFolderPath & "\e-Return Ack\" & BriteRexMain.intAssesseeNo.ToString & " " & strAY.ToString & " " & txtFileNo.Text.ToString) & " 143Intimation.pdf")
         Label22.ForeColor = Color.Black
         Label22.Text = "Save 143 Inti"
     End Sub
     Private Sub Picdel154_Click(sender As Object, e As EventArgs) Handles Picdel154.Click
         If ShowDialogMSG("Are you sure want to delete 154 Intimation file ") <> DialogResult.Yes Then Exit Sub
-        File.Delete(Trim(strSharedFolderPath & "\e-Return Ack\" & BriteRexMain.intAssesseeNo.ToString & " " & stratay.ToString & " " & txtFileNo.Text.ToString) & " 154Intimation.pdf")
+        File.Delete(Trim(strSharedFolderPath & "\e-Return Ack\" & BriteRexMain.intAssesseeNo.ToString & " " & strAY.ToString & " " & txtFileNo.Text.ToString) & " 154Intimation.pdf")
         btnSave154.Text = "Save 154 Inti"
         btnSave154.ForeColor = Color.Black
     End Sub

@@ -40,13 +40,13 @@ Partial Public Class frmAssesseeIndex
             blnCloudDBServer = False
             blnSaveFileinDB = False
             If dtOption.Select("KeyName ='ServerType'").Length > 0 Then
-                If dtOption.Select("KeyName = 'ServerType'").Item(0)("KeyValue").ToString = "CloudServer" Then
+                If dtOption.Select("KeyName = 'ServerType'")(0)("KeyValue").ToString = "CloudServer" Then
                     Me.Text &= " (Online DB) "
                     blnCloudDBServer = True
                 End If
             End If
             If dtOption.Select("KeyName ='SaveFileDB'").Length > 0 Then
-                If dtOption.Select("KeyName = 'SaveFileDB'").Item(0)("KeyValue").ToString = "Yes" Then
+                If dtOption.Select("KeyName = 'SaveFileDB'")(0)("KeyValue").ToString = "Yes" Then
                     blnSaveFileinDB = True
                 End If
             End If
@@ -54,7 +54,7 @@ Partial Public Class frmAssesseeIndex
                 ' Reminders appear only when the key exists and reads exactly "False". A missing
                 ' key shows none.
                 If dtOption.Select("KeyName ='DoNotshowDueDateRem'").Length > 0 Then
-                    If dtOption.Select("KeyName ='DoNotshowDueDateRem'").Item(0)("KeyValue").ToString = "False" Then
+                    If dtOption.Select("KeyName ='DoNotshowDueDateRem'")(0)("KeyValue").ToString = "False" Then
                         frmNotificationReminder.LoadReminderDetails(False)
                         If frmNotificationReminder.sprReminder_Sheet1.NonEmptyRowCount > 0 Then
                             frmNotificationReminder.Show()
@@ -63,14 +63,14 @@ Partial Public Class frmAssesseeIndex
                     End If
                 End If
                 If dtOption.Select("KeyName ='BdayReminder'").Length > 0 Then
-                    If dtOption.Select("KeyName ='BdayReminder'").Item(0)("KeyValue").ToString = "False" Then
+                    If dtOption.Select("KeyName ='BdayReminder'")(0)("KeyValue").ToString = "False" Then
                         Call BirthDayReminder()
                     End If
                 End If
             ElseIf FreeUserNoOfDaysAsOnCurrentDate <= 15 And LicenseType = License_Type.LIC_FREE_VERSION Then
                 Call ShowMessage("In Free Version This TaxPro IT Platinum Version Feature available only for 15 Days from Date of your Registration.")
                 If dtOption.Select("KeyName ='DoNotshowDueDateRem'").Length > 0 Then
-                    If dtOption.Select("KeyName ='DoNotshowDueDateRem'").Item(0)("KeyValue").ToString = "False" Then
+                    If dtOption.Select("KeyName ='DoNotshowDueDateRem'")(0)("KeyValue").ToString = "False" Then
                         frmNotificationReminder.LoadReminderDetails(False)
                         If frmNotificationReminder.sprReminder_Sheet1.NonEmptyRowCount > 0 Then
                             frmNotificationReminder.Show()
@@ -79,7 +79,7 @@ Partial Public Class frmAssesseeIndex
                     End If
                 End If
                 If dtOption.Select("KeyName ='BdayReminder'").Length > 0 Then
-                    If dtOption.Select("KeyName ='BdayReminder'").Item(0)("KeyValue").ToString = "False" Then
+                    If dtOption.Select("KeyName ='BdayReminder'")(0)("KeyValue").ToString = "False" Then
                         Call BirthDayReminder()
                     End If
                 End If
@@ -87,7 +87,7 @@ Partial Public Class frmAssesseeIndex
             ' This is the opposite default to the reminders. A missing key, or any value but
             ' "True", starts the update check.
             If dtOption.Select("KeyName ='DoNotShowUpdate'").Length > 0 Then
-                If dtOption.Select("KeyName ='DoNotShowUpdate'").Item(0)("KeyValue").ToString = "True" Then
+                If dtOption.Select("KeyName ='DoNotShowUpdate'")(0)("KeyValue").ToString = "True" Then
                 Else
                     bgWorkShowUpdateMsg.RunWorkerAsync()
                 End If
@@ -122,7 +122,7 @@ Partial Public Class frmAssesseeIndex
             End If
             Dim strAY As String
             ' Builds the year label from the licence year, e.g. 2024 becomes "2024-25".
-            strAY = LicenseAY.ToString & "-" & Right((Val(LicenseAY) + 1).ToString, 2)
+            strAY = LicenseAY.ToString & "-" & Microsoft.VisualBasic.Right((Val(LicenseAY) + 1).ToString, 2)
             cboAY.SelectedItem = strAY
             AddHandler cboSubGroup.SelectedIndexChanged, AddressOf cboSubGroup_SelectedIndexChanged
             blnLoadAss = False
@@ -136,7 +136,7 @@ Partial Public Class frmAssesseeIndex
                 frmCustomWorkstatus.BringToFront()
             End If
             If dtOption.Select("KeyName ='DoNotShowMessage'").Length > 0 Then
-                If dtOption.Select("KeyName ='DoNotShowMessage'").Item(0)("KeyValue").ToString = "True" Then
+                If dtOption.Select("KeyName ='DoNotShowMessage'")(0)("KeyValue").ToString = "True" Then
                 Else
                     ShowNewInIT()
                 End If
@@ -159,7 +159,7 @@ Partial Public Class frmAssesseeIndex
             ' When there is no last-seen setting, the label is hidden instead of showing blank
             ' text.
             If dsApplicationSetting.Tables(0).Select("KeyName ='LastSeenDateTime'").Length > 0 Then
-                LabelLastSeen.Text = "Last seen on:  " + dsApplicationSetting.Tables(0).Select("KeyName ='LastSeenDateTime'").Item(0)("KeyValue")
+                LabelLastSeen.Text = "Last seen on:  " + dsApplicationSetting.Tables(0).Select("KeyName ='LastSeenDateTime'")(0)("KeyValue")
             Else
                 LabelLastSeen.Visible = False
             End If

@@ -342,7 +342,7 @@ Partial Public Class frmAssesseeIndex
                 ' Locked when the lock text contains the last two characters of strAYLeft
                 ' anywhere. If strAYLeft ends in "24", any "24" inside AssesseeLock counts as
                 ' locked.
-                If dtAssessee.Rows(0).Item("AssesseeLock").ToString.Contains(Right(strAYLeft, 2).ToString) Then
+                If dtAssessee.Rows(0).Item("AssesseeLock").ToString.Contains(Microsoft.VisualBasic.Right(strAYLeft, 2).ToString) Then
                     strLocked = "Yes"
                 Else
                     strLocked = "No"

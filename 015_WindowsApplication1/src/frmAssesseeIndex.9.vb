@@ -301,7 +301,7 @@ Partial Public Class frmAssesseeIndex
                 If IsDate(strLastRegisteredFreeDate) Then
                     ' Subtracting the string converts it to a Date at run time, and TotalDays
                     ' keeps the fraction, for example 12.5 days after registration.
-                    Dim FreeNoOfDays As String = (Date.Now - strLastRegisteredFreeDate).TotalDays.ToString
+                    Dim FreeNoOfDays As String = (Date.Now - CDate(strLastRegisteredFreeDate)).TotalDays.ToString
                     ' Only the first non-zero result is kept, so a later run in the same session
                     ' does not overwrite it.
                     If FreeUserNoOfDaysAsOnCurrentDate = 0 Then
@@ -365,7 +365,7 @@ Partial Public Class frmAssesseeIndex
                         End If
 
                     Else
-                        Dim FreeNoOfDays As String = (Date.Now - strLastRegisteredFreeDate).TotalDays.ToString
+                        Dim FreeNoOfDays As String = (Date.Now - CDate(strLastRegisteredFreeDate)).TotalDays.ToString
                         Dim FreeVersionDaysRemaining As Long = Val(FreeNoOfDays)
                         If Val(FreeVersionDaysRemaining) > 0 And Val(FreeVersionDaysRemaining) <= 30 Then
                             ShowMessage("Your Free License Version " & Val(FreeVersionDaysRemaining).ToString & "  Days remaining.")

@@ -404,8 +404,8 @@ Partial Public Class frmCapitalGain
 
                 ' Both dates are "30/03/" plus the first four characters of the AY. For an AY
                 ' starting with YYYY this gives 30/03/YYYY.
-                sprCapitalGain_Sheet1.Cells(Row, 9).Text = "30/03/" & Left(strAY, 4)
-                sprCapitalGain_Sheet1.Cells(Row, 13).Text = "30/03/" & Left(strAY, 4)
+                sprCapitalGain_Sheet1.Cells(Row, 9).Text = "30/03/" & Microsoft.VisualBasic.Left(strAY, 4)
+                sprCapitalGain_Sheet1.Cells(Row, 13).Text = "30/03/" & Microsoft.VisualBasic.Left(strAY, 4)
             Next
             ' Refreshes once after all rows are added, not once per row.
             PicReferesh_Click(Nothing, Nothing)

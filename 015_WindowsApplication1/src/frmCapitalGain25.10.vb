@@ -192,7 +192,7 @@ Partial Public Class frmCapitalGain25
         ' end year "2019", so instalment 1 runs 01/04/2018 to 15/06/2018 and 5 runs 16/03/2019 to
         ' 31/03/2019.
         strStartYear = CStr(Val(strAY) - 1)
-        strEndYear = Left(strAY, 4)
+        strEndYear = Microsoft.VisualBasic.Left(strAY, 4)
 
         ' Formatting and re-parsing drops the time of day, so a date carrying a time still matches
         ' the last day of a range. The strings are day-first and are parsed under the current

@@ -202,7 +202,7 @@ Partial Public Class frmCapitalGain25
     End Sub
 
     Private Sub sprCapitalGain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles sprCapitalGain.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = System.Windows.Forms.Keys.Enter Then
             ' Enter moves across the row. At column 16 it wraps back to column 0 of the same row.
             Select Case sprCapitalGain_Sheet1.ActiveColumnIndex
                 Case 0

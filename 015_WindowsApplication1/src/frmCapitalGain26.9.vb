@@ -223,7 +223,7 @@ Partial Public Class frmCapitalGain26
         strPrevYear = Val(BriteRexMain.strAY) - 1
         ' For "2019-20" this is "2019", the year in which the previous year ends (January to
         ' March).
-        strAYPrevYear = Left(BriteRexMain.strAY, 4)
+        strAYPrevYear = Microsoft.VisualBasic.Left(BriteRexMain.strAY, 4)
 
 
         intDateOfInstallment = 0

@@ -64,6 +64,4 @@ Partial Public Class frmCapitalGain26
     Dim blnNext As Boolean
     Dim blnBack As Boolean
     Dim blnCntrl As Boolean
-    Dim dblDeemedLTCG As Double
-    Dim dblDeemedLTCGNo As Double
 End Class

@@ -49,7 +49,7 @@ Partial Public Class frmImportAssessee
     ''' </summary>
     Private Sub frmImportAssessee_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Alt = True Then
-            If e.KeyCode = Keys.C Then
+            If e.KeyCode = System.Windows.Forms.Keys.C Then
                 Me.Close()
             End If
         End If

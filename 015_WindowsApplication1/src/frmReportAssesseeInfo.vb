@@ -97,7 +97,7 @@ Public Class frmReportAssesseeInfo
                 ' cboAdvAY_SelectedIndexChanged, which loads the rows. SpreadAdvTaxPaidReport then
                 ' applies the column layout over that data.
                 cboAdvAY.Text = frmAssesseeIndex.cboAY.Text
-                Label1.Location = New Point(589, 46)
+                Label1.Location = New System.Drawing.Point(589, 46)
                 SpreadAdvTaxPaidReport()
             Case "Bank Detail"
                 Me.Text = "TaxPro IT - Bank Detail list."

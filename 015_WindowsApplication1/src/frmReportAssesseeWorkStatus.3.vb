@@ -158,8 +158,8 @@ Partial Public Class frmReportAssesseeWorkStatus
     Private Sub btnSummary_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSummary.Click
         GroupBox1.Visible = True
         GroupBox1.BringToFront()
-        GroupBox1.Size = New Point(320, 336)
-        GroupBox1.Location = New Point(144, 3)
+        GroupBox1.Size = New System.Drawing.Point(320, 336)
+        GroupBox1.Location = New System.Drawing.Point(144, 3)
         ' Counts are computed only for these two reports. For any other report the box shows
         ' whatever the summary sheet already holds.
         If lblReport.Text = "ReturnStatusReport" Or lblReport.Text = "AuditStatusReport" Then

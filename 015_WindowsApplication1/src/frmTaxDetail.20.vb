@@ -36,7 +36,7 @@ Partial Public Class frmTaxDetail
         ' the interest left at 0.
         If Not IsDate(mskReturnDate.Text) Then
             txt234B.Text = 0
-            ShowErrorMessage("Date format should be dd/MM/yyyy but it in " & Globalization.CultureInfo.CurrentUICulture.DateTimeFormat.ShortDatePattern & mskReturnDate.Text)
+            ShowErrorMessage("Date format should be dd/MM/yyyy but it in " & System.Globalization.CultureInfo.CurrentUICulture.DateTimeFormat.ShortDatePattern & mskReturnDate.Text)
             mskReturnDate.Focus()
             Exit Sub
         End If

@@ -11,7 +11,6 @@ Imports Syncfusion.DocIO.DLS
 Imports Syncfusion.DocIO
 Imports System.Web
 Imports System.IO.Directory
-Imports System.Windows.Forms.IWin32Window
 Imports System.Globalization.NumberStyles
 Imports System.Security.Cryptography
 Imports System.Security

@@ -186,7 +186,7 @@ Module BriteRexMain
 
 
     '' Declare Global Variables
-    Public activeSpread As System.Windows.Forms.Control
+    Public activeSpread As FarPoint.Win.Spread.FpSpread
 
 
     ''License    
@@ -1056,7 +1056,7 @@ Module BriteRexMain
     End Function
 
     Public Function DecodeState(ByVal strStateCode As String) As String
-        Return CStr(Switch(strStateCode = "01", "ANDAMAN AND NICOBAR ISLANDS",
+        Return CStr(Microsoft.VisualBasic.Interaction.Switch(strStateCode = "01", "ANDAMAN AND NICOBAR ISLANDS",
                            strStateCode = "02", "ANDHRA PRADESH",
                            strStateCode = "03", "ARUNACHAL PRADESH",
                            strStateCode = "04", "ASSAM",

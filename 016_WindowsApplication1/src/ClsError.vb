@@ -72,4 +72,19 @@ Public Class ClsError
         End Try
 
     End Function
+    ''' <summary>
+    ''' Reports a caught exception the way ReportErrors reports the Err object: its message in a
+    ''' warning box.
+    ''' </summary>
+    Public Shared Sub ReportException(ByVal ex As Exception)
+        MsgBox(ex.Message, 48, "TaxPro IT - Error")
+    End Sub
+    ''' <summary>
+    ''' Form of ReportErrors that the screens call with the procedure's name (and the Err object):
+    ''' the name goes to the error log, then the error is reported as ReportErrors does.
+    ''' </summary>
+    Public Shared Sub ReportErrors(ByVal strProcName As String, Optional ByVal objErr As ErrObject = Nothing)
+        LogError(strProcName)
+        ReportErrors()
+    End Sub
 End Class

@@ -140,4 +140,10 @@ Public Class clsSpecialRateTaxDetails
     Public BBC115Tax As Double
     Public DividendInc As Double
     Public AgriInc As Double
+    Public Stcg20Income As Double
+    Public Stcg20Tax As Double
+    Public Ltcg125Income As Double
+    Public Ltcg125Tax As Double
+    Public Ltcg112A125Income As Double
+    Public Ltcg112A125Tax As Double
 End Class

@@ -534,7 +534,7 @@ ErrorHandler:
     ''' afterwards. Errors are reported and logged but not rethrown, so the caller cannot tell that
     ''' the statement failed.
     ''' </summary>
-    Private Shared Sub RunSqlParams(ByVal strsql As String, ByVal ParamArray values() As Object)
+    Public Shared Sub RunSqlParams(ByVal strsql As String, ByVal ParamArray values() As Object)
 
         On Error GoTo ErrorHandler
 
@@ -563,7 +563,7 @@ ErrorHandler:
     ''' Returns the first column of the first row, or "" when there is no row. Return skips
     ''' ExitHandler, so the connection stays open on success. On error the function returns Nothing.
     ''' </summary>
-    Private Shared Function GetSqlvalueParams(ByVal strsql As String, ByVal ParamArray values() As Object) As String
+    Public Shared Function GetSqlvalueParams(ByVal strsql As String, ByVal ParamArray values() As Object) As String
 
         On Error GoTo ErrorHandler
 
@@ -598,7 +598,7 @@ ErrorHandler:
     ''' data adapter leaves an already-open connection open after Fill. On error the function
     ''' returns Nothing.
     ''' </summary>
-    Private Shared Function GetTableParams(ByVal strsql As String, ByVal ParamArray values() As Object) As DataTable
+    Public Shared Function GetTableParams(ByVal strsql As String, ByVal ParamArray values() As Object) As DataTable
 
         On Error GoTo ErrorHandler
 
@@ -1328,6 +1328,15 @@ ErrorHandler:
     ''' </summary>
     Public Shared Sub SetNewTaxRegimeFromPreviousYear()
         StrSql = "insert into NewTaxRegimeInc(AssesseeNo,AY,TaxRegimeApp)values(" & intAssesseeNo.ToString() & ",@p0,'NewRegime')"
+        RunSqlParams(StrSql, strAY)
+    End Sub
+
+    ''' <summary>
+    ''' Sets the assessee's row of strAY back to the old regime (an empty TaxRegimeApp), when the
+    ''' user keeps the previous year's old regime; the hub calls it when that row exists.
+    ''' </summary>
+    Public Shared Sub SetOldTaxRegimeFromPreviousYear()
+        StrSql = "update NewTaxRegimeInc set TaxRegimeApp='' where AssesseeNo=" & intAssesseeNo.ToString() & " and AY=@p0"
         RunSqlParams(StrSql, strAY)
     End Sub
 

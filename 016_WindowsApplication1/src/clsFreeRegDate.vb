@@ -20,7 +20,7 @@ Public Class clsFreeRegDate
     ''' </summary>
     Public Function FreeRegDateExperied(ByVal strMob As String, ByVal streMail As String) As Boolean
         FreeRegDateExperied = False
-        Dim strURL = "https://products.example/api/ProductRegistration?ProductCode=TPITGL&RegisteredEmailID=" & RestSharp.Extensions.MonoHttp.HttpUtility.UrlEncode(streMail) & "&RegisteredMobileNo=" & strMob & "&SiteKey=" & RestSharp.Extensions.MonoHttp.HttpUtility.UrlEncode(PrideTor.LicenseKey.GetServerBoundSiteKey()) & "&PCName=" & RestSharp.Extensions.MonoHttp.HttpUtility.UrlEncode(System.Environment.MachineName) & "&NoOfAssessee=" & NoOfAssessee().ToString
+        Dim strURL = "https://products.example/api/ProductRegistration?ProductCode=TPITGL&RegisteredEmailID=" & System.Web.HttpUtility.UrlEncode(streMail) & "&RegisteredMobileNo=" & strMob & "&SiteKey=" & System.Web.HttpUtility.UrlEncode(PrideTor.LicenseKey.GetServerBoundSiteKey()) & "&PCName=" & System.Web.HttpUtility.UrlEncode(System.Environment.MachineName) & "&NoOfAssessee=" & NoOfAssessee().ToString
         Dim Client As New RestClient
         Dim Request As New RestRequest
         Dim Response As New RestResponse

@@ -213,7 +213,7 @@ Public Class frm154files
             ShowMessage(intCount.ToString & " File Saved Successfully")
         End If
         Me.Close() : Exit Sub
-L0: ErrorMessage(SurError, Err.Description, "frmFileManager - btnSaveFile")
+L0: LogError("frmFileManager - btnSaveFile")
         ReportErrors()
     End Sub
     Private Sub Save_DBFile(ByVal intANo As Long, ByVal strFileDate As String, ByVal strFileName As String)

@@ -878,6 +878,7 @@ Partial Class frmCapitalGain
         Me.InitializeComponentPart3()
         Me.InitializeComponentPart4()
         Me.InitializeComponentPart5()
+        Me.InitializeComponentPart6()
 
     End Sub
 End Class

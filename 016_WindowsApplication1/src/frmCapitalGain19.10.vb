@@ -180,7 +180,7 @@ Partial Public Class frmCapitalGain19
 
     Private Sub sprInvestment_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles sprInvestment.KeyDown
         Select Case e.KeyValue
-            Case vbKeyDelete
+            Case Keys.Delete
                 ' DeleteRows acts on activeSpread, which is whichever grid last assigned it, not
                 ' necessarily the grid that raised this key event.
                 DeleteRows(activeSpread)
@@ -189,7 +189,7 @@ Partial Public Class frmCapitalGain19
 
     Private Sub sprImprovement_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles sprImprovement.KeyDown
         Select Case e.KeyValue
-            Case vbKeyDelete
+            Case Keys.Delete
                 DeleteRows(activeSpread)
         End Select
     End Sub

@@ -252,7 +252,7 @@ Partial Public Class frmCapitalGain19
         Me.Visible = False
     End Sub
 
-    Private Sub btnDeemedCapital_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInvestment.MouseHover, btnInvestmentOk.MouseHover, btnImprovement.MouseHover, btnDeemedCapital.MouseHover, btnDeemedOK.MouseHover
+    Private Sub btnDeemedCapital_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInvestment.MouseHover, btnInvestmentOk.MouseHover, btnImprovement.MouseHover, btnDeemedCapital.MouseHover, btnDeemedOK.MouseHover, btnBusiness.MouseHover, btnCG.MouseHover, btnCGOthers.MouseHover, btnDTAAOk.MouseHover, btnDeduction.MouseHover, btnHP.MouseHover, btnOS.MouseHover, btnSalary.MouseHover, btnTaxDetails.MouseHover
         '-------------------------------------------------------------------------------------------------
         'Purpose        : Applying Color for Flat Button
         'Created Date   : 25 Mar 2008
@@ -260,7 +260,7 @@ Partial Public Class frmCapitalGain19
         MouseHoverEvent(sender)
     End Sub
 
-    Private Sub btnDeemedCapital_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInvestment.MouseLeave, btnInvestmentOk.MouseLeave, btnImprovement.MouseLeave, btnDeemedCapital.MouseLeave, btnDeemedOK.MouseLeave
+    Private Sub btnDeemedCapital_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInvestment.MouseLeave, btnInvestmentOk.MouseLeave, btnImprovement.MouseLeave, btnDeemedCapital.MouseLeave, btnDeemedOK.MouseLeave, btnBusiness.MouseLeave, btnCG.MouseLeave, btnCGOthers.MouseLeave, btnDTAAOk.MouseLeave, btnDeduction.MouseLeave, btnHP.MouseLeave, btnOS.MouseLeave, btnSalary.MouseLeave, btnTaxDetails.MouseLeave
         '-------------------------------------------------------------------------------------------------
         'Purpose        :Removing Color for Flat Button
         'Created Date   : 25 Mar 2008

@@ -4,12 +4,6 @@ Imports System.Threading
 Partial Public Class frmUtility
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Removes a URL from the WinINet cache so the next fetch of that URL goes to the server and
-    ''' not to a stored copy.
-    ''' </summary>
-    Private Declare Function DeleteUrlCacheEntry Lib "Wininet.dll" Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Long
-
     Private Sub ReturnFileDetails()
         Dim n As Short = 0
         Dim blnFound As Boolean = False

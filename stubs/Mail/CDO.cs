@@ -1,5 +1,5 @@
 // Stand-in for the CDO COM message (CDO.Message) as 008_DocManager uses it: a message loaded through its
-// ADODB stream (GetStream, LoadFromFile, Flush) and read back; MimeKit parses it.
+// ADODB stream (GetStream, LoadFromFile, Flush) and read back with its attachments; MimeKit parses it.
 using System;
 using System.IO;
 using System.Text;
@@ -21,6 +21,27 @@ namespace CDO
         public string TextBody { get { return message.TextBody ?? ""; } }
         public string HTMLBody { get { return message.HtmlBody ?? ""; } }
         public DateTime SentOn { get { return message.Date.LocalDateTime; } }
+        public IBodyParts Attachments { get { return new IBodyParts(Mail.MimeParts.Attachments(message)); } }
+    }
+
+    /// <summary>An attachment of the message: its file name, and its decoded content saved to a file.</summary>
+    public class IBodyPart
+    {
+        readonly MimeKit.MimePart part;
+        internal IBodyPart(MimeKit.MimePart part) { this.part = part; }
+        public string FileName { get { return part.FileName ?? ""; } }
+        public void SaveToFile(string FileName) { File.WriteAllBytes(FileName, Mail.MimeParts.Content(part)); }
+    }
+
+    /// <summary>The attachments, counted and indexed from 1 as the COM collection is.</summary>
+    public class IBodyParts : System.Collections.Generic.IEnumerable<IBodyPart>
+    {
+        readonly System.Collections.Generic.List<IBodyPart> items = new System.Collections.Generic.List<IBodyPart>();
+        internal IBodyParts(System.Collections.Generic.IEnumerable<MimeKit.MimePart> parts) { foreach (var p in parts) items.Add(new IBodyPart(p)); }
+        public int Count { get { return items.Count; } }
+        public IBodyPart Item(int Index) { return items[Index - 1]; }
+        public System.Collections.Generic.IEnumerator<IBodyPart> GetEnumerator() { return items.GetEnumerator(); }
+        System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator() { return items.GetEnumerator(); }
     }
 }
 

@@ -75,6 +75,7 @@ namespace Microsoft.Office.Interop.Word
     {
         internal WordDocument Doc; string path;
         internal Document(Application app, string fileName, WordDocument doc) { Application = app; path = fileName; Doc = doc; ActiveWindow = new Window(this); }
+        public Document() : this(new Application(), "", new WordDocument()) { }
         public Application Application { get; }
         public Window ActiveWindow { get; }
         public Document Words => this; // Words.Application: the one member the callers take from it

@@ -10,7 +10,7 @@ Imports System.Threading
 Partial Public Class frm10B
     Inherits System.Windows.Forms.Form
 
-    Private Sub frm10B_Load(sender As Object, e As EventArgs)
+    Private Sub frm10B_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim strDBFile As String = ""
 
         Me.MdiParent = frmMainForm

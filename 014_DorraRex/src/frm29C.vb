@@ -69,7 +69,7 @@ Partial Public Class frm29C
     Friend WithEvents Label27 As Label
 
 #Region "Page Load Settings"
-    Private Sub frm29C_Load(sender As Object, e As EventArgs)
+    Private Sub frm29C_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim retStr As String = ""
         MdiParent = frmMainForm
         WindowState = FormWindowState.Maximized

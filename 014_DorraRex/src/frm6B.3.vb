@@ -76,7 +76,7 @@ Partial Public Class frm6B
         Me.btnValidate.BackgroundImage = btnViolet.BackgroundImage
     End Sub
 
-    Private Sub frm6B_Load(sender As Object, e As EventArgs)
+    Private Sub frm6B_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim strfilepath As String = ""
         Me.MdiParent = frmMainForm
         Me.WindowState = FormWindowState.Maximized

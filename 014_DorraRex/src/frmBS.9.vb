@@ -323,4 +323,10 @@ Partial Public Class frmBS
         Call LoadData(strPreFY, True)
     End Sub
 
+    Private Sub btnPreview_Click(sender As Object, e As EventArgs) Handles btnPreview.Click
+        Cursor = Cursors.WaitCursor
+        PreviewBS()
+        Cursor = Cursors.Default
+    End Sub
+
 End Class

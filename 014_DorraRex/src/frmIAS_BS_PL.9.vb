@@ -85,7 +85,7 @@ Partial Public Class frmIAS_BS_PL
 
 #Region "P&L Comprehensive"
 
-    Private Sub btnPLImport_Click(sender As Object, e As EventArgs) Handles btnPLImport.Click
+    Private Sub btnPLImport_Click(sender As Object, e As EventArgs) Handles btnPLImport.Click, btnImport.Click
         Dim ofd As New OpenFileDialog
         Dim strPath As String
 

@@ -130,7 +130,8 @@ namespace FarPoint.Win.Spread
             set
             {
                 for (int r = r1; r <= r2; r++) for (int c = c1; c <= c2; c++)
-                    if (A.IsData) A.Sheet.SetValue(r, c, value); else { A.Cell(r, c, true)["Value"] = value; A.Sheet.Touch(); }
+                    if (A.IsData) { if (!(A.Sheet.Initializing && !string.IsNullOrEmpty(A.Sheet.GetFormula(r, c)))) A.Sheet.SetValue(r, c, value); }
+                    else { A.Cell(r, c, true)["Value"] = value; A.Sheet.Touch(); }
             }
         }
         public string Text
@@ -443,8 +444,10 @@ namespace FarPoint.Win.Spread
         [Serializable]
         public class DocumentModels { }
 
-        public void BeginInit() { }
-        public void EndInit() { }
+        // While a designer initialises the sheet, a value written after a formula is the formula's stored result.
+        internal bool Initializing;
+        public void BeginInit() { Initializing = true; }
+        public void EndInit() { Initializing = false; Touch(); }
         public void Reset() { Init(); rowCount = 3; colCount = 3; refStyle = ReferenceStyle.A1; rowFilter = null; }
 
         public ReferenceStyle ReferenceStyle { get => refStyle; set => refStyle = value; }

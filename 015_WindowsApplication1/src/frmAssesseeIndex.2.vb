@@ -297,7 +297,8 @@ Partial Public Class frmAssesseeIndex
         ' Runs on every path that is not cancelled, including the MySQL path, which has no prompt.
         AddUpdateApplicationSetting("LastSeenDateTime", DateTime.Now)
 
-        Application.Exit()
+        ' Application.Exit closes this form again; that closing must not call it once more.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub
     Private Sub frmAssesseeIndex_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Pressing Ctrl alone switches between the two button panels. The Ctrl panel is placed and

@@ -23,8 +23,8 @@ Partial Public Class frmTaxDetail
             objDetail.SurchargeOnTaxOnTotalIncome = (txtSC.Text)
             objDetail.TotalTDSDeducted = Val(txtTDS.Text)
             objDetail.AdvTaxPaidDetails = New DradaRio.AdvTaxDetail()
-            objDetail.AdvTaxPaidDetails.IncomeName = DradaRio.IncomeNameTypes.Total
-            objDetail.AdvTaxPaidDetails.Quarter = DradaRio.QuarterType.Full_Year
+            objDetail.AdvTaxPaidDetails.IncomeName = DradaRio.IncomeNameTypes.NA
+            objDetail.AdvTaxPaidDetails.Quarter = DradaRio.QuarterType.ALL
             ' Only rows 0 to 3 of column 3 are passed as tax paid. Row 4 is not read here, but its
             ' column 3 value is still added into column 8 below.
             objDetail.AdvTaxPaidDetails.Upto15Jun = Val(sprAdvanceTax_Sheet1.Cells(0, 3).Value)
@@ -35,12 +35,12 @@ Partial Public Class frmTaxDetail
 
 
             Dim IncomeNormal As New DradaRio.Income_Detail
-            IncomeNormal.IncomeName = DradaRio.IncomeNameTypes.Normal
+            IncomeNormal.IncomeName = DradaRio.IncomeNameTypes.RegularIncome
             IncomeNormal.dblRegularIncome = Val(dblRegularIncome)
             objDetail.IncomeBreakup.Add(IncomeNormal)
 
             Dim IncomeCGFullValueNOS As New DradaRio.Income_Detail
-            IncomeCGFullValueNOS.IncomeName = DradaRio.IncomeNameTypes.STCG_FullValueOfConsideration
+            IncomeCGFullValueNOS.IncomeName = DradaRio.IncomeNameTypes.STCGOtherAppRate
             ' The capital-gain breakup rows 1 to 5 map to the five periods in order, and row 0 is
             ' never read. Each category below uses its own column: 4, 15, 2, 3, 16 and 1.
             IncomeCGFullValueNOS.IncomeQ1Upto15Jun = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(1, 4).Value)
@@ -51,7 +51,7 @@ Partial Public Class frmTaxDetail
             objDetail.IncomeBreakup.Add(IncomeCGFullValueNOS)
 
             Dim IncomeCGFullValueOAS As New DradaRio.Income_Detail
-            IncomeCGFullValueOAS.IncomeName = DradaRio.IncomeNameTypes.STCG_FullValueOfConsideration_Other_Asset_15
+            IncomeCGFullValueOAS.IncomeName = DradaRio.IncomeNameTypes.STCG20Percent
             IncomeCGFullValueOAS.IncomeQ1Upto15Jun = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(1, 15).Value)
             IncomeCGFullValueOAS.IncomeQ2Upto15Sep = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(2, 15).Value)
             IncomeCGFullValueOAS.IncomeQ3Upto15Dec = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(3, 15).Value)
@@ -61,7 +61,7 @@ Partial Public Class frmTaxDetail
 
 
             Dim IncomeCG111A As New DradaRio.Income_Detail
-            IncomeCG111A.IncomeName = DradaRio.IncomeNameTypes.LTCG_111A
+            IncomeCG111A.IncomeName = DradaRio.IncomeNameTypes.LTCG20Percent
             IncomeCG111A.IncomeQ1Upto15Jun = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(1, 2).Value)
             IncomeCG111A.IncomeQ2Upto15Sep = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(2, 2).Value)
             IncomeCG111A.IncomeQ3Upto15Dec = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(3, 2).Value)
@@ -70,7 +70,7 @@ Partial Public Class frmTaxDetail
             objDetail.IncomeBreakup.Add(IncomeCG111A)
 
             Dim IncomeCG112 As New DradaRio.Income_Detail
-            IncomeCG112.IncomeName = DradaRio.IncomeNameTypes.LTCG_112
+            IncomeCG112.IncomeName = DradaRio.IncomeNameTypes.STCG15Perent
             IncomeCG112.IncomeQ1Upto15Jun = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(1, 3).Value)
             IncomeCG112.IncomeQ2Upto15Sep = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(2, 3).Value)
             IncomeCG112.IncomeQ3Upto15Dec = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(3, 3).Value)
@@ -79,7 +79,7 @@ Partial Public Class frmTaxDetail
             objDetail.IncomeBreakup.Add(IncomeCG112)
 
             Dim IncomeCG115AD_1_iiA As New DradaRio.Income_Detail
-            IncomeCG115AD_1_iiA.IncomeName = DradaRio.IncomeNameTypes.CG_OtherSpCasesFor_Listedsecurities_115AD_1_iiA
+            IncomeCG115AD_1_iiA.IncomeName = DradaRio.IncomeNameTypes.LTCG112A12Point5Percent
             IncomeCG115AD_1_iiA.IncomeQ1Upto15Jun = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(1, 16).Value)
             IncomeCG115AD_1_iiA.IncomeQ2Upto15Sep = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(2, 16).Value)
             IncomeCG115AD_1_iiA.IncomeQ3Upto15Dec = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(3, 16).Value)
@@ -88,7 +88,7 @@ Partial Public Class frmTaxDetail
             objDetail.IncomeBreakup.Add(IncomeCG115AD_1_iiA)
 
             Dim IncomeCG115AD_1_iiD As New DradaRio.Income_Detail
-            IncomeCG115AD_1_iiD.IncomeName = DradaRio.IncomeNameTypes.CG_OtherSpCasesFor_Listedsecurities_115AD_1_iiD
+            IncomeCG115AD_1_iiD.IncomeName = DradaRio.IncomeNameTypes.LTCG112A10Percent
             IncomeCG115AD_1_iiD.IncomeQ1Upto15Jun = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(1, 1).Value)
             IncomeCG115AD_1_iiD.IncomeQ2Upto15Sep = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(2, 1).Value)
             IncomeCG115AD_1_iiD.IncomeQ3Upto15Dec = Val(WindowsApplication1.frmCGAdvanceTax.sprCapitalGainBreakUp_Sheet1.Cells(3, 1).Value)

@@ -51,7 +51,7 @@ Module BriteRexMain
     End Enum
     Public UserCompName As String
     Public ApiProductName As String = "TaxPro IT"
-    Public strAYList() As String = {"2023-24", "2022-23", "2021-22", "2020-21", "2019-20", "2018-19", "2017-18", "2016-17", "2015-16"}
+    Public strAYList() As String = {"2026-27", "2025-26", "2024-25", "2023-24", "2022-23", "2021-22", "2020-21", "2019-20", "2018-19", "2017-18", "2016-17", "2015-16"}
     Public StrAYAdvTaxList() As String = {"2024-25", "2023-24", "2022-23", "2021-22", "2020-21", "2019-20", "2018-19", "2017-18", "2016-17", "2015-16"}
     Public strRegisteredEmailID As String = ""
     Public strRegisteredMobileNo As String = ""

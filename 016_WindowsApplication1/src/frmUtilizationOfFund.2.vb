@@ -13,7 +13,7 @@ Partial Public Class frmUtilizationOfFund
 
     End Sub
 
-    Private Sub frmUtilizationOfFund_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmUtilizationOfFund_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call DefaultSetting()
         Call LoadData()
 

@@ -111,7 +111,7 @@ namespace FarPoint.Win.Spread
     {
         internal readonly Area A; readonly int r1, c1, r2, c2;
         internal Cell(Area area, int row, int column, int row2, int column2) { A = area; r1 = row; c1 = column; r2 = row2; c2 = column2; }
-        public int Row => r1;
+        public Row Row => A.Sheet.Rows[r1];
         public int Column => c1;
         public int Row2 => r2;
         public int Column2 => c2;
@@ -366,6 +366,19 @@ namespace FarPoint.Win.Spread
     public class PrintMargin { public int Top { get; set; } = 50; public int Bottom { get; set; } = 50; public int Left { get; set; } = 50; public int Right { get; set; } = 50; public int Header { get; set; } public int Footer { get; set; } }
     public class BestFitColumnRule { public BestFitColumnRule(ResetOption option) { } }
     public class ScaleRule { public ScaleRule(ResetOption option, float start, float end, float interval) { } }
+    public class SmartPrintRulesCollection : System.Collections.ArrayList { }
+    /// <summary>A named set of sheet colours that a designer assigns to ActiveSkin.</summary>
+    public class SheetSkin
+    {
+        public string Name { get; }
+        public Color BackColor { get; }
+        public Color GridLineColor { get; }
+        public GridLines GridLines { get; }
+        public SheetSkin(string name, Color backColor, Color cellBackColor, Color cellForeColor, Color gridLineColor, GridLines gridLines,
+            Color headerBackColor, Color headerForeColor, Color selectionBackColor, Color selectionForeColor, Color cornerBackColor, Color cornerForeColor,
+            bool flatHeaders, bool flatCorner, bool highlightHeaders, bool showColumnHeader, bool showRowHeader)
+        { Name = name; BackColor = backColor; GridLineColor = gridLineColor; GridLines = gridLines; }
+    }
 
     /// <summary>A sheet: rows and columns of cells with values, formulas, cell types and styles.</summary>
     [ToolboxItem(false)]

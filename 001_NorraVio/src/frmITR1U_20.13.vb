@@ -213,15 +213,15 @@ L1:
             ' is the first four characters of the assessment year ("2023-24" gives "2023").
             ' Indexes 1, 2 and 3 add R, C or T after "1U", and only index 0 keeps the name
             ' untrimmed.
-            SaveXMLFile.FileName = txtPAN.Text & "_ITR-1U_" & Left(strAY, 4) & "_N_0001"
+            SaveXMLFile.FileName = txtPAN.Text & "_ITR-1U_" & Strings.Left(strAY, 4) & "_N_0001"
         ElseIf cboReturnType.SelectedIndex = 1 Then
-            SaveXMLFile.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "1UR" & Left(strAY, 4)
+            SaveXMLFile.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "1UR" & Strings.Left(strAY, 4)
         ElseIf cboReturnType.SelectedIndex = 2 Then
-            SaveXMLFile.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "1UC" & Left(strAY, 4)
+            SaveXMLFile.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "1UC" & Strings.Left(strAY, 4)
         ElseIf cboReturnType.SelectedIndex = 3 Then
-            SaveXMLFile.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "1UT" & Left(strAY, 4)
+            SaveXMLFile.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "1UT" & Strings.Left(strAY, 4)
         Else
-            SaveXMLFile.FileName = dtAssesseeInfo.Rows(0)("AssesseeName").ToString & "_" & txtPAN.Text & "1U" & Left(strAY, 4)
+            SaveXMLFile.FileName = dtAssesseeInfo.Rows(0)("AssesseeName").ToString & "_" & txtPAN.Text & "1U" & Strings.Left(strAY, 4)
         End If
         If SaveXMLFile.ShowDialog() = DialogResult.Cancel Then
             Exit Sub

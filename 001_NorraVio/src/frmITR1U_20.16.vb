@@ -294,9 +294,9 @@ Partial Public Class frmITR1U_20
         ' The name is the PAN, then the first four characters of strAY, then "Ack.docx". For
         ' example, an assessment year starting "2020" gives "<PAN>2020Ack.docx". Left returns the
         ' whole string if it is shorter than four characters.
-        wordDocument.Save(Application.StartupPath & "\ITRWord\" & txtPAN.Text & Left(strAY, 4).ToString & "Ack.docx")
+        wordDocument.Save(Application.StartupPath & "\ITRWord\" & txtPAN.Text & Strings.Left(strAY, 4).ToString & "Ack.docx")
 
-        Process.Start(Application.StartupPath & "\ITRWord\" & txtPAN.Text & Left(strAY, 4).ToString & "Ack.docx")
+        Process.Start(Application.StartupPath & "\ITRWord\" & txtPAN.Text & Strings.Left(strAY, 4).ToString & "Ack.docx")
     End Sub
     ''' <summary>
     ''' Builds the acknowledgement for an updated return from the Acknowledgement20U template. The
@@ -472,9 +472,9 @@ Partial Public Class frmITR1U_20
 
         ' This is the same file name the normal acknowledgement uses, so for one PAN and year
         ' whichever of the two runs last replaces the other's file.
-        wordDocument.Save(Application.StartupPath & "\ITRWord\" & txtPAN.Text & Left(strAY, 4).ToString & "Ack.docx")
+        wordDocument.Save(Application.StartupPath & "\ITRWord\" & txtPAN.Text & Strings.Left(strAY, 4).ToString & "Ack.docx")
 
-        Process.Start(Application.StartupPath & "\ITRWord\" & txtPAN.Text & Left(strAY, 4).ToString & "Ack.docx")
+        Process.Start(Application.StartupPath & "\ITRWord\" & txtPAN.Text & Strings.Left(strAY, 4).ToString & "Ack.docx")
     End Sub
 #End Region
 End Class

@@ -79,7 +79,7 @@ Partial Public Class frmITR1_19
                 cboEmployerCategory.Text = "NA"
             End If
             txtMobileNo1.Text = dtAssesseeInfo.Rows(0).Item("PAMobileNo").ToString
-            txtEmail.Text = Trim(dtAssesseeInfo.Rows(0).Item("eFileMail").ToString)
+            txtEmail.Text = Strings.Trim(dtAssesseeInfo.Rows(0).Item("eFileMail").ToString)
             strefilingPwd = dtAssesseeInfo.Rows(0).Item("eFilePwd").ToString
 
         End If
@@ -102,7 +102,7 @@ Partial Public Class frmITR1_19
             If k >= sprSchBA_Sheet1.RowCount - 1 Then
                 sprSchBA_Sheet1.RowCount += 1
             End If
-            sprSchBA_Sheet1.Cells(k, 0).Text = Trim(dtBank.Rows(i).Item("IFSCCode").ToString)
+            sprSchBA_Sheet1.Cells(k, 0).Text = Strings.Trim(dtBank.Rows(i).Item("IFSCCode").ToString)
             sprSchBA_Sheet1.Cells(k, 1).Text = dtBank.Rows(i).Item("BankName").ToString
             sprSchBA_Sheet1.Cells(k, 2).Text = dtBank.Rows(i).Item("AccountNumber").ToString
             ' A single account is always marked "Yes" whatever its ECS flag. With several
@@ -129,7 +129,7 @@ Partial Public Class frmITR1_19
             If k >= sprSchBA_Sheet1.RowCount - 1 Then
                 sprSchBA_Sheet1.RowCount += 1
             End If
-            sprSchBA_Sheet1.Cells(k, 0).Value = Trim(dtBank.Rows(i).Item("IFSC").ToString)
+            sprSchBA_Sheet1.Cells(k, 0).Value = Strings.Trim(dtBank.Rows(i).Item("IFSC").ToString)
             sprSchBA_Sheet1.Cells(k, 1).Value = dtBank.Rows(i).Item("BankName").ToString
             sprSchBA_Sheet1.Cells(k, 2).Value = dtBank.Rows(i).Item("AccountNumber").ToString
             ' Accounts from SchBBank are always marked "No".

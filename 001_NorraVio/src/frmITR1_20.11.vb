@@ -532,7 +532,7 @@ Partial Public Class frmITR1_20
             If sprTDS16A_Sheet1.Cells(intRow, 3).Text = "" Then
                 ' The default year shown is the first four characters of strAY less one. For an
                 ' strAY starting with 2021 the message suggests 2020.
-                strError = "TDS-Row(" & (intRow + 1).ToString & ")  --  Enter Financial Year in which TDS deducted.Default is." & (Val(Left(strAY, 4)) - 1).ToString
+                strError = "TDS-Row(" & (intRow + 1).ToString & ")  --  Enter Financial Year in which TDS deducted.Default is." & (Val(Strings.Left(strAY, 4)) - 1).ToString
                 sprValidation_Sheet1.Cells(Cnt, 0).Tag = 4
                 sprValidation_Sheet1.Cells(Cnt, 1).Tag = "sprTDS16A"
                 WriteErrorFile(Cnt, strError)
@@ -593,7 +593,7 @@ Partial Public Class frmITR1_20
                 Cnt = Cnt + 1
             End If
             If sprTDS26QC_Sheet1.Cells(intRow, 4).Text = "" Then
-                strError = "TDS26QC - Row(" & (intRow + 1).ToString & ")  --  Enter Financial Year in which TDS deducted.Default is." & (Val(Left(strAY, 4)) - 1).ToString
+                strError = "TDS26QC - Row(" & (intRow + 1).ToString & ")  --  Enter Financial Year in which TDS deducted.Default is." & (Val(Strings.Left(strAY, 4)) - 1).ToString
                 sprValidation_Sheet1.Cells(Cnt, 0).Tag = 4
                 sprValidation_Sheet1.Cells(Cnt, 1).Tag = "sprTDS26QC"
                 WriteErrorFile(Cnt, strError)

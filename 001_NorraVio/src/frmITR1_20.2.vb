@@ -14,13 +14,6 @@ Partial Public Class frmITR1_20
     Dim dtAssesseeInfo As New DataTable
     Dim blnFormLoad As Boolean = False
     ''' <summary>
-    ''' Declared without an As clause, so this field is typed Object, not Boolean, because type
-    ''' inference never applies to fields. It compiles only with Option Strict Off, and every test
-    ''' of it is late-bound.
-    ''' </summary>
-    Dim blnNonAck = False
-
-    ''' <summary>
     ''' Declared with Dim rather than WithEvents, so Handles clauses cannot attach to this worker.
     ''' Its DoWork and RunWorkerCompleted handlers must be wired with AddHandler.
     ''' </summary>

@@ -7,7 +7,6 @@ Imports System.IO
 Partial Public Class frmITR1_20
     Inherits System.Windows.Forms.Form
 
-    Private blnNonAck As Boolean
 
     ''' <summary>
     ''' Empties every grid and then the text of every tab page. Grids cleared with ClearRange keep

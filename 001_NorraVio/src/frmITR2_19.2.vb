@@ -63,7 +63,7 @@ Partial Public Class frmITR2_19
         xmlwriter.WriteElementString(ITR & "Description", "For Individuals and HUFs not having income from profits and gains of business or profession")
         ' Only the first four characters are kept, so an entry shaped like "YYYY-YY" is written as
         ' its leading "YYYY".
-        xmlwriter.WriteElementString(ITR & "AssessmentYear", Left(txtAY.Text, 4))
+        xmlwriter.WriteElementString(ITR & "AssessmentYear", Strings.Left(txtAY.Text, 4))
         xmlwriter.WriteElementString(ITR & "SchemaVer", "Ver1.1")
         xmlwriter.WriteElementString(ITR & "FormVer", "Ver1.0")
         xmlwriter.WriteEndElement()
@@ -1220,7 +1220,7 @@ Partial Public Class frmITR2_19
                 If sprTDS16A_Sheet1.Cells(i, 0).Text <> "" Then
                     ' Only the first character of the credit-name cell is written. A blank cell
                     ' writes an empty element.
-                    xmlwriter.WriteElementString(ITR & "TDSCreditName", Left(sprTDS16A_Sheet1.Cells(i, 0).Text, 1))
+                    xmlwriter.WriteElementString(ITR & "TDSCreditName", Strings.Left(sprTDS16A_Sheet1.Cells(i, 0).Text, 1))
                 Else
                     xmlwriter.WriteElementString(ITR & "TDSCreditName", "")
                 End If
@@ -1265,7 +1265,7 @@ Partial Public Class frmITR2_19
             For i = 0 To sprTDS26QB_Sheet1.NonEmptyRowCount - 1
                 xmlwriter.WriteStartElement(ITR & "TDS3onOthThanSalDtls")
                 If sprTDS26QB_Sheet1.Cells(i, 0).Text <> "" Then
-                    xmlwriter.WriteElementString(ITR & "TDSCreditName", Left(sprTDS26QB_Sheet1.Cells(i, 0).Text, 1))
+                    xmlwriter.WriteElementString(ITR & "TDSCreditName", Strings.Left(sprTDS26QB_Sheet1.Cells(i, 0).Text, 1))
                 Else
                     xmlwriter.WriteElementString(ITR & "TDSCreditName", "")
                 End If

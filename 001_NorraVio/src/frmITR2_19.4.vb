@@ -13,7 +13,7 @@ Partial Public Class frmITR2_19
     ''' appear in the output in exactly the order of these calls, so moving a call moves the
     ''' element.
     ''' </summary>
-    Private Sub GeneratePartA_GEN1(ByRef textWriter As Xml.XmlTextWriter, ByVal STRVAR As String)
+    Private Sub GeneratePartA_GEN1(ByRef textWriter As System.Xml.XmlTextWriter, ByVal STRVAR As String)
         Call textWriter.WriteStartElement(STRVAR & "PartA_GEN1")
 
         Call textWriter.WriteStartElement(STRVAR & "PersonalInfo")

@@ -27,18 +27,18 @@ Partial Public Class frmITR2_19
         If chkERI.Checked = True Then
             ' ERI file names use the first four characters of the AY, so "2019-20" gives
             ' PAN_ITR-2_2019_N_0001.
-            sfd.FileName = txtPAN.Text & "_ITR-2_" & Left(txtAY.Text, 4) & "_N_0001"
+            sfd.FileName = txtPAN.Text & "_ITR-2_" & Strings.Left(txtAY.Text, 4) & "_N_0001"
         Else
             ' The letter after "2" encodes the return type: R revised, T tax payment, C
             ' rectification, none otherwise. dtAssesseeInfo must hold at least one row.
             If cboReturnType.SelectedIndex = 1 Then ' Revised Return 
-                sfd.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "2R" & Left(txtAY.Text, 4)
+                sfd.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "2R" & Strings.Left(txtAY.Text, 4)
             ElseIf cboReturnType.SelectedIndex = 2 Then 'Tax Payment
-                sfd.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "2T" & Left(txtAY.Text, 4)
+                sfd.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "2T" & Strings.Left(txtAY.Text, 4)
             ElseIf cboReturnType.SelectedIndex = 3 Then 'Rectification
-                sfd.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "2C" & Left(txtAY.Text, 4)
+                sfd.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "2C" & Strings.Left(txtAY.Text, 4)
             Else
-                sfd.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "2" & Left(txtAY.Text, 4)
+                sfd.FileName = Trim(dtAssesseeInfo.Rows(0)("AssesseeName").ToString) & "_" & txtPAN.Text & "2" & Strings.Left(txtAY.Text, 4)
             End If
         End If
         If sfd.ShowDialog() = DialogResult.Cancel Then Exit Sub

@@ -169,7 +169,7 @@ Partial Public Class frmITR2_19
                     textWriter.WriteElementString(STRVAR & "SectionClmd", CStr(sprSTCG1_Sheet1.Cells(row, 1).Text))
                     ' Only the first four characters of the acquisition year are kept, so a cell
                     ' showing "2018-19" is sent as "2018".
-                    textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", CStr(Left(sprSTCG1_Sheet1.Cells(row, 2).Text, 4)))
+                    textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", CStr(Strings.Left(sprSTCG1_Sheet1.Cells(row, 2).Text, 4)))
                     textWriter.WriteElementString(STRVAR & "AmtUtilized", CStr(Val(sprSTCG1_Sheet1.Cells(row, 3).Value)))
                     textWriter.WriteElementString(STRVAR & "AmtUnutilized", CStr(Val(sprSTCG1_Sheet1.Cells(row, 4).Value)))
                     textWriter.WriteEndElement()
@@ -202,7 +202,7 @@ Partial Public Class frmITR2_19
                 ' "Yes" gives "Y". Without a code, an empty TaxRescertifiedFlag element is still
                 ' written.
                 If sprSTCG2_Sheet1.Cells(j, 3).Text <> "" Then
-                    textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Left(sprSTCG2_Sheet1.Cells(j, 6).Text, 1))
+                    textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Strings.Left(sprSTCG2_Sheet1.Cells(j, 6).Text, 1))
                 Else
                     textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", "")
                 End If
@@ -499,7 +499,7 @@ Partial Public Class frmITR2_19
                 textWriter.WriteStartElement(STRVAR & "UnutilizedCgPrvYrDtls")
                 textWriter.WriteElementString(STRVAR & "PrvYrInWhichAsstTrnsfrd", CStr(sprDeduct7_Sheet1.Cells(row, 0).Text))
                 textWriter.WriteElementString(STRVAR & "SectionClmd", CStr(sprDeduct7_Sheet1.Cells(row, 1).Text))
-                textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", CStr(Left(sprDeduct7_Sheet1.Cells(row, 2).Text, 4)))
+                textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", CStr(Strings.Left(sprDeduct7_Sheet1.Cells(row, 2).Text, 4)))
                 textWriter.WriteElementString(STRVAR & "AmtUtilized", CStr(Val(sprDeduct7_Sheet1.Cells(row, 3).Value)))
                 textWriter.WriteElementString(STRVAR & "AmtUnutilized", CStr(Val(sprDeduct7_Sheet1.Cells(row, 4).Value)))
                 textWriter.WriteEndElement()

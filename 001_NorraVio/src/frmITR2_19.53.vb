@@ -5,8 +5,6 @@ Imports System.Text                 'StringBuilder
 Imports Syncfusion.DocIO.DLS
 Imports Syncfusion.DocIO
 Imports WordShp = Microsoft.Office.Interop.Word
-Imports MsHtml = mshtml
-Imports ShDocVw = SHDocVw
 Imports Microsoft.Office.Interop
 
 #End Region

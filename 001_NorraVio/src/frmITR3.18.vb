@@ -166,9 +166,9 @@ Partial Public Class frmITR3
             ' The companion program gets three space-separated arguments: FY, assessee number and
             ' "Fin", then "P" when LicenseType is "P" and "D" otherwise. Process.Start throws if
             ' the file is not in the startup folder.
-            Process.Start(Application.StartupPath & "\Financial Desktop.exe", strFY & " " & intAssesseeNo.ToString & " Fin P")
+            Process.Start(System.Windows.Forms.Application.StartupPath & "\Financial Desktop.exe", strFY & " " & intAssesseeNo.ToString & " Fin P")
         Else
-            Process.Start(Application.StartupPath & "\Financial Desktop.exe", strFY & " " & intAssesseeNo.ToString & " Fin D")
+            Process.Start(System.Windows.Forms.Application.StartupPath & "\Financial Desktop.exe", strFY & " " & intAssesseeNo.ToString & " Fin D")
         End If
     End Sub
 

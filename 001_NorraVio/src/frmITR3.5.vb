@@ -185,7 +185,7 @@ Partial Public Class frmITR3
                 ' Only the first four characters of the acquisition year are kept. For example,
                 ' "2019-20" is written as "2019", and text shorter than four characters is written
                 ' whole.
-                textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Left(sprSTCG3_Sheet1.Cells(I, 2).Text, 4))
+                textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Strings.Left(sprSTCG3_Sheet1.Cells(I, 2).Text, 4))
                 textWriter.WriteElementString(STRVAR & "AmtUtilized", Val(sprSTCG3_Sheet1.Cells(I, 3).Value))
                 textWriter.WriteElementString(STRVAR & "AmtUnutilized", Val(sprSTCG3_Sheet1.Cells(I, 4).Value))
                 textWriter.WriteEndElement()
@@ -217,7 +217,7 @@ Partial Public Class frmITR3
                 textWriter.WriteElementString(STRVAR & "RateAsPerTreaty", Math.Round(Val(sprSTCG4_Sheet1.Cells(I, 5).Value), 2))
                 ' Only the first character of the certification cell is kept, so "Yes" is written
                 ' as "Y" and "No" as "N".
-                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Left(sprSTCG4_Sheet1.Cells(I, 6).Text, 1))
+                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Strings.Left(sprSTCG4_Sheet1.Cells(I, 6).Text, 1))
                 textWriter.WriteElementString(STRVAR & "SecITAct", Trim(sprSTCG4_Sheet1.Cells(I, 7).Text))
                 textWriter.WriteElementString(STRVAR & "RateAsPerITAct", Math.Round(Val(sprSTCG4_Sheet1.Cells(I, 8).Value), 2))
                 textWriter.WriteElementString(STRVAR & "ApplicableRate", Math.Round(Val(sprSTCG4_Sheet1.Cells(I, 9).Value), 2))
@@ -494,7 +494,7 @@ Partial Public Class frmITR3
                         textWriter.WriteStartElement(STRVAR & "UnutilizedCgPrvYrDtls")
                         textWriter.WriteElementString(STRVAR & "PrvYrInWhichAsstTrnsfrd", Trim(sprDeduct8_Sheet1.Cells(I, 0).Text))
                         textWriter.WriteElementString(STRVAR & "SectionClmd", Trim(sprDeduct8_Sheet1.Cells(I, 1).Text))
-                        textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Left(sprDeduct8_Sheet1.Cells(I, 2).Text, 4))
+                        textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Strings.Left(sprDeduct8_Sheet1.Cells(I, 2).Text, 4))
                         textWriter.WriteElementString(STRVAR & "AmtUtilized", Val(sprDeduct8_Sheet1.Cells(I, 3).Value))
                         textWriter.WriteElementString(STRVAR & "AmtUnutilized", Val(sprDeduct8_Sheet1.Cells(I, 4).Value))
                         textWriter.WriteEndElement()
@@ -519,7 +519,7 @@ Partial Public Class frmITR3
                 textWriter.WriteElementString(STRVAR & "CountryCode", sprDeduct9_Sheet1.Cells(I, 3).Text)
                 textWriter.WriteElementString(STRVAR & "DTAAarticle", sprDeduct9_Sheet1.Cells(I, 4).Text)
                 textWriter.WriteElementString(STRVAR & "RateAsPerTreaty", Math.Round(Val(sprDeduct9_Sheet1.Cells(I, 5).Value), 2))
-                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Left(sprDeduct9_Sheet1.Cells(I, 6).Text, 1))
+                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Strings.Left(sprDeduct9_Sheet1.Cells(I, 6).Text, 1))
                 textWriter.WriteElementString(STRVAR & "SecITAct", sprDeduct9_Sheet1.Cells(I, 7).Text)
                 textWriter.WriteElementString(STRVAR & "RateAsPerITAct", Math.Round(Val(sprDeduct9_Sheet1.Cells(I, 8).Value), 2))
                 textWriter.WriteElementString(STRVAR & "ApplicableRate", Math.Round(Val(sprDeduct9_Sheet1.Cells(I, 9).Value), 2))

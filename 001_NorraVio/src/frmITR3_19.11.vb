@@ -42,21 +42,21 @@ Partial Public Class frmITR3_19
         ' first four characters of txtAY, so "2019-20" gives "2019".
         If chkERI.Checked = True Then
             If cboAccountant.Text = "Yes" Then
-                saveFileDialog1.FileName = txtPAN.Text & "_ITR-3_" & Left(txtAY.Text, 4) & "_Y_0001"
+                saveFileDialog1.FileName = txtPAN.Text & "_ITR-3_" & Strings.Left(txtAY.Text, 4) & "_Y_0001"
             Else
-                saveFileDialog1.FileName = txtPAN.Text & "_ITR-3_" & Left(txtAY.Text, 4) & "_N_0001"
+                saveFileDialog1.FileName = txtPAN.Text & "_ITR-3_" & Strings.Left(txtAY.Text, 4) & "_N_0001"
             End If
         Else
             If cboReturnType.SelectedIndex = 1 Then
-                saveFileDialog1.FileName = txtPAN.Text & "3R" & Left(txtAY.Text, 4)
+                saveFileDialog1.FileName = txtPAN.Text & "3R" & Strings.Left(txtAY.Text, 4)
             ElseIf cboReturnType.SelectedIndex = 2 Then
                 ' Return types 2 and 3, and the default branch, read row 0 of dtAssesseeInfo. If
                 ' that table is empty, the error handler runs before the dialog opens.
-                saveFileDialog1.FileName = Trim(dtAssesseeInfo.Rows(0).Item("AssesseeName").ToString) & "_" & txtPAN.Text & "3T" & Left(txtAY.Text, 4)
+                saveFileDialog1.FileName = Trim(dtAssesseeInfo.Rows(0).Item("AssesseeName").ToString) & "_" & txtPAN.Text & "3T" & Strings.Left(txtAY.Text, 4)
             ElseIf cboReturnType.SelectedIndex = 3 Then
-                saveFileDialog1.FileName = Trim(dtAssesseeInfo.Rows(0).Item("AssesseeName").ToString) & "_" & txtPAN.Text & "3C" & Left(txtAY.Text, 4)
+                saveFileDialog1.FileName = Trim(dtAssesseeInfo.Rows(0).Item("AssesseeName").ToString) & "_" & txtPAN.Text & "3C" & Strings.Left(txtAY.Text, 4)
             Else
-                saveFileDialog1.FileName = Trim(dtAssesseeInfo.Rows(0).Item("AssesseeName").ToString) & "_" & txtPAN.Text & "3" & Left(txtAY.Text, 4)
+                saveFileDialog1.FileName = Trim(dtAssesseeInfo.Rows(0).Item("AssesseeName").ToString) & "_" & txtPAN.Text & "3" & Strings.Left(txtAY.Text, 4)
             End If
         End If
         ' Cancelling clears filePath and leaves without generating the XML or running any

@@ -4,6 +4,7 @@ Partial Public Class frmITR5_19
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents txtAuditorName As System.Windows.Forms.ComboBox
+    Friend WithEvents sprAuditSec As FarPoint.Win.Spread.FpSpread
     Friend WithEvents sprAuditSec_Sheet1 As FarPoint.Win.Spread.SheetView
 
     ''' <summary>

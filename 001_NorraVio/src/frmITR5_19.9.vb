@@ -93,7 +93,7 @@ Partial Public Class frmITR5_19
         lblpl.Text = "Part A- P && L :  Profit  and Loss Account  for the Financial Year " & strFY.ToString
 
 
-        Label299.Text = "E.  Particulars of persons who were partners/ members in the firm/AOP/BOI or settlor/trustee/beneficiary in the trust on 31st day of March, " & Left(strAY, 4)
+        Label299.Text = "E.  Particulars of persons who were partners/ members in the firm/AOP/BOI or settlor/trustee/beneficiary in the trust on 31st day of March, " & Strings.Left(strAY, 4)
 
         PopulateAYInBFLosses19(sprBfCfLosses_Sheet1)
 

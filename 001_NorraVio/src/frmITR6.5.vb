@@ -28,7 +28,7 @@ Partial Public Class frmITR6
     ''' example, with strVar "p:", the name "p:InterestInc" matches "InterestInc". Each XPath starts
     ''' with "//", so it takes the first matching element anywhere in the document.
     ''' </summary>
-    Private Sub ImportScheduleEI_PTI(ByRef XmlDoc As System.Xml.XmlDocument, strVar As String, RootNodeName As String, ByRef nsmgr As Xml.XmlNamespaceManager)
+    Private Sub ImportScheduleEI_PTI(ByRef XmlDoc As System.Xml.XmlDocument, strVar As String, RootNodeName As String, ByRef nsmgr As System.Xml.XmlNamespaceManager)
         ' These two names are declared outside the loops, so they keep their values from one
         ' SchedulePTIDtls entry to the next. Each PTI row takes whatever name and PAN were read
         ' last. BusinessName and BusinessPAN must come before the income elements in each entry,
@@ -41,8 +41,8 @@ Partial Public Class frmITR6
 
         Dim i As Integer = 0
 
-        Dim MainNode As Xml.XmlNode
-        Dim ChildNode As Xml.XmlNode = XmlDoc.SelectSingleNode("//" & strVar & "ScheduleEI", nsmgr)
+        Dim MainNode As System.Xml.XmlNode
+        Dim ChildNode As System.Xml.XmlNode = XmlDoc.SelectSingleNode("//" & strVar & "ScheduleEI", nsmgr)
 
         Dim cnt As Integer
         If Not ChildNode Is Nothing AndAlso ChildNode.HasChildNodes = True Then
@@ -114,7 +114,7 @@ Partial Public Class frmITR6
 
         ' SchedulePTI is looked up whether or not ScheduleEI was found. When SchedulePTI is
         ' absent, the method returns before sprPTI_Change runs.
-        Dim PTINode As Xml.XmlNode = XmlDoc.SelectSingleNode("//" & strVar & "SchedulePTI", nsmgr)
+        Dim PTINode As System.Xml.XmlNode = XmlDoc.SelectSingleNode("//" & strVar & "SchedulePTI", nsmgr)
 
         If PTINode Is Nothing Then
             Exit Sub
@@ -140,7 +140,7 @@ Partial Public Class frmITR6
                                 End If
 
                                 For k As Integer = 0 To MainNode.ChildNodes.Count - 1
-                                    Dim Child As Xml.XmlNode = MainNode.ChildNodes(k)
+                                    Dim Child As System.Xml.XmlNode = MainNode.ChildNodes(k)
                                     If Not Child Is Nothing Then
                                         Select Case Child.Name.Replace(strVar, "")
                                             Case "BusinessName"
@@ -174,7 +174,7 @@ Partial Public Class frmITR6
                                             Case "CapitalGainsPTI"
                                                 If MainNode.HasChildNodes = True Then
                                                     For l As Integer = 0 To Child.ChildNodes.Count - 1
-                                                        Dim subChild As Xml.XmlNode = Child.ChildNodes(l)
+                                                        Dim subChild As System.Xml.XmlNode = Child.ChildNodes(l)
 
                                                         If Not Child Is Nothing Then
                                                             Select Case subChild.Name.Replace(strVar, "")
@@ -219,7 +219,7 @@ Partial Public Class frmITR6
                                             Case "IncClmdPTI"
                                                 If MainNode.HasChildNodes = True Then
                                                     For l As Integer = 0 To Child.ChildNodes.Count - 1
-                                                        Dim subChild As Xml.XmlNode = Child.ChildNodes(l)
+                                                        Dim subChild As System.Xml.XmlNode = Child.ChildNodes(l)
 
                                                         If Not Child Is Nothing Then
                                                             Select Case subChild.Name.Replace(strVar, "")
@@ -248,7 +248,7 @@ Partial Public Class frmITR6
                                                                     ' amounts, and its first and second children go to
                                                                     ' columns 4 and 5.
                                                                     If subChild.HasChildNodes Then
-                                                                        Dim subChild1 As Xml.XmlNode = subChild.ChildNodes(1)
+                                                                        Dim subChild1 As System.Xml.XmlNode = subChild.ChildNodes(1)
 
                                                                         ' The zero test reads the first amount inside the
                                                                         ' second child, not the section value.
@@ -270,7 +270,7 @@ Partial Public Class frmITR6
                                                                     End If
 
                                                                     If subChild.HasChildNodes Then
-                                                                        Dim subChild1 As Xml.XmlNode = subChild.ChildNodes(1)
+                                                                        Dim subChild1 As System.Xml.XmlNode = subChild.ChildNodes(1)
 
                                                                         If Val(subChild1.ChildNodes(0).InnerText) <> 0 Then
                                                                             sprPTI_Sheet1.Cells(j, 4).Text = subChild1.ChildNodes(0).InnerText
@@ -319,12 +319,12 @@ Partial Public Class frmITR6
     ''' Fills the TDS grid from the element named by RootNodeName. Each child element maps to the
     ''' grid row at the same position.
     ''' </summary>
-    Private Sub ImportScheduleTDS2(ByRef XmlDoc As System.Xml.XmlDocument, strVar As String, RootNodeName As String, ByRef nsmgr As Xml.XmlNamespaceManager)
+    Private Sub ImportScheduleTDS2(ByRef XmlDoc As System.Xml.XmlDocument, strVar As String, RootNodeName As String, ByRef nsmgr As System.Xml.XmlNamespaceManager)
         On Error Resume Next
         Dim i As Integer = 0
 
-        Dim MainNode As Xml.XmlNode
-        Dim ChildNode As Xml.XmlNode = XmlDoc.SelectSingleNode("//" & strVar & RootNodeName, nsmgr)
+        Dim MainNode As System.Xml.XmlNode
+        Dim ChildNode As System.Xml.XmlNode = XmlDoc.SelectSingleNode("//" & strVar & RootNodeName, nsmgr)
 
         If ChildNode Is Nothing Then
             Exit Sub
@@ -346,7 +346,7 @@ Partial Public Class frmITR6
                     Select Case MainNode.Name.Replace(strVar, "")
                         Case "TDSonOthThanSal"
                             If MainNode.HasChildNodes = True Then
-                                Dim ChildChildNode As Xml.XmlNode
+                                Dim ChildChildNode As System.Xml.XmlNode
                                 ' Inside one TDS entry, each field is matched by element name, so
                                 ' the order of the fields does not matter and unknown elements are
                                 ' ignored.

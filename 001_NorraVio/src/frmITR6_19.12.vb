@@ -11,7 +11,7 @@ Partial Public Class frmITR6_19
     Inherits System.Windows.Forms.Form
 
 #Region "Import Schedule UD"
-    Private Sub ImportScheduleUD(ByRef XmlDoc As Xml.XmlDocument, ByVal strVar As String, ByVal RootNodeName As String, ByRef nsmgr As XmlNamespaceManager)
+    Private Sub ImportScheduleUD(ByRef XmlDoc As System.Xml.XmlDocument, ByVal strVar As String, ByVal RootNodeName As String, ByRef nsmgr As XmlNamespaceManager)
         ' Any failing statement is skipped and the import carries on with the next one, so a bad
         ' node or cell index leaves that value unset instead of stopping the load.
         On Error Resume Next
@@ -169,7 +169,7 @@ NextNode1:
     ''' This fills the fixed-row carried-forward losses grid. Each child element maps to one row,
     ''' from the oldest year (row 0) to the summary total (row 12). Column 0 is never written.
     ''' </summary>
-    Private Sub ImportScheduleCFL(ByRef XmlDoc As Xml.XmlDocument, ByVal strVar As String, ByVal RootNodeName As String, ByRef nsmgr As XmlNamespaceManager)
+    Private Sub ImportScheduleCFL(ByRef XmlDoc As System.Xml.XmlDocument, ByVal strVar As String, ByVal RootNodeName As String, ByRef nsmgr As XmlNamespaceManager)
         Dim r As Integer
         ' As in the UD import, failing statements are skipped and the rest of the schedule still
         ' loads.

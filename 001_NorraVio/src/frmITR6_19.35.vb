@@ -240,7 +240,7 @@ Partial Public Class frmITR6_19
                 ' decimals.
                 textWriter.WriteElementString(STRVAR & "RateAsPerTreaty", Math.Round(Val(sprSTCG4_Sheet1.Cells(i, 5).Value), 2))
                 ' Only the first character of the flag cell is kept, so "Yes" becomes "Y".
-                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Left(sprSTCG4_Sheet1.Cells(i, 6).Text, 1))
+                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Strings.Left(sprSTCG4_Sheet1.Cells(i, 6).Text, 1))
                 textWriter.WriteElementString(STRVAR & "SecITAct", Trim(sprSTCG4_Sheet1.Cells(i, 7).Text))
                 textWriter.WriteElementString(STRVAR & "RateAsPerITAct", Math.Round(Val(sprSTCG4_Sheet1.Cells(i, 8).Value), 2))
                 textWriter.WriteElementString(STRVAR & "ApplicableRate", Math.Round(Val(sprSTCG4_Sheet1.Cells(i, 9).Value), 2))
@@ -518,7 +518,7 @@ Partial Public Class frmITR6_19
                 textWriter.WriteElementString(STRVAR & "CountryCode", sprDeduct9_Sheet1.Cells(i, 3).Text)
                 textWriter.WriteElementString(STRVAR & "DTAAarticle", sprDeduct9_Sheet1.Cells(i, 4).Text)
                 textWriter.WriteElementString(STRVAR & "RateAsPerTreaty", Math.Round(Val(sprDeduct9_Sheet1.Cells(i, 5).Value), 2))
-                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Left(sprDeduct9_Sheet1.Cells(i, 6).Text, 1))
+                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Strings.Left(sprDeduct9_Sheet1.Cells(i, 6).Text, 1))
                 textWriter.WriteElementString(STRVAR & "SecITAct", sprDeduct9_Sheet1.Cells(i, 7).Text)
                 textWriter.WriteElementString(STRVAR & "RateAsPerITAct", Math.Round(Val(sprDeduct9_Sheet1.Cells(i, 8).Value), 2))
                 textWriter.WriteElementString(STRVAR & "ApplicableRate", Math.Round(Val(sprDeduct9_Sheet1.Cells(i, 9).Value), 2))

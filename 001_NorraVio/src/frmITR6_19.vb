@@ -194,7 +194,7 @@ Partial Public Class frmITR6_19
         ' Import mode takes the first XML file in ImportXML and throws if there is none. End then
         ' stops the whole application, so nothing below runs.
         If blnImportITR = True Then
-            Dim dir1 As New DirectoryInfo(Application.StartupPath & "\ImportXML")
+            Dim dir1 As New DirectoryInfo(System.Windows.Forms.Application.StartupPath & "\ImportXML")
             Dim files1() As IO.FileInfo = dir1.GetFiles("*.xml")
             Dim filechk1 As IO.FileInfo = files1.First()
 
@@ -203,7 +203,7 @@ Partial Public Class frmITR6_19
             btnSaveToComputation_Click(Nothing, Nothing)
             End
         End If
-        FillITRDetails()
+        FillITRDetails("")
         AddBusinessCode()
         ' A file found by the database store replaces the default path only when it is available.
         If blnSaveinDB Then

@@ -218,11 +218,4 @@ Public Class frmMain
             End Select
         End If
     End Sub
-    ''' <summary>
-    ''' Reads the SharedFolder option from the database, so it needs the connection made at load.
-    ''' </summary>
-    Private Sub GetSharedFolderPath()
-        strsql = "Select KeyValue from ITOptions WHERE KeyName='SharedFolder'"
-        DBPath = Connect.Getsqlvalue(strsql, Nothing)
-    End Sub
 End Class

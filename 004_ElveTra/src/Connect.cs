@@ -13,7 +13,7 @@ using MySql.Data.MySqlClient;
 
 namespace ElveTra
 {
-	public class Connect
+	public partial class Connect
 	{
         static SqlConnection cn;
 

@@ -6,7 +6,6 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR2_24 : System.Windows.Forms.Form
 	{
 		/// <summary>

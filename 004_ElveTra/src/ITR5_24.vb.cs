@@ -3,7 +3,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR5_24MainJson.ITRJson;
+using static BriteRex.API21.ITR5_24MainJson.ITRJson;
 
 namespace ElveTra
 {

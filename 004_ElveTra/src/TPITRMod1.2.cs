@@ -1,7 +1,5 @@
 using System;
 using System.Windows.Forms;
-using static ElveTra.TPITR_Mod;
-using MySqlX.XDevAPI.Relational;
 using System.Runtime.Remoting.Messaging;
 using System.Data.SqlClient;
 using System.Net.NetworkInformation;

@@ -11,7 +11,7 @@ using Syncfusion.DocIO.DLS;
 
 namespace ElveTra
 {
-    sealed partial class TPITRMod1
+    static partial class TPITRMod1
     {
     /// <summary>
     /// Matching is exact and ordinal, so a change in spacing, case or punctuation in the

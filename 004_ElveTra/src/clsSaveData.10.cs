@@ -14,7 +14,7 @@ namespace ElveTra
 	/// return form ITRName names, against the SQL Server connection or the MySQL one depending on
 	/// TPITRMod1.blnIsMySql.
 	/// </summary>
-	public class clsSaveData
+	public partial class clsSaveData
 	{
 		/// <summary>
 		/// ITRName selects the form: "1" and "4" save one property from text boxes, "2" and "3"

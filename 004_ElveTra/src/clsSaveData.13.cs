@@ -30,8 +30,8 @@ namespace ElveTra
                 // The delete runs before the total is checked. When the form's other-income total
                 // is zero, the stored rows for this assessee and year are removed and nothing new
                 // is written.
-                DORLETIAMod1.strsql = "Delete from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + DORLETIAMod1.strAY.ToString() + "' and MinorNo='0'";
-                Connect.RunSql(DORLETIAMod1.strsql);
+                TPITRMod1.strsql = "Delete from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + TPITRMod1.strAY.ToString() + "' and MinorNo='0'";
+                Connect.RunSql(TPITRMod1.strsql);
                 // Conversion.Val reads only the leading numeric part, so "12abc" gives 12 and
                 // blank or non-numeric text gives 0. A zero total skips every grid below, even if
                 // the grids still hold rows.
@@ -39,8 +39,8 @@ namespace ElveTra
                 {
                     // The delete has just cleared these keys, so this select returns an empty
                     // table that carries only the schema. New rows are added to that table.
-                    DORLETIAMod1.strsql = "Select * from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + DORLETIAMod1.strAY.ToString() + "' and MinorNo='0'";
-                    DataTable dt = Connect.GetTable(DORLETIAMod1.strsql);
+                    TPITRMod1.strsql = "Select * from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + TPITRMod1.strAY.ToString() + "' and MinorNo='0'";
+                    DataTable dt = Connect.GetTable(TPITRMod1.strsql);
                     DataRow dRow = default(DataRow);
                     double dbl57iia = 0;
                     // NonEmptyRowCount - 1 is -1 for an empty sheet, so the loop body never runs.
@@ -50,7 +50,7 @@ namespace ElveTra
                     {
                         dRow = dt.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = 0;
                         // Reset on every row so that only a FAP row subtracts the deduction.
                         // Without the reset, rows after a pension row would also lose it.
@@ -98,7 +98,7 @@ namespace ElveTra
                     {
                         dRow = dt.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = 0;
                         if (Convert.ToString(ElveTra.My.MyProject.Forms.frmITR1_25.sprExemptIncome_Sheet1.Cells[i, 0].Value) == "AGRI")
                         {
@@ -120,19 +120,19 @@ namespace ElveTra
                     // strsql must still hold the select above when this runs, because the table is
                     // written back through that query. Assigning strsql between the select and
                     // this call would send a different statement here.
-                    Connect.UpdateDataSet(DORLETIAMod1.strsql, dt);
+                    Connect.UpdateDataSet(TPITRMod1.strsql, dt);
                 }
             }
             else if (StrNameCheck == "4")
             {
                 // Same delete-then-check order as ITR1. A zero total leaves this assessee with no
                 // other-income rows for the year.
-                DORLETIAMod1.strsql = "Delete from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + DORLETIAMod1.strAY.ToString() + "' and MinorNo='0'";
-                Connect.RunSql(DORLETIAMod1.strsql);
+                TPITRMod1.strsql = "Delete from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + TPITRMod1.strAY.ToString() + "' and MinorNo='0'";
+                Connect.RunSql(TPITRMod1.strsql);
                 if (Conversion.Val(ElveTra.My.MyProject.Forms.frmITR4_25.txtOtherIncom.Text) != 0)
                 {
-                    DORLETIAMod1.strsql = "Select * from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + DORLETIAMod1.strAY.ToString() + "' and MinorNo='0'";
-                    DataTable dt = Connect.GetTable(DORLETIAMod1.strsql);
+                    TPITRMod1.strsql = "Select * from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + TPITRMod1.strAY.ToString() + "' and MinorNo='0'";
+                    DataTable dt = Connect.GetTable(TPITRMod1.strsql);
                     DataRow dRow = default(DataRow);
                     double dbl57iia = 0;
                     // Mirrors the ITR1 loop over the ITR4 form's grid. The empty-sheet and
@@ -141,7 +141,7 @@ namespace ElveTra
                     {
                         dRow = dt.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = 0;
                         // Reset on every row so that only the FAP row carries the deduction.
                         dbl57iia = 0;
@@ -180,7 +180,7 @@ namespace ElveTra
                     {
                         dRow = dt.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = 0;
                         if (Convert.ToString(ElveTra.My.MyProject.Forms.frmITR4_25.sprExemptIncome_Sheet1.Cells[j, 0].Value) == "AGRI")
                         {
@@ -197,28 +197,28 @@ namespace ElveTra
                     }
 
                     // Relies on strsql still holding the select for this assessee and year.
-                    Connect.UpdateDataSet(DORLETIAMod1.strsql, dt);
+                    Connect.UpdateDataSet(TPITRMod1.strsql, dt);
                 }
             }
             else if (StrNameCheck == "2")
             {
                 // For ITR2 the income is taken field by field rather than from a single grid. Each
                 // field adds a row only when its value is nonzero.
-                DORLETIAMod1.strsql = "Delete from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + DORLETIAMod1.strAY.ToString() + "' and MinorNo='0'";
-                Connect.RunSql(DORLETIAMod1.strsql);
+                TPITRMod1.strsql = "Delete from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + TPITRMod1.strAY.ToString() + "' and MinorNo='0'";
+                Connect.RunSql(TPITRMod1.strsql);
                 // This check guards more than the income rows. When the total is zero, the expense
                 // table below is neither cleared nor rewritten, so earlier expense rows for the
                 // year stay in place.
                 if (Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtIncomeFrmOthSrc.Text) != 0)
                 {
-                    DORLETIAMod1.strsql = "Select * from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + DORLETIAMod1.strAY.ToString() + "' and MinorNo='0'";
-                    DataTable dtOSIncome = Connect.GetTable(DORLETIAMod1.strsql);
+                    TPITRMod1.strsql = "Select * from OthIncome where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + TPITRMod1.strAY.ToString() + "' and MinorNo='0'";
+                    DataTable dtOSIncome = Connect.GetTable(TPITRMod1.strsql);
                     DataRow dRow = default(DataRow);
                     if (Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtDividendOthThan22e.Text) != 0)
                     {
                         dRow = dtOSIncome.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         // ITR2 stores MinorNo as the string "0", while ITR1 and ITR4 store the
                         // number 0. Both match the MinorNo='0' filter.
                         dRow["MinorNo"] = "0";
@@ -234,7 +234,7 @@ namespace ElveTra
                     {
                         dRow = dtOSIncome.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = "0";
                         dRow["strOthIncomeSource"] = "Bank Saving A/c Interest";
                         dRow["OthIncome"] = Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtOSbnksaving.Text);
@@ -246,7 +246,7 @@ namespace ElveTra
                     {
                         dRow = dtOSIncome.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = "0";
                         dRow["strOthIncomeSource"] = "Bank FDR Interest";
                         dRow["OthIncome"] = Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtOSTermDeposit.Text);
@@ -258,7 +258,7 @@ namespace ElveTra
                     {
                         dRow = dtOSIncome.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = "0";
                         dRow["strOthIncomeSource"] = "Interest on IT Refund";
                         dRow["OthIncome"] = Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtOSTaxRefund.Text);
@@ -270,7 +270,7 @@ namespace ElveTra
                     {
                         dRow = dtOSIncome.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = "0";
                         dRow["strOthIncomeSource"] = "Interest on IT Refund";
                         dRow["OthIncome"] = Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtOSotherinterest.Text);
@@ -282,7 +282,7 @@ namespace ElveTra
                     {
                         dRow = dtOSIncome.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = "0";
                         dRow["strOthIncomeSource"] = "Rent from Building with Plant, Machinery or Furniture";
                         dRow["OthIncome"] = Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtRentalIncome.Text);
@@ -298,7 +298,7 @@ namespace ElveTra
                         {
                             dRow = dtOSIncome.NewRow();
                             dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                            dRow["AY"] = DORLETIAMod1.strAY;
+                            dRow["AY"] = TPITRMod1.strAY;
                             dRow["MinorNo"] = "0";
                             string strSource = ElveTra.My.MyProject.Forms.frmITR2_25.sprOSOther_Sheet1.Cells[i, 0].Text;
                             // Matching is exact on the full display text, including spaces and
@@ -329,7 +329,7 @@ namespace ElveTra
                     {
                         dRow = dtOSIncome.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = "0";
                         dRow["strOthIncomeSource"] = "Other Interest";
                         dRow["OthIncome"] = Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtInterestExmptIncome.Text);
@@ -342,7 +342,7 @@ namespace ElveTra
                     {
                         dRow = dtOSIncome.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = "0";
                         dRow["strOthIncomeSource"] = "Dividend";
                         dRow["OthIncome"] = Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtDividendsIncome.Text);
@@ -357,7 +357,7 @@ namespace ElveTra
                     {
                         dRow = dtOSIncome.NewRow();
                         dRow["AssesseeNo"] = lnAssNoNew.ToString();
-                        dRow["AY"] = DORLETIAMod1.strAY;
+                        dRow["AY"] = TPITRMod1.strAY;
                         dRow["MinorNo"] = "0";
                         dRow["strOthIncomeSource"] = "Other Income";
                         dRow["OthIncome"] = Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.sprOtherExemptDetails_Sheet1.Cells[i, 0].Value);
@@ -368,27 +368,27 @@ namespace ElveTra
 
                     // Must run while strsql still holds the select, because the next statement
                     // overwrites strsql.
-                    Connect.UpdateDataSet(DORLETIAMod1.strsql, dtOSIncome);
+                    Connect.UpdateDataSet(TPITRMod1.strsql, dtOSIncome);
                     // Expenses are keyed by assessee and year only, without MinorNo. This delete
                     // clears every expense row for the year.
-                    DORLETIAMod1.strsql = "Delete from OthIncomeCommonExpenses where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + DORLETIAMod1.strAY.ToString() + "'";
-                    Connect.RunSql(DORLETIAMod1.strsql);
-                    DORLETIAMod1.strsql = "select * from OthIncomeCommonExpenses where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + DORLETIAMod1.strAY.ToString() + "'";
+                    TPITRMod1.strsql = "Delete from OthIncomeCommonExpenses where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + TPITRMod1.strAY.ToString() + "'";
+                    Connect.RunSql(TPITRMod1.strsql);
+                    TPITRMod1.strsql = "select * from OthIncomeCommonExpenses where AssesseeNo='" + lnAssNoNew.ToString() + "'  and AY='" + TPITRMod1.strAY.ToString() + "'";
                     if (Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtExpensesSec57.Text) != 0)
                     {
                         // Written with direct inserts rather than through a DataTable. The
                         // assessee number goes in unquoted as a number, and the amount is the Val
                         // result formatted with ToString.
-                        DORLETIAMod1.strsql = "Insert into OthIncomeCommonExpenses(AssesseeNo,AY,ExpenseDescription,Amount) values(" + lnAssNoNew.ToString() + ",'" + DORLETIAMod1.strAY.ToString() + "','Others'," + Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtExpensesSec57.Text).ToString() + ")";
-                        Connect.RunSql(DORLETIAMod1.strsql);
+                        TPITRMod1.strsql = "Insert into OthIncomeCommonExpenses(AssesseeNo,AY,ExpenseDescription,Amount) values(" + lnAssNoNew.ToString() + ",'" + TPITRMod1.strAY.ToString() + "','Others'," + Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtExpensesSec57.Text).ToString() + ")";
+                        Connect.RunSql(TPITRMod1.strsql);
                     }
 
                     // Depreciation gets its own row only when nonzero, so a year can end up with
                     // none, one, or both expense rows.
                     if (Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtDepreciationSec57.Text) != 0)
                     {
-                        DORLETIAMod1.strsql = "Insert into OthIncomeCommonExpenses(AssesseeNo,AY,ExpenseDescription,Amount) values(" + lnAssNoNew.ToString() + ",'" + DORLETIAMod1.strAY.ToString() + "','Depreciation'," + Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtDepreciationSec57.Text).ToString() + ")";
-                        Connect.RunSql(DORLETIAMod1.strsql);
+                        TPITRMod1.strsql = "Insert into OthIncomeCommonExpenses(AssesseeNo,AY,ExpenseDescription,Amount) values(" + lnAssNoNew.ToString() + ",'" + TPITRMod1.strAY.ToString() + "','Depreciation'," + Conversion.Val(ElveTra.My.MyProject.Forms.frmITR2_25.txtDepreciationSec57.Text).ToString() + ")";
+                        Connect.RunSql(TPITRMod1.strsql);
                     }
                 }
             }

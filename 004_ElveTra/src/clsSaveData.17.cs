@@ -12,12 +12,6 @@ namespace ElveTra
     public partial class clsSaveData
     {
 
-        /// <summary>
-        /// Both methods shown take the assessee number as a parameter of the same name, which hides
-        /// this field inside them, so they never read this field.
-        /// </summary>
-        public long lnAssNo;
-
 
 
         // ******** Add IncomeHead for A.Y. 2026-27************//

@@ -6,7 +6,7 @@ using MySql.Data.MySqlClient;
 
 namespace ElveTra
 {
-    public class clsSaveData
+    public partial class clsSaveData
     {
         /// <summary>
         /// Rewrites the business and profession data for one assessee and the current

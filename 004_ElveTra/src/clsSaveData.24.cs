@@ -8,7 +8,6 @@ using OpenQA.Selenium;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Data.OleDb;
-using TPAPI21;
 using MySql.Data.MySqlClient;
 
 namespace ElveTra

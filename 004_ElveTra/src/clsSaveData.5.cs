@@ -12,32 +12,12 @@ using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
-using ElveTra.Pay30NewArch;
 
 
 namespace ElveTra
 {
 	public partial class clsSaveData
 	{
-		/// <summary>
-		/// Makes a value fit inside a single-quoted SQL literal. Each quote is doubled, so O'Neil
-		/// becomes O''Neil. On MySQL, backslashes are doubled as well, because MySQL treats a
-		/// backslash as an escape character inside string literals by default. A null value becomes
-		/// an empty literal rather than throwing.
-		/// </summary>
-		private static string EscapeSqlText(string value)
-		{
-			if (value == null)
-			{
-				return "";
-			}
-			string escaped = value.Replace("'", "''");
-			if (TPITRMod1.blnIsMySql)
-			{
-				escaped = escaped.Replace("\\", "\\\\");
-			}
-			return escaped;
-		}
 
 		/// <summary>
 		/// Replaces the stored salary data for one assessee and the current assessment year

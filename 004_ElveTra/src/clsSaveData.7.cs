@@ -8,7 +8,7 @@ using MySql.Data.MySqlClient;
 
 namespace ElveTra
 {
-	public class clsSaveData
+	public partial class clsSaveData
 	{
 		/// <summary>
 		/// Saves the general details and bank rows of the return form picked by ITRName ("1" to

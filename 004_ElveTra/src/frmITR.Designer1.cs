@@ -9,7 +9,6 @@ namespace ElveTra
     [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR1_26 : System.Windows.Forms.Form
     {
-        private System.Windows.Forms.Panel _Panel1;
 
         internal virtual System.Windows.Forms.Panel Panel1
         {
@@ -35,8 +34,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Panel _Panel2;
-
         internal virtual System.Windows.Forms.Panel Panel2
         {
             get
@@ -50,8 +47,6 @@ namespace ElveTra
                 _Panel2 = value;
             }
         }
-
-        private System.Windows.Forms.TabControl _ITRTab;
 
         internal virtual System.Windows.Forms.TabControl ITRTab
         {
@@ -77,8 +72,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TabPage _TabPage1;
-
         internal virtual System.Windows.Forms.TabPage TabPage1
         {
             get
@@ -92,8 +85,6 @@ namespace ElveTra
                 _TabPage1 = value;
             }
         }
-
-        private System.Windows.Forms.TabPage _TabPage2;
 
         internal virtual System.Windows.Forms.TabPage TabPage2
         {
@@ -109,8 +100,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TabPage _TabPage3;
-
         internal virtual System.Windows.Forms.TabPage TabPage3
         {
             get
@@ -124,8 +113,6 @@ namespace ElveTra
                 _TabPage3 = value;
             }
         }
-
-        private System.Windows.Forms.TabPage _TabPage4;
 
         internal virtual System.Windows.Forms.TabPage TabPage4
         {
@@ -141,8 +128,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TabPage _TabPage5;
-
         internal virtual System.Windows.Forms.TabPage TabPage5
         {
             get
@@ -156,8 +141,6 @@ namespace ElveTra
                 _TabPage5 = value;
             }
         }
-
-        private System.Windows.Forms.TabPage _TabPage6;
 
         internal virtual System.Windows.Forms.TabPage TabPage6
         {
@@ -173,8 +156,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.MaskedTextBox _mskDOB;
-
         internal virtual System.Windows.Forms.MaskedTextBox mskDOB
         {
             get
@@ -189,8 +170,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label8;
-
         internal virtual System.Windows.Forms.Label Label8
         {
             get
@@ -204,8 +183,6 @@ namespace ElveTra
                 _Label8 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtLastName;
 
         internal virtual System.Windows.Forms.TextBox txtLastName
         {
@@ -231,8 +208,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtMiddleName;
-
         internal virtual System.Windows.Forms.TextBox txtMiddleName
         {
             get
@@ -256,8 +231,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private System.Windows.Forms.TextBox _txtFirstName;
 
         internal virtual System.Windows.Forms.TextBox txtFirstName
         {
@@ -283,8 +256,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label6;
-
         internal virtual System.Windows.Forms.Label Label6
         {
             get
@@ -298,8 +269,6 @@ namespace ElveTra
                 _Label6 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label5;
 
         internal virtual System.Windows.Forms.Label Label5
         {
@@ -315,8 +284,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label13;
-
         internal virtual System.Windows.Forms.Label Label13
         {
             get
@@ -330,8 +297,6 @@ namespace ElveTra
                 _Label13 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label12;
 
         internal virtual System.Windows.Forms.Label Label12
         {
@@ -347,8 +312,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label11;
-
         internal virtual System.Windows.Forms.Label Label11
         {
             get
@@ -362,8 +325,6 @@ namespace ElveTra
                 _Label11 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label10;
 
         internal virtual System.Windows.Forms.Label Label10
         {
@@ -379,8 +340,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label9;
-
         internal virtual System.Windows.Forms.Label Label9
         {
             get
@@ -394,8 +353,6 @@ namespace ElveTra
                 _Label9 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label17;
 
         internal virtual System.Windows.Forms.Label Label17
         {
@@ -411,8 +368,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label14;
-
         internal virtual System.Windows.Forms.Label Label14
         {
             get
@@ -426,8 +381,6 @@ namespace ElveTra
                 _Label14 = value;
             }
         }
-
-        private System.Windows.Forms.ComboBox _cboState;
 
         internal virtual System.Windows.Forms.ComboBox cboState
         {
@@ -443,8 +396,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtAddress4;
-
         internal virtual System.Windows.Forms.TextBox txtAddress4
         {
             get
@@ -458,8 +409,6 @@ namespace ElveTra
                 _txtAddress4 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtEmail;
 
         internal virtual System.Windows.Forms.TextBox txtEmail
         {
@@ -475,8 +424,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtPIN;
-
         internal virtual System.Windows.Forms.TextBox txtPIN
         {
             get
@@ -491,8 +438,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtCity;
-
         internal virtual System.Windows.Forms.TextBox txtCity
         {
             get
@@ -506,8 +451,6 @@ namespace ElveTra
                 _txtCity = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtAddress3;
 
         internal virtual System.Windows.Forms.TextBox txtAddress3
         {
@@ -533,8 +476,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtAddress1;
-
         internal virtual System.Windows.Forms.TextBox txtAddress1
         {
             get
@@ -548,8 +489,6 @@ namespace ElveTra
                 _txtAddress1 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtMobileNo1;
 
         internal virtual System.Windows.Forms.TextBox txtMobileNo1
         {
@@ -575,8 +514,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label24;
-
         internal virtual System.Windows.Forms.Label Label24
         {
             get
@@ -590,8 +527,6 @@ namespace ElveTra
                 _Label24 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label23;
 
         internal virtual System.Windows.Forms.Label Label23
         {
@@ -607,8 +542,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.MaskedTextBox _txtRetDate;
-
         internal virtual System.Windows.Forms.MaskedTextBox txtRetDate
         {
             get
@@ -622,8 +555,6 @@ namespace ElveTra
                 _txtRetDate = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtAcknowNo;
 
         internal virtual System.Windows.Forms.TextBox txtAcknowNo
         {
@@ -639,8 +570,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.CheckBox _chkERI;
-
         internal virtual System.Windows.Forms.CheckBox chkERI
         {
             get
@@ -654,8 +583,6 @@ namespace ElveTra
                 _chkERI = value;
             }
         }
-
-        private System.Windows.Forms.ComboBox _cboReturnCode;
 
         internal virtual System.Windows.Forms.ComboBox cboReturnCode
         {
@@ -671,8 +598,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label28;
-
         internal virtual System.Windows.Forms.Label Label28
         {
             get
@@ -686,8 +611,6 @@ namespace ElveTra
                 _Label28 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtIntermediaryCity;
 
         internal virtual System.Windows.Forms.TextBox txtIntermediaryCity
         {
@@ -703,8 +626,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtIntemediaryName;
-
         internal virtual System.Windows.Forms.TextBox txtIntemediaryName
         {
             get
@@ -718,8 +639,6 @@ namespace ElveTra
                 _txtIntemediaryName = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label35;
 
         internal virtual System.Windows.Forms.Label Label35
         {
@@ -735,8 +654,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label34;
-
         internal virtual System.Windows.Forms.Label Label34
         {
             get
@@ -750,8 +667,6 @@ namespace ElveTra
                 _Label34 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label33;
 
         internal virtual System.Windows.Forms.Label Label33
         {
@@ -767,8 +682,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label29;
-
         internal virtual System.Windows.Forms.Label Label29
         {
             get
@@ -782,8 +695,6 @@ namespace ElveTra
                 _Label29 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalDeduction;
 
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction
         {
@@ -809,8 +720,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtSalIncome;
-
         internal virtual System.Windows.Forms.TextBox txtSalIncome
         {
             get
@@ -834,8 +743,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprDeduction;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprDeduction
         {
@@ -870,8 +777,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprDeduction_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprDeduction_Sheet1
         {
             get
@@ -885,8 +790,6 @@ namespace ElveTra
                 _sprDeduction_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalIncome;
 
         internal virtual System.Windows.Forms.TextBox txtTotalIncome
         {
@@ -902,8 +805,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label39;
-
         internal virtual System.Windows.Forms.Label Label39
         {
             get
@@ -917,8 +818,6 @@ namespace ElveTra
                 _Label39 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label38;
 
         internal virtual System.Windows.Forms.Label Label38
         {
@@ -934,8 +833,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label37;
-
         internal virtual System.Windows.Forms.Label Label37
         {
             get
@@ -949,8 +846,6 @@ namespace ElveTra
                 _Label37 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label36;
 
         internal virtual System.Windows.Forms.Label Label36
         {
@@ -966,8 +861,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label46;
-
         internal virtual System.Windows.Forms.Label Label46
         {
             get
@@ -981,8 +874,6 @@ namespace ElveTra
                 _Label46 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label44;
 
         internal virtual System.Windows.Forms.Label Label44
         {
@@ -998,8 +889,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label43;
-
         internal virtual System.Windows.Forms.Label Label43
         {
             get
@@ -1014,8 +903,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label42;
-
         internal virtual System.Windows.Forms.Label Label42
         {
             get
@@ -1029,8 +916,6 @@ namespace ElveTra
                 _Label42 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtInterest234C;
 
         internal virtual System.Windows.Forms.TextBox txtInterest234C
         {
@@ -1056,8 +941,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtInterest234B;
-
         internal virtual System.Windows.Forms.TextBox txtInterest234B
         {
             get
@@ -1081,8 +964,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private System.Windows.Forms.TextBox _txtInterest234A;
 
         internal virtual System.Windows.Forms.TextBox txtInterest234A
         {
@@ -1108,8 +989,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtTotTxplsIntrst;
-
         internal virtual System.Windows.Forms.TextBox txtTotTxplsIntrst
         {
             get
@@ -1133,8 +1012,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotIntrstPayable;
 
         internal virtual System.Windows.Forms.TextBox txtTotIntrstPayable
         {

@@ -425,7 +425,7 @@ namespace ElveTra
                 }
                 // The exempt-income change handler is run once to recompute anything derived from
                 // the grid just filled.
-                this.sprExemptIncome_Change((object)null, (EventArgs)null);
+                this.sprExemptIncome_Change((object)null, null);
                 this.txtTaxPayableIncome.Text = Conversions.ToString(clsJson.ITR.ITR1.ITR1_TaxComputation.TotalTaxPayable);
                 this.txt87A.Text = Conversions.ToString(clsJson.ITR.ITR1.ITR1_TaxComputation.Rebate87A);
                 this.txtTaxPayableAfterRebate.Text = Conversions.ToString(clsJson.ITR.ITR1.ITR1_TaxComputation.TaxPayableOnRebate);
@@ -699,7 +699,7 @@ namespace ElveTra
                     }
                 }
                 // The 80GGC change handler is run to refresh totals from the rows just loaded.
-                this.spr80GGC_Change((object)null, (EventArgs)null);
+                this.spr80GGC_Change((object)null, null);
                 i = 0;
                 if (!Information.IsNothing(clsJson.ITR.ITR1.TDSonSalaries))
                 {
@@ -946,7 +946,7 @@ namespace ElveTra
                     }
                     // The payment change handlers are run after each grid load so their totals
                     // match the rows.
-                    this.sprITRUTxPayment_Change((object)null, (EventArgs)null);
+                    this.sprITRUTxPayment_Change((object)null, null);
                     i = 0;
                     if (!Information.IsNothing(clsJson.ITR.ITR1.PartB_ATI.ScheduleIT2) && !Information.IsNothing(clsJson.ITR.ITR1.PartB_ATI.ScheduleIT2.TaxPayment2) && !Information.IsNothing(clsJson.ITR.ITR1.PartB_ATI.ScheduleIT2.TaxPayment2.ITTaxPayments))
                     {
@@ -962,7 +962,7 @@ namespace ElveTra
                             ++i;
                         }
                     }
-                    this.sprITRUTxPayment2_Change((object)null, (EventArgs)null);
+                    this.sprITRUTxPayment2_Change((object)null, null);
                     this.txtITRURelifamt.Text = Conversions.ToString(Conversion.Val(clsJson.ITR.ITR1.PartB_ATI.ReleifUS89));
                 }
                 // The updated-return identity fields fall back to the personal-details fields only

@@ -14,101 +14,6 @@ namespace ElveTra
     [DesignerGenerated]
     public partial class frmITR1U_24 : System.Windows.Forms.Form
     {
-        /// <summary>
-        /// Shared row cursor. FillITRU uses it to place each reason flag it finds into the next
-        /// free row of the reasons grid.
-        /// </summary>
-        private int i;
-
-        internal virtual SheetView sprDeduction_Sheet1 { get; set; }
-
-        internal virtual TextBox txtTotalIncome { get; set; }
-
-        internal virtual TextBox txtInterest234B { get; set; }
-
-        internal virtual Label lblFillFrom { get; set; }
-
-        internal virtual SheetView sprValidation_Sheet1 { get; set; }
-
-        internal virtual MaskedTextBox mskITRUpan { get; set; }
-
-        internal virtual ComboBox cboITRUITRType { get; set; }
-
-        internal virtual SheetView sprITRUReturn_Sheet1 { get; set; }
-
-        internal virtual ComboBox cboITRUTaxReturn { get; set; }
-
-        internal virtual SheetView sprITRUReasons_Sheet1 { get; set; }
-
-        internal virtual ComboBox cboITRUTaxcredit { get; set; }
-
-        internal virtual ComboBox cboITRUAssyr { get; set; }
-
-        internal virtual ComboBox cboITRUField139 { get; set; }
-
-        internal virtual TextBox txtITRUAssesseeName { get; set; }
-
-        internal virtual ComboBox cboITRUpdatingInc { get; set; }
-
-        internal virtual ComboBox cboITRUfill139 { get; set; }
-
-        internal virtual TextBox txtITRUAdhaarId { get; set; }
-
-        internal virtual TextBox txtITRUAdhaarNo { get; set; }
-
-        internal virtual MaskedTextBox mskITRUDate { get; set; }
-
-        internal virtual TextBox txtITRUAck { get; set; }
-
-        internal virtual SheetView sprITRUTxPayment2_Sheet1 { get; set; }
-
-        internal virtual TextBox txtITRURelifamt { get; set; }
-
-        internal virtual SheetView sprITRUTxPayment_Sheet1 { get; set; }
-
-        internal virtual TextBox txtITRUTax140B { get; set; }
-
-        internal virtual TextBox txtITRURegularSA { get; set; }
-
-        internal virtual TextBox txtITRU234F { get; set; }
-
-        internal virtual TextBox txtITRURefundIssue { get; set; }
-
-        internal virtual TextBox txtITRURefundClaimed { get; set; }
-
-        internal virtual TextBox txtITRUAmtPayableonLastValidRet { get; set; }
-
-        internal virtual TextBox txtITRUAmtPayable { get; set; }
-
-        internal virtual TextBox txtITRUNetAmtPayable { get; set; }
-
-        internal virtual TextBox txtITRUAddiTaxLia { get; set; }
-
-        internal virtual TextBox txtITRUAggTaxLiaRefundNotIssue { get; set; }
-
-        internal virtual TextBox txtITRUAggTaxLiaRefundIssue { get; set; }
-
-        internal virtual TextBox txtITRUtotInconLastValidRet { get; set; }
-
-        internal virtual TextBox txtITRUTotHead { get; set; }
-
-        internal virtual TextBox txtITRUCG { get; set; }
-
-        internal virtual TextBox txtITRUHP { get; set; }
-
-        internal virtual TextBox txtITRUOS { get; set; }
-
-        internal virtual TextBox txtITRUTotIncPartBTI { get; set; }
-
-        internal virtual TextBox txtITRUBP { get; set; }
-
-        internal virtual TextBox txtITRUAmtRefundable { get; set; }
-
-        internal virtual TextBox txtITRUSal { get; set; }
-
-        internal virtual MaskedTextBox mskDate148 { get; set; }
-
-        internal virtual TextBox txtDINNo { get; set; }
 
         /// <summary>
         /// Writes one validation message into column 0 of the given row. The grid is only extended
@@ -129,7 +34,7 @@ namespace ElveTra
         /// <summary>
         /// Runs when a deduction section is picked in column 0. It puts a hint note on the amount
         /// cell in column 1 and, for some sections, resets that row's combo cell type through
-        /// DORLETIAMod1.
+        /// TPITRMod1.
         /// </summary>
         private void sprDeduction_ComboCloseUp(object sender, EditorNotifyEventArgs e)
         {
@@ -156,7 +61,7 @@ namespace ElveTra
                     // The sheet property cannot be passed by ref, so it goes through a local and
                     // is assigned back afterwards. The row is narrowed to short with checked, so a
                     // row above 32767 throws.
-                    DORLETIAMod1.Set80ComboCellTypeText(strSec1, checked((short)e.Row), ref powerTemp);
+                    TPITRMod1.Set80ComboCellTypeText(strSec1, checked((short)e.Row), ref powerTemp);
                     sprDeduction_Sheet1 = powerTemp;
                     break;
                 }
@@ -165,7 +70,7 @@ namespace ElveTra
                     sprDeduction_Sheet1.Cells[e.Row, 1].Note = "Maximum eligible amount is 40000. for Severe Desability, it is 100000";
                     string strSec11 = "80DDB";
                     var powerTemp1 = sprDeduction_Sheet1;
-                    DORLETIAMod1.Set80ComboCellTypeText(strSec11, checked((short)e.Row), ref powerTemp1);
+                    TPITRMod1.Set80ComboCellTypeText(strSec11, checked((short)e.Row), ref powerTemp1);
                     sprDeduction_Sheet1 = powerTemp1;
                     break;
                 }
@@ -186,7 +91,7 @@ namespace ElveTra
                     sprDeduction_Sheet1.Cells[e.Row, 1].Note = "Maximum eligible amount is 75000. for Severe Desability, it is 125000";
                     string strSec12 = "80U";
                     var powerTemp2 = sprDeduction_Sheet1;
-                    DORLETIAMod1.Set80ComboCellTypeText(strSec12, checked((short)e.Row), ref powerTemp2);
+                    TPITRMod1.Set80ComboCellTypeText(strSec12, checked((short)e.Row), ref powerTemp2);
                     sprDeduction_Sheet1 = powerTemp2;
                     break;
                 }
@@ -210,8 +115,8 @@ namespace ElveTra
         {
             // AssesseeNo is an int and goes in as is. Quotes in the year are doubled so an
             // apostrophe stays inside the literal.
-            DORLETIAMod1.strsql = "Select * from ITRU where AssesseeNo=" + DORLETIAMod1.intAssesseeNo.ToString() + " and AY='" + DORLETIAMod1.strAY?.Replace("'", "''") + "'";
-            var _dataTable = Connect.GetTable(DORLETIAMod1.strsql);
+            TPITRMod1.strsql = "Select * from ITRU where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY?.Replace("'", "''") + "'";
+            var _dataTable = Connect.GetTable(TPITRMod1.strsql);
             // Each challan grid gets its own next-row counter, because one result set is split
             // across the two grids by payment type.
             short val148P = 0, val148S = 0;
@@ -340,9 +245,9 @@ namespace ElveTra
                     txtInterest234B.Text = (Conversion.Val(txtInterest234B.Text) + Conversion.Val(_dataTable.Rows[0]["IntUS234B"].ToString())).ToString();
                 // Deposit years, with their revised and updated return values, go into the return
                 // grid one row per saved row.
-                DORLETIAMod1.strsql = "Select * from ITRUDep where AssesseeNo=" + DORLETIAMod1.intAssesseeNo.ToString() + " and AY='" + DORLETIAMod1.strAY?.Replace("'", "''") + "'";
+                TPITRMod1.strsql = "Select * from ITRUDep where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY?.Replace("'", "''") + "'";
                 _dataTable = new DataTable();
-                _dataTable = Connect.GetTable(DORLETIAMod1.strsql);
+                _dataTable = Connect.GetTable(TPITRMod1.strsql);
                 var loopTo = _dataTable.Rows.Count - 1;
                 for (int k = 0; k <= loopTo; k++)
                 {
@@ -361,9 +266,9 @@ namespace ElveTra
                     sprITRUReturn_Sheet1.Cells[k, 2].Text = _dataTable.Rows[k]["UpdRet"].ToString();
                 }
 
-                DORLETIAMod1.strsql = "Select * from ITRUTaxDetails where AssesseeNo=" + DORLETIAMod1.intAssesseeNo.ToString() + " and AY='" + DORLETIAMod1.strAY?.Replace("'", "''") + "'";
+                TPITRMod1.strsql = "Select * from ITRUTaxDetails where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY?.Replace("'", "''") + "'";
                 _dataTable = new DataTable();
-                _dataTable = Connect.GetTable(DORLETIAMod1.strsql);
+                _dataTable = Connect.GetTable(TPITRMod1.strsql);
                 var loopTo1 = _dataTable.Rows.Count - 1;
                 for (int k = 0; k <= loopTo1; k++)
                 {
@@ -414,9 +319,9 @@ namespace ElveTra
                 sprITRUTxPayment2_Change(null, null);
                 // This fills the same cells as the earlier deposit-year load from the same query,
                 // so the grid ends with the same content either way.
-                DORLETIAMod1.strsql = "Select * from ITRUDep where AssesseeNo=" + DORLETIAMod1.intAssesseeNo.ToString() + " and AY='" + DORLETIAMod1.strAY?.Replace("'", "''") + "'";
+                TPITRMod1.strsql = "Select * from ITRUDep where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY?.Replace("'", "''") + "'";
                 _dataTable = new DataTable();
-                _dataTable = Connect.GetTable(DORLETIAMod1.strsql);
+                _dataTable = Connect.GetTable(TPITRMod1.strsql);
                 var loopTo2 = _dataTable.Rows.Count - 1;
                 for (int k = 0; k <= loopTo2; k++)
                 {

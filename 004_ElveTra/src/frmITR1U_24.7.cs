@@ -22,11 +22,7 @@ using MySql.Data.MySqlClient;
 using OpenQA.Selenium.Chrome;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
-using GalreRen;
-using GalreRen.API21;
-using GalreRen.API21.Pan;
 using ElveTra.My;
-using ElveTra.Properties;
 
 public partial class frmITR1U_24 : Form
 {

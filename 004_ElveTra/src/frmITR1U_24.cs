@@ -5,7 +5,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR1U_24 : Form
     {
         /// <summary>
@@ -309,60 +308,6 @@ namespace ElveTra
         private TextBox _txtCashDonationC;
         private TextBox _txtTotalOthDonat80G;
         private TextBox _txtTotalCashDonat80G;
-        private TextBox _txtOthDonationD;
-        private TextBox _txtCashDonationd;
-        private TabPage _TabPage9;
-        private FarPoint.Win.Spread.FpSpread _spr80GGA;
-        private FarPoint.Win.Spread.SheetView _spr80GGA_Sheet1;
-        private Label _Label65;
-        private TextBox _txt80GGAOthMode;
-        private TextBox _txt80GGACash;
-        private TextBox _txt80GGAEligibleDon;
-        private TextBox _txt80GGADonation;
-        private ComboBox _cboReturnType;
-        private Label _Label22;
-        private LinkLabel _LinkLabel1;
-        private Label _Label75;
-        private ComboBox _cboElectric;
-        private ComboBox _cboTravelExpenses;
-        private TextBox _txtElectric;
-        private TextBox _txtTravelExpenses;
-        private Label _Label103;
-        private Label _Label27;
-        private Label _Label91;
-        private ComboBox _cboSevenProvo;
-        private Label _Label87;
-        private Label _Label70;
-        private Label _Label113;
-        private Label _Label114;
-        private Label _Label107;
-        private Label _Label79;
-        private Label _Label74;
-        private Label _Label115;
-        private Label _Label116;
-        private Label _Label117;
-        private Label _Label118;
-        private Label _Label119;
-        private Label _Label120;
-        private Label _Label121;
-        private Label _Label122;
-        private Label _Label123;
-        private TextBox _txtMedicalExpParentsSrCtzn;
-        private TextBox _txtPrevHlthChckUpParentsSrCtzn;
-        private TextBox _txtHlthInsPremParentsSrCtzn;
-        private TextBox _txtPrevHlthChckUpParents;
-        private TextBox _txtHlthInsPremParents;
-        private TextBox _txtMedicalExpSlfFamSrCtzn;
-        private TextBox _txtPrevHlthChckUpSlfFamSrCtzn;
-        private TextBox _txtHlthInsPremSlfFamSrCtzn;
-        private TextBox _txtPrevHlthChckUpSlfFam;
-        private TextBox _txtHealthInsPremSlfFam;
-        private TextBox _txtEligibleAmountOfDedn;
-        private ComboBox _cboParentsSeniorCitizenFlag;
-        private ComboBox _cboSeniorCitizenFlag;
-        private TextBox _txtSelfAndFamily;
-        private TextBox _txtSelfAndFamilySeniorCitizen;
-        private TextBox _txtParentsSeniorCitizen;
         private TextBox _txtParents;
         private TextBox _txtDeduction;
         private ComboBox _cboNewTaxRegime;

@@ -3,7 +3,6 @@ using System.Drawing;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Windows.Forms;
-using Utility;
 
 namespace ElveTra
 {

@@ -1,51 +1,16 @@
 using FarPoint.Win.Spread.CellType;
-using GalreRenAPI;
 
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR1U_25 : System.Windows.Forms.Form
     {
-
-        private System.Data.DataTable dtAssesseeInfo;
 
         internal virtual System.Windows.Forms.TabControl ITRTab { get; set; }
         internal virtual System.Windows.Forms.TextBox txtLastName { get; set; }
         internal virtual System.Windows.Forms.TextBox txtMiddleName { get; set; }
         internal virtual System.Windows.Forms.TextBox txtFirstName { get; set; }
         internal virtual FarPoint.Win.Spread.SheetView sprDeduction_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GD_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GC_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GB_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.ToolTip ToolTip1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprTDS16AB_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprTDS16A_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSchBA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprExemptIncome_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprTCS_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprTDS26QC_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSalAllowance_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprOS_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprOSAccruDtls_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprTxPayment_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSal89A_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80DD_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGC_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80U_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprHRACalculation_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprHPInterest_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprInt80EE_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprInt80E_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprInt80EEA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprInt80EEB_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns2a_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns1a_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns1b_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns2b_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80CDetails_Sheet1 { get; set; }
         /// <summary>
         /// Resets every schedule grid and tab page to an empty state. Grids that keep a fixed
         /// layout are cleared with ClearRange, while grids that grow with user entries are

@@ -9,16 +9,8 @@ using Microsoft.VisualBasic;
 
 namespace ElveTra
 {
-	[Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR1U_25 : System.Windows.Forms.Form
 	{
-		internal virtual FarPoint.Win.Spread.FpSpread sprTDS16AB { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprTDS16AB_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprTDS16A { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprTDS16A_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprTCS { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprTCS_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprTDS26QC_Sheet1 { get; set; }
 
 		private void FillTDSTCSDetails()
 		{

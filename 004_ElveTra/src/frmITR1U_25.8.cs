@@ -279,7 +279,7 @@ namespace ElveTra
                         {
                             // The row's cell is turned into a combo before the country text is set
                             // into column 1.
-                            TPITRMod1.Set80ComboCellTypeText("89A", (short)j, ref sprOS_Sheet1);
+                            { var sprOS_Sheet1Ref = sprOS_Sheet1; TPITRMod1.Set80ComboCellTypeText("89A", (short)j, ref sprOS_Sheet1Ref); }
                             if (!Information.IsNothing(_with5.NOT89A))
                             {
                                 // Every NOT89A item writes to the same row j. When there are
@@ -365,7 +365,7 @@ namespace ElveTra
                     sprDeduction_Sheet1.Cells[j, 2].Text = Conversions.ToString(_with1.ITR.ITR1.ITR1_IncomeDeductions.DeductUndChapVIA.Section80DD);
                     // The cell type is set after the amounts, on the same row index j, before j
                     // advances.
-                    TPITRMod1.Set80ComboCellTypeText("80DD", (short)j, ref sprDeduction_Sheet1);
+                    { var sprDeduction_Sheet1Ref = sprDeduction_Sheet1; TPITRMod1.Set80ComboCellTypeText("80DD", (short)j, ref sprDeduction_Sheet1Ref); }
                     j += 1;
                 }
                 if (Conversion.Val(_with1.ITR.ITR1.ITR1_IncomeDeductions.UsrDeductUndChapVIA.Section80DDB) > 0)
@@ -376,7 +376,7 @@ namespace ElveTra
                     sprDeduction_Sheet1.Cells[j, 4].Value = _with1.ITR.ITR1.ITR1_IncomeDeductions.UsrDeductUndChapVIA.NameOfSpecDisease80DDB;
                     // The 80DDB row gets its cell type set before column 3 receives the user-type
                     // text.
-                    TPITRMod1.Set80ComboCellTypeText("80DDB", (short)j, ref sprDeduction_Sheet1);
+                    { var sprDeduction_Sheet1Ref = sprDeduction_Sheet1; TPITRMod1.Set80ComboCellTypeText("80DDB", (short)j, ref sprDeduction_Sheet1Ref); }
                     sprDeduction_Sheet1.Cells[j, 3].Text = TPITRMod1.get80DDBUserTypeText(_with1.ITR.ITR1.ITR1_IncomeDeductions.UsrDeductUndChapVIA.Section80DDBUsrType);
                     j += 1;
                 }

@@ -9,7 +9,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR1U_25 : Form
     {
         /// <summary>

@@ -8,7 +8,6 @@ namespace ElveTra
 {
     public partial class frmITR1U_25 : System.Windows.Forms.Form
     {
-        private FarPoint.Win.Spread.SheetView _sprHRACalculation_Sheet1;
 
         internal virtual FarPoint.Win.Spread.SheetView sprHRACalculation_Sheet1
         {
@@ -24,8 +23,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label212;
-
         internal virtual Label Label212
         {
             get
@@ -39,8 +36,6 @@ namespace ElveTra
                 _Label212 = value;
             }
         }
-
-        private Label _Label210;
 
         internal virtual Label Label210
         {
@@ -56,8 +51,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txttotHPInt;
-
         internal virtual TextBox txttotHPInt
         {
             get
@@ -72,8 +65,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label211;
-
         internal virtual Label Label211
         {
             get
@@ -87,8 +78,6 @@ namespace ElveTra
                 _Label211 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprHPInterest;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprHPInterest
         {
@@ -120,8 +109,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprHPInterest_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprHPInterest_Sheet1
         {
             get
@@ -135,8 +122,6 @@ namespace ElveTra
                 _sprHPInterest_Sheet1 = value;
             }
         }
-
-        private TabPage _TabPage10;
 
         internal virtual TabPage TabPage10
         {
@@ -152,8 +137,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label208;
-
         internal virtual Label Label208
         {
             get
@@ -167,8 +150,6 @@ namespace ElveTra
                 _Label208 = value;
             }
         }
-
-        private TextBox _txtTot80EE;
 
         internal virtual TextBox txtTot80EE
         {
@@ -184,8 +165,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label207;
-
         internal virtual Label Label207
         {
             get
@@ -199,8 +178,6 @@ namespace ElveTra
                 _Label207 = value;
             }
         }
-
-        private TextBox _txtTot80E;
 
         internal virtual TextBox txtTot80E
         {
@@ -216,8 +193,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label205;
-
         internal virtual Label Label205
         {
             get
@@ -232,8 +207,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label204;
-
         internal virtual Label Label204
         {
             get
@@ -247,8 +220,6 @@ namespace ElveTra
                 _Label204 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprInt80EE;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80EE
         {
@@ -286,8 +257,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprInt80EE_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprInt80EE_Sheet1
         {
             get
@@ -301,8 +270,6 @@ namespace ElveTra
                 _sprInt80EE_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprInt80E;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80E
         {
@@ -340,8 +307,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprInt80E_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprInt80E_Sheet1
         {
             get
@@ -355,8 +320,6 @@ namespace ElveTra
                 _sprInt80E_Sheet1 = value;
             }
         }
-
-        private Label _Label209;
 
         internal virtual Label Label209
         {
@@ -372,8 +335,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtTot80EEB;
-
         internal virtual TextBox txtTot80EEB
         {
             get
@@ -387,8 +348,6 @@ namespace ElveTra
                 _txtTot80EEB = value;
             }
         }
-
-        private Label _Label206;
 
         internal virtual Label Label206
         {
@@ -404,8 +363,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label203;
-
         internal virtual Label Label203
         {
             get
@@ -419,8 +376,6 @@ namespace ElveTra
                 _Label203 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprInt80EEA;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80EEA
         {
@@ -458,8 +413,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprInt80EEA_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprInt80EEA_Sheet1
         {
             get
@@ -473,8 +426,6 @@ namespace ElveTra
                 _sprInt80EEA_Sheet1 = value;
             }
         }
-
-        private TextBox _txt80EEAStampValue;
 
         internal virtual TextBox txt80EEAStampValue
         {
@@ -490,8 +441,6 @@ namespace ElveTra
             }
         }
 
-        private Label _lbl80EEA;
-
         internal virtual Label lbl80EEA
         {
             get
@@ -505,8 +454,6 @@ namespace ElveTra
                 _lbl80EEA = value;
             }
         }
-
-        private Label _Label202;
 
         internal virtual Label Label202
         {
@@ -522,8 +469,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtTot80EEA;
-
         internal virtual TextBox txtTot80EEA
         {
             get
@@ -537,8 +482,6 @@ namespace ElveTra
                 _txtTot80EEA = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprInt80EEB;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80EEB
         {
@@ -576,8 +519,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprInt80EEB_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprInt80EEB_Sheet1
         {
             get
@@ -591,8 +532,6 @@ namespace ElveTra
                 _sprInt80EEB_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns2a;
 
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns2a
         {
@@ -624,8 +563,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _spr80DHealthIns2a_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns2a_Sheet1
         {
             get
@@ -639,8 +576,6 @@ namespace ElveTra
                 _spr80DHealthIns2a_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns1a;
 
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns1a
         {
@@ -672,8 +607,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _spr80DHealthIns1a_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns1a_Sheet1
         {
             get
@@ -688,8 +621,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label130;
-
         internal virtual Label Label130
         {
             get
@@ -703,8 +634,6 @@ namespace ElveTra
                 _Label130 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns1b;
 
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns1b
         {
@@ -736,8 +665,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _spr80DHealthIns1b_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns1b_Sheet1
         {
             get
@@ -751,8 +678,6 @@ namespace ElveTra
                 _spr80DHealthIns1b_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns2b;
 
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns2b
         {
@@ -784,8 +709,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _spr80DHealthIns2b_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns2b_Sheet1
         {
             get
@@ -799,8 +722,6 @@ namespace ElveTra
                 _spr80DHealthIns2b_Sheet1 = value;
             }
         }
-
-        private TextBox _txtTot80C;
 
         internal virtual TextBox txtTot80C
         {
@@ -816,8 +737,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label131;
-
         internal virtual Label Label131
         {
             get
@@ -831,8 +750,6 @@ namespace ElveTra
                 _Label131 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80CDetails;
 
         internal virtual FarPoint.Win.Spread.FpSpread spr80CDetails
         {
@@ -864,8 +781,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _spr80CDetails_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView spr80CDetails_Sheet1
         {
             get
@@ -879,8 +794,6 @@ namespace ElveTra
                 _spr80CDetails_Sheet1 = value;
             }
         }
-
-        private TextBox _txtGrossTotalIncomeinLTCG112a;
 
         internal virtual TextBox txtGrossTotalIncomeinLTCG112a
         {
@@ -906,8 +819,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label132;
-
         internal virtual Label Label132
         {
             get
@@ -922,8 +833,6 @@ namespace ElveTra
             }
         }
 
-        private TabPage _TabPage11;
-
         internal virtual TabPage TabPage11
         {
             get
@@ -937,8 +846,6 @@ namespace ElveTra
                 _TabPage11 = value;
             }
         }
-
-        private TabPage _TabPage12;
 
         internal virtual TabPage TabPage12
         {

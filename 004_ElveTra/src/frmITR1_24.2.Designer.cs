@@ -4,7 +4,6 @@ using System;
 using System.CodeDom.Compiler;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using GalreRenSoftware;
 
 namespace ElveTra
 {

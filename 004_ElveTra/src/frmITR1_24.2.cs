@@ -11,7 +11,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-	[Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR1_24 : System.Windows.Forms.Form
 	{
 

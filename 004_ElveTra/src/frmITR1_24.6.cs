@@ -15,7 +15,6 @@ using OpenQA.Selenium.Support.UI;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf.Parsing;
-using GalreRen;
 using BriteRex.API21;
 using Capture = System.Text.RegularExpressions.Capture;
 using Match = System.Text.RegularExpressions.Match;

@@ -12,7 +12,6 @@ using MySql.Data.MySqlClient;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR1_24 : System.Windows.Forms.Form
 	{
 		private void mnuPreview_MouseDown(System.Object sender, System.Windows.Forms.MouseEventArgs e)

@@ -10,10 +10,6 @@ namespace ElveTra
     [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR1_25 : System.Windows.Forms.Form 
     {
-		
-		
-        [System.Runtime.CompilerServices.AccessedThroughProperty("sprHRACalculation_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _sprHRACalculation_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprHRACalculation_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -29,9 +25,6 @@ namespace ElveTra
                 this._sprHRACalculation_Sheet1 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label212")]
-        private System.Windows.Forms.Label _Label212;
         internal virtual System.Windows.Forms.Label Label212
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -47,9 +40,6 @@ namespace ElveTra
                 this._Label212 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label210")]
-        private System.Windows.Forms.Label _Label210;
         internal virtual System.Windows.Forms.Label Label210
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -65,9 +55,6 @@ namespace ElveTra
                 this._Label210 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("txttotHPInt")]
-        private System.Windows.Forms.TextBox _txttotHPInt;
         internal virtual System.Windows.Forms.TextBox txttotHPInt
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -83,9 +70,6 @@ namespace ElveTra
                 this._txttotHPInt = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label211")]
-        private System.Windows.Forms.Label _Label211;
         internal virtual System.Windows.Forms.Label Label211
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -101,9 +85,6 @@ namespace ElveTra
                 this._Label211 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("sprHPInterest")]
-        private FarPoint.Win.Spread.FpSpread _sprHPInterest;
         internal virtual FarPoint.Win.Spread.FpSpread sprHPInterest
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -136,9 +117,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("sprHPInterest_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _sprHPInterest_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprHPInterest_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -154,9 +132,6 @@ namespace ElveTra
                 this._sprHPInterest_Sheet1 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("TabPage10")]
-        private System.Windows.Forms.TabPage _TabPage10;
         internal virtual System.Windows.Forms.TabPage TabPage10
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -172,9 +147,6 @@ namespace ElveTra
                 this._TabPage10 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label208")]
-        private System.Windows.Forms.Label _Label208;
         internal virtual System.Windows.Forms.Label Label208
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -190,9 +162,6 @@ namespace ElveTra
                 this._Label208 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("txtTot80EE")]
-        private System.Windows.Forms.TextBox _txtTot80EE;
         internal virtual System.Windows.Forms.TextBox txtTot80EE
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -208,9 +177,6 @@ namespace ElveTra
                 this._txtTot80EE = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label207")]
-        private System.Windows.Forms.Label _Label207;
         internal virtual System.Windows.Forms.Label Label207
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -226,9 +192,6 @@ namespace ElveTra
                 this._Label207 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("txtTot80E")]
-        private System.Windows.Forms.TextBox _txtTot80E;
         internal virtual System.Windows.Forms.TextBox txtTot80E
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -244,9 +207,6 @@ namespace ElveTra
                 this._txtTot80E = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label205")]
-        private System.Windows.Forms.Label _Label205;
         internal virtual System.Windows.Forms.Label Label205
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -262,9 +222,6 @@ namespace ElveTra
                 this._Label205 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label204")]
-        private System.Windows.Forms.Label _Label204;
         internal virtual System.Windows.Forms.Label Label204
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -280,9 +237,6 @@ namespace ElveTra
                 this._Label204 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("sprInt80EE")]
-        private FarPoint.Win.Spread.FpSpread _sprInt80EE;
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80EE
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -321,9 +275,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("sprInt80EE_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _sprInt80EE_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprInt80EE_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -339,9 +290,6 @@ namespace ElveTra
                 this._sprInt80EE_Sheet1 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("sprInt80E")]
-        private FarPoint.Win.Spread.FpSpread _sprInt80E;
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80E
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -380,9 +328,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("sprInt80E_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _sprInt80E_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprInt80E_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -398,9 +343,6 @@ namespace ElveTra
                 this._sprInt80E_Sheet1 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label209")]
-        private System.Windows.Forms.Label _Label209;
         internal virtual System.Windows.Forms.Label Label209
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -416,9 +358,6 @@ namespace ElveTra
                 this._Label209 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("txtTot80EEB")]
-        private System.Windows.Forms.TextBox _txtTot80EEB;
         internal virtual System.Windows.Forms.TextBox txtTot80EEB
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -434,9 +373,6 @@ namespace ElveTra
                 this._txtTot80EEB = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label206")]
-        private System.Windows.Forms.Label _Label206;
         internal virtual System.Windows.Forms.Label Label206
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -452,9 +388,6 @@ namespace ElveTra
                 this._Label206 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label203")]
-        private System.Windows.Forms.Label _Label203;
         internal virtual System.Windows.Forms.Label Label203
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -470,9 +403,6 @@ namespace ElveTra
                 this._Label203 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("sprInt80EEA")]
-        private FarPoint.Win.Spread.FpSpread _sprInt80EEA;
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80EEA
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -511,9 +441,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("sprInt80EEA_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _sprInt80EEA_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprInt80EEA_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -529,9 +456,6 @@ namespace ElveTra
                 this._sprInt80EEA_Sheet1 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("txt80EEAStampValue")]
-        private System.Windows.Forms.TextBox _txt80EEAStampValue;
         internal virtual System.Windows.Forms.TextBox txt80EEAStampValue
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -547,9 +471,6 @@ namespace ElveTra
                 this._txt80EEAStampValue = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("lbl80EEA")]
-        private System.Windows.Forms.Label _lbl80EEA;
         internal virtual System.Windows.Forms.Label lbl80EEA
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -565,9 +486,6 @@ namespace ElveTra
                 this._lbl80EEA = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label202")]
-        private System.Windows.Forms.Label _Label202;
         internal virtual System.Windows.Forms.Label Label202
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -583,9 +501,6 @@ namespace ElveTra
                 this._Label202 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("txtTot80EEA")]
-        private System.Windows.Forms.TextBox _txtTot80EEA;
         internal virtual System.Windows.Forms.TextBox txtTot80EEA
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -601,9 +516,6 @@ namespace ElveTra
                 this._txtTot80EEA = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("sprInt80EEB")]
-        private FarPoint.Win.Spread.FpSpread _sprInt80EEB;
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80EEB
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -642,9 +554,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("sprInt80EEB_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _sprInt80EEB_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprInt80EEB_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -660,9 +569,6 @@ namespace ElveTra
                 this._sprInt80EEB_Sheet1 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("spr80DHealthIns2a")]
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns2a;
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns2a
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -695,9 +601,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("spr80DHealthIns2a_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _spr80DHealthIns2a_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns2a_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -713,9 +616,6 @@ namespace ElveTra
                 this._spr80DHealthIns2a_Sheet1 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("spr80DHealthIns1a")]
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns1a;
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns1a
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -748,9 +648,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("spr80DHealthIns1a_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _spr80DHealthIns1a_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns1a_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -766,9 +663,6 @@ namespace ElveTra
                 this._spr80DHealthIns1a_Sheet1 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label130")]
-        private System.Windows.Forms.Label _Label130;
         internal virtual System.Windows.Forms.Label Label130
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -784,9 +678,6 @@ namespace ElveTra
                 this._Label130 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("spr80DHealthIns1b")]
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns1b;
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns1b
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -819,9 +710,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("spr80DHealthIns1b_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _spr80DHealthIns1b_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns1b_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -837,9 +725,6 @@ namespace ElveTra
                 this._spr80DHealthIns1b_Sheet1 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("spr80DHealthIns2b")]
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns2b;
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns2b
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -872,9 +757,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("spr80DHealthIns2b_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _spr80DHealthIns2b_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns2b_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -890,9 +772,6 @@ namespace ElveTra
                 this._spr80DHealthIns2b_Sheet1 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("txtTot80C")]
-        private System.Windows.Forms.TextBox _txtTot80C;
         internal virtual System.Windows.Forms.TextBox txtTot80C
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -908,9 +787,6 @@ namespace ElveTra
                 this._txtTot80C = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label131")]
-        private System.Windows.Forms.Label _Label131;
         internal virtual System.Windows.Forms.Label Label131
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -926,9 +802,6 @@ namespace ElveTra
                 this._Label131 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("spr80CDetails")]
-        private FarPoint.Win.Spread.FpSpread _spr80CDetails;
         internal virtual FarPoint.Win.Spread.FpSpread spr80CDetails
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -961,9 +834,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("spr80CDetails_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _spr80CDetails_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView spr80CDetails_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -979,9 +849,6 @@ namespace ElveTra
                 this._spr80CDetails_Sheet1 = value;
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("txtGrossTotalIncomeinLTCG112a")]
-        private System.Windows.Forms.TextBox _txtGrossTotalIncomeinLTCG112a;
         internal virtual System.Windows.Forms.TextBox txtGrossTotalIncomeinLTCG112a
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -1008,9 +875,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [System.Runtime.CompilerServices.AccessedThroughProperty("Label132")]
-        private System.Windows.Forms.Label _Label132;
         internal virtual System.Windows.Forms.Label Label132
         {
             [System.Diagnostics.DebuggerNonUserCode()]

@@ -7,7 +7,6 @@ using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using ReportManager;
 
 namespace ElveTra
 {
@@ -58,7 +57,7 @@ namespace ElveTra
                             // The sheet is passed by ref and assigned back, so a sheet replaced by
                             // the callee is kept on the form.
                             var sheet = sprDeduction_Sheet1;
-                            DORLETIAMod1.Set80ComboCellTypeText(s, row, ref sheet);
+                            TPITRMod1.Set80ComboCellTypeText(s, row, ref sheet);
                             sprDeduction_Sheet1 = sheet;
                             break;
                         }
@@ -68,7 +67,7 @@ namespace ElveTra
                             var s = "80DDB";
                             var row2 = (short)e.Row;
                             var sheet = sprDeduction_Sheet1;
-                            DORLETIAMod1.Set80ComboCellTypeText(s, row2, ref sheet);
+                            TPITRMod1.Set80ComboCellTypeText(s, row2, ref sheet);
                             sprDeduction_Sheet1 = sheet;
                             break;
                         }
@@ -84,7 +83,7 @@ namespace ElveTra
                             var s = "80U";
                             var row3 = (short)e.Row;
                             var sheet = sprDeduction_Sheet1;
-                            DORLETIAMod1.Set80ComboCellTypeText(s, row3, ref sheet);
+                            TPITRMod1.Set80ComboCellTypeText(s, row3, ref sheet);
                             sprDeduction_Sheet1 = sheet;
                             break;
                         }
@@ -116,8 +115,8 @@ namespace ElveTra
             short rowGD = 0;
             // The assessee number goes in unquoted and the assessment year goes in quoted. Only
             // the year passes through SqlText.
-            DORLETIAMod1.strsql = "select * from Donation where AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + SqlText(DORLETIAMod1.strAY) + "'";
-            DataTable table = Connect.GetTable(DORLETIAMod1.strsql);
+            TPITRMod1.strsql = "select * from Donation where AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + SqlText(TPITRMod1.strAY) + "'";
+            DataTable table = Connect.GetTable(TPITRMod1.strsql);
             // An empty result gives -1 here, so the loop is skipped and the grids keep their rows.
             // More than 32767 rows overflows the checked short and throws OverflowException.
             short lastRow = checked((short)(table.Rows.Count - 1));
@@ -265,9 +264,9 @@ namespace ElveTra
             spr80GD_Change(null, null);
             // The 80GGA donations come from their own table and fill their own grid, independent
             // of the counters above.
-            DORLETIAMod1.strsql = "select * from Donation80GGA where AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + SqlText(DORLETIAMod1.strAY) + "'";
+            TPITRMod1.strsql = "select * from Donation80GGA where AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + SqlText(TPITRMod1.strAY) + "'";
             table = new DataTable();
-            table = Connect.GetTable(DORLETIAMod1.strsql);
+            table = Connect.GetTable(TPITRMod1.strsql);
             short lastRowGGA = checked((short)(table.Rows.Count - 1));
             // i is reused from the first loop and must be reset before the 80GGA rows are read.
             i = 0;

@@ -8,7 +8,6 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using TaxPro;
 using ElveTra.My;
 
 namespace ElveTra

@@ -5,14 +5,10 @@ using Microsoft.VisualBasic;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using static AccordMOD;
-using static DITModule;
-using static frmNew.frmNewGST;
 using Microsoft.VisualBasic.Devices;
 using System.Net.Mail;
 using System.Security.Policy;
 using System.Management.Instrumentation;
-using static ElveTra.var2024Module;
 
 namespace ElveTra
 {

@@ -11,22 +11,8 @@ using System.Runtime.CompilerServices;
 
 namespace ElveTra
 {
-	[DesignerGenerated()]
-	public class frmITR1_26 : Form
+	public partial class frmITR1_26 : Form
 	{
-        internal virtual TextBox txtLastName { get; set; }
-        internal virtual TextBox txtMiddleName { get; set; }
-        internal virtual TextBox txtFirstName { get; set; }
-        internal virtual TextBox txtAcknowNo { get; set; }
-        internal virtual ComboBox cboReturnCode { get; set; }
-        internal virtual TextBox txtFatherName { get; set; }
-        internal virtual MaskedTextBox txtPAN { get; set; }
-        internal virtual ComboBox cboCapacity { get; set; }
-        internal virtual ComboBox cboElectric { get; set; }
-        internal virtual ComboBox cboTravelExpenses { get; set; }
-        internal virtual TextBox txtElectric { get; set; }
-        internal virtual TextBox txtTravelExpenses { get; set; }
-        internal virtual ComboBox cboSevenProvo { get; set; }
         internal virtual TextBox txtMedicalExpParentsSrCtzn { get; set; }
         internal virtual TextBox txtPrevHlthChckUpParentsSrCtzn { get; set; }
         internal virtual TextBox txtHlthInsPremParentsSrCtzn { get; set; }
@@ -45,8 +31,6 @@ namespace ElveTra
         internal virtual TextBox txtParentsSeniorCitizen { get; set; }
         internal virtual TextBox txtParents { get; set; }
         internal virtual ComboBox cboclauseiv7provisio139i { get; set; }
-        internal virtual CheckBox chkPDF { get; set; }
-        internal virtual TextBox txtGrossTotalIncomeinLTCG112a { get; set; }
 
         private void txtHlthInsPremSlfFamSrCtzn_TextChanged(object sender, EventArgs e)
         {

@@ -8,7 +8,6 @@ using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
 using OpenQA.Selenium;
 using OpenQA.Selenium.IE;
-using _DIT.BriteRex.TP21;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread.CellType;
 using System.IO.Ports;
@@ -19,7 +18,6 @@ using System.Runtime.CompilerServices;
 using System.Runtime.ExceptionServices;
 using Microsoft.VisualBasic.FileIO;
 using System.Security.Cryptography;
-using TP21.API;
 using Microsoft.Win32;
 
 namespace ElveTra

@@ -3,10 +3,8 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR1_26 : System.Windows.Forms.Form
     {
-        private FarPoint.Win.Spread.FpSpread _spr80U;
         internal virtual FarPoint.Win.Spread.FpSpread spr80U
         {
             get { return _spr80U; }
@@ -35,8 +33,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _spr80U_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView spr80U_Sheet1
         {
             get { return _spr80U_Sheet1; }
@@ -45,8 +41,6 @@ namespace ElveTra
                 _spr80U_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.ComboBox _cboITRDueDate;
         internal virtual System.Windows.Forms.ComboBox cboITRDueDate
         {
             get { return _cboITRDueDate; }
@@ -55,8 +49,6 @@ namespace ElveTra
                 _cboITRDueDate = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label466;
         internal virtual System.Windows.Forms.Label Label466
         {
             get { return _Label466; }
@@ -65,8 +57,6 @@ namespace ElveTra
                 _Label466 = value;
             }
         }
-
-        private System.Windows.Forms.CheckBox _chkprintdate;
         internal virtual System.Windows.Forms.CheckBox chkprintdate
         {
             get { return _chkprintdate; }
@@ -75,8 +65,6 @@ namespace ElveTra
                 _chkprintdate = value;
             }
         }
-
-        private System.Windows.Forms.CheckBox _ChkuploadITR;
         internal virtual System.Windows.Forms.CheckBox ChkuploadITR
         {
             get { return _ChkuploadITR; }
@@ -85,8 +73,6 @@ namespace ElveTra
                 _ChkuploadITR = value;
             }
         }
-
-        private System.Windows.Forms.CheckBox _chkPDF;
         internal virtual System.Windows.Forms.CheckBox chkPDF
         {
             get { return _chkPDF; }
@@ -95,8 +81,6 @@ namespace ElveTra
                 _chkPDF = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label129;
         internal virtual System.Windows.Forms.Label Label129
         {
             get { return _Label129; }
@@ -105,8 +89,6 @@ namespace ElveTra
                 _Label129 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtLTCG112A;
         internal virtual System.Windows.Forms.TextBox txtLTCG112A
         {
             get { return _txtLTCG112A; }
@@ -129,8 +111,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private System.Windows.Forms.TextBox _txtCGCost;
         internal virtual System.Windows.Forms.TextBox txtCGCost
         {
             get { return _txtCGCost; }
@@ -139,8 +119,6 @@ namespace ElveTra
                 _txtCGCost = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtCGSale;
         internal virtual System.Windows.Forms.TextBox txtCGSale
         {
             get { return _txtCGSale; }
@@ -149,8 +127,6 @@ namespace ElveTra
                 _txtCGSale = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label61;
         internal virtual System.Windows.Forms.Label Label61
         {
             get { return _Label61; }
@@ -159,8 +135,6 @@ namespace ElveTra
                 _Label61 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label99;
         internal virtual System.Windows.Forms.Label Label99
         {
             get { return _Label99; }
@@ -169,8 +143,6 @@ namespace ElveTra
                 _Label99 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label128;
         internal virtual System.Windows.Forms.Label Label128
         {
             get { return _Label128; }
@@ -179,8 +151,6 @@ namespace ElveTra
                 _Label128 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label193;
         internal virtual System.Windows.Forms.Label Label193
         {
             get { return _Label193; }
@@ -189,8 +159,6 @@ namespace ElveTra
                 _Label193 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprHRACalculation;
         internal virtual FarPoint.Win.Spread.FpSpread sprHRACalculation
         {
             get { return _sprHRACalculation; }
@@ -210,8 +178,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprHRACalculation_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprHRACalculation_Sheet1
         {
             get { return _sprHRACalculation_Sheet1; }
@@ -220,8 +186,6 @@ namespace ElveTra
                 _sprHRACalculation_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label212;
         internal virtual System.Windows.Forms.Label Label212
         {
             get { return _Label212; }
@@ -230,8 +194,6 @@ namespace ElveTra
                 _Label212 = value;
             }
         }
-
-        private System.Windows.Forms.TabPage _TabPage10;
         internal virtual System.Windows.Forms.TabPage TabPage10
         {
             get { return _TabPage10; }
@@ -240,8 +202,6 @@ namespace ElveTra
                 _TabPage10 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label208;
         internal virtual System.Windows.Forms.Label Label208
         {
             get { return _Label208; }
@@ -250,8 +210,6 @@ namespace ElveTra
                 _Label208 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTot80EE;
         internal virtual System.Windows.Forms.TextBox txtTot80EE
         {
             get { return _txtTot80EE; }
@@ -260,8 +218,6 @@ namespace ElveTra
                 _txtTot80EE = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label207;
         internal virtual System.Windows.Forms.Label Label207
         {
             get { return _Label207; }
@@ -270,8 +226,6 @@ namespace ElveTra
                 _Label207 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTot80E;
         internal virtual System.Windows.Forms.TextBox txtTot80E
         {
             get { return _txtTot80E; }
@@ -280,8 +234,6 @@ namespace ElveTra
                 _txtTot80E = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label205;
         internal virtual System.Windows.Forms.Label Label205
         {
             get { return _Label205; }
@@ -290,8 +242,6 @@ namespace ElveTra
                 _Label205 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label204;
         internal virtual System.Windows.Forms.Label Label204
         {
             get { return _Label204; }
@@ -300,8 +250,6 @@ namespace ElveTra
                 _Label204 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprInt80EE;
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80EE
         {
             get { return _sprInt80EE; }
@@ -333,8 +281,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprInt80EE_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprInt80EE_Sheet1
         {
             get { return _sprInt80EE_Sheet1; }
@@ -343,8 +289,6 @@ namespace ElveTra
                 _sprInt80EE_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprInt80E;
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80E
         {
             get { return _sprInt80E; }
@@ -376,8 +320,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprInt80E_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprInt80E_Sheet1
         {
             get { return _sprInt80E_Sheet1; }
@@ -386,8 +328,6 @@ namespace ElveTra
                 _sprInt80E_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label209;
         internal virtual System.Windows.Forms.Label Label209
         {
             get { return _Label209; }
@@ -396,8 +336,6 @@ namespace ElveTra
                 _Label209 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTot80EEB;
         internal virtual System.Windows.Forms.TextBox txtTot80EEB
         {
             get { return _txtTot80EEB; }
@@ -406,8 +344,6 @@ namespace ElveTra
                 _txtTot80EEB = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label206;
         internal virtual System.Windows.Forms.Label Label206
         {
             get { return _Label206; }
@@ -416,8 +352,6 @@ namespace ElveTra
                 _Label206 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label203;
         internal virtual System.Windows.Forms.Label Label203
         {
             get { return _Label203; }
@@ -426,8 +360,6 @@ namespace ElveTra
                 _Label203 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprInt80EEA;
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80EEA
         {
             get { return _sprInt80EEA; }
@@ -459,8 +391,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprInt80EEA_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprInt80EEA_Sheet1
         {
             get { return _sprInt80EEA_Sheet1; }
@@ -469,8 +399,6 @@ namespace ElveTra
                 _sprInt80EEA_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txt80EEAStampValue;
         internal virtual System.Windows.Forms.TextBox txt80EEAStampValue
         {
             get { return _txt80EEAStampValue; }
@@ -479,8 +407,6 @@ namespace ElveTra
                 _txt80EEAStampValue = value;
             }
         }
-
-        private System.Windows.Forms.Label _lbl80EEA;
         internal virtual System.Windows.Forms.Label lbl80EEA
         {
             get { return _lbl80EEA; }
@@ -489,8 +415,6 @@ namespace ElveTra
                 _lbl80EEA = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label202;
         internal virtual System.Windows.Forms.Label Label202
         {
             get { return _Label202; }
@@ -499,8 +423,6 @@ namespace ElveTra
                 _Label202 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTot80EEA;
         internal virtual System.Windows.Forms.TextBox txtTot80EEA
         {
             get { return _txtTot80EEA; }
@@ -509,8 +431,6 @@ namespace ElveTra
                 _txtTot80EEA = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprInt80EEB;
         internal virtual FarPoint.Win.Spread.FpSpread sprInt80EEB
         {
             get { return _sprInt80EEB; }
@@ -542,8 +462,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprInt80EEB_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprInt80EEB_Sheet1
         {
             get { return _sprInt80EEB_Sheet1; }
@@ -552,8 +470,6 @@ namespace ElveTra
                 _sprInt80EEB_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns2a;
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns2a
         {
             get { return _spr80DHealthIns2a; }
@@ -579,8 +495,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _spr80DHealthIns2a_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns2a_Sheet1
         {
             get { return _spr80DHealthIns2a_Sheet1; }
@@ -589,8 +503,6 @@ namespace ElveTra
                 _spr80DHealthIns2a_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns1a;
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns1a
         {
             get { return _spr80DHealthIns1a; }
@@ -616,8 +528,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _spr80DHealthIns1a_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns1a_Sheet1
         {
             get { return _spr80DHealthIns1a_Sheet1; }
@@ -626,8 +536,6 @@ namespace ElveTra
                 _spr80DHealthIns1a_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label130;
         internal virtual System.Windows.Forms.Label Label130
         {
             get { return _Label130; }
@@ -636,8 +544,6 @@ namespace ElveTra
                 _Label130 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns1b;
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns1b
         {
             get { return _spr80DHealthIns1b; }
@@ -663,8 +569,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _spr80DHealthIns1b_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns1b_Sheet1
         {
             get { return _spr80DHealthIns1b_Sheet1; }
@@ -673,8 +577,6 @@ namespace ElveTra
                 _spr80DHealthIns1b_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80DHealthIns2b;
         internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns2b
         {
             get { return _spr80DHealthIns2b; }

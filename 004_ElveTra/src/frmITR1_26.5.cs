@@ -591,7 +591,7 @@ namespace ElveTra
 					sprDeduction_Sheet1.Cells[intRow, 2].Text = Conversions.ToString(objITr1.ITR.ITR1.ITR1_IncomeDeductions.DeductUndChapVIA.Section80DD);
 					// 80DD and 80DDB rows also switch their cell type through the helper so that
 					// the extra columns show the matching choices.
-					TPITRMod1.Set80ComboCellTypeText("80DD", checked((short)intRow), ref sprDeduction_Sheet1);
+					{ var sprDeduction_Sheet1Ref = sprDeduction_Sheet1; TPITRMod1.Set80ComboCellTypeText("80DD", checked((short)intRow), ref sprDeduction_Sheet1Ref); }
 					intRow = checked(intRow + 1);
 				}
 				if (Conversion.Val(objITr1.ITR.ITR1.ITR1_IncomeDeductions.UsrDeductUndChapVIA.Section80DDB) > 0)
@@ -600,7 +600,7 @@ namespace ElveTra
 					sprDeduction_Sheet1.Cells[intRow, 1].Text = Conversions.ToString(objITr1.ITR.ITR1.ITR1_IncomeDeductions.UsrDeductUndChapVIA.Section80DDB);
 					sprDeduction_Sheet1.Cells[intRow, 2].Text = Conversions.ToString(objITr1.ITR.ITR1.ITR1_IncomeDeductions.DeductUndChapVIA.Section80DDB);
 					sprDeduction_Sheet1.Cells[intRow, 4].Value = objITr1.ITR.ITR1.ITR1_IncomeDeductions.UsrDeductUndChapVIA.NameOfSpecDisease80DDB;
-					TPITRMod1.Set80ComboCellTypeText("80DDB", checked((short)intRow), ref sprDeduction_Sheet1);
+					{ var sprDeduction_Sheet1Ref = sprDeduction_Sheet1; TPITRMod1.Set80ComboCellTypeText("80DDB", checked((short)intRow), ref sprDeduction_Sheet1Ref); }
 					// The 80DDB user type is a code that the helper turns into the text shown in
 					// column 3.
 					sprDeduction_Sheet1.Cells[intRow, 3].Text = TPITRMod1.get80DDBUserTypeText(objITr1.ITR.ITR1.ITR1_IncomeDeductions.UsrDeductUndChapVIA.Section80DDBUsrType);

@@ -18,7 +18,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR1_26 : System.Windows.Forms.Form
     {
         /// <summary>

@@ -7,63 +7,6 @@ namespace ElveTra
 {
 	public partial class frmITR2_25 : Form
 	{
-		private TextBox _txtSATaxPaid;
-
-		private TextBox _txtVerificationPAN;
-
-		private TextBox _txtFatherName;
-
-		private TextBox _txtFullName;
-
-		private Label _Label129;
-
-		private Label _Label123;
-
-		private Label _Label122;
-
-		private Label _Label135;
-
-		private TextBox _txtTRPName;
-
-		private TextBox _txtTRPIDNo;
-
-		private Label _Label134;
-
-		private Label _Label133;
-
-		private MaskedTextBox _mskFormDate;
-
-		private TextBox _txtTRPAmount;
-
-		private FarPoint.Win.Spread.FpSpread _sprSalary;
-
-		private FarPoint.Win.Spread.SheetView _sprSalary_Sheet1;
-
-		private TextBox _txtSalaryIncome;
-
-		private Label _Label136;
-
-		private TextBox _txtHousePropIncome;
-
-		private Label _Label137;
-
-		private TextBox _txtTotalInterestPayable;
-
-		private TextBox _txtTotal30Perct;
-
-		private TextBox _txtTotalBalance;
-
-		private TextBox _txtTotalHousePropIncome;
-
-		private TextBox _txtTotalHPIncome;
-
-		private TextBox _txtTotalBPlusC;
-
-		private TextBox _txtTaxesPaidToLA;
-
-		private TextBox _txtRentUnrealised;
-
-		private TextBox _txtTotalAnnualLetableValue;
 		internal virtual TextBox txtSATaxPaid
 		{
 			get
@@ -561,8 +504,6 @@ namespace ElveTra
 				this._txtTotalAnnualLetableValue = value;
 			}
 		}
-
-		private Button _cmdDetailsOfCoOwner;
 		internal virtual Button cmdDetailsOfCoOwner
 		{
 			get
@@ -589,30 +530,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private Label _Label144;
-
-		private Label _Label152;
-
-		private Label _Label151;
-
-		private Label _Label150;
-
-		private Label _Label148;
-
-		private Label _Label147;
-
-		private Label _Label146;
-
-		private Label _Label145;
-
-		private Label _Label154;
-
-		private Label _Label153;
-
-		private FarPoint.Win.Spread.FpSpread _sprOSOther;
-
-		private FarPoint.Win.Spread.SheetView _sprOSOther_Sheet1;
 
 		internal virtual Label Label144
 		{
@@ -813,38 +730,6 @@ namespace ElveTra
 				this._sprOSOther_Sheet1 = value;
 			}
 		}
-
-		private Label _Label161;
-
-		private Label _Label160;
-
-		private Label _Label159;
-
-		private Label _Label158;
-
-		private Label _Label157;
-
-		private Label _Label156;
-
-		private TextBox _txtOtherSourceIncome;
-
-		private TextBox _txtBalanceRaceHorseIncome;
-
-		private TextBox _txtDeductionSec57RaceHorse;
-
-		private TextBox _txtReceiptRaceHorse;
-
-		private TextBox _txtOtherIncomeOthSource;
-
-		private TextBox _txtIncomeFrmOthSrc;
-
-		private TextBox _txtTotalSec57;
-
-		private TextBox _txtDepreciationSec57;
-
-		private TextBox _txtExpensesSec57;
-
-		private TextBox _txtRentalIncome;
 
 		internal virtual Label Label161
 		{

@@ -2,8 +2,6 @@ using System;
 using System.Windows.Forms;
 using System.Data.Odbc;
 using System.Drawing.Printing;
-using DIconstant;
-using DITaxUtility;
 using FarPoint.Win;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
@@ -12,154 +10,10 @@ namespace ElveTra
 	[DesignerGenerated()]
 	public partial class frmITR2U_24 : System.Windows.Forms.Form
 	{
-		
-		private bool blnNewTaxRegime;
-
-    internal virtual System.Windows.Forms.TextBox txtBalanceTotalIncome { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtRaceHorseIncome { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtIncSplRate { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtOtherIncome { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtAggregateIncome { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtAgriIncome { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtSchSITotalIncome { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtInt234C { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtInt234B { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtInt234A { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtRelief91 { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtRelief90 { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtRelief89 { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtGrossTaxLiability { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtEduCess { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTaxPayableOnTotalIncome { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtRebate { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtSplRateTax { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtNormalRateTax { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTDSPaid { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtAdvTaxPaid { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtAggregateLiability { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTotalInterest { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtNetTaxLiability { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTotalRelief { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTotalTaxesPaid { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtSATaxPaid { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtOtherSourceIncome { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtBalanceRaceHorseIncome { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtDeductionSec57RaceHorse { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtReceiptRaceHorse { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtOtherIncomeOthSource { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtIncomeFrmOthSrc { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTotalSec57 { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtDepreciationSec57 { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtExpensesSec57 { get; set; }
-
-    internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtOtherExemptIncome { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtGrossAgri { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtInterestExmptIncome { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtISchEITotal { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTaxPybleOnRebate { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtRebate87A { get; set; }
 
     internal virtual System.Windows.Forms.MaskedTextBox mskRetDate { get; set; }
 
-    internal virtual System.Windows.Forms.TextBox txtReceiptNo { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTCSPaid { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTotSurcharge { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtInt234F { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtOSDed59RaceHor { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtOSDed58RaceHor { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtOSTotSI { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTotalOthDonat80G { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTotalCashDonat80G { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtOthDonationD { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtCashDonationd { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtOthDonationC { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtCashDonationC { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtCashDonationB { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtOthDonationB { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtOthDonationA { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtCashDonationA { get; set; }
-
-    internal virtual FarPoint.Win.Spread.SheetView sprSchAMTC_Sheet1 { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtAMTTotInc { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtdeemedTax { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtGrossTaxPayable { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtExemptDTAA { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtExemptPass { get; set; }
-
     internal virtual System.Windows.Forms.TextBox txtDeductionUs57iia { get; set; }
-
-    internal virtual System.Windows.Forms.ComboBox cboNewTaxRegime { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTaxDeferred17 { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtTaxInc17 { get; set; }
-
-    internal virtual System.Windows.Forms.MaskedTextBox mskITRUDate { get; set; }
-
-    internal virtual System.Windows.Forms.TextBox txtITRUAck { get; set; }
 
     private void txtBalanceTotalIncome_TextChanged(System.Object sender, System.EventArgs e)
 		{

@@ -2,56 +2,23 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using GalreRenIndividual;
-using GalreRenIndividualITR;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class frmITR2U_24 : Form
     {
         private string strAssessmentYear;
-
-        internal virtual TabControl TabControl1 { get; set; }
-        internal virtual FpSpread sprCurrYearSetoff { get; set; }
-        internal virtual FpSpread sprSetoffBfLosses { get; set; }
-        internal virtual FpSpread sprBfCfLosses { get; set; }
         internal virtual FpSpread sprITR2Sch5A { get; set; }
         internal virtual SheetView sprITR2CoOwnerProp_Sheet1 { get; set; }
         internal virtual ComboBox cboCivilCode { get; set; }
-        internal virtual ComboBox cboReturnType { get; set; }
-        internal virtual FpSpread sprCGSetOffLOsses { get; set; }
-        internal virtual FpSpread sprSTCG { get; set; }
-        internal virtual SheetView sprSTCG_Sheet1 { get; set; }
-        internal virtual FpSpread sprLTCG { get; set; }
-        internal virtual SheetView sprLTCG_Sheet1 { get; set; }
-        internal virtual SheetView sprSTCG1_Sheet1 { get; set; }
-        internal virtual SheetView sprSTCG2_Sheet1 { get; set; }
-        internal virtual SheetView sprDeduct8_Sheet1 { get; set; }
-        internal virtual SheetView sprTenantDetails_Sheet1 { get; set; }
-        internal virtual FpSpread sprHouseProperty { get; set; }
-        internal virtual FpSpread sprSchAL17 { get; set; }
-        internal virtual FpSpread sprSetOffCY { get; set; }
-        internal virtual TextBox txtNonResTIN { get; set; }
-        internal virtual TextBox txtNonResPeriod { get; set; }
-        internal virtual TextBox txtNonResTIN2 { get; set; }
-        internal virtual FpSpread sprSchAMTC { get; set; }
-        internal virtual FpSpread sprOSAccruDtls { get; set; }
-        internal virtual SheetView sprLTCGBuyer_Sheet1 { get; set; }
-        internal virtual SheetView sprSTCGBuyer_Sheet1 { get; set; }
-        internal virtual SheetView sprsal171_Sheet1 { get; set; }
         internal virtual SheetView sprSal172_Sheet1 { get; set; }
         internal virtual SheetView sprSal173_Sheet1 { get; set; }
         internal virtual FpSpread sprSTCGLand { get; set; }
         internal virtual FpSpread sprLTCGLand { get; set; }
         internal virtual SheetView sprLTCGDeduct1_Sheet1 { get; set; }
         internal virtual ComboBox cboNonResJuri { get; set; }
-        internal virtual SheetView sprVDA_Sheet1 { get; set; }
-        internal virtual SheetView spr80GGC_Sheet1 { get; set; }
-        internal virtual SheetView spr80DD_Sheet1 { get; set; }
-        internal virtual SheetView spr80U_Sheet1 { get; set; }
 
         // ---------------------------------------------------------------------
         // Clears all values of the form, so that every control is covered.

@@ -215,7 +215,7 @@ namespace ElveTra
 					sprTDS16A_Sheet1.Cells[i, 2].Text = Schedule16A.AadhaarOfOtherPerson;
 					sprTDS16A_Sheet1.Cells[i, 3].Text = Schedule16A.TANOfDeductor;
 
-					if (!(Schedule16A.DeductedYr is null) && Conversion.Val(Schedule16A.DeductedYr) > 0)
+					if (!(Schedule16A.DeductedYr == null) && Conversion.Val(Schedule16A.DeductedYr) > 0)
 					{
 						sprTDS16A_Sheet1.Cells[i, 4].Text = Conversions.ToString(Schedule16A.DeductedYr);
 					}
@@ -302,7 +302,7 @@ namespace ElveTra
 					}
 					sprTCS_Sheet1.Cells[i, 1].Text = ScTCS.EmployerOrDeductorOrCollectTAN;
 					sprTCS_Sheet1.Cells[i, 2].Text = ScTCS.PANOfSpouseOrOthrPrsn;
-					if (!(ScTCS.DeductedYr is null) && Conversion.Val(ScTCS.DeductedYr) > 0)
+					if (!(ScTCS.DeductedYr == null) && Conversion.Val(ScTCS.DeductedYr) > 0)
 					{
 						sprTCS_Sheet1.Cells[i, 3].Text = Conversions.ToString(ScTCS.DeductedYr);
 					}

@@ -1,18 +1,15 @@
+using Keys = System.Windows.Forms.Keys;
 using System;
 using System.Windows.Forms;
 using FarPoint.Win;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.Chart;
-using ElveTra.Properties;
 using MySql.Data.MySqlClient;
 using BriteRex.API21;
 using BriteRex;
-using BriteRex.clsDatabase;
 using Microsoft.VisualBasic.CompilerServices;
 using OpenQA.Selenium;
 using OpenQA.Selenium.Support.UI;
-using FarPoint.Calculations;
 using ElvaTec;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocIO;
@@ -33,7 +30,6 @@ using SHDocVw;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2U_24 : System.Windows.Forms.Form
     {
 

@@ -1,14 +1,8 @@
 using System;
 using System.Linq;
 using System.Windows.Forms;
-using ElveTra.MODEL;
 using ElvaTec;
-using ElveTra.Utility;
-using static ElveTra.MODEL.Global_Constant_24;
-using static ElveTra.frmWordSetUpload_24;
-using ElveTra.BAL;
 using Syncfusion.DocIO.DLS;
-using FTI_ITR_ADDITIONAL;
 using Microsoft.VisualBasic;
 namespace ElveTra
 

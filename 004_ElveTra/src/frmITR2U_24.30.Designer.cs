@@ -2,7 +2,6 @@
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2U_24 : System.Windows.Forms.Form
     {
     

@@ -1,4 +1,3 @@
-using DITU = DITUtility.VB2010.VB2010MessageWrapper;
 using FarPoint.Win.Spread.CellType;
 using System.Xml.XPath;
 using System.Data.SqlClient;

@@ -2,15 +2,12 @@ using System;
 using System.Drawing;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using DITUtility.StringOperations;
 using FarPoint.CalcEngine;
 using FarPoint.Win;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using GalreRen;
-using GalreRenAPI.Model;
 
 namespace ElveTra
 {

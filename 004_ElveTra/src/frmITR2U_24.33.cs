@@ -11,9 +11,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.Win32;
 using MySql.Data.MySqlClient;
-using MyTreeView;
 using Newtonsoft.Json;
-using Sdk_NetApi;
 using Syncfusion.DocIO.DLS;
 using ElveTra.My;
 

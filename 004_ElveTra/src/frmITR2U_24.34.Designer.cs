@@ -6,90 +6,14 @@ using BriteRex;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2U_24 : System.Windows.Forms.Form
     {
-        internal virtual System.Windows.Forms.TextBox txtCGIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLTCG { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLTCG20Per { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLTCG10Per { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalSTCG { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSTCG30Per { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSTCG15Per { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtHPIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSalIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtBalanceTotalIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtDeductionChapVIA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSplIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtGrossTotalIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtBfLossesSetOff { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtBalanceAftSetOff { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLossesOfCurrentYear { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalOtherSourceIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRaceHorseIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtIncSplRate { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOtherIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAggregateIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAgriIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSchSITotalIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtInt234C { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtInt234B { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtInt234A { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRelief91 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRelief90 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRelief89 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtGrossTaxLiability { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtEduCess { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTaxPayableOnTotalIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRebate { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSplRateTax { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtNormalRateTax { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTDSPaid { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAdvTaxPaid { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAggregateLiability { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalInterest { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtNetTaxLiability { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalRelief { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRefund { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTaxPayable { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalTaxesPaid { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSATaxPaid { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtVerificationPAN { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtFatherName { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtFullName { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox mskFormDate { get; set; }
         internal virtual SheetView sprITR2Sch5A_Sheet1 { get; set; }
         internal virtual System.Windows.Forms.ComboBox cboYNOutsideIndia { get; set; }
         internal virtual System.Windows.Forms.TextBox txtSTCGAppRate { get; set; }
         internal virtual System.Windows.Forms.TextBox txtTaxPybleOnRebate { get; set; }
         internal virtual System.Windows.Forms.TextBox txtRebate87A { get; set; }
         internal virtual System.Windows.Forms.TextBox txtSurcharge { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotal { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLossesOfCrYear { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTCSPaid { get; set; }
-        internal virtual SheetView sprSchBA_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotSurcharge { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSurcharge25per { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtScheduleAL { get; set; }
-        internal virtual SheetView sprImmovableAsset_Sheet1 { get; set; }
-        internal virtual SheetView sprSchAL17_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtInt234F { get; set; }
-        internal virtual SheetView sprBankForeign_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSTCGSpecialRateDTAA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLTCGSpecialRateDTAA { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboCapacity { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTI115JC { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtdeemedTax { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtdeemedEducation { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtDeemedSurcharge { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTaxPaid115JD { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtGrossTaxPayable { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTaxPayable115JD { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtdeemedIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtBTI3d { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtBTI3e { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtVerPlace { get; set; }
         
         private void WordBTI_BTII(ref Syncfusion.DocIO.DLS.BookmarksNavigator bookmarkNavigator,ref Syncfusion.DocIO.DLS.WCharacterFormat characterformat,ref Syncfusion.DocIO.DLS.WordDocument document)
         {

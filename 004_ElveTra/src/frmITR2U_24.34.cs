@@ -24,18 +24,8 @@ using static ElveTra.frmITR2U_24;
 
 namespace ElveTra
 {
-	[DesignerGenerated]
-	public class frmITR2U_24 : Form
+	public partial class frmITR2U_24 : Form
 	{
-		internal virtual SheetView sprTDS16_Sheet1 { get; set; }
-
-		internal virtual SheetView sprAdvanceTax_Sheet1 { get; set; }
-
-		internal virtual SheetView sprTDS16A_Sheet1 { get; set; }
-
-		internal virtual SheetView sprTDS26QB_Sheet1 { get; set; }
-
-		internal virtual SheetView sprTCS_Sheet1 { get; set; }
 
 		/// <summary>
 		/// Fills five fixed tables in the Word template from five grids, one table row per

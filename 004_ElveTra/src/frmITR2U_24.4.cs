@@ -3,7 +3,6 @@ using FarPoint.Win.Spread;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2U_24 : System.Windows.Forms.Form
     {
         /// <summary>

@@ -2,8 +2,6 @@ using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread;
-using DITRevenueLib;
-using BriteRexR2023;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System;
@@ -23,7 +21,6 @@ using Microsoft.Office.Interop.Word;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2U_24 : System.Windows.Forms.Form
     {
         /// <summary>

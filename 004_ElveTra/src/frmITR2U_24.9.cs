@@ -13,9 +13,6 @@ using BriteRex.API21;
 using static Microsoft.VisualBasic.CompilerServices.LateBinding;
 using static Microsoft.VisualBasic.CompilerServices.Operators;
 using static Microsoft.VisualBasic.Strings;
-using static BriteRex.API21.API21_StaticFunction;
-using static BriteRex.API21.frm_AISTISImportSingleWindow;
-using static BriteRex.API21.FullStopLogging;
 using static BriteRex.API21.ITR2U_24MainJson.ITRJson;
 
 namespace ElveTra

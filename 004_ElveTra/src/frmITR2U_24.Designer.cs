@@ -6,10 +6,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR2U_24 : Form
     {
-        private Panel _Panel3;
 
         internal virtual Panel Panel3
         {
@@ -17,8 +15,6 @@ namespace ElveTra
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Panel3 = value; }
         }
-
-        private TabControl _TabControl1;
 
         internal virtual TabControl TabControl1
         {
@@ -43,16 +39,12 @@ namespace ElveTra
             }
         }
 
-        private TabPage _TabPage2;
-
         internal virtual TabPage TabPage2
         {
             get { return _TabPage2; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _TabPage2 = value; }
         }
-
-        private Button _btnPrev;
 
         internal virtual Button btnPrev
         {
@@ -74,8 +66,6 @@ namespace ElveTra
             }
         }
 
-        private Button _btnNext;
-
         internal virtual Button btnNext
         {
             get { return _btnNext; }
@@ -96,16 +86,12 @@ namespace ElveTra
             }
         }
 
-        private Panel _Panel1;
-
         internal virtual Panel Panel1
         {
             get { return _Panel1; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Panel1 = value; }
         }
-
-        private TabPage _TabPage3;
 
         internal virtual TabPage TabPage3
         {
@@ -114,16 +100,12 @@ namespace ElveTra
             set { _TabPage3 = value; }
         }
 
-        private TabPage _TabPage4;
-
         internal virtual TabPage TabPage4
         {
             get { return _TabPage4; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _TabPage4 = value; }
         }
-
-        private TabPage _TabPage5;
 
         internal virtual TabPage TabPage5
         {
@@ -132,16 +114,12 @@ namespace ElveTra
             set { _TabPage5 = value; }
         }
 
-        private TabPage _TabPage6;
-
         internal virtual TabPage TabPage6
         {
             get { return _TabPage6; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _TabPage6 = value; }
         }
-
-        private TabPage _TabPage7;
 
         internal virtual TabPage TabPage7
         {
@@ -150,16 +128,12 @@ namespace ElveTra
             set { _TabPage7 = value; }
         }
 
-        private TabPage _TabPage8;
-
         internal virtual TabPage TabPage8
         {
             get { return _TabPage8; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _TabPage8 = value; }
         }
-
-        private TabPage _TabPage9;
 
         internal virtual TabPage TabPage9
         {
@@ -168,16 +142,12 @@ namespace ElveTra
             set { _TabPage9 = value; }
         }
 
-        private TabPage _TabPage10;
-
         internal virtual TabPage TabPage10
         {
             get { return _TabPage10; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _TabPage10 = value; }
         }
-
-        private TabPage _TabPage11;
 
         internal virtual TabPage TabPage11
         {
@@ -186,16 +156,12 @@ namespace ElveTra
             set { _TabPage11 = value; }
         }
 
-        private TabPage _TabPage12;
-
         internal virtual TabPage TabPage12
         {
             get { return _TabPage12; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _TabPage12 = value; }
         }
-
-        private TabPage _TabPage13;
 
         internal virtual TabPage TabPage13
         {
@@ -204,16 +170,12 @@ namespace ElveTra
             set { _TabPage13 = value; }
         }
 
-        private TabPage _TabPage14;
-
         internal virtual TabPage TabPage14
         {
             get { return _TabPage14; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _TabPage14 = value; }
         }
-
-        private ToolTip _ToolTip1;
 
         internal virtual ToolTip ToolTip1
         {
@@ -235,16 +197,12 @@ namespace ElveTra
             }
         }
 
-        private Label _Label50;
-
         internal virtual Label Label50
         {
             get { return _Label50; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label50 = value; }
         }
-
-        private Label _Label49;
 
         internal virtual Label Label49
         {
@@ -253,16 +211,12 @@ namespace ElveTra
             set { _Label49 = value; }
         }
 
-        private Label _Label48;
-
         internal virtual Label Label48
         {
             get { return _Label48; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label48 = value; }
         }
-
-        private Label _Label47;
 
         internal virtual Label Label47
         {
@@ -271,16 +225,12 @@ namespace ElveTra
             set { _Label47 = value; }
         }
 
-        private Label _Label46;
-
         internal virtual Label Label46
         {
             get { return _Label46; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label46 = value; }
         }
-
-        private Label _Label45;
 
         internal virtual Label Label45
         {
@@ -289,16 +239,12 @@ namespace ElveTra
             set { _Label45 = value; }
         }
 
-        private Label _Label44;
-
         internal virtual Label Label44
         {
             get { return _Label44; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label44 = value; }
         }
-
-        private Label _Label43;
 
         internal virtual Label Label43
         {
@@ -307,16 +253,12 @@ namespace ElveTra
             set { _Label43 = value; }
         }
 
-        private Label _Label42;
-
         internal virtual Label Label42
         {
             get { return _Label42; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label42 = value; }
         }
-
-        private Label _Label41;
 
         internal virtual Label Label41
         {
@@ -325,16 +267,12 @@ namespace ElveTra
             set { _Label41 = value; }
         }
 
-        private Label _Label40;
-
         internal virtual Label Label40
         {
             get { return _Label40; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label40 = value; }
         }
-
-        private Label _Label39;
 
         internal virtual Label Label39
         {
@@ -343,16 +281,12 @@ namespace ElveTra
             set { _Label39 = value; }
         }
 
-        private Label _Label38;
-
         internal virtual Label Label38
         {
             get { return _Label38; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label38 = value; }
         }
-
-        private Label _Label37;
 
         internal virtual Label Label37
         {
@@ -361,16 +295,12 @@ namespace ElveTra
             set { _Label37 = value; }
         }
 
-        private Label _Label36;
-
         internal virtual Label Label36
         {
             get { return _Label36; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label36 = value; }
         }
-
-        private Label _Label35;
 
         internal virtual Label Label35
         {
@@ -379,16 +309,12 @@ namespace ElveTra
             set { _Label35 = value; }
         }
 
-        private Label _Label60;
-
         internal virtual Label Label60
         {
             get { return _Label60; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label60 = value; }
         }
-
-        private Label _Label59;
 
         internal virtual Label Label59
         {
@@ -397,16 +323,12 @@ namespace ElveTra
             set { _Label59 = value; }
         }
 
-        private Label _Label58;
-
         internal virtual Label Label58
         {
             get { return _Label58; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label58 = value; }
         }
-
-        private Label _Label57;
 
         internal virtual Label Label57
         {
@@ -415,16 +337,12 @@ namespace ElveTra
             set { _Label57 = value; }
         }
 
-        private Label _Label56;
-
         internal virtual Label Label56
         {
             get { return _Label56; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label56 = value; }
         }
-
-        private Label _Label55;
 
         internal virtual Label Label55
         {
@@ -433,16 +351,12 @@ namespace ElveTra
             set { _Label55 = value; }
         }
 
-        private Label _Label54;
-
         internal virtual Label Label54
         {
             get { return _Label54; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label54 = value; }
         }
-
-        private Label _Label52;
 
         internal virtual Label Label52
         {
@@ -451,8 +365,6 @@ namespace ElveTra
             set { _Label52 = value; }
         }
 
-        private Label _Label51;
-
         internal virtual Label Label51
         {
             get { return _Label51; }
@@ -460,16 +372,12 @@ namespace ElveTra
             set { _Label51 = value; }
         }
 
-        private Label _Label61;
-
         internal virtual Label Label61
         {
             get { return _Label61; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label61 = value; }
         }
-
-        private TextBox _txtCGIncome;
 
         internal virtual TextBox txtCGIncome
         {
@@ -491,8 +399,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtLTCG;
-
         internal virtual TextBox txtLTCG
         {
             get { return _txtLTCG; }
@@ -512,8 +418,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtLTCG20Per;
 
         internal virtual TextBox txtLTCG20Per
         {
@@ -535,8 +439,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtLTCG10Per;
-
         internal virtual TextBox txtLTCG10Per
         {
             get { return _txtLTCG10Per; }
@@ -556,8 +458,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtTotalSTCG;
 
         internal virtual TextBox txtTotalSTCG
         {
@@ -579,8 +479,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtSTCG30Per;
-
         internal virtual TextBox txtSTCG30Per
         {
             get { return _txtSTCG30Per; }
@@ -600,8 +498,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtSTCG15Per;
 
         internal virtual TextBox txtSTCG15Per
         {
@@ -623,8 +519,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtHPIncome;
-
         internal virtual TextBox txtHPIncome
         {
             get { return _txtHPIncome; }
@@ -645,8 +539,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtSalIncome;
-
         internal virtual TextBox txtSalIncome
         {
             get { return _txtSalIncome; }
@@ -666,8 +558,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtBalanceTotalIncome;
 
         internal virtual TextBox txtBalanceTotalIncome
         {
@@ -692,8 +582,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtDeductionChapVIA;
-
         internal virtual TextBox txtDeductionChapVIA
         {
             get { return _txtDeductionChapVIA; }
@@ -713,8 +601,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtSplIncome;
 
         internal virtual TextBox txtSplIncome
         {
@@ -739,8 +625,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtGrossTotalIncome;
-
         internal virtual TextBox txtGrossTotalIncome
         {
             get { return _txtGrossTotalIncome; }
@@ -761,8 +645,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtBfLossesSetOff;
-
         internal virtual TextBox txtBfLossesSetOff
         {
             get { return _txtBfLossesSetOff; }
@@ -782,8 +664,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtBalanceAftSetOff;
 
         internal virtual TextBox txtBalanceAftSetOff
         {

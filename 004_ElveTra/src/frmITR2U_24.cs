@@ -18,7 +18,6 @@ using ElveTra;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2U_24 : Form
     {
         private System.ComponentModel.IContainer components;
@@ -408,53 +407,6 @@ namespace ElveTra
         [AccessedThroughProperty("Label125")] private Label _Label125;
         [AccessedThroughProperty("txtTotalLTCG")] private TextBox _txtTotalLTCG;
         [AccessedThroughProperty("Label126")] private Label _Label126;
-        [AccessedThroughProperty("txtTotalCGSTCG")] private TextBox _txtTotalCGSTCG;
-        [AccessedThroughProperty("Label127")] private Label _Label127;
-        [AccessedThroughProperty("Label128")] private Label _Label128;
-        [AccessedThroughProperty("txtTCSPaid")] private TextBox _txtTCSPaid;
-        [AccessedThroughProperty("Label162")] private Label _Label162;
-        [AccessedThroughProperty("txTownedPropertyValue")] private TextBox _txTownedPropertyValue;
-        [AccessedThroughProperty("Label171")] private Label _Label171;
-        [AccessedThroughProperty("txtTotalTCS")] private TextBox _txtTotalTCS;
-        [AccessedThroughProperty("Label172")] private Label _Label172;
-        [AccessedThroughProperty("Label173")] private Label _Label173;
-        [AccessedThroughProperty("Label176")] private Label _Label176;
-        [AccessedThroughProperty("txtSITAXTotal")] private TextBox _txtSITAXTotal;
-        [AccessedThroughProperty("sprValidation")] private FpSpread _sprValidation;
-        [AccessedThroughProperty("sprValidation_Sheet1")] private SheetView _sprValidation_Sheet1;
-        [AccessedThroughProperty("Label199")] private Label _Label199;
-        [AccessedThroughProperty("sprTDS26QB")] private FpSpread _sprTDS26QB;
-        [AccessedThroughProperty("sprTDS26QB_Sheet1")] private SheetView _sprTDS26QB_Sheet1;
-        [AccessedThroughProperty("txtSellerTDS")] private TextBox _txtSellerTDS;
-        [AccessedThroughProperty("Label197")] private Label _Label197;
-        [AccessedThroughProperty("picValidateJson")] private PictureBox _picValidateJson;
-        [AccessedThroughProperty("PicPrint")] private PictureBox _PicPrint;
-        [AccessedThroughProperty("PicFillFrmComputation")] private PictureBox _PicFillFrmComputation;
-        [AccessedThroughProperty("PicValidateData")] private PictureBox _PicValidateData;
-        [AccessedThroughProperty("PicUploadReturn")] private PictureBox _PicUploadReturn;
-        [AccessedThroughProperty("PicImportJson")] private PictureBox _PicImportJson;
-        [AccessedThroughProperty("PicGenerateJson")] private PictureBox _PicGenerateJson;
-        [AccessedThroughProperty("PicPreview")] private PictureBox _PicPreview;
-        [AccessedThroughProperty("PicSave")] private PictureBox _PicSave;
-        [AccessedThroughProperty("txtIntermediaryCity")] private TextBox _txtIntermediaryCity;
-        [AccessedThroughProperty("txtIntemediaryName")] private TextBox _txtIntemediaryName;
-        [AccessedThroughProperty("chkERI")] private CheckBox _chkERI;
-        [AccessedThroughProperty("mskNoticeDate")] private MaskedTextBox _mskNoticeDate;
-        [AccessedThroughProperty("Label204")] private Label _Label204;
-        [AccessedThroughProperty("sprCGSetOffLOsses")] private FpSpread _sprCGSetOffLOsses;
-        [AccessedThroughProperty("sprCGSetOffLOsses_Sheet1")] private SheetView _sprCGSetOffLOsses_Sheet1;
-        [AccessedThroughProperty("PicNonEReturnAckno")] private PictureBox _PicNonEReturnAckno;
-        [AccessedThroughProperty("txtAadharNo")] private TextBox _txtAadharNo;
-        [AccessedThroughProperty("Label206")] private Label _Label206;
-        [AccessedThroughProperty("Label207")] private Label _Label207;
-        [AccessedThroughProperty("sprSchBA")] private FpSpread _sprSchBA;
-        [AccessedThroughProperty("sprSchBA_Sheet1")] private SheetView _sprSchBA_Sheet1;
-        [AccessedThroughProperty("sprOS2")] private FpSpread _sprOS2;
-        [AccessedThroughProperty("sprOS2_Sheet1")] private SheetView _sprOS2_Sheet1;
-        [AccessedThroughProperty("Label209")] private Label _Label209;
-        [AccessedThroughProperty("Label234")] private Label _Label234;
-        [AccessedThroughProperty("txtDTAA")] private TextBox _txtDTAA;
-        [AccessedThroughProperty("txtNetAgriIncome")] private TextBox _txtNetAgriIncome;
         [AccessedThroughProperty("txtUnabsorbedAgriIncome")] private TextBox _txtUnabsorbedAgriIncome;
         [AccessedThroughProperty("Label210")] private Label _Label210;
         [AccessedThroughProperty("txtExpenditureIncome")] private TextBox _txtExpenditureIncome;
@@ -840,56 +792,6 @@ namespace ElveTra
         [AccessedThroughProperty("Label390")] private Label _Label390;
         [AccessedThroughProperty("txtTaxPayable115JD")] private TextBox _txtTaxPayable115JD;
         [AccessedThroughProperty("txtOSPassInc")] private TextBox _txtOSPassInc;
-        [AccessedThroughProperty("txtdeemedIncome")] private TextBox _txtdeemedIncome;
-        [AccessedThroughProperty("txtHPPassInc")] private TextBox _txtHPPassInc;
-        [AccessedThroughProperty("txtHPArrears")] private TextBox _txtHPArrears;
-        [AccessedThroughProperty("spr80GGA")] private FpSpread _spr80GGA;
-        [AccessedThroughProperty("spr80GGA_Sheet1")] private SheetView _spr80GGA_Sheet1;
-        [AccessedThroughProperty("Label139")] private Label _Label139;
-        [AccessedThroughProperty("txt80GGAOthMode")] private TextBox _txt80GGAOthMode;
-        [AccessedThroughProperty("txt80GGACash")] private TextBox _txt80GGACash;
-        [AccessedThroughProperty("txt80GGAEligibleDon")] private TextBox _txt80GGAEligibleDon;
-        [AccessedThroughProperty("txt80GGADonation")] private TextBox _txt80GGADonation;
-        [AccessedThroughProperty("cboRepCapacity")] private ComboBox _cboRepCapacity;
-        [AccessedThroughProperty("Label140")] private Label _Label140;
-        [AccessedThroughProperty("txtExemptDTAA")] private TextBox _txtExemptDTAA;
-        [AccessedThroughProperty("txtExemptPass")] private TextBox _txtExemptPass;
-        [AccessedThroughProperty("sprOSAccruDtls")] private FpSpread _sprOSAccruDtls;
-        [AccessedThroughProperty("sprOSAccruDtls_Sheet1")] private SheetView _sprOSAccruDtls_Sheet1;
-        [AccessedThroughProperty("Label315")] private Label _Label315;
-        [AccessedThroughProperty("sprSchITR2FA2")] private FpSpread _sprSchITR2FA2;
-        [AccessedThroughProperty("sprSchITR2FA2_Sheet1")] private SheetView _sprSchITR2FA2_Sheet1;
-        [AccessedThroughProperty("Label111")] private Label _Label111;
-        [AccessedThroughProperty("Label316")] private Label _Label316;
-        [AccessedThroughProperty("sprSchITR2FA3")] private FpSpread _sprSchITR2FA3;
-        [AccessedThroughProperty("sprSchITR2FA3_Sheet1")] private SheetView _sprSchITR2FA3_Sheet1;
-        [AccessedThroughProperty("Label393")] private Label _Label393;
-        [AccessedThroughProperty("sprSchITR2FA4")] private FpSpread _sprSchITR2FA4;
-        [AccessedThroughProperty("sprSchITR2FA4_Sheet1")] private SheetView _sprSchITR2FA4_Sheet1;
-        [AccessedThroughProperty("sprLTCGBuyer")] private FpSpread _sprLTCGBuyer;
-        [AccessedThroughProperty("sprLTCGBuyer_Sheet1")] private SheetView _sprLTCGBuyer_Sheet1;
-        [AccessedThroughProperty("grbLTCGBuyer")] private GroupBox _grbLTCGBuyer;
-        [AccessedThroughProperty("btnCGBuyer")] private Button _btnCGBuyer;
-        [AccessedThroughProperty("grbSTCGBuyer")] private GroupBox _grbSTCGBuyer;
-        [AccessedThroughProperty("btnSTCGLand")] private Button _btnSTCGLand;
-        [AccessedThroughProperty("sprSTCGBuyer")] private FpSpread _sprSTCGBuyer;
-        [AccessedThroughProperty("sprSTCGBuyer_Sheet1")] private SheetView _sprSTCGBuyer_Sheet1;
-        [AccessedThroughProperty("txtTotalGrossSalary")] private TextBox _txtTotalGrossSalary;
-        [AccessedThroughProperty("Label16")] private Label _Label16;
-        [AccessedThroughProperty("Label23")] private Label _Label23;
-        [AccessedThroughProperty("Label6")] private Label _Label6;
-        [AccessedThroughProperty("txtNetSalary")] private TextBox _txtNetSalary;
-        [AccessedThroughProperty("Label396")] private Label _Label396;
-        [AccessedThroughProperty("Label395")] private Label _Label395;
-        [AccessedThroughProperty("Label394")] private Label _Label394;
-        [AccessedThroughProperty("Label231")] private Label _Label231;
-        [AccessedThroughProperty("txtDeductionUS16")] private TextBox _txtDeductionUS16;
-        [AccessedThroughProperty("txtSal16ii")] private TextBox _txtSal16ii;
-        [AccessedThroughProperty("txtSal16iii")] private TextBox _txtSal16iii;
-        [AccessedThroughProperty("txtSal16ia")] private TextBox _txtSal16ia;
-        [AccessedThroughProperty("grbSal171")] private GroupBox _grbSal171;
-        [AccessedThroughProperty("sprsal171")] private FpSpread _sprsal171;
-        [AccessedThroughProperty("sprsal171_Sheet1")] private SheetView _sprsal171_Sheet1;
         [AccessedThroughProperty("btnSal171")] private Button _btnSal171;
         [AccessedThroughProperty("grbSal172")] private GroupBox _grbSal172;
         [AccessedThroughProperty("btnSal172")] private Button _btnSal172;
@@ -1003,67 +905,6 @@ namespace ElveTra
         [AccessedThroughProperty("txtPrevHlthChckUpParents")] private TextBox _txtPrevHlthChckUpParents;
         [AccessedThroughProperty("txtHlthInsPremParents")] private TextBox _txtHlthInsPremParents;
         [AccessedThroughProperty("txtMedicalExpSlfFamSrCtzn")] private TextBox _txtMedicalExpSlfFamSrCtzn;
-        [AccessedThroughProperty("txtPrevHlthChckUpSlfFamSrCtzn")] private TextBox _txtPrevHlthChckUpSlfFamSrCtzn;
-        [AccessedThroughProperty("txtHlthInsPremSlfFamSrCtzn")] private TextBox _txtHlthInsPremSlfFamSrCtzn;
-        [AccessedThroughProperty("txtPrevHlthChckUpSlfFam")] private TextBox _txtPrevHlthChckUpSlfFam;
-        [AccessedThroughProperty("txtHealthInsPremSlfFam")] private TextBox _txtHealthInsPremSlfFam;
-        [AccessedThroughProperty("Label406")] private Label _Label406;
-        [AccessedThroughProperty("Label430")] private Label _Label430;
-        [AccessedThroughProperty("Label431")] private Label _Label431;
-        [AccessedThroughProperty("Label432")] private Label _Label432;
-        [AccessedThroughProperty("Label433")] private Label _Label433;
-        [AccessedThroughProperty("Label434")] private Label _Label434;
-        [AccessedThroughProperty("Label435")] private Label _Label435;
-        [AccessedThroughProperty("Label436")] private Label _Label436;
-        [AccessedThroughProperty("Label437")] private Label _Label437;
-        [AccessedThroughProperty("Label438")] private Label _Label438;
-        [AccessedThroughProperty("Label439")] private Label _Label439;
-        [AccessedThroughProperty("Label440")] private Label _Label440;
-        [AccessedThroughProperty("Label441")] private Label _Label441;
-        [AccessedThroughProperty("Label442")] private Label _Label442;
-        [AccessedThroughProperty("Label443")] private Label _Label443;
-        [AccessedThroughProperty("Label444")] private Label _Label444;
-        [AccessedThroughProperty("Label445")] private Label _Label445;
-        [AccessedThroughProperty("Label447")] private Label _Label447;
-        [AccessedThroughProperty("cboBankFlag")] private ComboBox _cboBankFlag;
-        [AccessedThroughProperty("Label131")] private Label _Label131;
-        [AccessedThroughProperty("Label306")] private Label _Label306;
-        [AccessedThroughProperty("Label332")] private Label _Label332;
-        [AccessedThroughProperty("Label448")] private Label _Label448;
-        [AccessedThroughProperty("cboNewTaxRegime")] private ComboBox _cboNewTaxRegime;
-        [AccessedThroughProperty("txtDividendsIncome")] private TextBox _txtDividendsIncome;
-        [AccessedThroughProperty("txtDividend22e")] private TextBox _txtDividend22e;
-        [AccessedThroughProperty("Label449")] private Label _Label449;
-        [AccessedThroughProperty("txtTaxDeferred17")] private TextBox _txtTaxDeferred17;
-        [AccessedThroughProperty("txtTaxInc17")] private TextBox _txtTaxInc17;
-        [AccessedThroughProperty("Label416")] private Label _Label416;
-        [AccessedThroughProperty("Label187")] private Label _Label187;
-        [AccessedThroughProperty("Label417")] private Label _Label417;
-        [AccessedThroughProperty("txtSurcharge25ofSIBeforeMarginal")] private TextBox _txtSurcharge25ofSIBeforeMarginal;
-        [AccessedThroughProperty("Label418")] private Label _Label418;
-        [AccessedThroughProperty("txtSurchargeOnAboveCroreBeforeMarginal")] private TextBox _txtSurchargeOnAboveCroreBeforeMarginal;
-        [AccessedThroughProperty("Label419")] private Label _Label419;
-        [AccessedThroughProperty("sprclauseiv7provisio139iType")] private FpSpread _sprclauseiv7provisio139iType;
-        [AccessedThroughProperty("sprclauseiv7provisio139iType_Sheet1")] private SheetView _sprclauseiv7provisio139iType_Sheet1;
-        [AccessedThroughProperty("cboclauseiv7provisio139i")] private ComboBox _cboclauseiv7provisio139i;
-        [AccessedThroughProperty("Label420")] private Label _Label420;
-        [AccessedThroughProperty("txtIncreliefus89A")] private TextBox _txtIncreliefus89A;
-        [AccessedThroughProperty("Label421")] private Label _Label421;
-        [AccessedThroughProperty("txtIntrstSec10XIISecondProviso")] private TextBox _txtIntrstSec10XIISecondProviso;
-        [AccessedThroughProperty("txtIntrstSec10XIIFirstProviso")] private TextBox _txtIntrstSec10XIIFirstProviso;
-        [AccessedThroughProperty("txtIntrstSec10XISecondProviso")] private TextBox _txtIntrstSec10XISecondProviso;
-        [AccessedThroughProperty("txtIntrstSec10XIFirstProviso")] private TextBox _txtIntrstSec10XIFirstProviso;
-        [AccessedThroughProperty("sprOS89A")] private FpSpread _sprOS89A;
-        [AccessedThroughProperty("sprOS89A_Sheet1")] private SheetView _sprOS89A_Sheet1;
-        [AccessedThroughProperty("Label426")] private Label _Label426;
-        [AccessedThroughProperty("txtOSOthNotified89A")] private TextBox _txtOSOthNotified89A;
-        [AccessedThroughProperty("Label427")] private Label _Label427;
-        [AccessedThroughProperty("txtOSNotified89A")] private TextBox _txtOSNotified89A;
-        [AccessedThroughProperty("txtIntExp57")] private TextBox _txtIntExp57;
-        [AccessedThroughProperty("Label428")] private Label _Label428;
-        [AccessedThroughProperty("txtUsrIntExp57")] private TextBox _txtUsrIntExp57;
-        [AccessedThroughProperty("Label400")] private Label _Label400;
-        [AccessedThroughProperty("txtIncreliefus89AOS")] private TextBox _txtIncreliefus89AOS;
         [AccessedThroughProperty("Label446")] private Label _Label446;
         [AccessedThroughProperty("txtTaxDeferredPayableCY")] private TextBox _txtTaxDeferredPayableCY;
         [AccessedThroughProperty("Label450")] private Label _Label450;
@@ -1256,7 +1097,6 @@ namespace ElveTra
         /// Ends with a backslash so file names can be appended directly to the path.
         /// </summary>
         private string filePath = CommonVB.GStrPath + @"\";
-        private string strAssessmentYear;
 
         /// <summary>
         /// Holds the path of the e-return that was loaded.
@@ -1300,11 +1140,6 @@ namespace ElveTra
         System.Data.DataTable dtSal_89A = new System.Data.DataTable();
         System.Data.DataTable dtLTCG_Improve = new System.Data.DataTable();
         System.Data.DataTable dtESOP = new System.Data.DataTable();
-
-        public frmITR2U_24()
-        {
-            InitializeComponent();
-        }
 
         /// <summary>
         /// Runs the stored update queries from dt1 against CommonVB.ConITR for the given assessment

@@ -164,7 +164,7 @@ namespace ElveTra
                     {
                         // FillITRDetails runs before ImportFromJson, so values in the saved file
                         // overwrite whatever the fill put in those fields.
-                        FillITRDetails();
+                        FillITRDetails("");
 
                         ImportFromJson(streReturnFileRevised);
                         lblFillFrom.Text = "Fill from Saved Data";
@@ -201,7 +201,7 @@ namespace ElveTra
                     txtLastName.Focus();
                     if (Operators.CompareString(FileSystem.Dir(streReturnFileIntimation, FileAttribute.Normal), "", false) != 0)
                     {
-                        FillITRDetails();
+                        FillITRDetails("");
 
                         ImportFromJson(streReturnFileIntimation);
                         lblFillFrom.Text = "Fill from Saved Data";
@@ -233,7 +233,7 @@ namespace ElveTra
                 {
                     if (Operators.CompareString(FileSystem.Dir(streReturnFileDefective, FileAttribute.Normal), "", false) != 0)
                     {
-                        FillITRDetails();
+                        FillITRDetails("");
 
                         ImportFromJson(streReturnFileDefective);
                         lblFillFrom.Text = "Fill from Saved Data";

@@ -4,7 +4,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
-using BriteRex.API21.ITR2U_25MainJson.ITRJson;
+using static BriteRex.API21.ITR2U_25MainJson.ITRJson;
 
 
 namespace ElveTra

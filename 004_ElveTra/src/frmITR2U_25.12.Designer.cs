@@ -4,7 +4,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR2U_25 : System.Windows.Forms.Form
     {
         private System.Windows.Forms.TextBox _txtIntExp57;

@@ -104,16 +104,6 @@ namespace ElveTra
 
 		private System.Windows.Forms.Label _Label537;
 
-		internal virtual System.Windows.Forms.TabControl TabControl1 { get; set; }
-
-		internal virtual System.Windows.Forms.ToolTip ToolTip1 { get; set; }
-
-		internal virtual System.Windows.Forms.TextBox txtFirstName { get; set; }
-
-		internal virtual System.Windows.Forms.TextBox txtMiddleName { get; set; }
-
-		internal virtual System.Windows.Forms.TextBox txtLastName { get; set; }
-
 		internal virtual System.Windows.Forms.Label Label536
 		{
 			get

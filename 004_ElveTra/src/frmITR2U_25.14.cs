@@ -19,26 +19,8 @@ using global::BriteRex.API21;
 
 namespace ElveTra
 {
-	[DesignerGenerated]
 	public partial class frmITR2U_25 : Form
 	{
-		internal virtual SheetView sprITR2SchdFSI_Sheet1 { get; set; }
-
-		internal virtual TextBox txtTotIncDTANotAppl { get; set; }
-
-		internal virtual TextBox txtTotIncDTAAppl { get; set; }
-
-		internal virtual SheetView sprITR2SchdTR_Sheet1 { get; set; }
-
-		internal virtual FpSpread sprITR2SchdTR { get; set; }
-
-		internal virtual TextBox txtTotalTaxRefund { get; set; }
-
-		internal virtual TextBox txtTaxReliefAY { get; set; }
-
-		internal virtual TextBox txtTotTaxOnFSI { get; set; }
-
-		internal virtual ComboBox cboTR { get; set; }
 
 		private void ImportScheduleFSI_TR(ref ITR2U_25MainJson objJSon)
 		{

@@ -7,7 +7,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
 	public partial class frmITR2U_25 : System.Windows.Forms.Form
 	{
         void GenerateScheduleCGFor23(ref ITR2U_25MainJson.ITRJson.ITR2Json ITR2) {

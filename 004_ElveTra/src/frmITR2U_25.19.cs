@@ -4,8 +4,6 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.DrawingSpace;
-using FarPoint.Win.Spread.UndoRedo;
 
 namespace ElveTra
 {

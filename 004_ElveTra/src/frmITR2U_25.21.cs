@@ -14,7 +14,6 @@ using static System.Net.WebRequestMethods;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2U_25 : Form
 
     {

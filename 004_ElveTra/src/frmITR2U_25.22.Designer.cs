@@ -4,14 +4,8 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2U_25 : System.Windows.Forms.Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprSchAMTC_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAMTJC { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAMTTotAdj { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAMTAdj { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAMTTotInc { get; set; }
         private void ImportScheduleAMT(ref ITR2U_25MainJson objJson)
         {
             if (!Information.IsNothing(objJson.ITR.ITR2.ScheduleAMT))

@@ -4,60 +4,6 @@ namespace ElveTra
 {
     public partial class frmITR2U_25 : global::System.Windows.Forms.Form
     {
-        internal virtual global::System.Windows.Forms.ComboBox cboCountry { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtEmail2 { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboCivilCode { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox mskReprPAN { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtReprAddress { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtReprName { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboReturnCode { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtFirstName { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtMobileNo2 { get; set; }
-        internal virtual global::System.Windows.Forms.MaskedTextBox mskDOB { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtMiddleName { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtLastName { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboStatus { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboResStatus { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtPAN { get; set; }
-        internal virtual global::System.Windows.Forms.MaskedTextBox mskRetDate { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtAddress1 { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtReceiptNo { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtAddress2 { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtAddress3 { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtAddress4 { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboState { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtCity { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtPIN { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtEmail1 { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtSTDCode { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtMobileNo1 { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtPhoneNo { get; set; }
-        internal virtual global::System.Windows.Forms.MaskedTextBox mskNoticeDate { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtAadharNo { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboBenefitUs115HFlg { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboSubResident { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtNonResTIN { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtNonResPeriod { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtNonResTIN2 { get; set; }
-        internal virtual global::FarPoint.Win.Spread.SheetView sprDirector_Sheet1 { get; set; }
-        internal virtual global::FarPoint.Win.Spread.SheetView sprUnlisted_Sheet1 { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboRepCapacity { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboNonResJuri { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboElectric { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboTravelExpenses { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboDiposited1Crore { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtElectric { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtTravelExpenses { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtDiposited1Crore { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboSevenProvo { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtNoticeNumber { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboRep { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboclauseiv7provisio139i { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtsebiRegnNo { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboFiiFpiFlag { get; set; }
-        internal virtual global::System.Windows.Forms.ComboBox cboOutNewTax { get; set; }
-        internal virtual global::System.Windows.Forms.MaskedTextBox mskLEIDate { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtLEINumber { get; set; }
 
         private void WordGeneralInfo(ref global::Syncfusion.DocIO.DLS.BookmarksNavigator bookmarkNavigator, ref global::Syncfusion.DocIO.DLS.WCharacterFormat characterformat, ref global::Syncfusion.DocIO.DLS.WordDocument document)
         {

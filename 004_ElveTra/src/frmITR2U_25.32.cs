@@ -7,7 +7,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR2U_25 : Form
 	{
 		private void sprDirector_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)

@@ -6,51 +6,12 @@ using System.Runtime.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR2U_25 : System.Windows.Forms.Form
     {
         private string ITRDetailsTag;
         private System.Data.DataTable dtSal_89A;
         private System.Data.DataTable dtLTCG_Improve;
         private System.Data.DataTable dtESOP;
-        internal virtual System.Windows.Forms.TextBox txtPAN { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1 { get; set; }
-        protected virtual System.Windows.Forms.Panel pnlLTCG7 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprDeduct7_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprDeduct8_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprTenantDetails_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAG_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprImmovableAsset { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprImmovableAsset_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLTCGSpecialRateIndiaDTAA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLTCGNotChargeableTaxDTAA { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA2_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA3_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA4_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.GroupBox grbITRDetails { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtITRDetails { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprITRDetails_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprCG112A_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprCG115AD_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtParentsSeniorCitizen { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtParents { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSelfAndFamilySeniorCitizen { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSelfAndFamily { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboParentsSeniorCitizenFlag { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboSeniorCitizenFlag { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtEligibleAmountOfDedn { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtMedicalExpParentsSrCtzn { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtPrevHlthChckUpParentsSrCtzn { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtHlthInsPremParentsSrCtzn { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtPrevHlthChckUpParents { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtHlthInsPremParents { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtMedicalExpSlfFamSrCtzn { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtPrevHlthChckUpSlfFamSrCtzn { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtHlthInsPremSlfFamSrCtzn { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtPrevHlthChckUpSlfFam { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtHealthInsPremSlfFam { get; set; }
-        internal virtual System.Windows.Forms.CheckBox chkprintdate { get; set; }
-        internal virtual System.Windows.Forms.CheckBox chkPDF { get; set; }
         private void cboSeniorCitizenFlag_SelectedIndexChanged(object sender, System.EventArgs e)
         {
             // Exact, case-sensitive match. Any text other than "Yes" or "No" disables and zeroes

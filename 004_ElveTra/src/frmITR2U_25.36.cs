@@ -6,72 +6,8 @@ using TextBox = System.Windows.Forms.TextBox;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
-    public class frmITR2U_25 : Form
+    public partial class frmITR2U_25 : Form
     {
-        internal virtual TextBox txtGrossAgri { get; set; }
-
-        internal virtual TextBox txtInterestExmptIncome { get; set; }
-
-        internal virtual TextBox txtISchEITotal { get; set; }
-
-        internal virtual TextBox txtNetAgriIncome { get; set; }
-
-        internal virtual TextBox txtUnabsorbedAgriIncome { get; set; }
-
-        internal virtual TextBox txtExpenditureIncome { get; set; }
-
-        internal virtual TextBox txtTotalDeductionAllowable { get; set; }
-
-        internal virtual TextBox txt80CCD1BAllowable { get; set; }
-
-        internal virtual TextBox txt80CCD1EmployeeAllowable { get; set; }
-
-        internal virtual TextBox txt80CCCAllowable { get; set; }
-
-        internal virtual TextBox txt80CAllowable { get; set; }
-
-        internal virtual TextBox txt80CCD2EmployerAllowable { get; set; }
-
-        internal virtual TextBox txt80DAllowable { get; set; }
-
-        internal virtual TextBox txt80DDAllowable { get; set; }
-
-        internal virtual TextBox txt80EAllowable { get; set; }
-
-        internal virtual TextBox txt80DDBAllowable { get; set; }
-
-        internal virtual TextBox txt80EEAllowable { get; set; }
-
-        internal virtual TextBox txt80GGAllowable { get; set; }
-
-        internal virtual TextBox txt80GAllowable { get; set; }
-
-        internal virtual TextBox txt80GGCAllowable { get; set; }
-
-        internal virtual TextBox txt80GGAAllowable { get; set; }
-
-        internal virtual TextBox txt80QQBAllowable { get; set; }
-
-        internal virtual TextBox txt80RRBAllowable { get; set; }
-
-        internal virtual TextBox txt80UAllowable { get; set; }
-
-        internal virtual TextBox txt80TTAAllowable { get; set; }
-
-        internal virtual SheetView sprOtherExemptDetails_Sheet1 { get; set; }
-
-        internal virtual TextBox txt80TTBAllowable { get; set; }
-
-        internal virtual SheetView sprEIagri_Sheet1 { get; set; }
-
-        internal virtual SheetView sprEmtDTAA_Sheet1 { get; set; }
-
-        internal virtual TextBox txtExemptPass { get; set; }
-
-        internal virtual TextBox txt80EEBAllowable { get; set; }
-
-        internal virtual TextBox txt80EEAAllowable { get; set; }
 
         /// <summary>
         /// Writes the deduction amounts and exempt income totals at named bookmarks, then copies

@@ -6,7 +6,6 @@ using ElveTra.My;
 using System.Runtime.CompilerServices;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.VisualBasic;
-using WebDriverPGS;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocIO;
 using Microsoft.VisualBasic.ApplicationServices;

@@ -7,7 +7,6 @@ using System;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using ElveTra.My;
-using static ElveTra.ModuleITR2;
 
 namespace ElveTra
 {

@@ -6,7 +6,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR2U_25 : System.Windows.Forms.Form
     {
         internal virtual TextBox txtOSTotSI

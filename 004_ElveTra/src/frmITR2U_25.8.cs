@@ -10,7 +10,6 @@ using ElveTra;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR2U_25 : System.Windows.Forms.Form
     {
         /// <summary>

@@ -9,7 +9,6 @@ using BriteRex.API21;
 using Newtonsoft.Json;
 using Microsoft.Win32;
 using System.Security.Cryptography;
-using static ElveTra.Functions;
 using Microsoft.VisualBasic.FileIO;
 
 namespace ElveTra

@@ -491,7 +491,7 @@ namespace ElveTra
                     }
                     checked { ++_AllowCount; }
                 }
-                sprOtherAllowanceDetails_Change((object)null, (EventArgs)null);
+                sprOtherAllowanceDetails_Change((object)null, null);
             }
             else
             {
@@ -595,7 +595,7 @@ namespace ElveTra
                         sprOtherAllowanceDetails_Sheet1.Cells[_Allow17, 1].Value = Conversion.Val(_TableSal.Rows[_SalCount]["AllowanceExempt"].ToString()) - comExemptTotal;
                         _Allow17 = Convert.ToInt16((short)_Allow17 + 1);
                     }
-                    sprsal171_Change((object)null, (EventArgs)null);
+                    sprsal171_Change((object)null, null);
                     if (Conversion.Val(_TableSal.Rows[_SalCount]["Perquisite"].ToString()) != 0d)
                     {
                         // Perquisites are written to row 0 of the 17(2) sheet, so with several
@@ -607,8 +607,8 @@ namespace ElveTra
                         sprSal172_Sheet1.Cells[0, 2].Text = Conversions.ToString(Conversion.Val(_TableSal.Rows[_SalCount]["Perquisite"].ToString()));
                         sprSal172_Sheet1.Cells[0, 3].Text = "Other Allowance";
                     }
-                    sprsal172_Change((object)null, (EventArgs)null);
-                    sprOtherAllowanceDetails_Change((object)null, (EventArgs)null);
+                    sprsal172_Change((object)null, null);
+                    sprOtherAllowanceDetails_Change((object)null, null);
                     checked { ++_SalCount; }
                 }
             }
@@ -959,7 +959,7 @@ namespace ElveTra
                                         break;
                                 }
                                 sprCurrYearSetoff_Sheet1.Cells[14, 1].Value = Conversion.Val(_TableHP.Rows[index5]["OthIncome"].ToString());
-                                spros2_Change((object)null, (EventArgs)null);
+                                spros2_Change((object)null, null);
                                 checked { ++index6; }
                             }
                             break;
@@ -1157,7 +1157,7 @@ namespace ElveTra
                             }
                             // Recomputing the 89A sheet first lets txtOSNotified89A hold the new
                             // total before it is copied into accrual cell 9,5.
-                            sprOS89A_Change((object)null, (EventArgs)null);
+                            sprOS89A_Change((object)null, null);
                             sprOSAccruDtls_Sheet1.Cells[9, 5].Value = Conversion.Val(txtOSNotified89A.Text);
                             _TableSpl.Dispose();
                             break;
@@ -1629,8 +1629,8 @@ namespace ElveTra
             // This must run after both the OthIncome loop and the common-expense loop, since both
             // add to _OSExpenses.
             txtExpensesSec57.Text = Conversions.ToString(_OSExpenses);
-            sprOSOther_Change((object)null, (EventArgs)null);
-            sprOSSI_Change((object)null, (EventArgs)null);
+            sprOSOther_Change((object)null, null);
+            sprOSSI_Change((object)null, null);
 
 
             #region "OS 5A(1)(B) Div U/S 2(22)(i)
@@ -1769,7 +1769,7 @@ namespace ElveTra
             HRACalculation();
             FillScheduleCG();
             CalculateTotalCG();
-            sprCGSetOffLOsses_Change((object)null, (EventArgs)null);
+            sprCGSetOffLOsses_Change((object)null, null);
             // The total capital gain is read from cell 10,12 of the set-off sheet after its change
             // handler has run.
             txtTotalCG.Text = Conversions.ToString(Conversion.Val(RuntimeHelpers.GetObjectValue(sprCGSetOffLOsses_Sheet1.Cells[10, 12].Value)));

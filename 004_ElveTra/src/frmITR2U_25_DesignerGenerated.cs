@@ -7,10 +7,8 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2U_25 : System.Windows.Forms.Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
         /// <summary>
         /// Copies the current-year loss set-off schedule into the sprCurrYearSetoff grid. Row 0
         /// holds the current-year loss totals. Rows 1 to 14 hold one income head each, in a fixed

@@ -2,8 +2,6 @@ using System.Diagnostics.CodeAnalysis;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using ITDManager.ITRFormControls;
-using ITDManager.TYLists;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using MySql.Data.MySqlClient;

@@ -9,10 +9,8 @@ using BriteRex.API21;
 using FarPoint.CalcEngine;
 using FarPoint.Win;
 using Font = System.Drawing.Font;
-using ElveTra.BPLIT;
 using System.Security.Principal;
 using System.Net.NetworkInformation;
-using ElveTra.Code;
 using System.Xml.Schema;
 
 namespace ElveTra

@@ -8,8 +8,6 @@ namespace ElveTra
 {
 	public partial class frmITR2_24 : System.Windows.Forms.Form
 	{
-        internal virtual SheetView sprVDA_Sheet1 { get; set; }
-        internal virtual TextBox txttotVDA { get; set; }
 
         public void GenerateScheduleVDA(ref BriteRex.API21.ITR2_24MainJson.ITRJson.ITR2Json ITR2)
         {

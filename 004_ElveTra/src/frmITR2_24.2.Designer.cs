@@ -9,7 +9,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2_24 : System.Windows.Forms.Form
     {
 
@@ -33,6 +32,7 @@ namespace ElveTra
         [System.Diagnostics.DebuggerStepThrough()]
         private void InitializeComponent()
         {
+            InitializeComponentViewCreate();
             var resources = new System.ComponentModel.ComponentResourceManager(typeof(frmITR2_24));
             Panel3 = new Panel();
             TabControl1 = new TabControl();
@@ -821,6 +821,7 @@ namespace ElveTra
             TabPage2.ResumeLayout(false);
             ResumeLayout(false);
             PerformLayout();
+            InitializeComponentView();
         }
 
         internal virtual Panel Panel3

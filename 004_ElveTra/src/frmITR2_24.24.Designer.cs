@@ -6,7 +6,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2_24 : System.Windows.Forms.Form
     {
         private void ImportLTCG23(ref BriteRex.API21.ITR2_24MainJson objJSon)

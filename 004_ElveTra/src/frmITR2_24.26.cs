@@ -12,7 +12,6 @@ using ElveTra.My;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR2_24 : Form
     {
         /// <summary>

@@ -8,10 +8,8 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR2_24 : System.Windows.Forms.Form
     {
-        internal virtual System.Windows.Forms.TextBox txtCGIncome { get; set; }
         internal virtual FarPoint.Win.Spread.SheetView spr80GB_Sheet1 { get; set; }
         internal virtual FarPoint.Win.Spread.SheetView spr80GA_Sheet1 { get; set; }
         internal virtual FarPoint.Win.Spread.SheetView spr80GD_Sheet1 { get; set; }
@@ -21,51 +19,7 @@ namespace ElveTra
         internal virtual System.Windows.Forms.TextBox txtAmtDonationC { get; set; }
         internal virtual System.Windows.Forms.TextBox txtAmtDonationB { get; set; }
         internal virtual System.Windows.Forms.TextBox txtAmtDonationA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationD { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationC { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationB { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalElgDonation { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCity { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalCG { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprOSSI { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOS_SI_PassIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalOthDonat80G { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalCashDonat80G { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOthDonationD { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCashDonationd { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOthDonationC { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCashDonationC { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCashDonationB { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOthDonationB { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOthDonationA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCashDonationA { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGA_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGAOthMode { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGACash { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGAEligibleDon { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGADonation { get; set; }
         internal virtual System.Windows.Forms.ComboBox cboNewTaxRegime { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalVDA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txttotVDA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCGC3 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtBTI3d { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtBTI3e { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprTCS_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtVerPlace { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboOutNewTax { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprOSPTISI { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprOSPTISI_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGCOther { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGCCash { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGCeligibleamt { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGCTotal { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread spr80GGC { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGC_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread spr80DD { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80DD_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread spr80U { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80U_Sheet1 { get; set; }
 
         /// <summary>
         /// Fills the 80G and 80GGA schedules of the Word report. Each schedule table is found by a

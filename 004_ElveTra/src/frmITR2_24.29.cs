@@ -7,15 +7,12 @@ using System.Windows.Forms;
 using Microsoft.Office.Interop.Word;
 using Syncfusion.DocToPDFConverter;
 
-using FarPoint.Win.Spread.DrawingSpace;
 
 using FarPoint.Win.Spread.Model;
 using FarPoint.Win.Spread;
 using ElvaTec;
 using Newtonsoft.Json;
 using OpenQA.Selenium;
-using static ElvaTec.ClsCmnFunctions;
-using static ElveTra.common;
 using Label = System.Windows.Forms.Label;
 using SaveFileDialog = System.Windows.Forms.SaveFileDialog;
 using static ElveTra.frmITR2_24;

@@ -5,7 +5,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR2_24 : Form
     {
         [AccessedThroughProperty("txtLossesOfCurrentYear")]

@@ -31,10 +31,10 @@ namespace ElveTra
 				this.txtPAN.Text = this.dtAssesseeInfo.Rows[0]["PAN"].ToString();
 				this.mskDOB.Text = this.dtAssesseeInfo.Rows[0]["DOB"].ToString();
 				this.cboResStatus.Text = this.dtAssesseeInfo.Rows[0]["ResidentialStatus"].ToString();
-				this.Connect.CheckSeniorCitizen(this.TPITRMod1.strAY, this.mskDOB.Text, this.cboResStatus.Text);
+				Connect.CheckSeniorCitizen(TPITRMod1.strAY, this.mskDOB.Text, this.cboResStatus.Text);
 				if (this.blnNewTaxRegime)
 				{
-					this.TPITRMod1.dblExemptionSlab = 300000.0;
+					TPITRMod1.dblExemptionSlab = 300000.0;
 				}
 				if (Operators.CompareString(this.cboStatus.Text, "HUF", false) == 0)
 				{
@@ -46,10 +46,10 @@ namespace ElveTra
 					{
 						this.cboCapacity.Text = "K-Karta";
 					}
-					this.TPITRMod1.dblExemptionSlab = 250000.0;
+					TPITRMod1.dblExemptionSlab = 250000.0;
 					if (this.blnNewTaxRegime)
 					{
-						this.TPITRMod1.dblExemptionSlab = 300000.0;
+						TPITRMod1.dblExemptionSlab = 300000.0;
 					}
 				}
 				else
@@ -130,35 +130,35 @@ namespace ElveTra
 				this.mskLEIDate.Text = this.dtAssesseeInfo.Rows[0]["LEIDate"].ToString();
 				this.cboITRDueDate.SelectedIndex = 0;
 			}
-			if (this.TPITRMod1.dtOption.Rows.Count > 0)
+			if (TPITRMod1.dtOption.Rows.Count > 0)
 			{
-				if (this.TPITRMod1.dtOption.Select("KeyName = 'TRPID'").Length != 0)
+				if (TPITRMod1.dtOption.Select("KeyName = 'TRPID'").Length != 0)
 				{
-					this.txtTRPIDNo.Text = this.TPITRMod1.dtOption.Select("KeyName = 'TRPID'")[0]["KeyValue"].ToString();
+					this.txtTRPIDNo.Text = TPITRMod1.dtOption.Select("KeyName = 'TRPID'")[0]["KeyValue"].ToString();
 				}
-				if (this.TPITRMod1.dtOption.Select("KeyName = 'TRPName'").Length != 0)
+				if (TPITRMod1.dtOption.Select("KeyName = 'TRPName'").Length != 0)
 				{
-					this.txtTRPName.Text = this.TPITRMod1.dtOption.Select("KeyName = 'TRPName'")[0]["KeyValue"].ToString();
+					this.txtTRPName.Text = TPITRMod1.dtOption.Select("KeyName = 'TRPName'")[0]["KeyValue"].ToString();
 				}
-				if (this.TPITRMod1.dtOption.Select("KeyName = 'ERIName'").Length != 0)
+				if (TPITRMod1.dtOption.Select("KeyName = 'ERIName'").Length != 0)
 				{
-					this.txtIntemediaryName.Text = this.TPITRMod1.dtOption.Select("KeyName = 'ERIName'")[0]["KeyValue"].ToString();
+					this.txtIntemediaryName.Text = TPITRMod1.dtOption.Select("KeyName = 'ERIName'")[0]["KeyValue"].ToString();
 					if (Operators.CompareString(this.txtIntemediaryName.Text.Trim(), "", false) != 0)
 					{
 						this.chkERI.Checked = true;
 					}
 				}
-				if (this.TPITRMod1.dtOption.Select("KeyName = 'ERICity'").Length != 0)
+				if (TPITRMod1.dtOption.Select("KeyName = 'ERICity'").Length != 0)
 				{
-					this.txtIntermediaryCity.Text = this.TPITRMod1.dtOption.Select("KeyName = 'ERICity'")[0]["KeyValue"].ToString();
+					this.txtIntermediaryCity.Text = TPITRMod1.dtOption.Select("KeyName = 'ERICity'")[0]["KeyValue"].ToString();
 				}
 			}
 			short idx;
 			short lastRow;
 			short foreignRow = 0;
 			short bankRow = 0;
-			this.TPITRMod1.strsql = "select * from Bank where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + "";
-			DataTable table = this.Connect.GetTable(this.TPITRMod1.strsql);
+			TPITRMod1.strsql = "select * from Bank where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + "";
+			DataTable table = Connect.GetTable(TPITRMod1.strsql);
 			lastRow = checked((short)(table.Rows.Count - 1));
 			for (idx = 0; idx <= lastRow; idx = checked((short)(idx + 1)))
 			{
@@ -187,10 +187,10 @@ namespace ElveTra
 					bankRow = checked((short)(bankRow + 1));
 				}
 			}
-			this.TPITRMod1.strsql = "select *  from SchBBank where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + "";
+			TPITRMod1.strsql = "select *  from SchBBank where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + "";
 			table.Clear();
 			table = new DataTable();
-			table = this.Connect.GetTable(this.TPITRMod1.strsql);
+			table = Connect.GetTable(TPITRMod1.strsql);
 			lastRow = checked((short)(table.Rows.Count - 1));
 			for (idx = 0; idx <= lastRow; idx = checked((short)(idx + 1)))
 			{
@@ -226,9 +226,9 @@ namespace ElveTra
 			}
 			if (Operators.CompareString(this.cboStatus.Text, "HUF", false) != 0)
 			{
-				this.TPITRMod1.strsql = "Select * from Ass_ResidentStatus where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "'";
+				TPITRMod1.strsql = "Select * from Ass_ResidentStatus where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "'";
 				table = new DataTable();
-				table = this.Connect.GetTable(this.TPITRMod1.strsql);
+				table = Connect.GetTable(TPITRMod1.strsql);
 				if (table.Rows.Count > 0)
 				{
 					string subResStatus = table.Rows[0]["SubResStatus"].ToString();
@@ -259,9 +259,9 @@ namespace ElveTra
 				}
 			}
 			table.Dispose();
-			this.TPITRMod1.strsql = "Select * from Ass_ResidentStatus where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "'";
+			TPITRMod1.strsql = "Select * from Ass_ResidentStatus where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "'";
 			table = new DataTable();
-			table = this.Connect.GetTable(this.TPITRMod1.strsql);
+			table = Connect.GetTable(TPITRMod1.strsql);
 			if (table.Rows.Count > 0)
 			{
 				this.cboSevenProvo.Text = table.Rows[0]["SevenProvo139YN"].ToString();
@@ -277,12 +277,12 @@ namespace ElveTra
 			short sal172Row = 0;
 			short sal173Row = 0;
 			short allowRow = 0;
-			this.TPITRMod1.strsql = "Select * from SalaryForm16 where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "'";
-			DataTable salTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+			TPITRMod1.strsql = "Select * from SalaryForm16 where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "'";
+			DataTable salTable = Connect.GetTable(TPITRMod1.strsql);
 			if (salTable.Rows.Count > 0)
 			{
-				this.TPITRMod1.strsql = "Select * from Sal_17desc where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "'";
-				DataTable descTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+				TPITRMod1.strsql = "Select * from Sal_17desc where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "'";
+				DataTable descTable = Connect.GetTable(TPITRMod1.strsql);
 				lastRow = checked((short)(salTable.Rows.Count - 1));
 				for (short emp = 0; emp <= lastRow; emp = checked((short)(emp + 1)))
 				{
@@ -291,8 +291,8 @@ namespace ElveTra
 						this.sprSalary_Sheet1.RowCount = checked(this.sprSalary_Sheet1.RowCount + 1);
 					}
 					this.sprSalary_Sheet1.Cells[emp, 0].Text = salTable.Rows[emp]["EmployerName"].ToString();
-					this.TPITRMod1.strsql = "Select * FROM EmployerDetails WHERE EmpId='" + salTable.Rows[emp]["EmployerId"].ToString() + "'";
-					DataTable employerTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+					TPITRMod1.strsql = "Select * FROM EmployerDetails WHERE EmpId='" + salTable.Rows[emp]["EmployerId"].ToString() + "'";
+					DataTable employerTable = Connect.GetTable(TPITRMod1.strsql);
 					if (employerTable.Rows.Count > 0)
 					{
 						this.sprSalary_Sheet1.Cells[emp, 1].Text = employerTable.Rows[0]["TAN"].ToString();
@@ -371,11 +371,11 @@ namespace ElveTra
 						foreach (DataRow descRow in descTable.Select("SalType='89A' and  EmployerId=" + checked(emp + 1).ToString()))
 						{
 							DataRow newRow = this.dtSal_89A.NewRow();
-							newRow["AssesseeNo"] = this.TPITRMod1.intAssesseeNo;
-							newRow["AY"] = this.TPITRMod1.strAY;
+							newRow["AssesseeNo"] = TPITRMod1.intAssesseeNo;
+							newRow["AY"] = TPITRMod1.strAY;
 							newRow["Description"] = RuntimeHelpers.GetObjectValue(this.sprSalary_Sheet1.Cells[0, 8].Tag);
 							newRow["Col1"] = checked(emp + 1);
-							newRow["Col2"] = this.clsITRItems.Get89ACountry(descRow["AllowDesc"].ToString());
+							newRow["Col2"] = clsITRItems.Get89ACountry(descRow["AllowDesc"].ToString());
 							newRow["Col3"] = descRow["AllowAmount"].ToString();
 							this.dtSal_89A.Rows.Add(newRow);
 						}
@@ -392,9 +392,9 @@ namespace ElveTra
 					this.txtSal16iii.Text = Conversions.ToString(Conversion.Val(this.txtSal16iii.Text) + Conversion.Val(salTable.Rows[emp]["ProfTax"].ToString()));
 					this.txtSal16ii.Text = Conversions.ToString(Conversion.Val(this.txtSal16ii.Text) + Conversion.Val(salTable.Rows[emp]["EntertainmentAllow"].ToString()));
 				}
-				this.TPITRMod1.strsql = "Select * FROM SalAllow10 where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "'";
+				TPITRMod1.strsql = "Select * FROM SalAllow10 where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "'";
 				salTable.Clear();
-				salTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+				salTable = Connect.GetTable(TPITRMod1.strsql);
 				allowRow = 0;
 				lastRow = checked((short)(salTable.Rows.Count - 1));
 				for (idx = 0; idx <= lastRow; idx = checked((short)(idx + 1)))
@@ -426,11 +426,11 @@ namespace ElveTra
 			}
 			else
 			{
-				this.TPITRMod1.strsql = "Select * from SalBasicAllowances where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "' order by EmployerId";
-				DataTable allowanceTable = this.Connect.GetTable(this.TPITRMod1.strsql);
-				this.TPITRMod1.strsql = "Select * from SalMain where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "' order by EmoloyerNo";
+				TPITRMod1.strsql = "Select * from SalBasicAllowances where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' order by EmployerId";
+				DataTable allowanceTable = Connect.GetTable(TPITRMod1.strsql);
+				TPITRMod1.strsql = "Select * from SalMain where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' order by EmoloyerNo";
 				salTable = new DataTable();
-				salTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+				salTable = Connect.GetTable(TPITRMod1.strsql);
 				allowRow = 0;
 				lastRow = checked((short)(salTable.Rows.Count - 1));
 				for (short emp = 0; emp <= lastRow; emp = checked((short)(emp + 1)))
@@ -448,8 +448,8 @@ namespace ElveTra
 					this.txtSal16iii.Text = Conversions.ToString(Conversion.Val(this.txtSal16iii.Text) + Conversion.Val(salTable.Rows[emp]["ProfTax"].ToString()));
 					this.txtSal16ii.Text = Conversions.ToString(Conversion.Val(this.txtSal16ii.Text) + Conversion.Val(salTable.Rows[emp]["EntAllowances"].ToString()));
 					this.sprSalary_Sheet1.Cells[emp, 13].Text = salTable.Rows[emp]["EmpType"].ToString();
-					this.TPITRMod1.strsql = "Select * FROM EmployerDetails WHERE EmpId =" + salTable.Rows[emp]["EmployerId"].ToString() + "";
-					DataTable employerTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+					TPITRMod1.strsql = "Select * FROM EmployerDetails WHERE EmpId =" + salTable.Rows[emp]["EmployerId"].ToString() + "";
+					DataTable employerTable = Connect.GetTable(TPITRMod1.strsql);
 					if (employerTable.Rows.Count > 0)
 					{
 						this.sprSalary_Sheet1.Cells[emp, 0].Text = employerTable.Rows[0]["EmpName"].ToString();
@@ -526,9 +526,9 @@ namespace ElveTra
 				}
 			}
 			this.sprSalary_Change(RuntimeHelpers.GetObjectValue(new object()), new ChangeEventArgs(new SpreadView(this.sprSalary), 0, 0));
-			this.TPITRMod1.strsql = "SELECT * FROM HPStandard WHERE AssesseeNo = " + this.TPITRMod1.intAssesseeNo.ToString() + " And AY = '" + this.TPITRMod1.strAY + "' order by SrNo";
+			TPITRMod1.strsql = "SELECT * FROM HPStandard WHERE AssesseeNo = " + TPITRMod1.intAssesseeNo.ToString() + " And AY = '" + TPITRMod1.strAY + "' order by SrNo";
 			this.sprHouseProperty_Sheet1.ClearRange(0, 1, checked(this.sprHouseProperty_Sheet1.RowCount - 1), checked(this.sprHouseProperty_Sheet1.ColumnCount - 1), true);
-			DataTable hpTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+			DataTable hpTable = Connect.GetTable(TPITRMod1.strsql);
 			string sharePercent;
 			if (hpTable.Rows.Count > 0)
 			{
@@ -611,9 +611,9 @@ namespace ElveTra
 				}
 				this.sprHouseProperty_Change(RuntimeHelpers.GetObjectValue(new object()), new ChangeEventArgs(new SpreadView(this.sprHouseProperty), 0, 1));
 			}
-			this.TPITRMod1.strsql = "SELECT * FROM HPCownerDetails WHERE AssesseeNo = " + this.TPITRMod1.intAssesseeNo.ToString() + " And AY = '" + this.TPITRMod1.strAY + "' and HPNo>0 order by HPNO";
+			TPITRMod1.strsql = "SELECT * FROM HPCownerDetails WHERE AssesseeNo = " + TPITRMod1.intAssesseeNo.ToString() + " And AY = '" + TPITRMod1.strAY + "' and HPNo>0 order by HPNO";
 			hpTable.Clear();
-			hpTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+			hpTable = Connect.GetTable(TPITRMod1.strsql);
 			this.sprITR2CoOwnerProp_Sheet1.ClearRange(0, 0, checked(this.sprITR2CoOwnerProp_Sheet1.RowCount - 1), checked(this.sprITR2CoOwnerProp_Sheet1.ColumnCount - 1), true);
 			short row = 0;
 			lastRow = checked((short)(hpTable.Rows.Count - 1));
@@ -632,9 +632,9 @@ namespace ElveTra
 				this.sprITR2CoOwnerProp_Sheet1.Cells[row, 4].Text = Conversions.ToString(Conversion.Val(sharePercent));
 				row = checked((short)(row + 1));
 			}
-			this.TPITRMod1.strsql = "select * from HPTenantDetails where AssesseeNo='" + this.TPITRMod1.intAssesseeNo.ToString() + "' and AY='" + this.TPITRMod1.strAY + "' order by HPNO";
+			TPITRMod1.strsql = "select * from HPTenantDetails where AssesseeNo='" + TPITRMod1.intAssesseeNo.ToString() + "' and AY='" + TPITRMod1.strAY + "' order by HPNO";
 			hpTable.Clear();
-			hpTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+			hpTable = Connect.GetTable(TPITRMod1.strsql);
 			this.sprTenantDetails_Sheet1.ClearRange(0, 0, checked(this.sprTenantDetails_Sheet1.RowCount - 1), checked(this.sprTenantDetails_Sheet1.ColumnCount - 1), true);
 			row = 0;
 			lastRow = checked((short)(hpTable.Rows.Count - 1));
@@ -654,9 +654,9 @@ namespace ElveTra
 					row = checked((short)(row + 1));
 				}
 			}
-			this.TPITRMod1.strsql = "select * from Ass_Company_Dir where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "' order by RowID";
+			TPITRMod1.strsql = "select * from Ass_Company_Dir where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' order by RowID";
 			hpTable.Clear();
-			hpTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+			hpTable = Connect.GetTable(TPITRMod1.strsql);
 			lastRow = checked((short)(hpTable.Rows.Count - 1));
 			for (row = 0; row <= lastRow; row = checked((short)(row + 1)))
 			{
@@ -674,9 +674,9 @@ namespace ElveTra
 			{
 				this.cboDirector.Text = "Yes";
 			}
-			this.TPITRMod1.strsql = "select * from Ass_UnlistedShares where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "' order by RowID";
+			TPITRMod1.strsql = "select * from Ass_UnlistedShares where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' order by RowID";
 			hpTable.Clear();
-			hpTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+			hpTable = Connect.GetTable(TPITRMod1.strsql);
 			lastRow = checked((short)(hpTable.Rows.Count - 1));
 			for (row = 0; row <= lastRow; row = checked((short)(row + 1)))
 			{
@@ -721,8 +721,8 @@ namespace ElveTra
 			short otherRow = 0;
 			short siRow = 0;
 			DateTime dividendDate = default(DateTime);
-			this.TPITRMod1.strsql = "select OthIncOthInfo,strOthIncomeSource,OthIncome,OthIncExpenses,OthIncTaxable,MinorNo from OthIncome where AssesseeNo='" + this.TPITRMod1.intAssesseeNo.ToString() + "'  and AY='" + this.TPITRMod1.strAY.ToString() + "'";
-			DataTable osTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+			TPITRMod1.strsql = "select OthIncOthInfo,strOthIncomeSource,OthIncome,OthIncExpenses,OthIncTaxable,MinorNo from OthIncome where AssesseeNo='" + TPITRMod1.intAssesseeNo.ToString() + "'  and AY='" + TPITRMod1.strAY.ToString() + "'";
+			DataTable osTable = Connect.GetTable(TPITRMod1.strsql);
 			short lastOsRow = checked((short)(osTable.Rows.Count - 1));
 			for (idx = 0; idx <= lastOsRow; idx = checked((short)(idx + 1)))
 			{
@@ -765,8 +765,8 @@ namespace ElveTra
 							continue;
 						case "INCOME CHARGEABLE TO SPECIAL RATES IN INDIA AS PER DTAA":
 						{
-							this.TPITRMod1.strsql = "select * from OS_SPI where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "'";
-							DataTable spiTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+							TPITRMod1.strsql = "select * from OS_SPI where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "'";
+							DataTable spiTable = Connect.GetTable(TPITRMod1.strsql);
 							lastRow = checked((short)(spiTable.Rows.Count - 1));
 							for (short spi = 0; spi <= lastRow; spi = checked((short)(spi + 1)))
 							{
@@ -864,8 +864,8 @@ namespace ElveTra
 						case "MONEY OR PROPERTY RECEIVED FOR INADEQUATE / WITHOUT CONSIDERATION SEC.56(2)(X)":
 							if (Conversion.Val(osRow["OthIncome"].ToString()) > 0.0)
 							{
-								this.TPITRMod1.strsql = "Select AssetType,sum(Difference) as Difference from OthIncomeImmovable where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "'group by AssetType";
-								DataTable immovableTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+								TPITRMod1.strsql = "Select AssetType,sum(Difference) as Difference from OthIncomeImmovable where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "'group by AssetType";
+								DataTable immovableTable = Connect.GetTable(TPITRMod1.strsql);
 								lastRow = checked((short)(immovableTable.Rows.Count - 1));
 								for (short asset = 0; asset <= lastRow; asset = checked((short)(asset + 1)))
 								{
@@ -987,8 +987,8 @@ namespace ElveTra
 							continue;
 						case "RETIREMENT BENEFIT IN A NOTIFIED COUNTRY U/S 89A":
 						{
-							this.TPITRMod1.strsql = "select * from Retirementbenefit89A  where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "'";
-							DataTable benefitTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+							TPITRMod1.strsql = "select * from Retirementbenefit89A  where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "'";
+							DataTable benefitTable = Connect.GetTable(TPITRMod1.strsql);
 							lastRow = checked((short)(benefitTable.Rows.Count - 1));
 							for (short benefit = 0; benefit <= lastRow; benefit = checked((short)(benefit + 1)))
 							{
@@ -1170,9 +1170,9 @@ namespace ElveTra
 				this.sprOSSI_Sheet1.Cells[siRow, 1].Value = this.dblDividendIncome115AD1I;
 				siRow = checked((short)(siRow + 1));
 			}
-			this.TPITRMod1.strsql = "select ExpenseDescription,Amount from OthIncomeCommonExpenses where AssesseeNo='" + this.TPITRMod1.intAssesseeNo.ToString() + "'  and AY='" + this.TPITRMod1.strAY.ToString() + "'";
+			TPITRMod1.strsql = "select ExpenseDescription,Amount from OthIncomeCommonExpenses where AssesseeNo='" + TPITRMod1.intAssesseeNo.ToString() + "'  and AY='" + TPITRMod1.strAY.ToString() + "'";
 			osTable = new DataTable();
-			osTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+			osTable = Connect.GetTable(TPITRMod1.strsql);
 			lastRow = checked((short)(osTable.Rows.Count - 1));
 			for (idx = 0; idx <= lastRow; idx = checked((short)(idx + 1)))
 			{
@@ -1194,9 +1194,9 @@ namespace ElveTra
 					expenses += Conversion.Val(RuntimeHelpers.GetObjectValue(osTable.Rows[idx]["Amount"]));
 				}
 			}
-			this.TPITRMod1.strsql = "Select * From OthPersonIncome Where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " And AY='" + this.TPITRMod1.strAY.ToString() + "'";
+			TPITRMod1.strsql = "Select * From OthPersonIncome Where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " And AY='" + TPITRMod1.strAY.ToString() + "'";
 			osTable = new DataTable();
-			osTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+			osTable = Connect.GetTable(TPITRMod1.strsql);
 			int exemptRow = this.sprOtherExemptDetails_Sheet1.NonEmptyRowCount;
 			double minorSavingInterest = 0.0;
 			short minorRow = 0;
@@ -1239,9 +1239,9 @@ namespace ElveTra
 				}
 				minorRow = checked((short)(minorRow + 1));
 			}
-			this.TPITRMod1.strsql = "select * from SpouseDtls where AssesseeNo='" + this.TPITRMod1.intAssesseeNo.ToString() + "'  and AY='" + this.TPITRMod1.strAY.ToString() + "'";
+			TPITRMod1.strsql = "select * from SpouseDtls where AssesseeNo='" + TPITRMod1.intAssesseeNo.ToString() + "'  and AY='" + TPITRMod1.strAY.ToString() + "'";
 			osTable = new DataTable();
-			osTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+			osTable = Connect.GetTable(TPITRMod1.strsql);
 			lastRow = checked((short)(osTable.Rows.Count - 1));
 			for (idx = 0; idx <= lastRow; idx = checked((short)(idx + 1)))
 			{
@@ -1328,9 +1328,9 @@ namespace ElveTra
 			this.sprOSSI_Change(null, null);
 			if (Conversion.Val(this.txtDividendOthThan22e.Text) > 0.0)
 			{
-				this.TPITRMod1.strsql = "select * from OSDividendIncDtls where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "' order by RowNo";
+				TPITRMod1.strsql = "select * from OSDividendIncDtls where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' order by RowNo";
 				osTable = new DataTable();
-				osTable = this.Connect.GetTable(this.TPITRMod1.strsql);
+				osTable = Connect.GetTable(TPITRMod1.strsql);
 				lastRow = checked((short)(osTable.Rows.Count - 1));
 				for (idx = 0; idx <= lastRow; idx = checked((short)(idx + 1)))
 				{
@@ -1338,23 +1338,23 @@ namespace ElveTra
 					{
 						dividendDate = DateAndTime.DateValue(Strings.Format(Convert.ToDateTime(osTable.Rows[idx]["DividentDate"].ToString()), "dd/MM/yyyy"));
 					}
-					if (DateTime.Compare(dividendDate, Conversions.ToDate("16/06/" + this.TPITRMod1.strFY.Substring(0, 4))) < 0)
+					if (DateTime.Compare(dividendDate, Conversions.ToDate("16/06/" + TPITRMod1.strFY.Substring(0, 4))) < 0)
 					{
 						this.sprOSAccruDtls_Sheet1.Cells[2, 1].Text = Conversions.ToString(Conversion.Val(RuntimeHelpers.GetObjectValue(this.sprOSAccruDtls_Sheet1.Cells[2, 1].Value)) + Conversion.Val(osTable.Rows[idx]["DividentInc"].ToString()));
 					}
-					else if (DateTime.Compare(dividendDate, Conversions.ToDate("16/09/" + this.TPITRMod1.strFY.Substring(0, 4))) < 0)
+					else if (DateTime.Compare(dividendDate, Conversions.ToDate("16/09/" + TPITRMod1.strFY.Substring(0, 4))) < 0)
 					{
 						this.sprOSAccruDtls_Sheet1.Cells[2, 2].Text = Conversions.ToString(Conversion.Val(RuntimeHelpers.GetObjectValue(this.sprOSAccruDtls_Sheet1.Cells[2, 2].Value)) + Conversion.Val(osTable.Rows[idx]["DividentInc"].ToString()));
 					}
-					else if (DateTime.Compare(dividendDate, Conversions.ToDate("16/12/" + this.TPITRMod1.strFY.Substring(0, 4))) < 0)
+					else if (DateTime.Compare(dividendDate, Conversions.ToDate("16/12/" + TPITRMod1.strFY.Substring(0, 4))) < 0)
 					{
 						this.sprOSAccruDtls_Sheet1.Cells[2, 3].Text = Conversions.ToString(Conversion.Val(RuntimeHelpers.GetObjectValue(this.sprOSAccruDtls_Sheet1.Cells[2, 3].Value)) + Conversion.Val(osTable.Rows[idx]["DividentInc"].ToString()));
 					}
-					else if (DateTime.Compare(dividendDate, Conversions.ToDate("16/03/" + (Conversion.Val(this.TPITRMod1.strFY.Substring(0, 4)) + 1.0).ToString())) < 0)
+					else if (DateTime.Compare(dividendDate, Conversions.ToDate("16/03/" + (Conversion.Val(TPITRMod1.strFY.Substring(0, 4)) + 1.0).ToString())) < 0)
 					{
 						this.sprOSAccruDtls_Sheet1.Cells[2, 4].Text = Conversions.ToString(Conversion.Val(RuntimeHelpers.GetObjectValue(this.sprOSAccruDtls_Sheet1.Cells[2, 4].Value)) + Conversion.Val(osTable.Rows[idx]["DividentInc"].ToString()));
 					}
-					else if (DateTime.Compare(dividendDate, Conversions.ToDate("31/03/" + (Conversion.Val(this.TPITRMod1.strFY.Substring(0, 4)) + 1.0).ToString())) <= 0)
+					else if (DateTime.Compare(dividendDate, Conversions.ToDate("31/03/" + (Conversion.Val(TPITRMod1.strFY.Substring(0, 4)) + 1.0).ToString())) <= 0)
 					{
 						this.sprOSAccruDtls_Sheet1.Cells[2, 5].Text = Conversions.ToString(Conversion.Val(RuntimeHelpers.GetObjectValue(this.sprOSAccruDtls_Sheet1.Cells[2, 5].Value)) + Conversion.Val(osTable.Rows[idx]["DividentInc"].ToString()));
 					}
@@ -1398,8 +1398,8 @@ namespace ElveTra
 			this.FillScheduleTDS();
 			this.FillTaxDetails();
 			this.FillOtherSchedule();
-			this.TPITRMod1.strsql = "select FAApplicable from Assessee_OtherDetails where AssesseeNo=" + this.TPITRMod1.intAssesseeNo.ToString() + " and AY='" + this.TPITRMod1.strAY + "'";
-			this.cboYNOutsideIndia.Text = this.Connect.Getsqlvalue(this.TPITRMod1.strsql, null).ToString();
+			TPITRMod1.strsql = "select FAApplicable from Assessee_OtherDetails where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "'";
+			this.cboYNOutsideIndia.Text = Connect.Getsqlvalue(TPITRMod1.strsql, null).ToString();
 		}
 
 		private short AccrualColumnOf(string period)

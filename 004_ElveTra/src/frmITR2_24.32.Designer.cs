@@ -4,7 +4,6 @@ using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
-using NumericTextBox;
 using Syncfusion.DocIO;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
@@ -14,11 +13,6 @@ using System.Diagnostics;
 using System.Drawing;
 using System.Linq;
 using System.Windows.Forms;
-using ElveTra_ITER;
-using ElveTra_ITER.Properties;
-using GalreRen;
-using GalreRen.BAL;
-using static BriteRexER2023.ITRFormFiller2023;
 
 namespace ElveTra
 {

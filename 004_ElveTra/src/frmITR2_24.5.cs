@@ -13,11 +13,6 @@ using Newtonsoft.Json;
 using OpenQA.Selenium;
 using OpenQA.Selenium.Interactions;
 using OpenQA.Selenium.Support.UI;
-using TPCEGeneral;
-using TPCEIncTax;
-using TPTDLReconImport;
-using static TaxPro.My.Resources.Resources;
-using static BriteRex.My.Resources.Resources;
 
 namespace ElveTra;
 

@@ -7,7 +7,6 @@ using ElveTra.My;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR2_24 : System.Windows.Forms.Form
     {
         /// <summary>

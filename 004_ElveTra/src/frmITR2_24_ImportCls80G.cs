@@ -1,7 +1,7 @@
 using System.ComponentModel;
 using System.Windows.Forms;
 using Microsoft.VisualBasic.CompilerServices;
-using static TPITRMod1;
+using static ElveTra.TPITRMod1;
 
 namespace ElveTra
 {

@@ -2,7 +2,6 @@ using System.Data.OleDb;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using ElveTra.Properties;
 
 namespace ElveTra
 {

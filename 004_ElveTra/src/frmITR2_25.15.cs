@@ -6,46 +6,8 @@ namespace ElveTra
     using System.Runtime.CompilerServices;
     using System.Windows.Forms;
 
-    [DesignerGenerated]
     public partial class frmITR2_25 : Form
     {
-        internal virtual SheetView sprCG112A_Sheet1 { get; set; }
-
-        internal virtual SheetView sprCG115AD_Sheet1 { get; set; }
-
-        internal virtual TextBox txtHlthInsPremParentsSrCtzn { get; set; }
-
-        internal virtual TextBox txtHlthInsPremParents { get; set; }
-
-        internal virtual TextBox txtHlthInsPremSlfFamSrCtzn { get; set; }
-
-        internal virtual TextBox txtHealthInsPremSlfFam { get; set; }
-
-        internal virtual SheetView sprVDA_Sheet1 { get; set; }
-
-        internal virtual TextBox txttotVDA { get; set; }
-
-        internal virtual SheetView spr80CDetails_Sheet1 { get; set; }
-
-        internal virtual SheetView sprInt80EE_Sheet1 { get; set; }
-
-        internal virtual SheetView sprInt80E_Sheet1 { get; set; }
-
-        internal virtual SheetView sprInt80EEA_Sheet1 { get; set; }
-
-        internal virtual TextBox txt80EEAStampValue { get; set; }
-
-        internal virtual SheetView sprInt80EEB_Sheet1 { get; set; }
-
-        internal virtual SheetView spr80DHealthIns2a_Sheet1 { get; set; }
-
-        internal virtual SheetView spr80DHealthIns1a_Sheet1 { get; set; }
-
-        internal virtual SheetView spr80DHealthIns1b_Sheet1 { get; set; }
-
-        internal virtual SheetView spr80DHealthIns2b_Sheet1 { get; set; }
-
-        internal virtual SheetView sprHRACalculation_Sheet1 { get; set; }
 
         /// <summary>
         /// Copies the 112A and 115AD share sales into their grids, one JSON entry per row from row

@@ -1,5 +1,4 @@
-using BriteRex.API21.ITR2_25MainJson.ITRJson;
-using DITLicenseUtility;
+using static BriteRex.API21.ITR2_25MainJson.ITRJson;
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;

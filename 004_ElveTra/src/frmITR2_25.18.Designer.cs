@@ -7,7 +7,7 @@ using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win;
 using System.Data.SqlClient;
-using BriteRex.API21.ITR2_25MainJson.ITRJson;
+using static BriteRex.API21.ITR2_25MainJson.ITRJson;
 
 namespace ElveTra {
     public partial class frmITR2_25 : System.Windows.Forms.Form

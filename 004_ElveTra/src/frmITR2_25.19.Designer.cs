@@ -3,7 +3,7 @@ using System.Drawing;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR2_25MainJson;
+using static BriteRex.API21.ITR2_25MainJson;
 
 namespace ElveTra
 {

@@ -14,7 +14,6 @@ using System.Windows.Forms;
 using Configuration = System.Configuration;
 using OpenQA.Selenium;
 using FarPoint.Win.Spread;
-using Utility = DITUtility.DITUtility;
 
 
 namespace ElveTra

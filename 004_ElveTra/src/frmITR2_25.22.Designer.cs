@@ -23,40 +23,8 @@ using static ElveTra.TPITRMod1;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2_25 : System.Windows.Forms.Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView spr80GB_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GD_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GC_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalDonations { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAmtDonationD { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAmtDonationC { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAmtDonationB { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAmtDonationA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationD { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationC { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationB { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalElgDonation { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtScheduleAL { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprImmovableAsset_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSchAL17_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalOthDonat80G { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalCashDonat80G { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOthDonationD { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCashDonationd { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOthDonationC { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCashDonationC { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCashDonationB { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOthDonationB { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOthDonationA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCashDonationA { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGC_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80DD_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80U_Sheet1 { get; set; }
         private void ImportSchedule80G_80GGA(ref BriteRex.API21.ITR2_25MainJson objJSon)
         {
             short spr80GARowCount = 0;

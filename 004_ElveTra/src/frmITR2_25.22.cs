@@ -1,5 +1,6 @@
 #pragma warning disable CS0162
 
+using Interaction = Microsoft.VisualBasic.Interaction;
 using Microsoft.VisualBasic.CompilerServices;
 using Point = System.Drawing.Point;
 using System;

@@ -8,7 +8,6 @@ namespace ElveTra
 {
     public partial class frmITR2_25 : Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprSetoffBfLosses_Sheet1 { get; set; }
 
         private static string SqlText(string value)
         {
@@ -109,11 +108,6 @@ namespace ElveTra
                 sprSetOffCY_Sheet1.Cells[intCGRow,1].Value = 0;
             }
         }
-
-        internal virtual FarPoint.Win.Spread.SheetView spr80GB_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GD_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GC_Sheet1 { get; set; }
 
         private void FillDonations()
         {
@@ -350,11 +344,5 @@ namespace ElveTra
                 spr80U_Sheet1.Cells[i, 5].Text = dt.Rows[i]["TypeOfDisability"].ToString();
             }
         }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSetOffCY_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGC_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80DD_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80U_Sheet1 { get; set; }
     }
 }

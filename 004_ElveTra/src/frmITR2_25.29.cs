@@ -10,7 +10,6 @@ using Interaction = Microsoft.VisualBasic.Interaction;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class frmITR2_25 : global::System.Windows.Forms.Form
     {
         private void btnLTCG1_Click(object sender, System.EventArgs e)

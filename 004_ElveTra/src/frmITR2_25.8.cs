@@ -3,8 +3,7 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
-	public class frmITR2_25 : System.Windows.Forms.Form
+	public partial class frmITR2_25 : System.Windows.Forms.Form
 	{
 		/// <summary>
 		/// Fills ITR2.ScheduleOS from this form's text boxes and grids and replaces any ScheduleOS

@@ -7,7 +7,6 @@ namespace ElveTra
 {
     public partial class frmITR2_25 : System.Windows.Forms.Form
     {
-        private FpSpread _sprCGDeduction54;
         internal virtual FpSpread sprCGDeduction54
         {
             get
@@ -41,8 +40,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprCGDeduction54_Sheet1;
         internal virtual SheetView sprCGDeduction54_Sheet1
         {
             get
@@ -55,8 +52,6 @@ namespace ElveTra
                 this._sprCGDeduction54_Sheet1 = value;
             }
         }
-
-        private Label _Label309;
         internal virtual Label Label309
         {
             get
@@ -69,8 +64,6 @@ namespace ElveTra
                 this._Label309 = value;
             }
         }
-
-        private Label _Label143;
         internal virtual Label Label143
         {
             get
@@ -83,8 +76,6 @@ namespace ElveTra
                 this._Label143 = value;
             }
         }
-
-        private TextBox _txtTotalDeduction54;
         internal virtual TextBox txtTotalDeduction54
         {
             get
@@ -106,8 +97,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label311;
         internal virtual Label Label311
         {
             get
@@ -120,8 +109,6 @@ namespace ElveTra
                 this._Label311 = value;
             }
         }
-
-        private FpSpread _sprCGDeduction54B;
         internal virtual FpSpread sprCGDeduction54B
         {
             get
@@ -155,8 +142,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprCGDeduction54B_Sheet1;
         internal virtual SheetView sprCGDeduction54B_Sheet1
         {
             get
@@ -169,8 +154,6 @@ namespace ElveTra
                 this._sprCGDeduction54B_Sheet1 = value;
             }
         }
-
-        private TextBox _txtTotalDeduction54B;
         internal virtual TextBox txtTotalDeduction54B
         {
             get
@@ -192,8 +175,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FpSpread _sprCGDeduction54EC;
         internal virtual FpSpread sprCGDeduction54EC
         {
             get
@@ -224,8 +205,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprCGDeduction54EC_Sheet1;
         internal virtual SheetView sprCGDeduction54EC_Sheet1
         {
             get
@@ -238,8 +217,6 @@ namespace ElveTra
                 this._sprCGDeduction54EC_Sheet1 = value;
             }
         }
-
-        private Label _Label313;
         internal virtual Label Label313
         {
             get
@@ -252,8 +229,6 @@ namespace ElveTra
                 this._Label313 = value;
             }
         }
-
-        private TextBox _txtTotalDeduction54EC;
         internal virtual TextBox txtTotalDeduction54EC
         {
             get
@@ -275,8 +250,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FpSpread _sprCGDeduction54F;
         internal virtual FpSpread sprCGDeduction54F
         {
             get
@@ -310,8 +283,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprCGDeduction54F_Sheet1;
         internal virtual SheetView sprCGDeduction54F_Sheet1
         {
             get
@@ -324,8 +295,6 @@ namespace ElveTra
                 this._sprCGDeduction54F_Sheet1 = value;
             }
         }
-
-        private Label _Label317;
         internal virtual Label Label317
         {
             get
@@ -338,8 +307,6 @@ namespace ElveTra
                 this._Label317 = value;
             }
         }
-
-        private TextBox _txtTotalDeduction54F;
         internal virtual TextBox txtTotalDeduction54F
         {
             get
@@ -361,8 +328,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label321;
         internal virtual Label Label321
         {
             get
@@ -375,8 +340,6 @@ namespace ElveTra
                 this._Label321 = value;
             }
         }
-
-        private FpSpread _sprCGDeduction115F;
         internal virtual FpSpread sprCGDeduction115F
         {
             get
@@ -410,8 +373,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprCGDeduction115F_Sheet1;
         internal virtual SheetView sprCGDeduction115F_Sheet1
         {
             get
@@ -424,8 +385,6 @@ namespace ElveTra
                 this._sprCGDeduction115F_Sheet1 = value;
             }
         }
-
-        private Label _Label323;
         internal virtual Label Label323
         {
             get
@@ -438,8 +397,6 @@ namespace ElveTra
                 this._Label323 = value;
             }
         }
-
-        private TextBox _txtTotalDeduction115F;
         internal virtual TextBox txtTotalDeduction115F
         {
             get
@@ -461,8 +418,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label327;
         internal virtual Label Label327
         {
             get
@@ -475,8 +430,6 @@ namespace ElveTra
                 this._Label327 = value;
             }
         }
-
-        private Label _Label326;
         internal virtual Label Label326
         {
             get
@@ -489,8 +442,6 @@ namespace ElveTra
                 this._Label326 = value;
             }
         }
-
-        private Label _Label325;
         internal virtual Label Label325
         {
             get
@@ -503,8 +454,6 @@ namespace ElveTra
                 this._Label325 = value;
             }
         }
-
-        private Label _Label324;
         internal virtual Label Label324
         {
             get
@@ -517,8 +466,6 @@ namespace ElveTra
                 this._Label324 = value;
             }
         }
-
-        private Label _Label331;
         internal virtual Label Label331
         {
             get
@@ -531,8 +478,6 @@ namespace ElveTra
                 this._Label331 = value;
             }
         }
-
-        private TextBox _txt80CCD1BAllowable;
         internal virtual TextBox txt80CCD1BAllowable
         {
             get
@@ -554,8 +499,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80CCD1BAmt;
         internal virtual TextBox txt80CCD1BAmt
         {
             get
@@ -577,8 +520,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label330;
         internal virtual Label Label330
         {
             get
@@ -591,8 +532,6 @@ namespace ElveTra
                 this._Label330 = value;
             }
         }
-
-        private TextBox _txt80CCD1EmployeeAllowable;
         internal virtual TextBox txt80CCD1EmployeeAllowable
         {
             get
@@ -614,8 +553,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80CCD1EmployeeAmt;
         internal virtual TextBox txt80CCD1EmployeeAmt
         {
             get
@@ -637,8 +574,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label329;
         internal virtual Label Label329
         {
             get
@@ -651,8 +586,6 @@ namespace ElveTra
                 this._Label329 = value;
             }
         }
-
-        private TextBox _txt80CCCAllowable;
         internal virtual TextBox txt80CCCAllowable
         {
             get
@@ -674,8 +607,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80CCCAmt;
         internal virtual TextBox txt80CCCAmt
         {
             get
@@ -697,8 +628,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label328;
         internal virtual Label Label328
         {
             get
@@ -711,8 +640,6 @@ namespace ElveTra
                 this._Label328 = value;
             }
         }
-
-        private TextBox _txt80CAllowable;
         internal virtual TextBox txt80CAllowable
         {
             get
@@ -734,8 +661,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80CAmt;
         internal virtual TextBox txt80CAmt
         {
             get
@@ -757,8 +682,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label333;
         internal virtual Label Label333
         {
             get
@@ -771,8 +694,6 @@ namespace ElveTra
                 this._Label333 = value;
             }
         }
-
-        private TextBox _txt80CCD2EmployerAllowable;
         internal virtual TextBox txt80CCD2EmployerAllowable
         {
             get
@@ -794,8 +715,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80CCD2EmployerAmt;
         internal virtual TextBox txt80CCD2EmployerAmt
         {
             get
@@ -817,8 +736,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80DAllowable;
         internal virtual TextBox txt80DAllowable
         {
             get
@@ -840,8 +757,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80DAmt;
         internal virtual TextBox txt80DAmt
         {
             get
@@ -863,8 +778,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80DDAllowable;
         internal virtual TextBox txt80DDAllowable
         {
             get

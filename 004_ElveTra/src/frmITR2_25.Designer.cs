@@ -5,10 +5,8 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR2_25 : System.Windows.Forms.Form
 	{
-		private System.Windows.Forms.Panel _Panel3;
 		
 		internal virtual System.Windows.Forms.Panel Panel3
 		{
@@ -22,7 +20,6 @@ namespace ElveTra
 				_Panel3 = value;
 			}
 		}
-		private System.Windows.Forms.TabControl _TabControl1;
 		
 		internal virtual System.Windows.Forms.TabControl TabControl1
 		{
@@ -48,7 +45,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage2;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage2
 		{
@@ -62,7 +58,6 @@ namespace ElveTra
 				_TabPage2 = value;
 			}
 		}
-		private System.Windows.Forms.Button _btnPrev;
 		
 		internal virtual System.Windows.Forms.Button btnPrev
 		{
@@ -85,7 +80,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.Button _btnNext;
 		
 		internal virtual System.Windows.Forms.Button btnNext
 		{
@@ -108,7 +102,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.Panel _Panel1;
 		
 		internal virtual System.Windows.Forms.Panel Panel1
 		{
@@ -122,7 +115,6 @@ namespace ElveTra
 				_Panel1 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage3;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage3
 		{
@@ -136,7 +128,6 @@ namespace ElveTra
 				_TabPage3 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage4;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage4
 		{
@@ -150,7 +141,6 @@ namespace ElveTra
 				_TabPage4 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage5;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage5
 		{
@@ -164,7 +154,6 @@ namespace ElveTra
 				_TabPage5 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage6;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage6
 		{
@@ -178,7 +167,6 @@ namespace ElveTra
 				_TabPage6 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage7;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage7
 		{
@@ -192,7 +180,6 @@ namespace ElveTra
 				_TabPage7 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage8;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage8
 		{
@@ -206,7 +193,6 @@ namespace ElveTra
 				_TabPage8 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage9;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage9
 		{
@@ -220,7 +206,6 @@ namespace ElveTra
 				_TabPage9 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage10;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage10
 		{
@@ -234,7 +219,6 @@ namespace ElveTra
 				_TabPage10 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage11;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage11
 		{
@@ -248,7 +232,6 @@ namespace ElveTra
 				_TabPage11 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage12;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage12
 		{
@@ -262,7 +245,6 @@ namespace ElveTra
 				_TabPage12 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage13;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage13
 		{
@@ -276,7 +258,6 @@ namespace ElveTra
 				_TabPage13 = value;
 			}
 		}
-		private System.Windows.Forms.TabPage _TabPage14;
 		
 		internal virtual System.Windows.Forms.TabPage TabPage14
 		{
@@ -290,7 +271,6 @@ namespace ElveTra
 				_TabPage14 = value;
 			}
 		}
-		private System.Windows.Forms.ToolTip _ToolTip1;
 		
 		internal virtual System.Windows.Forms.ToolTip ToolTip1
 		{
@@ -313,7 +293,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.Label _Label50;
 		
 		internal virtual System.Windows.Forms.Label Label50
 		{
@@ -327,7 +306,6 @@ namespace ElveTra
 				_Label50 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label49;
 		
 		internal virtual System.Windows.Forms.Label Label49
 		{
@@ -341,7 +319,6 @@ namespace ElveTra
 				_Label49 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label48;
 		
 		internal virtual System.Windows.Forms.Label Label48
 		{
@@ -355,7 +332,6 @@ namespace ElveTra
 				_Label48 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label47;
 		
 		internal virtual System.Windows.Forms.Label Label47
 		{
@@ -369,7 +345,6 @@ namespace ElveTra
 				_Label47 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label46;
 		
 		internal virtual System.Windows.Forms.Label Label46
 		{
@@ -383,7 +358,6 @@ namespace ElveTra
 				_Label46 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label45;
 		
 		internal virtual System.Windows.Forms.Label Label45
 		{
@@ -397,7 +371,6 @@ namespace ElveTra
 				_Label45 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label44;
 		
 		internal virtual System.Windows.Forms.Label Label44
 		{
@@ -411,7 +384,6 @@ namespace ElveTra
 				_Label44 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label43;
 		
 		internal virtual System.Windows.Forms.Label Label43
 		{
@@ -425,7 +397,6 @@ namespace ElveTra
 				_Label43 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label42;
 		
 		internal virtual System.Windows.Forms.Label Label42
 		{
@@ -439,7 +410,6 @@ namespace ElveTra
 				_Label42 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label41;
 		
 		internal virtual System.Windows.Forms.Label Label41
 		{
@@ -453,7 +423,6 @@ namespace ElveTra
 				_Label41 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label40;
 		
 		internal virtual System.Windows.Forms.Label Label40
 		{
@@ -467,7 +436,6 @@ namespace ElveTra
 				_Label40 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label39;
 		
 		internal virtual System.Windows.Forms.Label Label39
 		{
@@ -481,7 +449,6 @@ namespace ElveTra
 				_Label39 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label38;
 		
 		internal virtual System.Windows.Forms.Label Label38
 		{
@@ -495,7 +462,6 @@ namespace ElveTra
 				_Label38 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label37;
 		
 		internal virtual System.Windows.Forms.Label Label37
 		{
@@ -509,7 +475,6 @@ namespace ElveTra
 				_Label37 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label36;
 		
 		internal virtual System.Windows.Forms.Label Label36
 		{
@@ -523,7 +488,6 @@ namespace ElveTra
 				_Label36 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label35;
 		
 		internal virtual System.Windows.Forms.Label Label35
 		{
@@ -537,7 +501,6 @@ namespace ElveTra
 				_Label35 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label60;
 		
 		internal virtual System.Windows.Forms.Label Label60
 		{
@@ -551,7 +514,6 @@ namespace ElveTra
 				_Label60 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label59;
 		
 		internal virtual System.Windows.Forms.Label Label59
 		{
@@ -565,7 +527,6 @@ namespace ElveTra
 				_Label59 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label58;
 		
 		internal virtual System.Windows.Forms.Label Label58
 		{
@@ -579,7 +540,6 @@ namespace ElveTra
 				_Label58 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label57;
 		
 		internal virtual System.Windows.Forms.Label Label57
 		{
@@ -593,7 +553,6 @@ namespace ElveTra
 				_Label57 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label56;
 		
 		internal virtual System.Windows.Forms.Label Label56
 		{
@@ -607,7 +566,6 @@ namespace ElveTra
 				_Label56 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label55;
 		
 		internal virtual System.Windows.Forms.Label Label55
 		{
@@ -621,7 +579,6 @@ namespace ElveTra
 				_Label55 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label54;
 		
 		internal virtual System.Windows.Forms.Label Label54
 		{
@@ -635,7 +592,6 @@ namespace ElveTra
 				_Label54 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label52;
 		
 		internal virtual System.Windows.Forms.Label Label52
 		{
@@ -649,7 +605,6 @@ namespace ElveTra
 				_Label52 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label51;
 		
 		internal virtual System.Windows.Forms.Label Label51
 		{
@@ -663,7 +618,6 @@ namespace ElveTra
 				_Label51 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label61;
 		
 		internal virtual System.Windows.Forms.Label Label61
 		{
@@ -677,7 +631,6 @@ namespace ElveTra
 				_Label61 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtCGIncome;
 		
 		internal virtual System.Windows.Forms.TextBox txtCGIncome
 		{
@@ -700,7 +653,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtLTCG;
 		
 		internal virtual System.Windows.Forms.TextBox txtLTCG
 		{
@@ -723,7 +675,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtLTCG20Per;
 		
 		internal virtual System.Windows.Forms.TextBox txtLTCG20Per
 		{
@@ -746,7 +697,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtLTCG10Per;
 		
 		internal virtual System.Windows.Forms.TextBox txtLTCG10Per
 		{
@@ -769,7 +719,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtTotalSTCG;
 		
 		internal virtual System.Windows.Forms.TextBox txtTotalSTCG
 		{
@@ -792,7 +741,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtSTCG30Per;
 		
 		internal virtual System.Windows.Forms.TextBox txtSTCG30Per
 		{
@@ -815,7 +763,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtSTCG15Per;
 		
 		internal virtual System.Windows.Forms.TextBox txtSTCG15Per
 		{
@@ -838,7 +785,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtHPIncome;
 		
 		internal virtual System.Windows.Forms.TextBox txtHPIncome
 		{
@@ -861,7 +807,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtSalIncome;
 		
 		internal virtual System.Windows.Forms.TextBox txtSalIncome
 		{
@@ -884,7 +829,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtBalanceTotalIncome;
 		
 		internal virtual System.Windows.Forms.TextBox txtBalanceTotalIncome
 		{
@@ -910,7 +854,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtDeductionChapVIA;
 		
 		internal virtual System.Windows.Forms.TextBox txtDeductionChapVIA
 		{
@@ -933,7 +876,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtSplIncome;
 		
 		internal virtual System.Windows.Forms.TextBox txtSplIncome
 		{
@@ -959,7 +901,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtGrossTotalIncome;
 		
 		internal virtual System.Windows.Forms.TextBox txtGrossTotalIncome
 		{
@@ -982,7 +923,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtBfLossesSetOff;
 		
 		internal virtual System.Windows.Forms.TextBox txtBfLossesSetOff
 		{
@@ -1005,7 +945,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtBalanceAftSetOff;
 		
 		internal virtual System.Windows.Forms.TextBox txtBalanceAftSetOff
 		{

@@ -5,8 +5,6 @@ namespace ElveTra
 	public partial class frmITR2_25 : System.Windows.Forms.Form
 	{
 
-		private System.Windows.Forms.Label _Label319;
-
 		internal virtual System.Windows.Forms.Label Label319
 		{
 			[System.Diagnostics.DebuggerNonUserCode()]
@@ -21,8 +19,6 @@ namespace ElveTra
 				_Label319 = value;
 			}
 		}
-
-		private FarPoint.Win.Spread.FpSpread _sprOSPTISI;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprOSPTISI
 		{
@@ -61,8 +57,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _sprOSPTISI_Sheet1;
-
 		internal virtual FarPoint.Win.Spread.SheetView sprOSPTISI_Sheet1
 		{
 			[System.Diagnostics.DebuggerNonUserCode()]
@@ -77,7 +71,6 @@ namespace ElveTra
 				_sprOSPTISI_Sheet1 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtWinningonlinegame;
 
 		internal virtual System.Windows.Forms.TextBox txtWinningonlinegame
 		{
@@ -103,7 +96,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.Label _Label472;
 
 		internal virtual System.Windows.Forms.Label Label472
 		{
@@ -119,7 +111,6 @@ namespace ElveTra
 				_Label472 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txt80GGCOther;
 
 		internal virtual System.Windows.Forms.TextBox txt80GGCOther
 		{
@@ -135,7 +126,6 @@ namespace ElveTra
 				_txt80GGCOther = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txt80GGCCash;
 
 		internal virtual System.Windows.Forms.TextBox txt80GGCCash
 		{
@@ -151,7 +141,6 @@ namespace ElveTra
 				_txt80GGCCash = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txt80GGCeligibleamt;
 
 		internal virtual System.Windows.Forms.TextBox txt80GGCeligibleamt
 		{
@@ -167,7 +156,6 @@ namespace ElveTra
 				_txt80GGCeligibleamt = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txt80GGCTotal;
 
 		internal virtual System.Windows.Forms.TextBox txt80GGCTotal
 		{
@@ -183,7 +171,6 @@ namespace ElveTra
 				_txt80GGCTotal = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label473;
 
 		internal virtual System.Windows.Forms.Label Label473
 		{
@@ -199,8 +186,6 @@ namespace ElveTra
 				_Label473 = value;
 			}
 		}
-
-		private FarPoint.Win.Spread.FpSpread _spr80GGC;
 
 		internal virtual FarPoint.Win.Spread.FpSpread spr80GGC
 		{
@@ -239,8 +224,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _spr80GGC_Sheet1;
-
 		internal virtual FarPoint.Win.Spread.SheetView spr80GGC_Sheet1
 		{
 			[System.Diagnostics.DebuggerNonUserCode()]
@@ -256,8 +239,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label474;
-
 		internal virtual System.Windows.Forms.Label Label474
 		{
 			[System.Diagnostics.DebuggerNonUserCode()]
@@ -272,8 +253,6 @@ namespace ElveTra
 				_Label474 = value;
 			}
 		}
-
-		private FarPoint.Win.Spread.FpSpread _spr80DD;
 
 		internal virtual FarPoint.Win.Spread.FpSpread spr80DD
 		{
@@ -303,8 +282,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _spr80DD_Sheet1;
-
 		internal virtual FarPoint.Win.Spread.SheetView spr80DD_Sheet1
 		{
 			[System.Diagnostics.DebuggerNonUserCode()]
@@ -319,7 +296,6 @@ namespace ElveTra
 				_spr80DD_Sheet1 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _TextBox3;
 
 		internal virtual System.Windows.Forms.TextBox TextBox3
 		{
@@ -336,8 +312,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label64;
-
 		internal virtual System.Windows.Forms.Label Label64
 		{
 			[System.Diagnostics.DebuggerNonUserCode()]
@@ -352,7 +326,6 @@ namespace ElveTra
 				_Label64 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtDPIITRegNo;
 
 		internal virtual System.Windows.Forms.TextBox txtDPIITRegNo
 		{
@@ -368,7 +341,6 @@ namespace ElveTra
 				_txtDPIITRegNo = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label475;
 
 		internal virtual System.Windows.Forms.Label Label475
 		{
@@ -384,7 +356,6 @@ namespace ElveTra
 				_Label475 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtPanofStartUp;
 
 		internal virtual System.Windows.Forms.TextBox txtPanofStartUp
 		{
@@ -400,7 +371,6 @@ namespace ElveTra
 				_txtPanofStartUp = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label476;
 
 		internal virtual System.Windows.Forms.Label Label476
 		{
@@ -417,8 +387,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.ComboBox _cboITRDueDate;
-
 		internal virtual System.Windows.Forms.ComboBox cboITRDueDate
 		{
 			[System.Diagnostics.DebuggerNonUserCode()]
@@ -433,7 +401,6 @@ namespace ElveTra
 				_cboITRDueDate = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label477;
 
 		internal virtual System.Windows.Forms.Label Label477
 		{
@@ -449,7 +416,6 @@ namespace ElveTra
 				_Label477 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label480;
 
 		internal virtual System.Windows.Forms.Label Label480
 		{
@@ -465,7 +431,6 @@ namespace ElveTra
 				_Label480 = value;
 			}
 		}
-		private FarPoint.Win.Spread.FpSpread _spr80U;
 
 		internal virtual FarPoint.Win.Spread.FpSpread spr80U
 		{
@@ -501,8 +466,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _spr80U_Sheet1;
-
 		internal virtual FarPoint.Win.Spread.SheetView spr80U_Sheet1
 		{
 			[System.Diagnostics.DebuggerNonUserCode()]
@@ -517,7 +480,6 @@ namespace ElveTra
 				_spr80U_Sheet1 = value;
 			}
 		}
-		private System.Windows.Forms.CheckBox _chkprintdate;
 
 		internal virtual System.Windows.Forms.CheckBox chkprintdate
 		{
@@ -533,7 +495,6 @@ namespace ElveTra
 				_chkprintdate = value;
 			}
 		}
-		private System.Windows.Forms.CheckBox _ChkuploadITR;
 
 		internal virtual System.Windows.Forms.CheckBox ChkuploadITR
 		{
@@ -549,7 +510,6 @@ namespace ElveTra
 				_ChkuploadITR = value;
 			}
 		}
-		private System.Windows.Forms.CheckBox _chkEditGCSetoff;
 
 		internal virtual System.Windows.Forms.CheckBox chkEditGCSetoff
 		{
@@ -565,7 +525,6 @@ namespace ElveTra
 				_chkEditGCSetoff = value;
 			}
 		}
-		private System.Windows.Forms.CheckBox _chkPDF;
 
 		internal virtual System.Windows.Forms.CheckBox chkPDF
 		{
@@ -581,7 +540,6 @@ namespace ElveTra
 				_chkPDF = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtTot115AD;
 
 		internal virtual System.Windows.Forms.TextBox txtTot115AD
 		{
@@ -597,7 +555,6 @@ namespace ElveTra
 				_txtTot115AD = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label479;
 
 		internal virtual System.Windows.Forms.Label Label479
 		{
@@ -613,7 +570,6 @@ namespace ElveTra
 				_Label479 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtTot115ADAft23July;
 
 		internal virtual System.Windows.Forms.TextBox txtTot115ADAft23July
 		{
@@ -629,7 +585,6 @@ namespace ElveTra
 				_txtTot115ADAft23July = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtTot115ADBef23July;
 
 		internal virtual System.Windows.Forms.TextBox txtTot115ADBef23July
 		{
@@ -645,7 +600,6 @@ namespace ElveTra
 				_txtTot115ADBef23July = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label478;
 
 		internal virtual System.Windows.Forms.Label Label478
 		{
@@ -661,7 +615,6 @@ namespace ElveTra
 				_Label478 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label2;
 
 		internal virtual System.Windows.Forms.Label Label2
 		{
@@ -677,7 +630,6 @@ namespace ElveTra
 				_Label2 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtTot112A;
 
 		internal virtual System.Windows.Forms.TextBox txtTot112A
 		{
@@ -693,7 +645,6 @@ namespace ElveTra
 				_txtTot112A = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label332;
 
 		internal virtual System.Windows.Forms.Label Label332
 		{
@@ -709,7 +660,6 @@ namespace ElveTra
 				_Label332 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtTot112AAft23July;
 
 		internal virtual System.Windows.Forms.TextBox txtTot112AAft23July
 		{
@@ -725,7 +675,6 @@ namespace ElveTra
 				_txtTot112AAft23July = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtTot112ABef23July;
 
 		internal virtual System.Windows.Forms.TextBox txtTot112ABef23July
 		{
@@ -741,7 +690,6 @@ namespace ElveTra
 				_txtTot112ABef23July = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label481;
 
 		internal virtual System.Windows.Forms.Label Label481
 		{
@@ -757,7 +705,6 @@ namespace ElveTra
 				_Label481 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label482;
 
 		internal virtual System.Windows.Forms.Label Label482
 		{
@@ -773,7 +720,6 @@ namespace ElveTra
 				_Label482 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _TextBox9;
 
 		internal virtual System.Windows.Forms.TextBox TextBox9
 		{
@@ -789,7 +735,6 @@ namespace ElveTra
 				_TextBox9 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label306;
 
 		internal virtual System.Windows.Forms.Label Label306
 		{
@@ -805,7 +750,6 @@ namespace ElveTra
 				_Label306 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label483;
 
 		internal virtual System.Windows.Forms.Label Label483
 		{
@@ -821,7 +765,6 @@ namespace ElveTra
 				_Label483 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtSTCG20Per;
 
 		internal virtual System.Windows.Forms.TextBox txtSTCG20Per
 		{
@@ -847,7 +790,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.Label _Label484;
 
 		internal virtual System.Windows.Forms.Label Label484
 		{
@@ -863,7 +805,6 @@ namespace ElveTra
 				_Label484 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtLTCG125Per;
 
 		internal virtual System.Windows.Forms.TextBox txtLTCG125Per
 		{
@@ -889,7 +830,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtTotalExcessTax;
 
 		internal virtual System.Windows.Forms.TextBox txtTotalExcessTax
 		{
@@ -905,7 +845,6 @@ namespace ElveTra
 				_txtTotalExcessTax = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtTotalAfter23July;
 
 		internal virtual System.Windows.Forms.TextBox txtTotalAfter23July
 		{
@@ -931,7 +870,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtTotalBefore23July;
 
 		internal virtual System.Windows.Forms.TextBox txtTotalBefore23July
 		{
@@ -957,7 +895,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.Label _Label507;
 
 		internal virtual System.Windows.Forms.Label Label507
 		{
@@ -973,7 +910,6 @@ namespace ElveTra
 				_Label507 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label506;
 
 		internal virtual System.Windows.Forms.Label Label506
 		{
@@ -989,7 +925,6 @@ namespace ElveTra
 				_Label506 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label505;
 
 		internal virtual System.Windows.Forms.Label Label505
 		{
@@ -1005,7 +940,6 @@ namespace ElveTra
 				_Label505 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label485;
 
 		internal virtual System.Windows.Forms.Label Label485
 		{
@@ -1021,7 +955,6 @@ namespace ElveTra
 				_Label485 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label486;
 
 		internal virtual System.Windows.Forms.Label Label486
 		{
@@ -1037,8 +970,6 @@ namespace ElveTra
 				_Label486 = value;
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtDividend22f;
 
 		internal virtual System.Windows.Forms.TextBox txtDividend22f
 		{
@@ -1064,7 +995,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private System.Windows.Forms.Label _Label487;
 
 		internal virtual System.Windows.Forms.Label Label487
 		{
@@ -1080,7 +1010,6 @@ namespace ElveTra
 				_Label487 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label488;
 
 		internal virtual System.Windows.Forms.Label Label488
 		{
@@ -1096,7 +1025,6 @@ namespace ElveTra
 				_Label488 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txttotHPInt;
 
 		internal virtual System.Windows.Forms.TextBox txttotHPInt
 		{

@@ -6,33 +6,6 @@ namespace ElveTra
 	public partial class frmITR2_26 : Form
 	{
 		#region Fields
-		internal virtual TextBox txtTotalOthDonat80G
-		{
-			get
-			{
-				return _txtTotalOthDonat80G;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtTotalOthDonat80G = value;
-			}
-		}
-
-		internal virtual TextBox txtTotalCashDonat80G
-		{
-			get
-			{
-				return _txtTotalCashDonat80G;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtTotalCashDonat80G = value;
-			}
-		}
 
 		internal virtual TextBox txtOthDonationD
 		{
@@ -259,34 +232,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprEIagri_Sheet1
-		{
-			get
-			{
-				return _sprEIagri_Sheet1;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprEIagri_Sheet1 = value;
-			}
-		}
-
-		internal virtual Label Label188
-		{
-			get
-			{
-				return _Label188;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label188 = value;
-			}
-		}
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprEmtDTAA
 		{
 			get
@@ -320,104 +265,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprEmtDTAA_Sheet1
-		{
-			get
-			{
-				return _sprEmtDTAA_Sheet1;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprEmtDTAA_Sheet1 = value;
-			}
-		}
-
-		internal virtual Label Label236
-		{
-			get
-			{
-				return _Label236;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label236 = value;
-			}
-		}
-
-		internal virtual Label Label293
-		{
-			get
-			{
-				return _Label293;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label293 = value;
-			}
-		}
-
-		internal virtual TabPage TabPage20
-		{
-			get
-			{
-				return _TabPage20;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_TabPage20 = value;
-			}
-		}
-
-		internal virtual Label Label381
-		{
-			get
-			{
-				return _Label381;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label381 = value;
-			}
-		}
-
-		internal virtual Label Label380
-		{
-			get
-			{
-				return _Label380;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label380 = value;
-			}
-		}
-
-		internal virtual Label Label379
-		{
-			get
-			{
-				return _Label379;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label379 = value;
-			}
-		}
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprSchAMTC
 		{
 			get
@@ -439,90 +286,6 @@ namespace ElveTra
 				{
 					_sprSchAMTC.Change += obj;
 				}
-			}
-		}
-
-		internal virtual FarPoint.Win.Spread.SheetView sprSchAMTC_Sheet1
-		{
-			get
-			{
-				return _sprSchAMTC_Sheet1;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprSchAMTC_Sheet1 = value;
-			}
-		}
-
-		internal virtual Label Label294
-		{
-			get
-			{
-				return _Label294;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label294 = value;
-			}
-		}
-
-		internal virtual Label Label295
-		{
-			get
-			{
-				return _Label295;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label295 = value;
-			}
-		}
-
-		internal virtual Label Label384
-		{
-			get
-			{
-				return _Label384;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label384 = value;
-			}
-		}
-
-		internal virtual Label Label383
-		{
-			get
-			{
-				return _Label383;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label383 = value;
-			}
-		}
-
-		internal virtual Label Label382
-		{
-			get
-			{
-				return _Label382;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label382 = value;
 			}
 		}
 
@@ -622,34 +385,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual Label Label385
-		{
-			get
-			{
-				return _Label385;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label385 = value;
-			}
-		}
-
-		internal virtual TextBox txtTI115JC
-		{
-			get
-			{
-				return _txtTI115JC;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtTI115JC = value;
-			}
-		}
-
 		internal virtual TextBox txtdeemedTax
 		{
 			get
@@ -671,48 +406,6 @@ namespace ElveTra
 				{
 					_txtdeemedTax.TextChanged += obj;
 				}
-			}
-		}
-
-		internal virtual Label Label386
-		{
-			get
-			{
-				return _Label386;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label386 = value;
-			}
-		}
-
-		internal virtual TextBox txtdeemedEducation
-		{
-			get
-			{
-				return _txtdeemedEducation;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtdeemedEducation = value;
-			}
-		}
-
-		internal virtual Label Label387
-		{
-			get
-			{
-				return _Label387;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label387 = value;
 			}
 		}
 
@@ -740,48 +433,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual Label Label388
-		{
-			get
-			{
-				return _Label388;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label388 = value;
-			}
-		}
-
-		internal virtual Label Label389
-		{
-			get
-			{
-				return _Label389;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label389 = value;
-			}
-		}
-
-		internal virtual Label Label392
-		{
-			get
-			{
-				return _Label392;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label392 = value;
-			}
-		}
-
 		internal virtual TextBox txtTaxPaid115JD
 		{
 			get
@@ -806,20 +457,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual Label Label391
-		{
-			get
-			{
-				return _Label391;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label391 = value;
-			}
-		}
-
 		internal virtual TextBox txtGrossTaxPayable
 		{
 			get
@@ -841,20 +478,6 @@ namespace ElveTra
 				{
 					_txtGrossTaxPayable.TextChanged += obj;
 				}
-			}
-		}
-
-		internal virtual Label Label390
-		{
-			get
-			{
-				return _Label390;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label390 = value;
 			}
 		}
 
@@ -951,20 +574,6 @@ namespace ElveTra
 				{
 					_txtHPPassInc.TextChanged += obj;
 				}
-			}
-		}
-
-		internal virtual TextBox txtHPArrears
-		{
-			get
-			{
-				return _txtHPArrears;
-			}
-
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtHPArrears = value;
 			}
 		}
 		#endregion

@@ -5,7 +5,7 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using BriteRex.API21;
 using FarPoint.Win.Spread;
-using BriteRex.API21.ITR2_26MainJson.ITRJson;
+using static BriteRex.API21.ITR2_26MainJson.ITRJson;
 #endregion
 namespace ElveTra
 {

@@ -3,39 +3,6 @@ namespace ElveTra
     [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2_26 : System.Windows.Forms.Form
     {
-        private FarPoint.Win.Spread.SheetView _sprSal172_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSal172_Sheet1
-        {
-            get
-            {
-                return _sprSal172_Sheet1;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprSal172_Sheet1 = value;
-            }
-        }
-
-        private System.Windows.Forms.GroupBox _grbSal173;
-
-        internal virtual System.Windows.Forms.GroupBox grbSal173
-        {
-            get
-            {
-                return _grbSal173;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _grbSal173 = value;
-            }
-        }
-
-        private System.Windows.Forms.Button _btnSal173;
 
         internal virtual System.Windows.Forms.Button btnSal173
         {
@@ -60,8 +27,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprSal173;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprSal173
         {
@@ -92,24 +57,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprSal173_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSal173_Sheet1
-        {
-            get
-            {
-                return _sprSal173_Sheet1;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprSal173_Sheet1 = value;
-            }
-        }
-
-        private FarPoint.Win.Spread.FpSpread _sprSTCGLand;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprSTCGLand
         {
@@ -144,24 +91,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprSTCGLand_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCGLand_Sheet1
-        {
-            get
-            {
-                return _sprSTCGLand_Sheet1;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprSTCGLand_Sheet1 = value;
-            }
-        }
-
-        private FarPoint.Win.Spread.FpSpread _sprLTCGLand;
-
         internal virtual FarPoint.Win.Spread.FpSpread sprLTCGLand
         {
             get
@@ -195,40 +124,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprLTCGLand_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprLTCGLand_Sheet1
-        {
-            get
-            {
-                return _sprLTCGLand_Sheet1;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprLTCGLand_Sheet1 = value;
-            }
-        }
-
-        private System.Windows.Forms.Panel _pnlLTCG1;
-
-        internal virtual System.Windows.Forms.Panel pnlLTCG1
-        {
-            get
-            {
-                return _pnlLTCG1;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _pnlLTCG1 = value;
-            }
-        }
-
-        private System.Windows.Forms.Button _btnLTCG1;
-
         internal virtual System.Windows.Forms.Button btnLTCG1
         {
             get
@@ -252,8 +147,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprLTCGDeduct1;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprLTCGDeduct1
         {
@@ -279,24 +172,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprLTCGDeduct1_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprLTCGDeduct1_Sheet1
-        {
-            get
-            {
-                return _sprLTCGDeduct1_Sheet1;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprLTCGDeduct1_Sheet1 = value;
-            }
-        }
-
-        private System.Windows.Forms.LinkLabel _LinkLabel1;
-
         internal virtual System.Windows.Forms.LinkLabel LinkLabel1
         {
             get
@@ -321,40 +196,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label130;
-
-        internal virtual System.Windows.Forms.Label Label130
-        {
-            get
-            {
-                return _Label130;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label130 = value;
-            }
-        }
-
-        private System.Windows.Forms.GroupBox _grbITRDetails;
-
-        internal virtual System.Windows.Forms.GroupBox grbITRDetails
-        {
-            get
-            {
-                return _grbITRDetails;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _grbITRDetails = value;
-            }
-        }
-
-        private System.Windows.Forms.Button _btnITRDetails;
-
         internal virtual System.Windows.Forms.Button btnITRDetails
         {
             get
@@ -378,24 +219,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private System.Windows.Forms.TextBox _txtITRDetails;
-
-        internal virtual System.Windows.Forms.TextBox txtITRDetails
-        {
-            get
-            {
-                return _txtITRDetails;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtITRDetails = value;
-            }
-        }
-
-        private FarPoint.Win.Spread.FpSpread _sprITRDetails;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprITRDetails
         {
@@ -426,56 +249,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprITRDetails_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprITRDetails_Sheet1
-        {
-            get
-            {
-                return _sprITRDetails_Sheet1;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprITRDetails_Sheet1 = value;
-            }
-        }
-
-        private System.Windows.Forms.TabPage _TabPage21;
-
-        internal virtual System.Windows.Forms.TabPage TabPage21
-        {
-            get
-            {
-                return _TabPage21;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _TabPage21 = value;
-            }
-        }
-
-        private System.Windows.Forms.TabPage _TabPage22;
-
-        internal virtual System.Windows.Forms.TabPage TabPage22
-        {
-            get
-            {
-                return _TabPage22;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _TabPage22 = value;
-            }
-        }
-
-        private FarPoint.Win.Spread.FpSpread _sprCG112A;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprCG112A
         {
@@ -513,136 +286,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprCG112A_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprCG112A_Sheet1
-        {
-            get
-            {
-                return _sprCG112A_Sheet1;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprCG112A_Sheet1 = value;
-            }
-        }
-
-        private System.Windows.Forms.TextBox _txtCostAcqWithoutIndx112A;
-
-        internal virtual System.Windows.Forms.TextBox txtCostAcqWithoutIndx112A
-        {
-            get
-            {
-                return _txtCostAcqWithoutIndx112A;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtCostAcqWithoutIndx112A = value;
-            }
-        }
-
-        private System.Windows.Forms.TextBox _txtAcquisitionCost112A;
-
-        internal virtual System.Windows.Forms.TextBox txtAcquisitionCost112A
-        {
-            get
-            {
-                return _txtAcquisitionCost112A;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtAcquisitionCost112A = value;
-            }
-        }
-
-        private System.Windows.Forms.TextBox _txtLTCGBeforelowerB1B2112A;
-
-        internal virtual System.Windows.Forms.TextBox txtLTCGBeforelowerB1B2112A
-        {
-            get
-            {
-                return _txtLTCGBeforelowerB1B2112A;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtLTCGBeforelowerB1B2112A = value;
-            }
-        }
-
-        private System.Windows.Forms.TextBox _txtFairMktValueCapAst112A;
-
-        internal virtual System.Windows.Forms.TextBox txtFairMktValueCapAst112A
-        {
-            get
-            {
-                return _txtFairMktValueCapAst112A;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtFairMktValueCapAst112A = value;
-            }
-        }
-
-        private System.Windows.Forms.TextBox _txtExpExclCnctTransfer112A;
-
-        internal virtual System.Windows.Forms.TextBox txtExpExclCnctTransfer112A
-        {
-            get
-            {
-                return _txtExpExclCnctTransfer112A;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtExpExclCnctTransfer112A = value;
-            }
-        }
-
-        private System.Windows.Forms.TextBox _txtDeductions112A;
-
-        internal virtual System.Windows.Forms.TextBox txtDeductions112A
-        {
-            get
-            {
-                return _txtDeductions112A;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtDeductions112A = value;
-            }
-        }
-
-        private System.Windows.Forms.TextBox _txtSaleValue112A;
-
-        internal virtual System.Windows.Forms.TextBox txtSaleValue112A
-        {
-            get
-            {
-                return _txtSaleValue112A;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtSaleValue112A = value;
-            }
-        }
-
-        private System.Windows.Forms.TextBox _txtBalance112A;
-
         internal virtual System.Windows.Forms.TextBox txtBalance112A
         {
             get
@@ -667,8 +310,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtFamilyPension;
-
         internal virtual System.Windows.Forms.TextBox txtFamilyPension
         {
             get
@@ -692,216 +333,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private System.Windows.Forms.Label _Label102;
-
-        internal virtual System.Windows.Forms.Label Label102
-        {
-            get
-            {
-                return _Label102;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label102 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label155;
-
-        internal virtual System.Windows.Forms.Label Label155
-        {
-            get
-            {
-                return _Label155;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label155 = value;
-            }
-        }
-
-        private System.Windows.Forms.TextBox _txtDeductionUs57iia;
-
-        internal virtual System.Windows.Forms.TextBox txtDeductionUs57iia
-        {
-            get
-            {
-                return _txtDeductionUs57iia;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtDeductionUs57iia = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label178;
-
-        internal virtual System.Windows.Forms.Label Label178
-        {
-            get
-            {
-                return _Label178;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label178 = value;
-            }
-        }
-
-        private System.Windows.Forms.ComboBox _cboNonResJuri;
-
-        internal virtual System.Windows.Forms.ComboBox cboNonResJuri
-        {
-            get
-            {
-                return _cboNonResJuri;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _cboNonResJuri = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label203;
-
-        internal virtual System.Windows.Forms.Label Label203
-        {
-            get
-            {
-                return _Label203;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label203 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label320;
-
-        internal virtual System.Windows.Forms.Label Label320
-        {
-            get
-            {
-                return _Label320;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label320 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label318;
-
-        internal virtual System.Windows.Forms.Label Label318
-        {
-            get
-            {
-                return _Label318;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label318 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label314;
-
-        internal virtual System.Windows.Forms.Label Label314
-        {
-            get
-            {
-                return _Label314;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label314 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label312;
-
-        internal virtual System.Windows.Forms.Label Label312
-        {
-            get
-            {
-                return _Label312;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label312 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label310;
-
-        internal virtual System.Windows.Forms.Label Label310
-        {
-            get
-            {
-                return _Label310;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label310 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label298;
-
-        internal virtual System.Windows.Forms.Label Label298
-        {
-            get
-            {
-                return _Label298;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label298 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label208;
-
-        internal virtual System.Windows.Forms.Label Label208
-        {
-            get
-            {
-                return _Label208;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label208 = value;
-            }
-        }
-
-        private FarPoint.Win.Spread.FpSpread _sprCG115AD;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprCG115AD
         {
@@ -936,102 +367,6 @@ namespace ElveTra
                     _sprCG115AD.MouseDown += value_MouseDown;
                     _sprCG115AD.ComboSelChange += value_ComboSelChange;
                 }
-            }
-        }
-
-        private FarPoint.Win.Spread.SheetView _sprCG115AD_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprCG115AD_Sheet1
-        {
-            get
-            {
-                return _sprCG115AD_Sheet1;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprCG115AD_Sheet1 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label398;
-
-        internal virtual System.Windows.Forms.Label Label398
-        {
-            get
-            {
-                return _Label398;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label398 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label399;
-
-        internal virtual System.Windows.Forms.Label Label399
-        {
-            get
-            {
-                return _Label399;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label399 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label401;
-
-        internal virtual System.Windows.Forms.Label Label401
-        {
-            get
-            {
-                return _Label401;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label401 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label402;
-
-        internal virtual System.Windows.Forms.Label Label402
-        {
-            get
-            {
-                return _Label402;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label402 = value;
-            }
-        }
-
-        private System.Windows.Forms.Label _Label403;
-
-        internal virtual System.Windows.Forms.Label Label403
-        {
-            get
-            {
-                return _Label403;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label403 = value;
             }
         }
     }

@@ -8,32 +8,6 @@ namespace ElveTra
 {
 	public partial class frmITR2_26 : System.Windows.Forms.Form
 	{
-		internal virtual System.Windows.Forms.Label Label404 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label405 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label407 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtBalance115AD { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtCostAcqWithoutIndx115AD { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtAcquisitionCost115AD { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtLTCGBeforelowerB1B2115AD { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtFairMktValueCapAst115AD { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtFMV115AD { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtExpExclCnctTransfer115AD { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtDeductions115AD { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtSaleValue115AD { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label408 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label409 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.ComboBox cboUnlisted { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.ComboBox cboDirector { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.ComboBox cboElectric { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.ComboBox cboTravelExpenses { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.ComboBox cboDiposited1Crore { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtElectric { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtTravelExpenses { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtDiposited1Crore { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label410 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label411 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label412 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label413 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
 		internal virtual System.Windows.Forms.ComboBox cboSevenProvo
 		{
 			get => _cboSevenProvo;
@@ -54,20 +28,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		internal virtual System.Windows.Forms.Label Label414 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label415 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtNoticeNumber { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.ComboBox cboRep { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label322 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txtFMV112A { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label397 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txt80EEBAllowable { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txt80EEBAmt { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label335 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txt80EEAAllowable { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.TextBox txt80EEAAmt { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-		internal virtual System.Windows.Forms.Label Label334 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
 		internal virtual System.Windows.Forms.TextBox txtParentsSeniorCitizen
 		{
 			get => _txtParentsSeniorCitizen;
@@ -214,8 +174,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		internal virtual System.Windows.Forms.Label Label336 { get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
 		internal virtual System.Windows.Forms.TextBox txtMedicalExpParentsSrCtzn
 		{
 			get => _txtMedicalExpParentsSrCtzn;

@@ -12,7 +12,7 @@ using System.IO.Compression;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.ITR2_26MainJson;
+using static BriteRex.API21.ITR2_26MainJson;
 using static BriteRex.API21.ITR2_26MainJson.ITRJson;
 using static BriteRex.API21.ITR2_26MainJson.ITRJson.Schedule80GJson;
 

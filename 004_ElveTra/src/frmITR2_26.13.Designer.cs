@@ -2,7 +2,6 @@ namespace ElveTra
 {
 	public partial class frmITR2_26 : System.Windows.Forms.Form
 	{
-		private FarPoint.Win.Spread.FpSpread _sprESOP;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprESOP
 		{
@@ -31,172 +30,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _sprESOP_Sheet1;
-		internal virtual FarPoint.Win.Spread.SheetView sprESOP_Sheet1
-		{
-			get
-			{
-				return _sprESOP_Sheet1;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprESOP_Sheet1 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtTotalTaxAttributedAmt;
-
-		internal virtual System.Windows.Forms.TextBox txtTotalTaxAttributedAmt
-		{
-			get
-			{
-				return _txtTotalTaxAttributedAmt;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtTotalTaxAttributedAmt = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _TextBox1;
-
-		internal virtual System.Windows.Forms.TextBox TextBox1
-		{
-			get
-			{
-				return _TextBox1;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_TextBox1 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label452;
-
-		internal virtual System.Windows.Forms.Label Label452
-		{
-			get
-			{
-				return _Label452;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label452 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label455;
-
-		internal virtual System.Windows.Forms.Label Label455
-		{
-			get
-			{
-				return _Label455;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label455 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label425;
-
-		internal virtual System.Windows.Forms.Label Label425
-		{
-			get
-			{
-				return _Label425;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label425 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label422;
-
-		internal virtual System.Windows.Forms.Label Label422
-		{
-			get
-			{
-				return _Label422;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label422 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label423;
-
-		internal virtual System.Windows.Forms.Label Label423
-		{
-			get
-			{
-				return _Label423;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label423 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label424;
-
-		internal virtual System.Windows.Forms.Label Label424
-		{
-			get
-			{
-				return _Label424;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label424 = value;
-			}
-		}
-
-		private System.Windows.Forms.TabPage _TabPage24;
-
-		internal virtual System.Windows.Forms.TabPage TabPage24
-		{
-			get
-			{
-				return _TabPage24;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_TabPage24 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label454;
-
-		internal virtual System.Windows.Forms.Label Label454
-		{
-			get
-			{
-				return _Label454;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label454 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtTotalVDA;
-
 		internal virtual System.Windows.Forms.TextBox txtTotalVDA
 		{
 			get
@@ -219,23 +52,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.Label _Label453;
-
-		internal virtual System.Windows.Forms.Label Label453
-		{
-			get
-			{
-				return _Label453;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label453 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprVDA;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprVDA
 		{
@@ -268,52 +84,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _sprVDA_Sheet1;
-		internal virtual FarPoint.Win.Spread.SheetView sprVDA_Sheet1
-		{
-			get
-			{
-				return _sprVDA_Sheet1;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprVDA_Sheet1 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _lblITR2;
-
-		internal virtual System.Windows.Forms.Label lblITR2
-		{
-			get
-			{
-				return _lblITR2;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_lblITR2 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label456;
-
-		internal virtual System.Windows.Forms.Label Label456
-		{
-			get
-			{
-				return _Label456;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label456 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txttotVDA;
-
 		internal virtual System.Windows.Forms.TextBox txttotVDA
 		{
 			get
@@ -336,68 +106,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtCGC3;
-
-		internal virtual System.Windows.Forms.TextBox txtCGC3
-		{
-			get
-			{
-				return _txtCGC3;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtCGC3 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label457;
-
-		internal virtual System.Windows.Forms.Label Label457
-		{
-			get
-			{
-				return _Label457;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label457 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label458;
-
-		internal virtual System.Windows.Forms.Label Label458
-		{
-			get
-			{
-				return _Label458;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label458 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label459;
-
-		internal virtual System.Windows.Forms.Label Label459
-		{
-			get
-			{
-				return _Label459;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label459 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtBTI3d;
 
 		internal virtual System.Windows.Forms.TextBox txtBTI3d
 		{
@@ -422,23 +130,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label460;
-
-		internal virtual System.Windows.Forms.Label Label460
-		{
-			get
-			{
-				return _Label460;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label460 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtBTI3e;
-
 		internal virtual System.Windows.Forms.TextBox txtBTI3e
 		{
 			get
@@ -461,52 +152,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.Label _Label461;
-
-		internal virtual System.Windows.Forms.Label Label461
-		{
-			get
-			{
-				return _Label461;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label461 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _FpSpread1;
-
-		internal virtual FarPoint.Win.Spread.FpSpread FpSpread1
-		{
-			get
-			{
-				return _FpSpread1;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_FpSpread1 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.SheetView _sprTCS_Sheet1;
-		internal virtual FarPoint.Win.Spread.SheetView sprTCS_Sheet1
-		{
-			get
-			{
-				return _sprTCS_Sheet1;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprTCS_Sheet1 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprTCS;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprTCS
 		{
@@ -551,8 +196,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtIncomeNotifiedPrYr89AOS;
-
 		internal virtual System.Windows.Forms.TextBox txtIncomeNotifiedPrYr89AOS
 		{
 			get
@@ -575,38 +218,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.Label _Label462;
-
-		internal virtual System.Windows.Forms.Label Label462
-		{
-			get
-			{
-				return _Label462;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label462 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txt80CCHAllowable;
-
-		internal virtual System.Windows.Forms.TextBox txt80CCHAllowable
-		{
-			get
-			{
-				return _txt80CCHAllowable;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_txt80CCHAllowable = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txt80CCHAmt;
 
 		internal virtual System.Windows.Forms.TextBox txt80CCHAmt
 		{
@@ -631,113 +242,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label463;
-
-		internal virtual System.Windows.Forms.Label Label463
-		{
-			get
-			{
-				return _Label463;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label463 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label464;
-
-		internal virtual System.Windows.Forms.Label Label464
-		{
-			get
-			{
-				return _Label464;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label464 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtsebiRegnNo;
-
-		internal virtual System.Windows.Forms.TextBox txtsebiRegnNo
-		{
-			get
-			{
-				return _txtsebiRegnNo;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtsebiRegnNo = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label465;
-
-		internal virtual System.Windows.Forms.Label Label465
-		{
-			get
-			{
-				return _Label465;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label465 = value;
-			}
-		}
-
-		private System.Windows.Forms.ComboBox _cboFiiFpiFlag;
-
-		internal virtual System.Windows.Forms.ComboBox cboFiiFpiFlag
-		{
-			get
-			{
-				return _cboFiiFpiFlag;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_cboFiiFpiFlag = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label466;
-
-		internal virtual System.Windows.Forms.Label Label466
-		{
-			get
-			{
-				return _Label466;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label466 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtVerPlace;
-
-		internal virtual System.Windows.Forms.TextBox txtVerPlace
-		{
-			get
-			{
-				return _txtVerPlace;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtVerPlace = value;
-			}
-		}
-
-		private System.Windows.Forms.ComboBox _cboOutNewTax;
-
 		internal virtual System.Windows.Forms.ComboBox cboOutNewTax
 		{
 			get
@@ -760,98 +264,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.Label _Label467;
-
-		internal virtual System.Windows.Forms.Label Label467
-		{
-			get
-			{
-				return _Label467;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label467 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label470;
-
-		internal virtual System.Windows.Forms.Label Label470
-		{
-			get
-			{
-				return _Label470;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label470 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label469;
-
-		internal virtual System.Windows.Forms.Label Label469
-		{
-			get
-			{
-				return _Label469;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label469 = value;
-			}
-		}
-
-		private System.Windows.Forms.MaskedTextBox _mskLEIDate;
-
-		internal virtual System.Windows.Forms.MaskedTextBox mskLEIDate
-		{
-			get
-			{
-				return _mskLEIDate;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_mskLEIDate = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtLEINumber;
-
-		internal virtual System.Windows.Forms.TextBox txtLEINumber
-		{
-			get
-			{
-				return _txtLEINumber;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtLEINumber = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label468;
-
-		internal virtual System.Windows.Forms.Label Label468
-		{
-			get
-			{
-				return _Label468;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label468 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtSec562XIII;
 
 		internal virtual System.Windows.Forms.TextBox txtSec562XIII
 		{
@@ -876,23 +288,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label471;
-
-		internal virtual System.Windows.Forms.Label Label471
-		{
-			get
-			{
-				return _Label471;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label471 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtSec562XII;
-
 		internal virtual System.Windows.Forms.TextBox txtSec562XII
 		{
 			get
@@ -915,23 +310,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.Label _Label319;
-
-		internal virtual System.Windows.Forms.Label Label319
-		{
-			get
-			{
-				return _Label319;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label319 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprOSPTISI;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprOSPTISI
 		{
@@ -972,22 +350,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _sprOSPTISI_Sheet1;
-		internal virtual FarPoint.Win.Spread.SheetView sprOSPTISI_Sheet1
-		{
-			get
-			{
-				return _sprOSPTISI_Sheet1;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprOSPTISI_Sheet1 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtWinningonlinegame;
-
 		internal virtual System.Windows.Forms.TextBox txtWinningonlinegame
 		{
 			get
@@ -1008,51 +370,6 @@ namespace ElveTra
 				{
 					_txtWinningonlinegame.TextChanged += TXTFamilyPensionEventHandler;
 				}
-			}
-		}
-
-		private System.Windows.Forms.Label _Label472;
-
-		internal virtual System.Windows.Forms.Label Label472
-		{
-			get
-			{
-				return _Label472;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label472 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txt80GGCOther;
-
-		internal virtual System.Windows.Forms.TextBox txt80GGCOther
-		{
-			get
-			{
-				return _txt80GGCOther;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_txt80GGCOther = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txt80GGCCash;
-
-		internal virtual System.Windows.Forms.TextBox txt80GGCCash
-		{
-			get
-			{
-				return _txt80GGCCash;
-			}
-			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_txt80GGCCash = value;
 			}
 		}
 	}

@@ -27,24 +27,11 @@ using global::Syncfusion.DocToPDFConverter;
 using global::Syncfusion.Pdf;
 using global::BriteRex.API21;
 using global::BriteRex;
-using global::BriteRex.API21.Models.ImportPan;
-using global::BriteRex.API21.Models.Item;
-using global::V3ZJSON;
-using global::V3ZJSON_AY_2025_26;
 using mshtml;
-using WebDriver_2025;
-using WebDriver_2025.Controllers.ITR2;
 using static BriteRex.API21.ITR2_26MainJson.ITRJson;
-using static BriteRex.API21.ITR2_26MainJson.ITRJson.FormerEmpFrmPerqJson;
-using static BriteRex.API21.ITR2_26MainJson.ITRJson.FormerEmpFrmSalJson;
-using static BriteRex.API21.ITR2_26MainJson.ITRJson.ScheduleSalJson;
-using static ElveTra.clsExcelExport;
-using static ElveTra.clsITR2_26;
-using static ElveTra.clsSQLFunction;
 
 
 
-	[DesignerGenerated()]
 	public partial class frmITR2_26 : Form
 	{
 		/// <summary>

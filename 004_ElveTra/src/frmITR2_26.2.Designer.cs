@@ -6,52 +6,6 @@ namespace ElveTra
 {
     public partial class frmITR2_26 : Form
     {
-        private TextBox _txtFullName;
-
-        internal virtual TextBox txtFullName
-        {
-            get
-            {
-                return _txtFullName;
-            }
-
-            set
-            {
-                _txtFullName = value;
-            }
-        }
-
-        private TextBox _txtFatherName;
-
-        internal virtual TextBox txtFatherName
-        {
-            get
-            {
-                return _txtFatherName;
-            }
-
-            set
-            {
-                _txtFatherName = value;
-            }
-        }
-
-        private TextBox _txtVerificationPAN;
-
-        internal virtual TextBox txtVerificationPAN
-        {
-            get
-            {
-                return _txtVerificationPAN;
-            }
-
-            set
-            {
-                _txtVerificationPAN = value;
-            }
-        }
-
-        private TextBox _txtSATaxPaid;
 
         internal virtual TextBox txtSATaxPaid
         {
@@ -72,8 +26,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtTotalTaxesPaid;
-
         internal virtual TextBox txtTotalTaxesPaid
         {
             get
@@ -92,38 +44,6 @@ namespace ElveTra
                     _txtTotalTaxesPaid.TextChanged += handler;
             }
         }
-
-        private TextBox _txtTaxPayable;
-
-        internal virtual TextBox txtTaxPayable
-        {
-            get
-            {
-                return _txtTaxPayable;
-            }
-
-            set
-            {
-                _txtTaxPayable = value;
-            }
-        }
-
-        private TextBox _txtRefund;
-
-        internal virtual TextBox txtRefund
-        {
-            get
-            {
-                return _txtRefund;
-            }
-
-            set
-            {
-                _txtRefund = value;
-            }
-        }
-
-        private TextBox _txtTotalRelief;
 
         internal virtual TextBox txtTotalRelief
         {
@@ -151,8 +71,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtNetTaxLiability;
-
         internal virtual TextBox txtNetTaxLiability
         {
             get
@@ -171,8 +89,6 @@ namespace ElveTra
                     _txtNetTaxLiability.TextChanged += handler;
             }
         }
-
-        private TextBox _txtTotalInterest;
 
         internal virtual TextBox txtTotalInterest
         {
@@ -193,8 +109,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtAggregateLiability;
-
         internal virtual TextBox txtAggregateLiability
         {
             get
@@ -213,8 +127,6 @@ namespace ElveTra
                     _txtAggregateLiability.TextChanged += handler;
             }
         }
-
-        private TextBox _txtAdvTaxPaid;
 
         internal virtual TextBox txtAdvTaxPaid
         {
@@ -235,8 +147,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtTDSPaid;
-
         internal virtual TextBox txtTDSPaid
         {
             get
@@ -255,8 +165,6 @@ namespace ElveTra
                     _txtTDSPaid.TextChanged += handler;
             }
         }
-
-        private TextBox _txtNormalRateTax;
 
         internal virtual TextBox txtNormalRateTax
         {
@@ -277,8 +185,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtSplRateTax;
-
         internal virtual TextBox txtSplRateTax
         {
             get
@@ -297,8 +203,6 @@ namespace ElveTra
                     _txtSplRateTax.TextChanged += handler;
             }
         }
-
-        private TextBox _txtRebate;
 
         internal virtual TextBox txtRebate
         {
@@ -319,8 +223,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtTaxPayableOnTotalIncome;
-
         internal virtual TextBox txtTaxPayableOnTotalIncome
         {
             get
@@ -339,8 +241,6 @@ namespace ElveTra
                     _txtTaxPayableOnTotalIncome.TextChanged += handler;
             }
         }
-
-        private TextBox _txtEduCess;
 
         internal virtual TextBox txtEduCess
         {
@@ -361,8 +261,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtGrossTaxLiability;
-
         internal virtual TextBox txtGrossTaxLiability
         {
             get
@@ -381,10 +279,6 @@ namespace ElveTra
                     _txtGrossTaxLiability.TextChanged += handler;
             }
         }
-
-        internal virtual Label Label110 { get; set; }
-
-        private TextBox _txtRelief89;
 
         internal virtual TextBox txtRelief89
         {
@@ -405,8 +299,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtRelief90;
-
         internal virtual TextBox txtRelief90
         {
             get
@@ -425,8 +317,6 @@ namespace ElveTra
                     _txtRelief90.TextChanged += handler;
             }
         }
-
-        private TextBox _txtRelief91;
 
         internal virtual TextBox txtRelief91
         {
@@ -447,8 +337,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtInt234A;
-
         internal virtual TextBox txtInt234A
         {
             get
@@ -467,8 +355,6 @@ namespace ElveTra
                     _txtInt234A.TextChanged += handler;
             }
         }
-
-        private TextBox _txtInt234B;
 
         internal virtual TextBox txtInt234B
         {
@@ -489,8 +375,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtInt234C;
-
         internal virtual TextBox txtInt234C
         {
             get
@@ -509,58 +393,6 @@ namespace ElveTra
                     _txtInt234C.TextChanged += handler;
             }
         }
-
-        internal virtual Label Label97 { get; set; }
-
-        internal virtual Label Label98 { get; set; }
-
-        internal virtual Label Label99 { get; set; }
-
-        internal virtual Label Label100 { get; set; }
-
-        internal virtual Label Label101 { get; set; }
-
-        internal virtual Label Label103 { get; set; }
-
-        internal virtual Label Label104 { get; set; }
-
-        internal virtual Label Label105 { get; set; }
-
-        internal virtual Label Label106 { get; set; }
-
-        internal virtual Label Label107 { get; set; }
-
-        internal virtual Label Label80 { get; set; }
-
-        internal virtual Label Label81 { get; set; }
-
-        internal virtual Label Label82 { get; set; }
-
-        internal virtual Label Label83 { get; set; }
-
-        internal virtual Label Label84 { get; set; }
-
-        internal virtual Label Label86 { get; set; }
-
-        internal virtual Label Label87 { get; set; }
-
-        internal virtual Label Label88 { get; set; }
-
-        internal virtual Label Label89 { get; set; }
-
-        internal virtual Label Label90 { get; set; }
-
-        internal virtual Label Label91 { get; set; }
-
-        internal virtual Label Label92 { get; set; }
-
-        internal virtual Label Label93 { get; set; }
-
-        internal virtual Label Label94 { get; set; }
-
-        internal virtual Label Label95 { get; set; }
-
-        private TextBox _txtSchSITotalIncome;
 
         internal virtual TextBox txtSchSITotalIncome
         {
@@ -581,8 +413,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtAgriIncome;
-
         internal virtual TextBox txtAgriIncome
         {
             get
@@ -601,23 +431,6 @@ namespace ElveTra
                     _txtAgriIncome.TextChanged += handler;
             }
         }
-
-        private TextBox _txtAggregateIncome;
-
-        internal virtual TextBox txtAggregateIncome
-        {
-            get
-            {
-                return _txtAggregateIncome;
-            }
-
-            set
-            {
-                _txtAggregateIncome = value;
-            }
-        }
-
-        private TextBox _txtOtherIncome;
 
         internal virtual TextBox txtOtherIncome
         {
@@ -638,8 +451,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtIncSplRate;
-
         internal virtual TextBox txtIncSplRate
         {
             get
@@ -658,8 +469,6 @@ namespace ElveTra
                     _txtIncSplRate.TextChanged += handler;
             }
         }
-
-        private TextBox _txtRaceHorseIncome;
 
         internal virtual TextBox txtRaceHorseIncome
         {

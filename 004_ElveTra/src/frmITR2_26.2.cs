@@ -82,24 +82,6 @@ namespace ElveTra
             }
         }
 
-        /// <summary>
-        /// Sheet properties carry no handlers. Events are raised by the owning FpSpread, so
-        /// swapping a sheet needs no rewiring.
-        /// </summary>
-        internal virtual SheetView sprCurrYearSetoff_Sheet1
-        {
-            get
-            {
-                return _sprCurrYearSetoff_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprCurrYearSetoff_Sheet1 = value;
-            }
-        }
-
         internal virtual FpSpread sprSetoffBfLosses
         {
             get
@@ -123,41 +105,6 @@ namespace ElveTra
                 {
                     _sprSetoffBfLosses.Change += handler;
                 }
-            }
-        }
-
-        /// <summary>
-        /// Events for this sheet arrive through sprSetoffBfLosses.
-        /// </summary>
-        internal virtual SheetView sprSetoffBfLosses_Sheet1
-        {
-            get
-            {
-                return _sprSetoffBfLosses_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprSetoffBfLosses_Sheet1 = value;
-            }
-        }
-
-        /// <summary>
-        /// No handler is attached to this box. Writing a computed total into it cannot trigger
-        /// another recompute.
-        /// </summary>
-        internal virtual TextBox txtTotalDeduction
-        {
-            get
-            {
-                return _txtTotalDeduction;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtTotalDeduction = value;
             }
         }
 
@@ -187,23 +134,6 @@ namespace ElveTra
                 {
                     _sprBfCfLosses.Change += handler;
                 }
-            }
-        }
-
-        /// <summary>
-        /// Events for this sheet arrive through sprBfCfLosses.
-        /// </summary>
-        internal virtual SheetView sprBfCfLosses_Sheet1
-        {
-            get
-            {
-                return _sprBfCfLosses_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprBfCfLosses_Sheet1 = value;
             }
         }
 
@@ -247,23 +177,6 @@ namespace ElveTra
                     _spr80GB.Change += ChangeEventHandler;
                     _spr80GB.EditChange += EditChangeEventHandler;
                 }
-            }
-        }
-
-        /// <summary>
-        /// Donation grid events are raised by spr80GB, not by this sheet.
-        /// </summary>
-        internal virtual SheetView spr80GB_Sheet1
-        {
-            get
-            {
-                return _spr80GB_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _spr80GB_Sheet1 = value;
             }
         }
 
@@ -312,93 +225,6 @@ namespace ElveTra
         }
 
         /// <summary>
-        /// Events are raised by spr80GA, so swapping this sheet needs no detach step.
-        /// </summary>
-        internal virtual SheetView spr80GA_Sheet1
-        {
-            get
-            {
-                return _spr80GA_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _spr80GA_Sheet1 = value;
-            }
-        }
-
-        internal virtual Label Label185
-        {
-            get
-            {
-                return _Label185;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label185 = value;
-            }
-        }
-
-        internal virtual Label Label184
-        {
-            get
-            {
-                return _Label184;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label184 = value;
-            }
-        }
-
-        internal virtual Label Label183
-        {
-            get
-            {
-                return _Label183;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label183 = value;
-            }
-        }
-
-        internal virtual Label Label182
-        {
-            get
-            {
-                return _Label182;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label182 = value;
-            }
-        }
-
-        internal virtual Label Label181
-        {
-            get
-            {
-                return _Label181;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label181 = value;
-            }
-        }
-
-        /// <summary>
         /// This grid and spr80GC add a Paint handler to the usual donation grid set. That handler
         /// runs on every repaint of the control, so it should stay cheap.
         /// </summary>
@@ -442,23 +268,6 @@ namespace ElveTra
         }
 
         /// <summary>
-        /// Paint and edit events come from spr80GD, not from this sheet.
-        /// </summary>
-        internal virtual SheetView spr80GD_Sheet1
-        {
-            get
-            {
-                return _spr80GD_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _spr80GD_Sheet1 = value;
-            }
-        }
-
-        /// <summary>
         /// This grid is wired exactly like spr80GD, including Paint.
         /// </summary>
         internal virtual FpSpread spr80GC
@@ -495,23 +304,6 @@ namespace ElveTra
                     _spr80GC.Change += ChangeEventHandler;
                     _spr80GC.EditChange += EditChangeEventHandler;
                 }
-            }
-        }
-
-        /// <summary>
-        /// The sheet carries no subscriptions. Events come from spr80GC.
-        /// </summary>
-        internal virtual SheetView spr80GC_Sheet1
-        {
-            get
-            {
-                return _spr80GC_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _spr80GC_Sheet1 = value;
             }
         }
 
@@ -681,66 +473,6 @@ namespace ElveTra
         }
 
         /// <summary>
-        /// The sheet carries no subscriptions. The grid's Advance and MouseDown are hooked on
-        /// sprMinorIncome.
-        /// </summary>
-        internal virtual SheetView sprMinorIncome_Sheet1
-        {
-            get
-            {
-                return _sprMinorIncome_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprMinorIncome_Sheet1 = value;
-            }
-        }
-
-        internal virtual Label Label194
-        {
-            get
-            {
-                return _Label194;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label194 = value;
-            }
-        }
-
-        internal virtual Label Label193
-        {
-            get
-            {
-                return _Label193;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label193 = value;
-            }
-        }
-
-        internal virtual Label Label186
-        {
-            get
-            {
-                return _Label186;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label186 = value;
-            }
-        }
-
-        /// <summary>
         /// Other exempt income is routed to txtGrossAgri_TextChanged. That handler runs for this
         /// box, for the agricultural box and for the interest box.
         /// </summary>
@@ -871,24 +603,6 @@ namespace ElveTra
         }
 
         /// <summary>
-        /// Like the other sheets, this holds no handlers, and the grid's Enter and Leave handling
-        /// does not depend on it.
-        /// </summary>
-        internal virtual SheetView sprTDS16_Sheet1
-        {
-            get
-            {
-                return _sprTDS16_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprTDS16_Sheet1 = value;
-            }
-        }
-
-        /// <summary>
         /// The advance tax grid hooks Advance, Change and MouseDown, but no EditChange. Its
         /// handlers run on committed edits only.
         /// </summary>
@@ -925,24 +639,6 @@ namespace ElveTra
         }
 
         /// <summary>
-        /// Events for this sheet are raised through sprAdvanceTax, so reassigning the sheet leaves
-        /// them unaffected.
-        /// </summary>
-        internal virtual SheetView sprAdvanceTax_Sheet1
-        {
-            get
-            {
-                return _sprAdvanceTax_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprAdvanceTax_Sheet1 = value;
-            }
-        }
-
-        /// <summary>
         /// The total TDS box and txtTDS16A share txtTotalTDS16_TextChanged. A change in either one
         /// runs the same routine.
         /// </summary>
@@ -969,20 +665,6 @@ namespace ElveTra
                 {
                     _txtTotalTDS16.TextChanged += handler;
                 }
-            }
-        }
-
-        internal virtual Label Label195
-        {
-            get
-            {
-                return _Label195;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label195 = value;
             }
         }
 
@@ -1013,20 +695,6 @@ namespace ElveTra
                 {
                     _txtTDS16A.TextChanged += handler;
                 }
-            }
-        }
-
-        internal virtual Label Label196
-        {
-            get
-            {
-                return _Label196;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label196 = value;
             }
         }
     }

@@ -9,7 +9,7 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    using static TPITRMod1;
+    using static ElveTra.TPITRMod1;
 
     public partial class frmITR2_26 : System.Windows.Forms.Form
     {

@@ -54,7 +54,7 @@ namespace ElveTra
                 // The pension grid handler is called directly with null sender and args so the
                 // grid is recalculated after loading. It runs even when there were no entries, so
                 // the handler must accept nulls.
-                this.spr80cccPensionfund_Change((object)null, (EventArgs)null);
+                this.spr80cccPensionfund_Change((object)null, null);
                 if (Conversion.Val((object)objJSon.ITR.ITR2.ScheduleVIA.UsrDeductUndChapVIA.Section80CCDEmployeeOrSE) > 0.0)
                     txt80CCD1EmployeeAmt.Text = Conversions.ToString((object)Conversion.Val((object)objJSon.ITR.ITR2.ScheduleVIA.UsrDeductUndChapVIA.Section80CCDEmployeeOrSE));
                 if (Conversion.Val((object)objJSon.ITR.ITR2.ScheduleVIA.UsrDeductUndChapVIA.Section80CCD1B) > 0.0)

@@ -187,7 +187,7 @@ namespace ElveTra
                 // This must stay the last step. The handler recalculates from the cells filled
                 // above, so calling it earlier would work from partial data. It is called with a
                 // null sender and null event args, and it must accept both.
-                this.sprCurrYearSetoff_Change((object)null, (EventArgs)null);
+                this.sprCurrYearSetoff_Change((object)null, null);
             }
         }
     }

@@ -1,3 +1,4 @@
+using Interaction = Microsoft.VisualBasic.Interaction;
 using System;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;

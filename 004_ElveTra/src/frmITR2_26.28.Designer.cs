@@ -4,7 +4,6 @@ using System.Net.NetworkInformation;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using BLL_ITR;
 using ElveTra;
 using System.Runtime.CompilerServices;
 using Newtonsoft.Json;

@@ -20,43 +20,22 @@ namespace ElveTra
     public partial class frmITR2_26 : Form
     {
         #region Variables and Controls
-        internal virtual FarPoint.Win.Spread.SheetView sprSetoffBfLosses_Sheet1 { get; set; }
         #endregion
-
         #region Deduction 80GB 
-        internal virtual FarPoint.Win.Spread.SheetView spr80GB_Sheet1 { get; set; }
         #endregion
-
         #region Deduction 80GA 
-        internal virtual FarPoint.Win.Spread.SheetView spr80GA_Sheet1 { get; set; }
         #endregion
-
         #region Deduction 80GD 
-        internal virtual FarPoint.Win.Spread.SheetView spr80GD_Sheet1 { get; set; }
         #endregion
-
         #region Deduction 80GC 
-        internal virtual FarPoint.Win.Spread.SheetView spr80GC_Sheet1 { get; set; }
         #endregion
-
         #region "BFLA & CFLA"
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSetOffCY_Sheet1 { get; set; }
         #endregion
-
         #region 80 GGA
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGA_Sheet1 { get; set; }
         #endregion
-
         #region 80GGC
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGC_Sheet1 { get; set; }
         #endregion
-
         #region "Deductions 80DDD, 80U "
-
-        internal virtual FarPoint.Win.Spread.SheetView spr80DD_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView spr80U_Sheet1 { get; set; }
         #endregion
 
         #region 

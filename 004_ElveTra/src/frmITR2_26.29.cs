@@ -3,16 +3,12 @@ using System.Data;
 using System.Linq;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using Constants = FarPoint.CalcEngine.Constants;
-using Converter = Syncfusion.DocIO.DLS.Converter;
 using DataTable = System.Data.DataTable;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.VisualBasic;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic.FileIO;
 using MySql.Data.MySqlClient;
-using BriteRexR2023;
-using DigitalItTax.Excel_Utility;
 
 namespace ElveTra
 {

@@ -16,26 +16,6 @@ namespace ElveTra
 {
     public partial class frmITR2_26 : Form
     {
-        internal virtual SheetView sprMinorIncome_Sheet1 { get; set; }
-        internal virtual SheetView sprIncChargebleIT3_Sheet1 { get; set; }
-        internal virtual SheetView sprITR2SchdFSI_Sheet1 { get; set; }
-        internal virtual TextBox txtTotIncDTANotAppl { get; set; }
-        internal virtual TextBox txtTotIncDTAAppl { get; set; }
-        internal virtual SheetView sprITR2SchdTR_Sheet1 { get; set; }
-        internal virtual TextBox txtTotalTaxRefund { get; set; }
-        internal virtual TextBox txtTxReliefUS90A { get; set; }
-        internal virtual TextBox txtTotTaxOnFSI { get; set; }
-        internal virtual ComboBox cboTR { get; set; }
-        internal virtual TextBox txtSITAXTotal { get; set; }
-        internal virtual SheetView sprPTI_Sheet1 { get; set; }
-        internal virtual TextBox txtSIincTot { get; set; }
-        internal virtual SheetView sprSchAMTC_Sheet1 { get; set; }
-        internal virtual TextBox txtAMTJC { get; set; }
-        internal virtual TextBox txtAMTTotAdj { get; set; }
-        internal virtual TextBox txtAMTAdj { get; set; }
-        internal virtual TextBox txtAMTTotInc { get; set; }
-
-        internal virtual MaskedTextBox txtTaxReliefAY { get; set; }
 
 
 

@@ -1,4 +1,3 @@
-using DITWebsite;
 using FarPoint.CalcEngine;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
@@ -7,7 +6,6 @@ using MySql.Data.MySqlClient;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Syncfusion.DocIO.DLS;
-using GalrerenXML;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 

@@ -3,13 +3,6 @@ namespace ElveTra
 {
     public partial class frmITR2_26 : System.Windows.Forms.Form
     {
-        internal virtual System.Windows.Forms.GroupBox grbCoOwnProperty
-        {
-            get { return _grbCoOwnProperty; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _grbCoOwnProperty = value; }
-        }
 
         internal virtual FarPoint.Win.Spread.FpSpread sprITR2CoOwnerProp
         {
@@ -35,14 +28,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2CoOwnerProp_Sheet1
-        {
-            get { return _sprITR2CoOwnerProp_Sheet1; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprITR2CoOwnerProp_Sheet1 = value; }
-        }
-
         internal virtual System.Windows.Forms.TextBox txtTotalElgDonation
         {
             get { return _txtTotalElgDonation; }
@@ -64,70 +49,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual System.Windows.Forms.TextBox txtIncChargableSal
-        {
-            get { return _txtIncChargableSal; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtIncChargableSal = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label221
-        {
-            get { return _Label221; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label221 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label219
-        {
-            get { return _Label219; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label219 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label218
-        {
-            get { return _Label218; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label218 = value; }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalTaxRefund
-        {
-            get { return _txtTotalTaxRefund; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtTotalTaxRefund = value; }
-        }
-
-        internal virtual System.Windows.Forms.ComboBox cboYNOutsideIndia
-        {
-            get { return _cboYNOutsideIndia; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _cboYNOutsideIndia = value; }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtTxReliefUS90A
-        {
-            get { return _txtTxReliefUS90A; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtTxReliefUS90A = value; }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtTotTaxOnFSI
-        {
-            get { return _txtTotTaxOnFSI; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtTotTaxOnFSI = value; }
-        }
-
         internal virtual System.Windows.Forms.TextBox txtSTCGAppRate
         {
             get { return _txtSTCGAppRate; }
@@ -147,14 +68,6 @@ namespace ElveTra
                     _txtSTCGAppRate.TextChanged += eventHandler;
                 }
             }
-        }
-
-        internal virtual System.Windows.Forms.Label Label222
-        {
-            get { return _Label222; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label222 = value; }
         }
 
         internal virtual System.Windows.Forms.TextBox txtTaxPybleOnRebate
@@ -199,22 +112,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual System.Windows.Forms.Label Label226
-        {
-            get { return _Label226; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label226 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label225
-        {
-            get { return _Label225; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label225 = value; }
-        }
-
         internal virtual System.Windows.Forms.TextBox txtSurcharge
         {
             get { return _txtSurcharge; }
@@ -237,22 +134,6 @@ namespace ElveTra
                     _txtSurcharge.TextChanged += eventHandler1;
                 }
             }
-        }
-
-        internal virtual System.Windows.Forms.Label Label227
-        {
-            get { return _Label227; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label227 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label232
-        {
-            get { return _Label232; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label232 = value; }
         }
 
         internal virtual System.Windows.Forms.TextBox txtIncChrgAtSpecialRate
@@ -297,150 +178,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual System.Windows.Forms.Label Label233
-        {
-            get { return _Label233; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label233 = value; }
-        }
-
-        internal virtual System.Windows.Forms.TabPage TabPage15
-        {
-            get { return _TabPage15; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _TabPage15 = value; }
-        }
-
-        internal virtual System.Windows.Forms.TabPage TabPage16
-        {
-            get { return _TabPage16; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _TabPage16 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label lblFillFrom
-        {
-            get { return _lblFillFrom; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _lblFillFrom = value; }
-        }
-
-        internal virtual System.Windows.Forms.TabPage TabPage1
-        {
-            get { return _TabPage1; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _TabPage1 = value; }
-        }
-
-        internal virtual System.Windows.Forms.ComboBox cboCountry
-        {
-            get { return _cboCountry; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _cboCountry = value; }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtEmail2
-        {
-            get { return _txtEmail2; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtEmail2 = value; }
-        }
-
-        internal virtual System.Windows.Forms.ComboBox cboCivilCode
-        {
-            get { return _cboCivilCode; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _cboCivilCode = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label33
-        {
-            get { return _Label33; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label33 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label192
-        {
-            get { return _Label192; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label192 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label191
-        {
-            get { return _Label191; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label191 = value; }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtReprName
-        {
-            get { return _txtReprName; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtReprName = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label32
-        {
-            get { return _Label32; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label32 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label190
-        {
-            get { return _Label190; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label190 = value; }
-        }
-
-        internal virtual System.Windows.Forms.ComboBox cboReturnCode
-        {
-            get { return _cboReturnCode; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _cboReturnCode = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label29
-        {
-            get { return _Label29; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label29 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label166
-        {
-            get { return _Label166; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label166 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label28
-        {
-            get { return _Label28; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label28 = value; }
-        }
-
         internal virtual System.Windows.Forms.Label Label1
         {
             get { return _Label1; }
@@ -481,38 +218,6 @@ namespace ElveTra
                     _txtFirstName.MouseEnter += eventHandler;
                 }
             }
-        }
-
-        internal virtual System.Windows.Forms.Label Label4
-        {
-            get { return _Label4; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label4 = value; }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtMobileNo2
-        {
-            get { return _txtMobileNo2; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtMobileNo2 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label5
-        {
-            get { return _Label5; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label5 = value; }
-        }
-
-        internal virtual System.Windows.Forms.MaskedTextBox mskDOB
-        {
-            get { return _mskDOB; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _mskDOB = value; }
         }
 
         internal virtual System.Windows.Forms.TextBox txtMiddleName
@@ -557,14 +262,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual System.Windows.Forms.Label Label7
-        {
-            get { return _Label7; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label7 = value; }
-        }
-
         internal virtual System.Windows.Forms.ComboBox cboStatus
         {
             get { return _cboStatus; }
@@ -605,94 +302,6 @@ namespace ElveTra
                     _cboResStatus.SelectedIndexChanged += eventHandler;
                 }
             }
-        }
-
-        internal virtual System.Windows.Forms.Label Label8
-        {
-            get { return _Label8; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label8 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label27
-        {
-            get { return _Label27; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label27 = value; }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtPAN
-        {
-            get { return _txtPAN; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtPAN = value; }
-        }
-
-        internal virtual System.Windows.Forms.MaskedTextBox mskRetDate
-        {
-            get { return _mskRetDate; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _mskRetDate = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label9
-        {
-            get { return _Label9; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label9 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label26
-        {
-            get { return _Label26; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label26 = value; }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtAddress1
-        {
-            get { return _txtAddress1; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtAddress1 = value; }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtReceiptNo
-        {
-            get { return _txtReceiptNo; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtReceiptNo = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label10
-        {
-            get { return _Label10; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label10 = value; }
-        }
-
-        internal virtual System.Windows.Forms.Label Label25
-        {
-            get { return _Label25; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label25 = value; }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtAddress2
-        {
-            get { return _txtAddress2; }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtAddress2 = value; }
         }
     }
 }

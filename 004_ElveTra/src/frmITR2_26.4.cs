@@ -52,52 +52,6 @@ namespace ElveTra
             }
         }
 
-        /// <summary>
-        /// The sheet properties only store the reference. Events are raised by the owning FpSpread,
-        /// not the SheetView.
-        /// </summary>
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGA_Sheet1
-        {
-            get { return _spr80GGA_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _spr80GGA_Sheet1 = value; }
-        }
-
-        internal virtual Label Label139
-        {
-            get { return _Label139; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label139 = value; }
-        }
-
-        internal virtual TextBox txt80GGAOthMode
-        {
-            get { return _txt80GGAOthMode; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txt80GGAOthMode = value; }
-        }
-
-        internal virtual TextBox txt80GGACash
-        {
-            get { return _txt80GGACash; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txt80GGACash = value; }
-        }
-
-        internal virtual TextBox txt80GGAEligibleDon
-        {
-            get { return _txt80GGAEligibleDon; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txt80GGAEligibleDon = value; }
-        }
-
-        internal virtual TextBox txt80GGADonation
-        {
-            get { return _txt80GGADonation; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txt80GGADonation = value; }
-        }
-
         internal virtual TextBox txtExemptDTAA
         {
             get { return _txtExemptDTAA; }
@@ -146,31 +100,6 @@ namespace ElveTra
             }
         }
 
-        /// <summary>
-        /// The accrued income grid has no events wired in this setter. Assigning it only stores the
-        /// reference.
-        /// </summary>
-        internal virtual FarPoint.Win.Spread.FpSpread sprOSAccruDtls
-        {
-            get { return _sprOSAccruDtls; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprOSAccruDtls = value; }
-        }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprOSAccruDtls_Sheet1
-        {
-            get { return _sprOSAccruDtls_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprOSAccruDtls_Sheet1 = value; }
-        }
-
-        internal virtual Label Label315
-        {
-            get { return _Label315; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label315 = value; }
-        }
-
         internal virtual FarPoint.Win.Spread.FpSpread sprSchITR2FA2
         {
             get { return _sprSchITR2FA2; }
@@ -203,27 +132,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA2_Sheet1
-        {
-            get { return _sprSchITR2FA2_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprSchITR2FA2_Sheet1 = value; }
-        }
-
-        internal virtual Label Label111
-        {
-            get { return _Label111; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label111 = value; }
-        }
-
-        internal virtual Label Label316
-        {
-            get { return _Label316; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label316 = value; }
-        }
-
         internal virtual FarPoint.Win.Spread.FpSpread sprSchITR2FA3
         {
             get { return _sprSchITR2FA3; }
@@ -251,20 +159,6 @@ namespace ElveTra
                     sprSchITR2FA.Advance += value4;
                 }
             }
-        }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA3_Sheet1
-        {
-            get { return _sprSchITR2FA3_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprSchITR2FA3_Sheet1 = value; }
-        }
-
-        internal virtual Label Label393
-        {
-            get { return _Label393; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label393 = value; }
         }
 
         internal virtual FarPoint.Win.Spread.FpSpread sprSchITR2FA4
@@ -295,13 +189,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA4_Sheet1
-        {
-            get { return _sprSchITR2FA4_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprSchITR2FA4_Sheet1 = value; }
-        }
-
         internal virtual FarPoint.Win.Spread.FpSpread sprLTCGBuyer
         {
             get { return _sprLTCGBuyer; }
@@ -325,23 +212,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprLTCGBuyer_Sheet1
-        {
-            get { return _sprLTCGBuyer_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprLTCGBuyer_Sheet1 = value; }
-        }
-
-        /// <summary>
-        /// The group box only stores the reference. No events are wired for it.
-        /// </summary>
-        internal virtual GroupBox grbLTCGBuyer
-        {
-            get { return _grbLTCGBuyer; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-                set { _grbLTCGBuyer = value;}
-        }
-
         internal virtual Button btnCGBuyer
         {
             get { return _btnCGBuyer; }
@@ -363,13 +233,6 @@ namespace ElveTra
                     btnCGBuyer.Click += value2;
                 }
             }
-        }
-
-        internal virtual GroupBox grbSTCGBuyer
-        {
-            get { return _grbSTCGBuyer; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _grbSTCGBuyer = value; }
         }
 
         internal virtual Button btnSTCGLand
@@ -417,13 +280,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCGBuyer_Sheet1
-        {
-            get { return _sprSTCGBuyer_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprSTCGBuyer_Sheet1 = value; }
-        }
-
         internal virtual TextBox txtTotalGrossSalary
         {
             get { return _txtTotalGrossSalary; }
@@ -447,27 +303,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label16
-        {
-            get { return _Label16; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label16 = value; }
-        }
-
-        internal virtual Label Label23
-        {
-            get { return _Label23; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label23 = value; }
-        }
-
-        internal virtual Label Label6
-        {
-            get { return _Label6; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label6 = value; }
-        }
-
         internal virtual TextBox txtNetSalary
         {
             get { return _txtNetSalary; }
@@ -488,34 +323,6 @@ namespace ElveTra
                     txtNetSalary.TextChanged += value2;
                 }
             }
-        }
-
-        internal virtual Label Label396
-        {
-            get { return _Label396; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label396 = value; }
-        }
-
-        internal virtual Label Label395
-        {
-            get { return _Label395; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label395 = value; }
-        }
-
-        internal virtual Label Label394
-        {
-            get { return _Label394; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label394 = value; }
-        }
-
-        internal virtual Label Label231
-        {
-            get { return _Label231; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label231 = value; }
         }
 
         internal virtual TextBox txtDeductionUS16
@@ -609,13 +416,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual GroupBox grbSal171
-        {
-            get { return _grbSal171; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-                set { _grbSal171 = value; }
-        }
-
         internal virtual FarPoint.Win.Spread.FpSpread sprsal171
         {
             get { return _sprsal171; }
@@ -646,13 +446,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprsal171_Sheet1
-        {
-            get { return _sprsal171_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprsal171_Sheet1 = value; }
-        }
-
         internal virtual Button btnSal171
         {
             get { return _btnSal171; }
@@ -673,13 +466,6 @@ namespace ElveTra
                     btnSal171.Click += value2;
                 }
             }
-        }
-
-        internal virtual GroupBox grbSal172
-        {
-            get { return _grbSal172; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-                set { _grbSal172 = value;}
         }
 
         internal virtual Button btnSal172

@@ -3,7 +3,6 @@ using Microsoft.VisualBasic.CompilerServices;
 using System.Windows.Forms;
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR2_26 : Form
     {
         /// <summary>

@@ -5,28 +5,8 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR2_26 : Form
     {
-        private TextBox _txTownedPropertyValue;
-
-        internal virtual TextBox txTownedPropertyValue
-        {
-            get { return _txTownedPropertyValue; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txTownedPropertyValue = value; }
-        }
-
-        private Label _Label171;
-
-        internal virtual Label Label171
-        {
-            get { return _Label171; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label171 = value; }
-        }
-
-        private TextBox _txtTotalTCS;
 
         internal virtual TextBox txtTotalTCS
         {
@@ -46,35 +26,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label172;
-
-        internal virtual Label Label172
-        {
-            get { return _Label172; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label172 = value; }
-        }
-
-        private Label _Label173;
-
-        internal virtual Label Label173
-        {
-            get { return _Label173; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label173 = value; }
-        }
-
-        private Label _Label176;
-
-        internal virtual Label Label176
-        {
-            get { return _Label176; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label176 = value; }
-        }
-
-        private TextBox _txtSITAXTotal;
-
         internal virtual TextBox txtSITAXTotal
         {
             get { return _txtSITAXTotal; }
@@ -93,8 +44,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.FpSpread _sprValidation;
-
         internal virtual FarPoint.Win.Spread.FpSpread sprValidation
         {
             get { return _sprValidation; }
@@ -112,26 +61,6 @@ namespace ElveTra
                     spread.CellClick += cellClickHandler;
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprValidation_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprValidation_Sheet1
-        {
-            get { return _sprValidation_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprValidation_Sheet1 = value; }
-        }
-
-        private Label _Label199;
-
-        internal virtual Label Label199
-        {
-            get { return _Label199; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label199 = value; }
-        }
-
-        private FarPoint.Win.Spread.FpSpread _sprTDS26QB;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprTDS26QB
         {
@@ -174,17 +103,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprTDS26QB_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprTDS26QB_Sheet1
-        {
-            get { return _sprTDS26QB_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprTDS26QB_Sheet1 = value; }
-        }
-
-        private TextBox _txtSellerTDS;
-
         internal virtual TextBox txtSellerTDS
         {
             get { return _txtSellerTDS; }
@@ -202,17 +120,6 @@ namespace ElveTra
                     textBox.TextChanged += textChangedHandler;
             }
         }
-
-        private Label _Label197;
-
-        internal virtual Label Label197
-        {
-            get { return _Label197; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label197 = value; }
-        }
-
-        private PictureBox _picValidateJson;
 
         internal virtual PictureBox picValidateJson
         {
@@ -240,8 +147,6 @@ namespace ElveTra
             }
         }
 
-        private PictureBox _PicPrint;
-
         internal virtual PictureBox PicPrint
         {
             get { return _PicPrint; }
@@ -267,8 +172,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private PictureBox _PicFillFrmComputation;
 
         internal virtual PictureBox PicFillFrmComputation
         {
@@ -296,8 +199,6 @@ namespace ElveTra
             }
         }
 
-        private PictureBox _PicValidateData;
-
         internal virtual PictureBox PicValidateData
         {
             get { return _PicValidateData; }
@@ -323,8 +224,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private PictureBox _PicUploadReturn;
 
         internal virtual PictureBox PicUploadReturn
         {
@@ -352,8 +251,6 @@ namespace ElveTra
             }
         }
 
-        private PictureBox _PicImportJson;
-
         internal virtual PictureBox PicImportJson
         {
             get { return _PicImportJson; }
@@ -379,8 +276,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private PictureBox _PicGenerateJson;
 
         internal virtual PictureBox PicGenerateJson
         {
@@ -408,8 +303,6 @@ namespace ElveTra
             }
         }
 
-        private PictureBox _PicPreview;
-
         internal virtual PictureBox PicPreview
         {
             get { return _PicPreview; }
@@ -435,8 +328,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private PictureBox _PicSave;
 
         internal virtual PictureBox PicSave
         {
@@ -464,53 +355,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtIntermediaryCity;
-
-        internal virtual TextBox txtIntermediaryCity
-        {
-            get { return _txtIntermediaryCity; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtIntermediaryCity = value; }
-        }
-
-        private TextBox _txtIntemediaryName;
-
-        internal virtual TextBox txtIntemediaryName
-        {
-            get { return _txtIntemediaryName; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtIntemediaryName = value; }
-        }
-
-        private CheckBox _chkERI;
-
-        internal virtual CheckBox chkERI
-        {
-            get { return _chkERI; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _chkERI = value; }
-        }
-
-        private MaskedTextBox _mskNoticeDate;
-
-        internal virtual MaskedTextBox mskNoticeDate
-        {
-            get { return _mskNoticeDate; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _mskNoticeDate = value; }
-        }
-
-        private Label _Label204;
-
-        internal virtual Label Label204
-        {
-            get { return _Label204; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label204 = value; }
-        }
-
-        private FarPoint.Win.Spread.FpSpread _sprCGSetOffLOsses;
-
         internal virtual FarPoint.Win.Spread.FpSpread sprCGSetOffLOsses
         {
             get { return _sprCGSetOffLOsses; }
@@ -528,17 +372,6 @@ namespace ElveTra
                     spread.Change += changeHandler;
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprCGSetOffLOsses_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprCGSetOffLOsses_Sheet1
-        {
-            get { return _sprCGSetOffLOsses_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprCGSetOffLOsses_Sheet1 = value; }
-        }
-
-        private PictureBox _PicNonEReturnAckno;
 
         internal virtual PictureBox PicNonEReturnAckno
         {
@@ -566,8 +399,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtAadharNo;
-
         internal virtual TextBox txtAadharNo
         {
             get { return _txtAadharNo; }
@@ -585,17 +416,6 @@ namespace ElveTra
                     textBox.TextChanged += textChangedHandler;
             }
         }
-
-        private Label _Label207;
-
-        internal virtual Label Label207
-        {
-            get { return _Label207; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label207 = value; }
-        }
-
-        private FarPoint.Win.Spread.FpSpread _sprSchBA;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprSchBA
         {
@@ -622,17 +442,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprSchBA_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchBA_Sheet1
-        {
-            get { return _sprSchBA_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprSchBA_Sheet1 = value; }
-        }
-
-        private FarPoint.Win.Spread.FpSpread _sprOS2;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprOS2
         {
@@ -672,35 +481,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprOS2_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprOS2_Sheet1
-        {
-            get { return _sprOS2_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprOS2_Sheet1 = value; }
-        }
-
-        private Label _Label209;
-
-        internal virtual Label Label209
-        {
-            get { return _Label209; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label209 = value; }
-        }
-
-        private Label _Label234;
-
-        internal virtual Label Label234
-        {
-            get { return _Label234; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label234 = value; }
-        }
-
-        private TextBox _txtDTAA;
-
         internal virtual TextBox txtDTAA
         {
             get { return _txtDTAA; }
@@ -730,8 +510,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtNetAgriIncome;
-
         internal virtual TextBox txtNetAgriIncome
         {
             get { return _txtNetAgriIncome; }
@@ -749,8 +527,6 @@ namespace ElveTra
                     textBox.TextChanged += textChangedHandler;
             }
         }
-
-        private TextBox _txtUnabsorbedAgriIncome;
 
         internal virtual TextBox txtUnabsorbedAgriIncome
         {
@@ -770,17 +546,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label210;
-
-        internal virtual Label Label210
-        {
-            get { return _Label210; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label210 = value; }
-        }
-
-        private TextBox _txtExpenditureIncome;
-
         internal virtual TextBox txtExpenditureIncome
         {
             get { return _txtExpenditureIncome; }
@@ -797,24 +562,6 @@ namespace ElveTra
                 if (textBox != null)
                     textBox.TextChanged += textChangedHandler;
             }
-        }
-
-        private Label _Label211;
-
-        internal virtual Label Label211
-        {
-            get { return _Label211; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label211 = value; }
-        }
-
-        private Label _Label212;
-
-        internal virtual Label Label212
-        {
-            get { return _Label212; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label212 = value; }
         }
     }
 }

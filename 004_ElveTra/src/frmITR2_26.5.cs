@@ -59,75 +59,6 @@ namespace ElveTra
 			}
 		}
 
-		/// <summary>
-		/// The sheet has no handlers of its own. Its events reach this form only through the owning
-		/// FpSpread's handlers. Replacing the sheet does not touch any wiring.
-		/// </summary>
-		internal virtual SheetView sprInt80E_Sheet1
-		{
-			get
-			{
-				return _sprInt80E_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprInt80E_Sheet1 = value;
-			}
-		}
-
-		internal virtual Label Label497
-		{
-			get
-			{
-				return _Label497;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label497 = value;
-			}
-		}
-
-		internal virtual TextBox txtTot80EEB
-		{
-			get
-			{
-				return _txtTot80EEB;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtTot80EEB = value;
-			}
-		}
-
-		internal virtual Label Label498
-		{
-			get
-			{
-				return _Label498;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label498 = value;
-			}
-		}
-
-		internal virtual Label Label499
-		{
-			get
-			{
-				return _Label499;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label499 = value;
-			}
-		}
-
 		internal virtual FpSpread sprInt80EEA
 		{
 			get
@@ -158,71 +89,6 @@ namespace ElveTra
 					fpSpread.MouseDown += mouseEventHandler;
 					fpSpread.Change += value3;
 				}
-			}
-		}
-
-		internal virtual SheetView sprInt80EEA_Sheet1
-		{
-			get
-			{
-				return _sprInt80EEA_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprInt80EEA_Sheet1 = value;
-			}
-		}
-
-		internal virtual TextBox txt80EEAStampValue
-		{
-			get
-			{
-				return _txt80EEAStampValue;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txt80EEAStampValue = value;
-			}
-		}
-
-		internal virtual Label lbl80EEA
-		{
-			get
-			{
-				return _lbl80EEA;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_lbl80EEA = value;
-			}
-		}
-
-		internal virtual Label Label500
-		{
-			get
-			{
-				return _Label500;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label500 = value;
-			}
-		}
-
-		internal virtual TextBox txtTot80EEA
-		{
-			get
-			{
-				return _txtTot80EEA;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtTot80EEA = value;
 			}
 		}
 
@@ -258,19 +124,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual SheetView sprInt80EEB_Sheet1
-		{
-			get
-			{
-				return _sprInt80EEB_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprInt80EEB_Sheet1 = value;
-			}
-		}
-
 		internal virtual FpSpread spr80DHealthIns2a
 		{
 			get
@@ -300,19 +153,6 @@ namespace ElveTra
 					fpSpread.MouseDown += mouseEventHandler;
 					fpSpread.Change += value3;
 				}
-			}
-		}
-
-		internal virtual SheetView spr80DHealthIns2a_Sheet1
-		{
-			get
-			{
-				return _spr80DHealthIns2a_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_spr80DHealthIns2a_Sheet1 = value;
 			}
 		}
 
@@ -346,19 +186,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual SheetView spr80DHealthIns1a_Sheet1
-		{
-			get
-			{
-				return _spr80DHealthIns1a_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_spr80DHealthIns1a_Sheet1 = value;
-			}
-		}
-
 		internal virtual FpSpread spr80DHealthIns1b
 		{
 			get
@@ -386,19 +213,6 @@ namespace ElveTra
 					fpSpread.MouseDown += mouseEventHandler;
 					fpSpread.Change += value3;
 				}
-			}
-		}
-
-		internal virtual SheetView spr80DHealthIns1b_Sheet1
-		{
-			get
-			{
-				return _spr80DHealthIns1b_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_spr80DHealthIns1b_Sheet1 = value;
 			}
 		}
 
@@ -432,45 +246,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual SheetView spr80DHealthIns2b_Sheet1
-		{
-			get
-			{
-				return _spr80DHealthIns2b_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_spr80DHealthIns2b_Sheet1 = value;
-			}
-		}
-
-		internal virtual ComboBox cbo80DDBDiseaseName
-		{
-			get
-			{
-				return _cbo80DDBDiseaseName;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_cbo80DDBDiseaseName = value;
-			}
-		}
-
-		internal virtual Label Label501
-		{
-			get
-			{
-				return _Label501;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label501 = value;
-			}
-		}
-
 		internal virtual FpSpread sprHRACalculation
 		{
 			get
@@ -494,110 +269,6 @@ namespace ElveTra
 				{
 					fpSpread.Change += value2;
 				}
-			}
-		}
-
-		internal virtual SheetView sprHRACalculation_Sheet1
-		{
-			get
-			{
-				return _sprHRACalculation_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprHRACalculation_Sheet1 = value;
-			}
-		}
-
-		internal virtual TextBox txt80GG10BAAckNo
-		{
-			get
-			{
-				return _txt80GG10BAAckNo;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txt80GG10BAAckNo = value;
-			}
-		}
-
-		internal virtual Label Label502
-		{
-			get
-			{
-				return _Label502;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label502 = value;
-			}
-		}
-
-		internal virtual TextBox txtTotalLTCGImmblPrprty
-		{
-			get
-			{
-				return _txtTotalLTCGImmblPrprty;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtTotalLTCGImmblPrprty = value;
-			}
-		}
-
-		internal virtual TextBox txtForm10CCEAckno
-		{
-			get
-			{
-				return _txtForm10CCEAckno;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtForm10CCEAckno = value;
-			}
-		}
-
-		internal virtual Label Label504
-		{
-			get
-			{
-				return _Label504;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label504 = value;
-			}
-		}
-
-		internal virtual TextBox txtForm10CCDAckno
-		{
-			get
-			{
-				return _txtForm10CCDAckno;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtForm10CCDAckno = value;
-			}
-		}
-
-		internal virtual Label Label503
-		{
-			get
-			{
-				return _Label503;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label503 = value;
 			}
 		}
 
@@ -680,71 +351,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual Label Label512
-		{
-			get
-			{
-				return _Label512;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label512 = value;
-			}
-		}
-
-		internal virtual Label Label511
-		{
-			get
-			{
-				return _Label511;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label511 = value;
-			}
-		}
-
-		internal virtual Label Label510
-		{
-			get
-			{
-				return _Label510;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label510 = value;
-			}
-		}
-
-		internal virtual Label Label509
-		{
-			get
-			{
-				return _Label509;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label509 = value;
-			}
-		}
-
-		internal virtual Label Label508
-		{
-			get
-			{
-				return _Label508;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label508 = value;
-			}
-		}
-
 		internal virtual LinkLabel LinkLabel2
 		{
 			get
@@ -794,138 +400,6 @@ namespace ElveTra
 				{
 					button.Click += value2;
 				}
-			}
-		}
-
-		internal virtual CheckBox ChkManual
-		{
-			get
-			{
-				return _ChkManual;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				// No handler is attached here. Toggling ChkManual raises nothing in this form, and
-				// its state is only seen where code reads Checked.
-				_ChkManual = value;
-			}
-		}
-
-		internal virtual Label Label303
-		{
-			get
-			{
-				return _Label303;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label303 = value;
-			}
-		}
-
-		internal virtual TextBox txtSecAddress2
-		{
-			get
-			{
-				return _txtSecAddress2;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtSecAddress2 = value;
-			}
-		}
-
-		internal virtual Label Label514
-		{
-			get
-			{
-				return _Label514;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label514 = value;
-			}
-		}
-
-		internal virtual ComboBox cboState1
-		{
-			get
-			{
-				return _cboState1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_cboState1 = value;
-			}
-		}
-
-		internal virtual TextBox txtSecAddress4
-		{
-			get
-			{
-				return _txtSecAddress4;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtSecAddress4 = value;
-			}
-		}
-
-		internal virtual TextBox txtPIN1
-		{
-			get
-			{
-				return _txtPIN1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtPIN1 = value;
-			}
-		}
-
-		internal virtual TextBox txtCity1
-		{
-			get
-			{
-				return _txtCity1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtCity1 = value;
-			}
-		}
-
-		internal virtual TextBox txtSecAddress3
-		{
-			get
-			{
-				return _txtSecAddress3;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtSecAddress3 = value;
-			}
-		}
-
-		internal virtual TextBox txtSecAddress1
-		{
-			get
-			{
-				return _txtSecAddress1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtSecAddress1 = value;
 			}
 		}
 	}

@@ -4,57 +4,6 @@ namespace ElveTra
 {
     public partial class frmITR2_26 : System.Windows.Forms.Form
     {
-        internal virtual Label Label291
-        {
-            get
-            {
-                return _Label291;
-            }
-
-            set
-            {
-                _Label291 = value;
-            }
-        }
-
-        internal virtual Label Label292
-        {
-            get
-            {
-                return _Label292;
-            }
-
-            set
-            {
-                _Label292 = value;
-            }
-        }
-
-        internal virtual TextBox txtScheduleAL
-        {
-            get
-            {
-                return _txtScheduleAL;
-            }
-
-            set
-            {
-                _txtScheduleAL = value;
-            }
-        }
-
-        internal virtual Label Label296
-        {
-            get
-            {
-                return _Label296;
-            }
-
-            set
-            {
-                _Label296 = value;
-            }
-        }
 
         internal virtual FarPoint.Win.Spread.FpSpread sprImmovableAsset
         {
@@ -84,71 +33,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprImmovableAsset_Sheet1
-        {
-            get
-            {
-                return _sprImmovableAsset_Sheet1;
-            }
-
-            set
-            {
-                _sprImmovableAsset_Sheet1 = value;
-            }
-        }
-
-        internal virtual FarPoint.Win.Spread.FpSpread sprSchAL17
-        {
-            get
-            {
-                return _sprSchAL17;
-            }
-
-            set
-            {
-                _sprSchAL17 = value;
-            }
-        }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchAL17_Sheet1
-        {
-            get
-            {
-                return _sprSchAL17_Sheet1;
-            }
-
-            set
-            {
-                _sprSchAL17_Sheet1 = value;
-            }
-        }
-
-        internal virtual Label Label300
-        {
-            get
-            {
-                return _Label300;
-            }
-
-            set
-            {
-                _Label300 = value;
-            }
-        }
-
-        internal virtual Label Label301
-        {
-            get
-            {
-                return _Label301;
-            }
-
-            set
-            {
-                _Label301 = value;
-            }
-        }
-
         internal virtual TextBox txtInt234F
         {
             get
@@ -168,45 +52,6 @@ namespace ElveTra
                 {
                     _txtInt234F.TextChanged += txtInt234A_TextChanged;
                 }
-            }
-        }
-
-        internal virtual FarPoint.Win.Spread.FpSpread sprSetOffCY
-        {
-            get
-            {
-                return _sprSetOffCY;
-            }
-
-            set
-            {
-                _sprSetOffCY = value;
-            }
-        }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSetOffCY_Sheet1
-        {
-            get
-            {
-                return _sprSetOffCY_Sheet1;
-            }
-
-            set
-            {
-                _sprSetOffCY_Sheet1 = value;
-            }
-        }
-
-        internal virtual Label Label299
-        {
-            get
-            {
-                return _Label299;
-            }
-
-            set
-            {
-                _Label299 = value;
             }
         }
 
@@ -231,97 +76,6 @@ namespace ElveTra
                     ((Control)_sprBankForeign).MouseDown += sprBankForeign_MouseDown;
                     _sprBankForeign.Advance += sprBankForeign_Advance;
                 }
-            }
-        }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprBankForeign_Sheet1
-        {
-            get
-            {
-                return _sprBankForeign_Sheet1;
-            }
-
-            set
-            {
-                _sprBankForeign_Sheet1 = value;
-            }
-        }
-
-        internal virtual TextBox txtZipCode
-        {
-            get
-            {
-                return _txtZipCode;
-            }
-
-            set
-            {
-                _txtZipCode = value;
-            }
-        }
-
-        internal virtual Label Label302
-        {
-            get
-            {
-                return _Label302;
-            }
-
-            set
-            {
-                _Label302 = value;
-            }
-        }
-
-        internal virtual ComboBox cboBenefitUs115HFlg
-        {
-            get
-            {
-                return _cboBenefitUs115HFlg;
-            }
-
-            set
-            {
-                _cboBenefitUs115HFlg = value;
-            }
-        }
-
-        internal virtual Label Label304
-        {
-            get
-            {
-                return _Label304;
-            }
-
-            set
-            {
-                _Label304 = value;
-            }
-        }
-
-        internal virtual Label Label142
-        {
-            get
-            {
-                return _Label142;
-            }
-
-            set
-            {
-                _Label142 = value;
-            }
-        }
-
-        internal virtual Label Label164
-        {
-            get
-            {
-                return _Label164;
-            }
-
-            set
-            {
-                _Label164 = value;
             }
         }
 
@@ -369,19 +123,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label165
-        {
-            get
-            {
-                return _Label165;
-            }
-
-            set
-            {
-                _Label165 = value;
-            }
-        }
-
         internal virtual TextBox txtOSDed59RaceHor
         {
             get
@@ -426,58 +167,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label167
-        {
-            get
-            {
-                return _Label167;
-            }
-
-            set
-            {
-                _Label167 = value;
-            }
-        }
-
-        internal virtual Label Label168
-        {
-            get
-            {
-                return _Label168;
-            }
-
-            set
-            {
-                _Label168 = value;
-            }
-        }
-
-        internal virtual TextBox txtMobileNoCountryCode1
-        {
-            get
-            {
-                return _txtMobileNoCountryCode1;
-            }
-
-            set
-            {
-                _txtMobileNoCountryCode1 = value;
-            }
-        }
-
-        internal virtual TextBox txtMobileNoCountryCode2
-        {
-            get
-            {
-                return _txtMobileNoCountryCode2;
-            }
-
-            set
-            {
-                _txtMobileNoCountryCode2 = value;
-            }
-        }
-
         internal virtual TextBox txtSTCGSpecialRateDTAA
         {
             get
@@ -497,19 +186,6 @@ namespace ElveTra
                 {
                     _txtSTCGSpecialRateDTAA.TextChanged += txtSTCG15Per_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label169
-        {
-            get
-            {
-                return _Label169;
-            }
-
-            set
-            {
-                _Label169 = value;
             }
         }
 
@@ -539,19 +215,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprOtherAllowanceDetails_Sheet1
-        {
-            get
-            {
-                return _sprOtherAllowanceDetails_Sheet1;
-            }
-
-            set
-            {
-                _sprOtherAllowanceDetails_Sheet1 = value;
-            }
-        }
-
         internal virtual TextBox txtTotalOtherAllowance
         {
             get
@@ -574,19 +237,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label201
-        {
-            get
-            {
-                return _Label201;
-            }
-
-            set
-            {
-                _Label201 = value;
-            }
-        }
-
         internal virtual TextBox txtSTCGSpecialRateIndiaDTAA
         {
             get
@@ -606,110 +256,6 @@ namespace ElveTra
                 {
                     _txtSTCGSpecialRateIndiaDTAA.TextChanged += txtSTCGSpecialRateIndiaDTAA_TextChanged;
                 }
-            }
-        }
-
-        internal virtual TextBox txtSTCGNotChargeableToTaxDTAA
-        {
-            get
-            {
-                return _txtSTCGNotChargeableToTaxDTAA;
-            }
-
-            set
-            {
-                _txtSTCGNotChargeableToTaxDTAA = value;
-            }
-        }
-
-        internal virtual Label Label205
-        {
-            get
-            {
-                return _Label205;
-            }
-
-            set
-            {
-                _Label205 = value;
-            }
-        }
-
-        internal virtual TextBox txtTotalSTCGDTAA
-        {
-            get
-            {
-                return _txtTotalSTCGDTAA;
-            }
-
-            set
-            {
-                _txtTotalSTCGDTAA = value;
-            }
-        }
-
-        internal virtual Label Label305
-        {
-            get
-            {
-                return _Label305;
-            }
-
-            set
-            {
-                _Label305 = value;
-            }
-        }
-
-        internal virtual TextBox txtLTCGSpecialRateIndiaDTAA
-        {
-            get
-            {
-                return _txtLTCGSpecialRateIndiaDTAA;
-            }
-
-            set
-            {
-                _txtLTCGSpecialRateIndiaDTAA = value;
-            }
-        }
-
-        internal virtual Label Label308
-        {
-            get
-            {
-                return _Label308;
-            }
-
-            set
-            {
-                _Label308 = value;
-            }
-        }
-
-        internal virtual TextBox txtLTCGNotChargeableTaxDTAA
-        {
-            get
-            {
-                return _txtLTCGNotChargeableTaxDTAA;
-            }
-
-            set
-            {
-                _txtLTCGNotChargeableTaxDTAA = value;
-            }
-        }
-
-        internal virtual Label Label307
-        {
-            get
-            {
-                return _Label307;
-            }
-
-            set
-            {
-                _Label307 = value;
             }
         }
 
@@ -743,45 +289,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54_Sheet1
-        {
-            get
-            {
-                return _sprCGDeduction54_Sheet1;
-            }
-
-            set
-            {
-                _sprCGDeduction54_Sheet1 = value;
-            }
-        }
-
-        internal virtual Label Label309
-        {
-            get
-            {
-                return _Label309;
-            }
-
-            set
-            {
-                _Label309 = value;
-            }
-        }
-
-        internal virtual Label Label143
-        {
-            get
-            {
-                return _Label143;
-            }
-
-            set
-            {
-                _Label143 = value;
-            }
-        }
-
         internal virtual TextBox txtTotalDeduction54
         {
             get
@@ -801,19 +308,6 @@ namespace ElveTra
                 {
                     _txtTotalDeduction54.TextChanged += txtTotalDeduction54_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label311
-        {
-            get
-            {
-                return _Label311;
-            }
-
-            set
-            {
-                _Label311 = value;
             }
         }
 

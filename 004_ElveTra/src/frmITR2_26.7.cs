@@ -7,12 +7,11 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Runtime.CompilerServices;
 
-using BriteRex.API21.ITR2_26MainJson.ITRJson;
+using static BriteRex.API21.ITR2_26MainJson.ITRJson;
 
 
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR2_26 : Form
 	{
 		/// <summary>

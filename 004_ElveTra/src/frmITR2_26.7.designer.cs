@@ -7,19 +7,6 @@ namespace ElveTra
 {
     public partial class frmITR2_26 : System.Windows.Forms.Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54B_Sheet1
-        {
-            get
-            {
-                return this._sprCGDeduction54B_Sheet1;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._sprCGDeduction54B_Sheet1 = value;
-            }
-        }
 
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction54B
         {
@@ -79,34 +66,6 @@ namespace ElveTra
                     withEventsField__sprCGDeduction54EC.Enter += eventHandler;
                     withEventsField__sprCGDeduction54EC.Leave += eventHandler1;
                 }
-            }
-        }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54EC_Sheet1
-        {
-            get
-            {
-                return this._sprCGDeduction54EC_Sheet1;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._sprCGDeduction54EC_Sheet1 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label313
-        {
-            get
-            {
-                return this._Label313;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label313 = value;
             }
         }
 
@@ -174,34 +133,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54F_Sheet1
-        {
-            get
-            {
-                return this._sprCGDeduction54F_Sheet1;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._sprCGDeduction54F_Sheet1 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label317
-        {
-            get
-            {
-                return this._Label317;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label317 = value;
-            }
-        }
-
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction54F
         {
             get
@@ -225,20 +156,6 @@ namespace ElveTra
                 {
                     withEventsField__txtTotalDeduction54F.TextChanged += eventHandler;
                 }
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label321
-        {
-            get
-            {
-                return this._Label321;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label321 = value;
             }
         }
 
@@ -280,34 +197,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction115F_Sheet1
-        {
-            get
-            {
-                return this._sprCGDeduction115F_Sheet1;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._sprCGDeduction115F_Sheet1 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label323
-        {
-            get
-            {
-                return this._Label323;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label323 = value;
-            }
-        }
-
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction115F
         {
             get
@@ -331,76 +220,6 @@ namespace ElveTra
                 {
                     withEventsField__txtTotalDeduction115F.TextChanged += eventHandler;
                 }
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label327
-        {
-            get
-            {
-                return this._Label327;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label327 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label326
-        {
-            get
-            {
-                return this._Label326;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label326 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label325
-        {
-            get
-            {
-                return this._Label325;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label325 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label324
-        {
-            get
-            {
-                return this._Label324;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label324 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label331
-        {
-            get
-            {
-                return this._Label331;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label331 = value;
             }
         }
 
@@ -456,20 +275,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual System.Windows.Forms.Label Label330
-        {
-            get
-            {
-                return this._Label330;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label330 = value;
-            }
-        }
-
         internal virtual System.Windows.Forms.TextBox txt80CCD1EmployeeAllowable
         {
             get
@@ -519,20 +324,6 @@ namespace ElveTra
                 {
                     withEventsField__txt80CCD1EmployeeAmt.TextChanged += eventHandler;
                 }
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label329
-        {
-            get
-            {
-                return this._Label329;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label329 = value;
             }
         }
 
@@ -588,20 +379,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual System.Windows.Forms.Label Label328
-        {
-            get
-            {
-                return this._Label328;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label328 = value;
-            }
-        }
-
         internal virtual System.Windows.Forms.TextBox txt80CAllowable
         {
             get
@@ -651,20 +428,6 @@ namespace ElveTra
                 {
                     withEventsField__txt80CAmt.TextChanged += eventHandler;
                 }
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label333
-        {
-            get
-            {
-                return this._Label333;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label333 = value;
             }
         }
 
@@ -824,34 +587,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual System.Windows.Forms.ComboBox cbo80DDType
-        {
-            get
-            {
-                return this._cbo80DDType;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._cbo80DDType = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label337
-        {
-            get
-            {
-                return this._Label337;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label337 = value;
-            }
-        }
-
         internal virtual System.Windows.Forms.TextBox txt80EAllowable
         {
             get
@@ -904,20 +639,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual System.Windows.Forms.Label Label339
-        {
-            get
-            {
-                return this._Label339;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label339 = value;
-            }
-        }
-
         internal virtual System.Windows.Forms.TextBox txt80DDBAllowable
         {
             get
@@ -967,34 +688,6 @@ namespace ElveTra
                 {
                     withEventsField__txt80DDBAmt.TextChanged += eventHandler;
                 }
-            }
-        }
-
-        internal virtual System.Windows.Forms.ComboBox cbo80DDBType
-        {
-            get
-            {
-                return this._cbo80DDBType;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._cbo80DDBType = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label338
-        {
-            get
-            {
-                return this._Label338;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label338 = value;
             }
         }
 

@@ -7,7 +7,6 @@ namespace ElveTra
 {
     public partial class frmITR2_26 : Form
     {
-        private TextBox _txt80EEAllowable;
         internal virtual TextBox txt80EEAllowable
         {
             get
@@ -31,8 +30,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80EEAmt;
         internal virtual TextBox txt80EEAmt
         {
             get
@@ -56,23 +53,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label340;
-        internal virtual Label Label340
-        {
-            get
-            {
-                return _Label340;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label340 = value;
-            }
-        }
-
-        private TextBox _txt80GGAllowable;
         internal virtual TextBox txt80GGAllowable
         {
             get
@@ -96,8 +76,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80GGAmt;
         internal virtual TextBox txt80GGAmt
         {
             get
@@ -121,23 +99,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label342;
-        internal virtual Label Label342
-        {
-            get
-            {
-                return _Label342;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label342 = value;
-            }
-        }
-
-        private TextBox _txt80GAllowable;
         internal virtual TextBox txt80GAllowable
         {
             get
@@ -161,8 +122,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80GAmt;
         internal virtual TextBox txt80GAmt
         {
             get
@@ -186,23 +145,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label341;
-        internal virtual Label Label341
-        {
-            get
-            {
-                return _Label341;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label341 = value;
-            }
-        }
-
-        private TextBox _txt80GGCAllowable;
         internal virtual TextBox txt80GGCAllowable
         {
             get
@@ -226,8 +168,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80GGCAmt;
         internal virtual TextBox txt80GGCAmt
         {
             get
@@ -251,23 +191,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label344;
-        internal virtual Label Label344
-        {
-            get
-            {
-                return _Label344;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label344 = value;
-            }
-        }
-
-        private TextBox _txt80GGAAllowable;
         internal virtual TextBox txt80GGAAllowable
         {
             get
@@ -291,8 +214,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80GGAAmt;
         internal virtual TextBox txt80GGAAmt
         {
             get
@@ -316,38 +237,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label343;
-        internal virtual Label Label343
-        {
-            get
-            {
-                return _Label343;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label343 = value;
-            }
-        }
-
-        private Label _Label347;
-        internal virtual Label Label347
-        {
-            get
-            {
-                return _Label347;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label347 = value;
-            }
-        }
-
-        private TextBox _txt80QQBAllowable;
         internal virtual TextBox txt80QQBAllowable
         {
             get
@@ -371,8 +260,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80QQBAmt;
         internal virtual TextBox txt80QQBAmt
         {
             get
@@ -396,38 +283,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label346;
-        internal virtual Label Label346
-        {
-            get
-            {
-                return _Label346;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label346 = value;
-            }
-        }
-
-        private Label _Label345;
-        internal virtual Label Label345
-        {
-            get
-            {
-                return _Label345;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label345 = value;
-            }
-        }
-
-        private TextBox _txt80RRBAllowable;
         internal virtual TextBox txt80RRBAllowable
         {
             get
@@ -451,8 +306,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80RRBAmt;
         internal virtual TextBox txt80RRBAmt
         {
             get
@@ -476,8 +329,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80UAllowable;
         internal virtual TextBox txt80UAllowable
         {
             get
@@ -501,8 +352,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80UAmt;
         internal virtual TextBox txt80UAmt
         {
             get
@@ -526,38 +375,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private ComboBox _cbo80UType;
-        internal virtual ComboBox cbo80UType
-        {
-            get
-            {
-                return _cbo80UType;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _cbo80UType = value;
-            }
-        }
-
-        private Label _Label349;
-        internal virtual Label Label349
-        {
-            get
-            {
-                return _Label349;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label349 = value;
-            }
-        }
-
-        private TextBox _txt80TTAAllowable;
         internal virtual TextBox txt80TTAAllowable
         {
             get
@@ -581,8 +398,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txt80TTAAmt;
         internal virtual TextBox txt80TTAAmt
         {
             get
@@ -606,38 +421,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label348;
-        internal virtual Label Label348
-        {
-            get
-            {
-                return _Label348;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label348 = value;
-            }
-        }
-
-        private Label _Label180;
-        internal virtual Label Label180
-        {
-            get
-            {
-                return _Label180;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label180 = value;
-            }
-        }
-
-        private FarPoint.Win.Spread.FpSpread _sprOtherExemptDetails;
         internal virtual FarPoint.Win.Spread.FpSpread sprOtherExemptDetails
         {
             get
@@ -667,98 +450,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprOtherExemptDetails_Sheet1;
-        internal virtual FarPoint.Win.Spread.SheetView sprOtherExemptDetails_Sheet1
-        {
-            get
-            {
-                return _sprOtherExemptDetails_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprOtherExemptDetails_Sheet1 = value;
-            }
-        }
-
-        private ComboBox _cboCapacity;
-        internal virtual ComboBox cboCapacity
-        {
-            get
-            {
-                return _cboCapacity;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _cboCapacity = value;
-            }
-        }
-
-        private Label _Label350;
-        internal virtual Label Label350
-        {
-            get
-            {
-                return _Label350;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label350 = value;
-            }
-        }
-
-        private Label _Label297;
-        internal virtual Label Label297
-        {
-            get
-            {
-                return _Label297;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label297 = value;
-            }
-        }
-
-        private Label _Label177;
-        internal virtual Label Label177
-        {
-            get
-            {
-                return _Label177;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label177 = value;
-            }
-        }
-
-        private Label _Label138;
-        internal virtual Label Label138
-        {
-            get
-            {
-                return _Label138;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label138 = value;
-            }
-        }
-
-        private TextBox _txtOSotherinterest;
         internal virtual TextBox txtOSotherinterest
         {
             get
@@ -782,8 +473,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtOSTaxRefund;
         internal virtual TextBox txtOSTaxRefund
         {
             get
@@ -807,8 +496,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtOSTermDeposit;
         internal virtual TextBox txtOSTermDeposit
         {
             get
@@ -832,8 +519,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtOSbnksaving;
         internal virtual TextBox txtOSbnksaving
         {
             get
@@ -857,8 +542,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtSIincTot;
         internal virtual TextBox txtSIincTot
         {
             get
@@ -882,8 +565,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Button _btnSaveToComputation;
         internal virtual Button btnSaveToComputation
         {
             get
@@ -905,187 +586,6 @@ namespace ElveTra
                 {
                     _btnSaveToComputation.Click += obj;
                 }
-            }
-        }
-
-        private ComboBox _cboSubResident;
-        internal virtual ComboBox cboSubResident
-        {
-            get
-            {
-                return _cboSubResident;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _cboSubResident = value;
-            }
-        }
-
-        private Label _Label351;
-        internal virtual Label Label351
-        {
-            get
-            {
-                return _Label351;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label351 = value;
-            }
-        }
-
-        private Label _Label352;
-        internal virtual Label Label352
-        {
-            get
-            {
-                return _Label352;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label352 = value;
-            }
-        }
-
-        private Label _Label354;
-
-        internal virtual Label Label354
-        {
-            get
-            {
-                return _Label354;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label354 = value;
-            }
-        }
-
-        private TextBox _txtNonResTIN;
-        internal virtual TextBox txtNonResTIN
-        {
-            get
-            {
-                return _txtNonResTIN;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtNonResTIN = value;
-            }
-        }
-
-        private Label _Label353;
-        internal virtual Label Label353
-        {
-            get
-            {
-                return _Label353;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label353 = value;
-            }
-        }
-
-        private GroupBox _grbnonResident;
-        internal virtual GroupBox grbnonResident
-        {
-            get
-            {
-                return _grbnonResident;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _grbnonResident = value;
-            }
-        }
-
-        private TextBox _txtNonResPeriod;
-        internal virtual TextBox txtNonResPeriod
-        {
-            get
-            {
-                return _txtNonResPeriod;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtNonResPeriod = value;
-            }
-        }
-
-        private Label _Label355;
-        internal virtual Label Label355
-        {
-            get
-            {
-                return _Label355;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label355 = value;
-            }
-        }
-
-        private Label _Label356;
-        internal virtual Label Label356
-        {
-            get
-            {
-                return _Label356;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label356 = value;
-            }
-        }
-
-        private TextBox _txtNonResTIN2;
-        internal virtual TextBox txtNonResTIN2
-        {
-            get
-            {
-                return _txtNonResTIN2;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtNonResTIN2 = value;
-            }
-        }
-
-        private Label _Label357;
-        internal virtual Label Label357
-        {
-            get
-            {
-                return _Label357;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label357 = value;
             }
         }
     }

@@ -7,7 +7,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using MySql.Data.MySqlClient;
 using Newtonsoft.Json.Linq;
-using BriteRex.API21.ITR2_26MainJson.ITRJson;
+using static BriteRex.API21.ITR2_26MainJson.ITRJson;
 
 namespace ElveTra;
 

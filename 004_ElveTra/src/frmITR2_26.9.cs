@@ -4,7 +4,7 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
-using BriteRex.API21.ITR2_26MainJson.ITRJson;
+using static BriteRex.API21.ITR2_26MainJson.ITRJson;
 using FarPoint.Win.Spread;
 using System.Runtime.CompilerServices;
 using BriteRex.API21;

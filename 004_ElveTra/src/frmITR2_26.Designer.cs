@@ -1,24 +1,7 @@
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2_26 : global::System.Windows.Forms.Form
     {
-        private global::System.Windows.Forms.Panel _Panel3;
-        internal virtual global::System.Windows.Forms.Panel Panel3
-        {
-            get
-            {
-                return this._Panel3;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Panel3 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TabControl _TabControl1;
         internal virtual global::System.Windows.Forms.TabControl TabControl1
         {
             get
@@ -47,23 +30,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TabPage _TabPage2;
-        internal virtual global::System.Windows.Forms.TabPage TabPage2
-        {
-            get
-            {
-                return this._TabPage2;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._TabPage2 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Button _btnPrev;
         internal virtual global::System.Windows.Forms.Button btnPrev
         {
             get
@@ -89,8 +55,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.Button _btnNext;
         internal virtual global::System.Windows.Forms.Button btnNext
         {
             get
@@ -116,38 +80,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.Panel _Panel1;
-        internal virtual global::System.Windows.Forms.Panel Panel1
-        {
-            get
-            {
-                return this._Panel1;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Panel1 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TabPage _TabPage3;
-        internal virtual global::System.Windows.Forms.TabPage TabPage3
-        {
-            get
-            {
-                return this._TabPage3;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._TabPage3 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TabPage _TabPage4;
         internal virtual global::System.Windows.Forms.TabPage TabPage4
         {
             get
@@ -173,38 +105,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TabPage _TabPage5;
-        internal virtual global::System.Windows.Forms.TabPage TabPage5
-        {
-            get
-            {
-                return this._TabPage5;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._TabPage5 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TabPage _TabPage6;
-        internal virtual global::System.Windows.Forms.TabPage TabPage6
-        {
-            get
-            {
-                return this._TabPage6;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._TabPage6 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TabPage _TabPage7;
         internal virtual global::System.Windows.Forms.TabPage TabPage7
         {
             get
@@ -230,113 +130,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TabPage _TabPage8;
-        internal virtual global::System.Windows.Forms.TabPage TabPage8
-        {
-            get
-            {
-                return this._TabPage8;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._TabPage8 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TabPage _TabPage9;
-        internal virtual global::System.Windows.Forms.TabPage TabPage9
-        {
-            get
-            {
-                return this._TabPage9;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._TabPage9 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TabPage _TabPage10;
-        internal virtual global::System.Windows.Forms.TabPage TabPage10
-        {
-            get
-            {
-                return this._TabPage10;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._TabPage10 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TabPage _TabPage11;
-        internal virtual global::System.Windows.Forms.TabPage TabPage11
-        {
-            get
-            {
-                return this._TabPage11;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._TabPage11 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TabPage _TabPage12;
-        internal virtual global::System.Windows.Forms.TabPage TabPage12
-        {
-            get
-            {
-                return this._TabPage12;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._TabPage12 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TabPage _TabPage13;
-        internal virtual global::System.Windows.Forms.TabPage TabPage13
-        {
-            get
-            {
-                return this._TabPage13;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._TabPage13 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TabPage _TabPage14;
-        internal virtual global::System.Windows.Forms.TabPage TabPage14
-        {
-            get
-            {
-                return this._TabPage14;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._TabPage14 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.ToolTip _ToolTip1;
         internal virtual global::System.Windows.Forms.ToolTip ToolTip1
         {
             get
@@ -362,368 +155,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.Label _Label50;
-        internal virtual global::System.Windows.Forms.Label Label50
-        {
-            get
-            {
-                return this._Label50;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label50 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label48;
-        internal virtual global::System.Windows.Forms.Label Label48
-        {
-            get
-            {
-                return this._Label48;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label48 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label47;
-        internal virtual global::System.Windows.Forms.Label Label47
-        {
-            get
-            {
-                return this._Label47;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label47 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label45;
-        internal virtual global::System.Windows.Forms.Label Label45
-        {
-            get
-            {
-                return this._Label45;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label45 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label44;
-        internal virtual global::System.Windows.Forms.Label Label44
-        {
-            get
-            {
-                return this._Label44;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label44 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label43;
-        internal virtual global::System.Windows.Forms.Label Label43
-        {
-            get
-            {
-                return this._Label43;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label43 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label42;
-        internal virtual global::System.Windows.Forms.Label Label42
-        {
-            get
-            {
-                return this._Label42;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label42 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label41;
-        internal virtual global::System.Windows.Forms.Label Label41
-        {
-            get
-            {
-                return this._Label41;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label41 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label40;
-        internal virtual global::System.Windows.Forms.Label Label40
-        {
-            get
-            {
-                return this._Label40;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label40 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label39;
-        internal virtual global::System.Windows.Forms.Label Label39
-        {
-            get
-            {
-                return this._Label39;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label39 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label38;
-        internal virtual global::System.Windows.Forms.Label Label38
-        {
-            get
-            {
-                return this._Label38;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label38 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label37;
-        internal virtual global::System.Windows.Forms.Label Label37
-        {
-            get
-            {
-                return this._Label37;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label37 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label36;
-        internal virtual global::System.Windows.Forms.Label Label36
-        {
-            get
-            {
-                return this._Label36;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label36 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label35;
-        internal virtual global::System.Windows.Forms.Label Label35
-        {
-            get
-            {
-                return this._Label35;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label35 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label60;
-        internal virtual global::System.Windows.Forms.Label Label60
-        {
-            get
-            {
-                return this._Label60;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label60 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label59;
-        internal virtual global::System.Windows.Forms.Label Label59
-        {
-            get
-            {
-                return this._Label59;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label59 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label58;
-        internal virtual global::System.Windows.Forms.Label Label58
-        {
-            get
-            {
-                return this._Label58;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label58 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label57;
-        internal virtual global::System.Windows.Forms.Label Label57
-        {
-            get
-            {
-                return this._Label57;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label57 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label56;
-        internal virtual global::System.Windows.Forms.Label Label56
-        {
-            get
-            {
-                return this._Label56;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label56 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label55;
-        internal virtual global::System.Windows.Forms.Label Label55
-        {
-            get
-            {
-                return this._Label55;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label55 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label54;
-        internal virtual global::System.Windows.Forms.Label Label54
-        {
-            get
-            {
-                return this._Label54;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label54 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label52;
-        internal virtual global::System.Windows.Forms.Label Label52
-        {
-            get
-            {
-                return this._Label52;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label52 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label51;
-        internal virtual global::System.Windows.Forms.Label Label51
-        {
-            get
-            {
-                return this._Label51;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label51 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.Label _Label61;
-        internal virtual global::System.Windows.Forms.Label Label61
-        {
-            get
-            {
-                return this._Label61;
-            }
-
-            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                this._Label61 = value;
-            }
-        }
-
-        private global::System.Windows.Forms.TextBox _txtCGIncome;
         internal virtual global::System.Windows.Forms.TextBox txtCGIncome
         {
             get
@@ -749,8 +180,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtLTCG;
         internal virtual global::System.Windows.Forms.TextBox txtLTCG
         {
             get
@@ -776,8 +205,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtLTCGSpecialRateDTAA;
         internal virtual global::System.Windows.Forms.TextBox txtLTCGSpecialRateDTAA
         {
             get
@@ -803,8 +230,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtTotalSTCG;
         internal virtual global::System.Windows.Forms.TextBox txtTotalSTCG
         {
             get
@@ -830,8 +255,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtSTCG30Per;
         internal virtual global::System.Windows.Forms.TextBox txtSTCG30Per
         {
             get
@@ -857,8 +280,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtHPIncome;
         internal virtual global::System.Windows.Forms.TextBox txtHPIncome
         {
             get
@@ -884,8 +305,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtSalIncome;
         internal virtual global::System.Windows.Forms.TextBox txtSalIncome
         {
             get
@@ -911,8 +330,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtBalanceTotalIncome;
         internal virtual global::System.Windows.Forms.TextBox txtBalanceTotalIncome
         {
             get
@@ -941,8 +358,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtDeductionChapVIA;
         internal virtual global::System.Windows.Forms.TextBox txtDeductionChapVIA
         {
             get
@@ -968,8 +383,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtSplIncome;
         internal virtual global::System.Windows.Forms.TextBox txtSplIncome
         {
             get
@@ -998,8 +411,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtGrossTotalIncome;
         internal virtual global::System.Windows.Forms.TextBox txtGrossTotalIncome
         {
             get
@@ -1025,8 +436,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtBfLossesSetOff;
         internal virtual global::System.Windows.Forms.TextBox txtBfLossesSetOff
         {
             get
@@ -1052,8 +461,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtBalanceAftSetOff;
         internal virtual global::System.Windows.Forms.TextBox txtBalanceAftSetOff
         {
             get
@@ -1079,8 +486,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtLossesOfCurrentYear;
         internal virtual global::System.Windows.Forms.TextBox txtLossesOfCurrentYear
         {
             get
@@ -1106,8 +511,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtTotalOtherSourceIncome;
         internal virtual global::System.Windows.Forms.TextBox txtTotalOtherSourceIncome
         {
             get

@@ -9,7 +9,6 @@ using Newtonsoft.Json;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR2_26 : System.Windows.Forms.Form
     {
         /// <summary>
@@ -37,11 +36,6 @@ namespace ElveTra
         /// in the page names.
         /// </summary>
         private TabControl _TabControl1;
-        internal TabControl TabControl1
-        {
-            get { return _TabControl1; }
-            set { _TabControl1 = value; }
-        }
 
         private TabPage _TabPage2;
         internal TabPage TabPage2
@@ -55,18 +49,8 @@ namespace ElveTra
         /// and enable rules live wherever the buttons are wired.
         /// </summary>
         private Button _btnPrev;
-        internal Button btnPrev
-        {
-            get { return _btnPrev; }
-            set { _btnPrev = value; }
-        }
 
         private Button _btnNext;
-        internal Button btnNext
-        {
-            get { return _btnNext; }
-            set { _btnNext = value; }
-        }
 
         private Panel _Panel1;
         internal Panel Panel1
@@ -83,11 +67,6 @@ namespace ElveTra
         }
 
         private TabPage _TabPage4;
-        internal TabPage TabPage4
-        {
-            get { return _TabPage4; }
-            set { _TabPage4 = value; }
-        }
 
         private TabPage _TabPage5;
         internal TabPage TabPage5
@@ -104,11 +83,6 @@ namespace ElveTra
         }
 
         private TabPage _TabPage7;
-        internal TabPage TabPage7
-        {
-            get { return _TabPage7; }
-            set { _TabPage7 = value; }
-        }
 
         private TabPage _TabPage8;
         internal TabPage TabPage8
@@ -160,11 +134,6 @@ namespace ElveTra
         }
 
         private ToolTip _ToolTip1;
-        internal ToolTip ToolTip1
-        {
-            get { return _ToolTip1; }
-            set { _ToolTip1 = value; }
-        }
 
         private Label _Label50;
         internal Label Label50
@@ -339,130 +308,40 @@ namespace ElveTra
         /// on them must first parse the text and must decide how to treat an empty box.
         /// </summary>
         private TextBox _txtCGIncome;
-        internal TextBox txtCGIncome
-        {
-            get { return _txtCGIncome; }
-            set { _txtCGIncome = value; }
-        }
 
         private TextBox _txtLTCG;
-        internal TextBox txtLTCG
-        {
-            get { return _txtLTCG; }
-            set { _txtLTCG = value; }
-        }
 
         private TextBox _txtLTCGSpecialRateDTAA;
-        internal TextBox txtLTCGSpecialRateDTAA
-        {
-            get { return _txtLTCGSpecialRateDTAA; }
-            set { _txtLTCGSpecialRateDTAA = value; }
-        }
 
         private TextBox _txtTotalSTCG;
-        internal TextBox txtTotalSTCG
-        {
-            get { return _txtTotalSTCG; }
-            set { _txtTotalSTCG = value; }
-        }
 
         private TextBox _txtSTCG30Per;
-        internal TextBox txtSTCG30Per
-        {
-            get { return _txtSTCG30Per; }
-            set { _txtSTCG30Per = value; }
-        }
 
         private TextBox _txtHPIncome;
-        internal TextBox txtHPIncome
-        {
-            get { return _txtHPIncome; }
-            set { _txtHPIncome = value; }
-        }
 
         private TextBox _txtSalIncome;
-        internal TextBox txtSalIncome
-        {
-            get { return _txtSalIncome; }
-            set { _txtSalIncome = value; }
-        }
 
         private TextBox _txtBalanceTotalIncome;
-        internal TextBox txtBalanceTotalIncome
-        {
-            get { return _txtBalanceTotalIncome; }
-            set { _txtBalanceTotalIncome = value; }
-        }
 
         private TextBox _txtDeductionChapVIA;
-        internal TextBox txtDeductionChapVIA
-        {
-            get { return _txtDeductionChapVIA; }
-            set { _txtDeductionChapVIA = value; }
-        }
 
         private TextBox _txtSplIncome;
-        internal TextBox txtSplIncome
-        {
-            get { return _txtSplIncome; }
-            set { _txtSplIncome = value; }
-        }
 
         private TextBox _txtGrossTotalIncome;
-        internal TextBox txtGrossTotalIncome
-        {
-            get { return _txtGrossTotalIncome; }
-            set { _txtGrossTotalIncome = value; }
-        }
 
         private TextBox _txtBfLossesSetOff;
-        internal TextBox txtBfLossesSetOff
-        {
-            get { return _txtBfLossesSetOff; }
-            set { _txtBfLossesSetOff = value; }
-        }
 
         private TextBox _txtBalanceAftSetOff;
-        internal TextBox txtBalanceAftSetOff
-        {
-            get { return _txtBalanceAftSetOff; }
-            set { _txtBalanceAftSetOff = value; }
-        }
 
         private TextBox _txtLossesOfCurrentYear;
-        internal TextBox txtLossesOfCurrentYear
-        {
-            get { return _txtLossesOfCurrentYear; }
-            set { _txtLossesOfCurrentYear = value; }
-        }
 
         private TextBox _txtTotalOtherSourceIncome;
-        internal TextBox txtTotalOtherSourceIncome
-        {
-            get { return _txtTotalOtherSourceIncome; }
-            set { _txtTotalOtherSourceIncome = value; }
-        }
 
         private TextBox _txtRaceHorseIncome;
-        internal TextBox txtRaceHorseIncome
-        {
-            get { return _txtRaceHorseIncome; }
-            set { _txtRaceHorseIncome = value; }
-        }
 
         private TextBox _txtIncSplRate;
-        internal TextBox txtIncSplRate
-        {
-            get { return _txtIncSplRate; }
-            set { _txtIncSplRate = value; }
-        }
 
         private TextBox _txtOtherIncome;
-        internal TextBox txtOtherIncome
-        {
-            get { return _txtOtherIncome; }
-            set { _txtOtherIncome = value; }
-        }
 
         private TextBox _txtAggregateIncome;
         internal TextBox txtAggregateIncome
@@ -472,18 +351,8 @@ namespace ElveTra
         }
 
         private TextBox _txtAgriIncome;
-        internal TextBox txtAgriIncome
-        {
-            get { return _txtAgriIncome; }
-            set { _txtAgriIncome = value; }
-        }
 
         private TextBox _txtSchSITotalIncome;
-        internal TextBox txtSchSITotalIncome
-        {
-            get { return _txtSchSITotalIncome; }
-            set { _txtSchSITotalIncome = value; }
-        }
 
         private Label _Label95;
         internal Label Label95
@@ -665,46 +534,16 @@ namespace ElveTra
         /// only consistent if it is recomputed whenever any of them changes.
         /// </summary>
         private TextBox _txtInt234C;
-        internal TextBox txtInt234C
-        {
-            get { return _txtInt234C; }
-            set { _txtInt234C = value; }
-        }
 
         private TextBox _txtInt234B;
-        internal TextBox txtInt234B
-        {
-            get { return _txtInt234B; }
-            set { _txtInt234B = value; }
-        }
 
         private TextBox _txtInt234A;
-        internal TextBox txtInt234A
-        {
-            get { return _txtInt234A; }
-            set { _txtInt234A = value; }
-        }
 
         private TextBox _txtRelief91;
-        internal TextBox txtRelief91
-        {
-            get { return _txtRelief91; }
-            set { _txtRelief91 = value; }
-        }
 
         private TextBox _txtRelief90;
-        internal TextBox txtRelief90
-        {
-            get { return _txtRelief90; }
-            set { _txtRelief90 = value; }
-        }
 
         private TextBox _txtRelief89;
-        internal TextBox txtRelief89
-        {
-            get { return _txtRelief89; }
-            set { _txtRelief89 = value; }
-        }
 
         private Label _Label110;
         internal Label Label110
@@ -714,88 +553,28 @@ namespace ElveTra
         }
 
         private TextBox _txtGrossTaxLiability;
-        internal TextBox txtGrossTaxLiability
-        {
-            get { return _txtGrossTaxLiability; }
-            set { _txtGrossTaxLiability = value; }
-        }
 
         private TextBox _txtEduCess;
-        internal TextBox txtEduCess
-        {
-            get { return _txtEduCess; }
-            set { _txtEduCess = value; }
-        }
 
         private TextBox _txtTaxPayableOnTotalIncome;
-        internal TextBox txtTaxPayableOnTotalIncome
-        {
-            get { return _txtTaxPayableOnTotalIncome; }
-            set { _txtTaxPayableOnTotalIncome = value; }
-        }
 
         private TextBox _txtRebate;
-        internal TextBox txtRebate
-        {
-            get { return _txtRebate; }
-            set { _txtRebate = value; }
-        }
 
         private TextBox _txtSplRateTax;
-        internal TextBox txtSplRateTax
-        {
-            get { return _txtSplRateTax; }
-            set { _txtSplRateTax = value; }
-        }
 
         private TextBox _txtNormalRateTax;
-        internal TextBox txtNormalRateTax
-        {
-            get { return _txtNormalRateTax; }
-            set { _txtNormalRateTax = value; }
-        }
 
         private TextBox _txtTDSPaid;
-        internal TextBox txtTDSPaid
-        {
-            get { return _txtTDSPaid; }
-            set { _txtTDSPaid = value; }
-        }
 
         private TextBox _txtAdvTaxPaid;
-        internal TextBox txtAdvTaxPaid
-        {
-            get { return _txtAdvTaxPaid; }
-            set { _txtAdvTaxPaid = value; }
-        }
 
         private TextBox _txtAggregateLiability;
-        internal TextBox txtAggregateLiability
-        {
-            get { return _txtAggregateLiability; }
-            set { _txtAggregateLiability = value; }
-        }
 
         private TextBox _txtTotalInterest;
-        internal TextBox txtTotalInterest
-        {
-            get { return _txtTotalInterest; }
-            set { _txtTotalInterest = value; }
-        }
 
         private TextBox _txtNetTaxLiability;
-        internal TextBox txtNetTaxLiability
-        {
-            get { return _txtNetTaxLiability; }
-            set { _txtNetTaxLiability = value; }
-        }
 
         private TextBox _txtTotalRelief;
-        internal TextBox txtTotalRelief
-        {
-            get { return _txtTotalRelief; }
-            set { _txtTotalRelief = value; }
-        }
 
         private TextBox _txtRefund;
         internal TextBox txtRefund
@@ -812,18 +591,8 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalTaxesPaid;
-        internal TextBox txtTotalTaxesPaid
-        {
-            get { return _txtTotalTaxesPaid; }
-            set { _txtTotalTaxesPaid = value; }
-        }
 
         private TextBox _txtSATaxPaid;
-        internal TextBox txtSATaxPaid
-        {
-            get { return _txtSATaxPaid; }
-            set { _txtSATaxPaid = value; }
-        }
 
         private TextBox _txtVerificationPAN;
         internal TextBox txtVerificationPAN
@@ -927,11 +696,6 @@ namespace ElveTra
         /// attach it to the spread.
         /// </summary>
         private FpSpread _sprSalary;
-        internal FpSpread sprSalary
-        {
-            get { return _sprSalary; }
-            set { _sprSalary = value; }
-        }
 
         private SheetView _sprSalary_Sheet1;
         internal SheetView sprSalary_Sheet1
@@ -941,11 +705,6 @@ namespace ElveTra
         }
 
         private TextBox _txtSalaryIncome;
-        internal TextBox txtSalaryIncome
-        {
-            get { return _txtSalaryIncome; }
-            set { _txtSalaryIncome = value; }
-        }
 
         private Label _Label136;
         internal Label Label136
@@ -955,11 +714,6 @@ namespace ElveTra
         }
 
         private TextBox _txtHousePropIncome;
-        internal TextBox txtHousePropIncome
-        {
-            get { return _txtHousePropIncome; }
-            set { _txtHousePropIncome = value; }
-        }
 
         private Label _Label137;
         internal Label Label137
@@ -990,11 +744,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalHousePropIncome;
-        internal TextBox txtTotalHousePropIncome
-        {
-            get { return _txtTotalHousePropIncome; }
-            set { _txtTotalHousePropIncome = value; }
-        }
 
         private TextBox _txtTotalHPIncome;
         internal TextBox txtTotalHPIncome
@@ -1032,11 +781,6 @@ namespace ElveTra
         }
 
         private Button _cmdDetailsOfCoOwner;
-        internal Button cmdDetailsOfCoOwner
-        {
-            get { return _cmdDetailsOfCoOwner; }
-            set { _cmdDetailsOfCoOwner = value; }
-        }
 
         private Label _Label144;
         internal Label Label144
@@ -1109,11 +853,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprOSOther;
-        internal FpSpread sprOSOther
-        {
-            get { return _sprOSOther; }
-            set { _sprOSOther = value; }
-        }
 
         private SheetView _sprOSOther_Sheet1;
         internal SheetView sprOSOther_Sheet1
@@ -1172,95 +911,30 @@ namespace ElveTra
         }
 
         private TextBox _txtBalanceRaceHorseIncome;
-        internal TextBox txtBalanceRaceHorseIncome
-        {
-            get { return _txtBalanceRaceHorseIncome; }
-            set { _txtBalanceRaceHorseIncome = value; }
-        }
 
         private TextBox _txtDeductionSec57RaceHorse;
-        internal TextBox txtDeductionSec57RaceHorse
-        {
-            get { return _txtDeductionSec57RaceHorse; }
-            set { _txtDeductionSec57RaceHorse = value; }
-        }
 
         private TextBox _txtReceiptRaceHorse;
-        internal TextBox txtReceiptRaceHorse
-        {
-            get { return _txtReceiptRaceHorse; }
-            set { _txtReceiptRaceHorse = value; }
-        }
 
         private TextBox _txtOtherIncomeOthSource;
-        internal TextBox txtOtherIncomeOthSource
-        {
-            get { return _txtOtherIncomeOthSource; }
-            set { _txtOtherIncomeOthSource = value; }
-        }
 
         private TextBox _txtIncomeFrmOthSrc;
-        internal TextBox txtIncomeFrmOthSrc
-        {
-            get { return _txtIncomeFrmOthSrc; }
-            set { _txtIncomeFrmOthSrc = value; }
-        }
 
         private TextBox _txtTotalSec57;
-        internal TextBox txtTotalSec57
-        {
-            get { return _txtTotalSec57; }
-            set { _txtTotalSec57 = value; }
-        }
 
         private TextBox _txtDepreciationSec57;
-        internal TextBox txtDepreciationSec57
-        {
-            get { return _txtDepreciationSec57; }
-            set { _txtDepreciationSec57 = value; }
-        }
 
         private TextBox _txtExpensesSec57;
-        internal TextBox txtExpensesSec57
-        {
-            get { return _txtExpensesSec57; }
-            set { _txtExpensesSec57 = value; }
-        }
 
         private TextBox _txtRentalIncome;
-        internal TextBox txtRentalIncome
-        {
-            get { return _txtRentalIncome; }
-            set { _txtRentalIncome = value; }
-        }
 
         private TextBox _txtInterestIncome;
-        internal TextBox txtInterestIncome
-        {
-            get { return _txtInterestIncome; }
-            set { _txtInterestIncome = value; }
-        }
 
         private TextBox _txtDividendOthThan22e;
-        internal TextBox txtDividendOthThan22e
-        {
-            get { return _txtDividendOthThan22e; }
-            set { _txtDividendOthThan22e = value; }
-        }
 
         private TextBox _txtOtherGrossIncome;
-        internal TextBox txtOtherGrossIncome
-        {
-            get { return _txtOtherGrossIncome; }
-            set { _txtOtherGrossIncome = value; }
-        }
 
         private FpSpread _sprCurrYearSetoff;
-        internal FpSpread sprCurrYearSetoff
-        {
-            get { return _sprCurrYearSetoff; }
-            set { _sprCurrYearSetoff = value; }
-        }
 
         private SheetView _sprCurrYearSetoff_Sheet1;
         internal SheetView sprCurrYearSetoff_Sheet1
@@ -1270,11 +944,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprSetoffBfLosses;
-        internal FpSpread sprSetoffBfLosses
-        {
-            get { return _sprSetoffBfLosses; }
-            set { _sprSetoffBfLosses = value; }
-        }
 
         private SheetView _sprSetoffBfLosses_Sheet1;
         internal SheetView sprSetoffBfLosses_Sheet1
@@ -1291,11 +960,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprBfCfLosses;
-        internal FpSpread sprBfCfLosses
-        {
-            get { return _sprBfCfLosses; }
-            set { _sprBfCfLosses = value; }
-        }
 
         private SheetView _sprBfCfLosses_Sheet1;
         internal SheetView sprBfCfLosses_Sheet1
@@ -1305,11 +969,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80GB;
-        internal FpSpread spr80GB
-        {
-            get { return _spr80GB; }
-            set { _spr80GB = value; }
-        }
 
         private SheetView _spr80GB_Sheet1;
         internal SheetView spr80GB_Sheet1
@@ -1319,11 +978,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80GA;
-        internal FpSpread spr80GA
-        {
-            get { return _spr80GA; }
-            set { _spr80GA = value; }
-        }
 
         private SheetView _spr80GA_Sheet1;
         internal SheetView spr80GA_Sheet1
@@ -1368,11 +1022,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80GD;
-        internal FpSpread spr80GD
-        {
-            get { return _spr80GD; }
-            set { _spr80GD = value; }
-        }
 
         private SheetView _spr80GD_Sheet1;
         internal SheetView spr80GD_Sheet1
@@ -1382,11 +1031,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80GC;
-        internal FpSpread spr80GC
-        {
-            get { return _spr80GC; }
-            set { _spr80GC = value; }
-        }
 
         private SheetView _spr80GC_Sheet1;
         internal SheetView spr80GC_Sheet1
@@ -1396,46 +1040,16 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalDonations;
-        internal TextBox txtTotalDonations
-        {
-            get { return _txtTotalDonations; }
-            set { _txtTotalDonations = value; }
-        }
 
         private TextBox _txtAmtDonationD;
-        internal TextBox txtAmtDonationD
-        {
-            get { return _txtAmtDonationD; }
-            set { _txtAmtDonationD = value; }
-        }
 
         private TextBox _txtAmtDonationC;
-        internal TextBox txtAmtDonationC
-        {
-            get { return _txtAmtDonationC; }
-            set { _txtAmtDonationC = value; }
-        }
 
         private TextBox _txtAmtDonationB;
-        internal TextBox txtAmtDonationB
-        {
-            get { return _txtAmtDonationB; }
-            set { _txtAmtDonationB = value; }
-        }
 
         private TextBox _txtAmtDonationA;
-        internal TextBox txtAmtDonationA
-        {
-            get { return _txtAmtDonationA; }
-            set { _txtAmtDonationA = value; }
-        }
 
         private FpSpread _sprMinorIncome;
-        internal FpSpread sprMinorIncome
-        {
-            get { return _sprMinorIncome; }
-            set { _sprMinorIncome = value; }
-        }
 
         private SheetView _sprMinorIncome_Sheet1;
         internal SheetView sprMinorIncome_Sheet1
@@ -1466,32 +1080,12 @@ namespace ElveTra
         }
 
         private TextBox _txtOtherExemptIncome;
-        internal TextBox txtOtherExemptIncome
-        {
-            get { return _txtOtherExemptIncome; }
-            set { _txtOtherExemptIncome = value; }
-        }
 
         private TextBox _txtGrossAgri;
-        internal TextBox txtGrossAgri
-        {
-            get { return _txtGrossAgri; }
-            set { _txtGrossAgri = value; }
-        }
 
         private TextBox _txtInterestExmptIncome;
-        internal TextBox txtInterestExmptIncome
-        {
-            get { return _txtInterestExmptIncome; }
-            set { _txtInterestExmptIncome = value; }
-        }
 
         private FpSpread _sprTDS16;
-        internal FpSpread sprTDS16
-        {
-            get { return _sprTDS16; }
-            set { _sprTDS16 = value; }
-        }
 
         private SheetView _sprTDS16_Sheet1;
         internal SheetView sprTDS16_Sheet1
@@ -1501,11 +1095,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprAdvanceTax;
-        internal FpSpread sprAdvanceTax
-        {
-            get { return _sprAdvanceTax; }
-            set { _sprAdvanceTax = value; }
-        }
 
         private SheetView _sprAdvanceTax_Sheet1;
         internal SheetView sprAdvanceTax_Sheet1
@@ -1515,11 +1104,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalTDS16;
-        internal TextBox txtTotalTDS16
-        {
-            get { return _txtTotalTDS16; }
-            set { _txtTotalTDS16 = value; }
-        }
 
         private Label _Label195;
         internal Label Label195
@@ -1529,11 +1113,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTDS16A;
-        internal TextBox txtTDS16A
-        {
-            get { return _txtTDS16A; }
-            set { _txtTDS16A = value; }
-        }
 
         private Label _Label196;
         internal Label Label196
@@ -1785,11 +1364,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprITR2CoOwnerProp;
-        internal FpSpread sprITR2CoOwnerProp
-        {
-            get { return _sprITR2CoOwnerProp; }
-            set { _sprITR2CoOwnerProp = value; }
-        }
 
         private SheetView _sprITR2CoOwnerProp_Sheet1;
         internal SheetView sprITR2CoOwnerProp_Sheet1
@@ -1799,11 +1373,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalElgDonation;
-        internal TextBox txtTotalElgDonation
-        {
-            get { return _txtTotalElgDonation; }
-            set { _txtTotalElgDonation = value; }
-        }
 
         private TextBox _txtIncChargableSal;
         internal TextBox txtIncChargableSal
@@ -1862,11 +1431,6 @@ namespace ElveTra
         }
 
         private TextBox _txtSTCGAppRate;
-        internal TextBox txtSTCGAppRate
-        {
-            get { return _txtSTCGAppRate; }
-            set { _txtSTCGAppRate = value; }
-        }
 
         private Label _Label222;
         internal Label Label222
@@ -1876,18 +1440,8 @@ namespace ElveTra
         }
 
         private TextBox _txtTaxPybleOnRebate;
-        internal TextBox txtTaxPybleOnRebate
-        {
-            get { return _txtTaxPybleOnRebate; }
-            set { _txtTaxPybleOnRebate = value; }
-        }
 
         private TextBox _txtRebate87A;
-        internal TextBox txtRebate87A
-        {
-            get { return _txtRebate87A; }
-            set { _txtRebate87A = value; }
-        }
 
         private Label _Label226;
         internal Label Label226
@@ -1904,11 +1458,6 @@ namespace ElveTra
         }
 
         private TextBox _txtSurcharge;
-        internal TextBox txtSurcharge
-        {
-            get { return _txtSurcharge; }
-            set { _txtSurcharge = value; }
-        }
 
         private Label _Label227;
         internal Label Label227
@@ -1925,18 +1474,8 @@ namespace ElveTra
         }
 
         private TextBox _txtIncChrgAtSpecialRate;
-        internal TextBox txtIncChrgAtSpecialRate
-        {
-            get { return _txtIncChrgAtSpecialRate; }
-            set { _txtIncChrgAtSpecialRate = value; }
-        }
 
         private TextBox _txtWinningFromLotteries;
-        internal TextBox txtWinningFromLotteries
-        {
-            get { return _txtWinningFromLotteries; }
-            set { _txtWinningFromLotteries = value; }
-        }
 
         private Label _Label233;
         internal Label Label233
@@ -2065,18 +1604,8 @@ namespace ElveTra
         }
 
         private Label _Label1;
-        internal Label Label1
-        {
-            get { return _Label1; }
-            set { _Label1 = value; }
-        }
 
         private TextBox _txtFirstName;
-        internal TextBox txtFirstName
-        {
-            get { return _txtFirstName; }
-            set { _txtFirstName = value; }
-        }
 
         private Label _Label4;
         internal Label Label4
@@ -2112,18 +1641,8 @@ namespace ElveTra
         }
 
         private TextBox _txtMiddleName;
-        internal TextBox txtMiddleName
-        {
-            get { return _txtMiddleName; }
-            set { _txtMiddleName = value; }
-        }
 
         private TextBox _txtLastName;
-        internal TextBox txtLastName
-        {
-            get { return _txtLastName; }
-            set { _txtLastName = value; }
-        }
 
         private Label _Label7;
         internal Label Label7
@@ -2133,18 +1652,8 @@ namespace ElveTra
         }
 
         private ComboBox _cboStatus;
-        internal ComboBox cboStatus
-        {
-            get { return _cboStatus; }
-            set { _cboStatus = value; }
-        }
 
         private ComboBox _cboResStatus;
-        internal ComboBox cboResStatus
-        {
-            get { return _cboResStatus; }
-            set { _cboResStatus = value; }
-        }
 
         private Label _Label8;
         internal Label Label8
@@ -2746,11 +2255,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalTCS;
-        internal TextBox txtTotalTCS
-        {
-            get { return _txtTotalTCS; }
-            set { _txtTotalTCS = value; }
-        }
 
         private Label _Label172;
         internal Label Label172
@@ -2774,18 +2278,8 @@ namespace ElveTra
         }
 
         private TextBox _txtSITAXTotal;
-        internal TextBox txtSITAXTotal
-        {
-            get { return _txtSITAXTotal; }
-            set { _txtSITAXTotal = value; }
-        }
 
         private FpSpread _sprValidation;
-        internal FpSpread sprValidation
-        {
-            get { return _sprValidation; }
-            set { _sprValidation = value; }
-        }
 
         private SheetView _sprValidation_Sheet1;
         internal SheetView sprValidation_Sheet1
@@ -2802,11 +2296,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprTDS26QB;
-        internal FpSpread sprTDS26QB
-        {
-            get { return _sprTDS26QB; }
-            set { _sprTDS26QB = value; }
-        }
 
         private SheetView _sprTDS26QB_Sheet1;
         internal SheetView sprTDS26QB_Sheet1
@@ -2816,11 +2305,6 @@ namespace ElveTra
         }
 
         private TextBox _txtSellerTDS;
-        internal TextBox txtSellerTDS
-        {
-            get { return _txtSellerTDS; }
-            set { _txtSellerTDS = value; }
-        }
 
         private Label _Label197;
         internal Label Label197
@@ -2830,67 +2314,22 @@ namespace ElveTra
         }
 
         private PictureBox _picValidateJson;
-        internal PictureBox picValidateJson
-        {
-            get { return _picValidateJson; }
-            set { _picValidateJson = value; }
-        }
 
         private PictureBox _PicPrint;
-        internal PictureBox PicPrint
-        {
-            get { return _PicPrint; }
-            set { _PicPrint = value; }
-        }
 
         private PictureBox _PicFillFrmComputation;
-        internal PictureBox PicFillFrmComputation
-        {
-            get { return _PicFillFrmComputation; }
-            set { _PicFillFrmComputation = value; }
-        }
 
         private PictureBox _PicValidateData;
-        internal PictureBox PicValidateData
-        {
-            get { return _PicValidateData; }
-            set { _PicValidateData = value; }
-        }
 
         private PictureBox _PicUploadReturn;
-        internal PictureBox PicUploadReturn
-        {
-            get { return _PicUploadReturn; }
-            set { _PicUploadReturn = value; }
-        }
 
         private PictureBox _PicImportJson;
-        internal PictureBox PicImportJson
-        {
-            get { return _PicImportJson; }
-            set { _PicImportJson = value; }
-        }
 
         private PictureBox _PicGenerateJson;
-        internal PictureBox PicGenerateJson
-        {
-            get { return _PicGenerateJson; }
-            set { _PicGenerateJson = value; }
-        }
 
         private PictureBox _PicPreview;
-        internal PictureBox PicPreview
-        {
-            get { return _PicPreview; }
-            set { _PicPreview = value; }
-        }
 
         private PictureBox _PicSave;
-        internal PictureBox PicSave
-        {
-            get { return _PicSave; }
-            set { _PicSave = value; }
-        }
 
         private TextBox _txtIntermediaryCity;
         internal TextBox txtIntermediaryCity
@@ -2928,11 +2367,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprCGSetOffLOsses;
-        internal FpSpread sprCGSetOffLOsses
-        {
-            get { return _sprCGSetOffLOsses; }
-            set { _sprCGSetOffLOsses = value; }
-        }
 
         private SheetView _sprCGSetOffLOsses_Sheet1;
         internal SheetView sprCGSetOffLOsses_Sheet1
@@ -2942,18 +2376,8 @@ namespace ElveTra
         }
 
         private PictureBox _PicNonEReturnAckno;
-        internal PictureBox PicNonEReturnAckno
-        {
-            get { return _PicNonEReturnAckno; }
-            set { _PicNonEReturnAckno = value; }
-        }
 
         private TextBox _txtAadharNo;
-        internal TextBox txtAadharNo
-        {
-            get { return _txtAadharNo; }
-            set { _txtAadharNo = value; }
-        }
 
         private Label _Label207;
         internal Label Label207
@@ -2963,11 +2387,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprSchBA;
-        internal FpSpread sprSchBA
-        {
-            get { return _sprSchBA; }
-            set { _sprSchBA = value; }
-        }
 
         private SheetView _sprSchBA_Sheet1;
         internal SheetView sprSchBA_Sheet1
@@ -2977,11 +2396,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprOS2;
-        internal FpSpread sprOS2
-        {
-            get { return _sprOS2; }
-            set { _sprOS2 = value; }
-        }
 
         private SheetView _sprOS2_Sheet1;
         internal SheetView sprOS2_Sheet1
@@ -3005,25 +2419,10 @@ namespace ElveTra
         }
 
         private TextBox _txtDTAA;
-        internal TextBox txtDTAA
-        {
-            get { return _txtDTAA; }
-            set { _txtDTAA = value; }
-        }
 
         private TextBox _txtNetAgriIncome;
-        internal TextBox txtNetAgriIncome
-        {
-            get { return _txtNetAgriIncome; }
-            set { _txtNetAgriIncome = value; }
-        }
 
         private TextBox _txtUnabsorbedAgriIncome;
-        internal TextBox txtUnabsorbedAgriIncome
-        {
-            get { return _txtUnabsorbedAgriIncome; }
-            set { _txtUnabsorbedAgriIncome = value; }
-        }
 
         private Label _Label210;
         internal Label Label210
@@ -3033,11 +2432,6 @@ namespace ElveTra
         }
 
         private TextBox _txtExpenditureIncome;
-        internal TextBox txtExpenditureIncome
-        {
-            get { return _txtExpenditureIncome; }
-            set { _txtExpenditureIncome = value; }
-        }
 
         private Label _Label211;
         internal Label Label211
@@ -3061,11 +2455,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprSTCG;
-        internal FpSpread sprSTCG
-        {
-            get { return _sprSTCG; }
-            set { _sprSTCG = value; }
-        }
 
         private SheetView _sprSTCG_Sheet1;
         internal SheetView sprSTCG_Sheet1
@@ -3075,11 +2464,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprLTCG;
-        internal FpSpread sprLTCG
-        {
-            get { return _sprLTCG; }
-            set { _sprLTCG = value; }
-        }
 
         private SheetView _sprLTCG_Sheet1;
         internal SheetView sprLTCG_Sheet1
@@ -3096,18 +2480,8 @@ namespace ElveTra
         }
 
         private Button _btnSTCG1;
-        internal Button btnSTCG1
-        {
-            get { return _btnSTCG1; }
-            set { _btnSTCG1 = value; }
-        }
 
         private FpSpread _sprSTCG1;
-        internal FpSpread sprSTCG1
-        {
-            get { return _sprSTCG1; }
-            set { _sprSTCG1 = value; }
-        }
 
         private SheetView _sprSTCG1_Sheet1;
         internal SheetView sprSTCG1_Sheet1
@@ -3124,11 +2498,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprSTCG2;
-        internal FpSpread sprSTCG2
-        {
-            get { return _sprSTCG2; }
-            set { _sprSTCG2 = value; }
-        }
 
         private SheetView _sprSTCG2_Sheet1;
         internal SheetView sprSTCG2_Sheet1
@@ -3138,11 +2507,6 @@ namespace ElveTra
         }
 
         private Button _btnSTCG2;
-        internal Button btnSTCG2
-        {
-            get { return _btnSTCG2; }
-            set { _btnSTCG2 = value; }
-        }
 
         private Panel _pnlLTCG7;
         internal Panel pnlLTCG7
@@ -3152,11 +2516,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprDeduct7;
-        internal FpSpread sprDeduct7
-        {
-            get { return _sprDeduct7; }
-            set { _sprDeduct7 = value; }
-        }
 
         private SheetView _sprDeduct7_Sheet1;
         internal SheetView sprDeduct7_Sheet1
@@ -3166,11 +2525,6 @@ namespace ElveTra
         }
 
         private Button _btnLTCG7;
-        internal Button btnLTCG7
-        {
-            get { return _btnLTCG7; }
-            set { _btnLTCG7 = value; }
-        }
 
         private Panel _pnlLTCG8;
         internal Panel pnlLTCG8
@@ -3180,11 +2534,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprDeduct8;
-        internal FpSpread sprDeduct8
-        {
-            get { return _sprDeduct8; }
-            set { _sprDeduct8 = value; }
-        }
 
         private SheetView _sprDeduct8_Sheet1;
         internal SheetView sprDeduct8_Sheet1
@@ -3194,18 +2543,8 @@ namespace ElveTra
         }
 
         private Button _btnLTCG8;
-        internal Button btnLTCG8
-        {
-            get { return _btnLTCG8; }
-            set { _btnLTCG8 = value; }
-        }
 
         private Button _btnTenantDetails;
-        internal Button btnTenantDetails
-        {
-            get { return _btnTenantDetails; }
-            set { _btnTenantDetails = value; }
-        }
 
         private GroupBox _grbTenant;
         internal GroupBox grbTenant
@@ -3215,11 +2554,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprTenantDetails;
-        internal FpSpread sprTenantDetails
-        {
-            get { return _sprTenantDetails; }
-            set { _sprTenantDetails = value; }
-        }
 
         private SheetView _sprTenantDetails_Sheet1;
         internal SheetView sprTenantDetails_Sheet1
@@ -3229,11 +2563,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprHouseProperty;
-        internal FpSpread sprHouseProperty
-        {
-            get { return _sprHouseProperty; }
-            set { _sprHouseProperty = value; }
-        }
 
         private SheetView _sprHouseProperty_Sheet1;
         internal SheetView sprHouseProperty_Sheet1
@@ -3243,11 +2572,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprITR2SchFAG;
-        internal FpSpread sprITR2SchFAG
-        {
-            get { return _sprITR2SchFAG; }
-            set { _sprITR2SchFAG = value; }
-        }
 
         private SheetView _sprITR2SchFAG_Sheet1;
         internal SheetView sprITR2SchFAG_Sheet1
@@ -3264,11 +2588,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalDeductionAllowable;
-        internal TextBox txtTotalDeductionAllowable
-        {
-            get { return _txtTotalDeductionAllowable; }
-            set { _txtTotalDeductionAllowable = value; }
-        }
 
         private Label _Label200;
         internal Label Label200
@@ -3296,39 +2615,14 @@ namespace ElveTra
         }
 
         private ToolStripMenuItem _mnuInsertRow;
-        internal ToolStripMenuItem mnuInsertRow
-        {
-            get { return _mnuInsertRow; }
-            set { _mnuInsertRow = value; }
-        }
 
         private ToolStripMenuItem _mnuDeleteRow;
-        internal ToolStripMenuItem mnuDeleteRow
-        {
-            get { return _mnuDeleteRow; }
-            set { _mnuDeleteRow = value; }
-        }
 
         private ToolStripMenuItem _mnuPreview;
-        internal ToolStripMenuItem mnuPreview
-        {
-            get { return _mnuPreview; }
-            set { _mnuPreview = value; }
-        }
 
         private ToolStripMenuItem _mnuPrint;
-        internal ToolStripMenuItem mnuPrint
-        {
-            get { return _mnuPrint; }
-            set { _mnuPrint = value; }
-        }
 
         private Label _Label112;
-        internal Label Label112
-        {
-            get { return _Label112; }
-            set { _Label112 = value; }
-        }
 
         private Label _Label141;
         internal Label Label141
@@ -3352,11 +2646,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprPTI;
-        internal FpSpread sprPTI
-        {
-            get { return _sprPTI; }
-            set { _sprPTI = value; }
-        }
 
         private SheetView _sprPTI_Sheet1;
         internal SheetView sprPTI_Sheet1
@@ -3415,11 +2704,6 @@ namespace ElveTra
         }
 
         private Label _Label280;
-        internal Label Label280
-        {
-            get { return _Label280; }
-            set { _Label280 = value; }
-        }
 
         private Label _Label279;
         internal Label Label279
@@ -3443,25 +2727,10 @@ namespace ElveTra
         }
 
         private Label _lblDITLogin;
-        internal Label lblDITLogin
-        {
-            get { return _lblDITLogin; }
-            set { _lblDITLogin = value; }
-        }
 
         private TextBox _txtTotSurcharge;
-        internal TextBox txtTotSurcharge
-        {
-            get { return _txtTotSurcharge; }
-            set { _txtTotSurcharge = value; }
-        }
 
         private TextBox _txtSurcharge25per;
-        internal TextBox txtSurcharge25per
-        {
-            get { return _txtSurcharge25per; }
-            set { _txtSurcharge25per = value; }
-        }
 
         private Label _Label202;
         internal Label Label202
@@ -3919,11 +3188,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprImmovableAsset;
-        internal FpSpread sprImmovableAsset
-        {
-            get { return _sprImmovableAsset; }
-            set { _sprImmovableAsset = value; }
-        }
 
         private SheetView _sprImmovableAsset_Sheet1;
         internal SheetView sprImmovableAsset_Sheet1
@@ -3961,11 +3225,6 @@ namespace ElveTra
         }
 
         private TextBox _txtInt234F;
-        internal TextBox txtInt234F
-        {
-            get { return _txtInt234F; }
-            set { _txtInt234F = value; }
-        }
 
         private FpSpread _sprSetOffCY;
         internal FpSpread sprSetOffCY
@@ -3989,11 +3248,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprBankForeign;
-        internal FpSpread sprBankForeign
-        {
-            get { return _sprBankForeign; }
-            set { _sprBankForeign = value; }
-        }
 
         private SheetView _sprBankForeign_Sheet1;
         internal SheetView sprBankForeign_Sheet1
@@ -4045,18 +3299,8 @@ namespace ElveTra
         }
 
         private TextBox _txtOSDed59;
-        internal TextBox txtOSDed59
-        {
-            get { return _txtOSDed59; }
-            set { _txtOSDed59 = value; }
-        }
 
         private TextBox _txtOSDed58;
-        internal TextBox txtOSDed58
-        {
-            get { return _txtOSDed58; }
-            set { _txtOSDed58 = value; }
-        }
 
         private Label _Label165;
         internal Label Label165
@@ -4066,18 +3310,8 @@ namespace ElveTra
         }
 
         private TextBox _txtOSDed59RaceHor;
-        internal TextBox txtOSDed59RaceHor
-        {
-            get { return _txtOSDed59RaceHor; }
-            set { _txtOSDed59RaceHor = value; }
-        }
 
         private TextBox _txtOSDed58RaceHor;
-        internal TextBox txtOSDed58RaceHor
-        {
-            get { return _txtOSDed58RaceHor; }
-            set { _txtOSDed58RaceHor = value; }
-        }
 
         private Label _Label167;
         internal Label Label167
@@ -4108,11 +3342,6 @@ namespace ElveTra
         }
 
         private TextBox _txtSTCGSpecialRateDTAA;
-        internal TextBox txtSTCGSpecialRateDTAA
-        {
-            get { return _txtSTCGSpecialRateDTAA; }
-            set { _txtSTCGSpecialRateDTAA = value; }
-        }
 
         private Label _Label169;
         internal Label Label169
@@ -4122,11 +3351,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprOtherAllowanceDetails;
-        internal FpSpread sprOtherAllowanceDetails
-        {
-            get { return _sprOtherAllowanceDetails; }
-            set { _sprOtherAllowanceDetails = value; }
-        }
 
         private SheetView _sprOtherAllowanceDetails_Sheet1;
         internal SheetView sprOtherAllowanceDetails_Sheet1
@@ -4136,11 +3360,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalOtherAllowance;
-        internal TextBox txtTotalOtherAllowance
-        {
-            get { return _txtTotalOtherAllowance; }
-            set { _txtTotalOtherAllowance = value; }
-        }
 
         private Label _Label201;
         internal Label Label201
@@ -4150,11 +3369,6 @@ namespace ElveTra
         }
 
         private TextBox _txtSTCGSpecialRateIndiaDTAA;
-        internal TextBox txtSTCGSpecialRateIndiaDTAA
-        {
-            get { return _txtSTCGSpecialRateIndiaDTAA; }
-            set { _txtSTCGSpecialRateIndiaDTAA = value; }
-        }
 
         private TextBox _txtSTCGNotChargeableToTaxDTAA;
         internal TextBox txtSTCGNotChargeableToTaxDTAA
@@ -4213,11 +3427,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprCGDeduction54;
-        internal FpSpread sprCGDeduction54
-        {
-            get { return _sprCGDeduction54; }
-            set { _sprCGDeduction54 = value; }
-        }
 
         private SheetView _sprCGDeduction54_Sheet1;
         internal SheetView sprCGDeduction54_Sheet1
@@ -4241,11 +3450,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalDeduction54;
-        internal TextBox txtTotalDeduction54
-        {
-            get { return _txtTotalDeduction54; }
-            set { _txtTotalDeduction54 = value; }
-        }
 
         private Label _Label311;
         internal Label Label311
@@ -4255,11 +3459,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprCGDeduction54B;
-        internal FpSpread sprCGDeduction54B
-        {
-            get { return _sprCGDeduction54B; }
-            set { _sprCGDeduction54B = value; }
-        }
 
         private SheetView _sprCGDeduction54B_Sheet1;
         internal SheetView sprCGDeduction54B_Sheet1
@@ -4269,18 +3468,8 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalDeduction54B;
-        internal TextBox txtTotalDeduction54B
-        {
-            get { return _txtTotalDeduction54B; }
-            set { _txtTotalDeduction54B = value; }
-        }
 
         private FpSpread _sprCGDeduction54EC;
-        internal FpSpread sprCGDeduction54EC
-        {
-            get { return _sprCGDeduction54EC; }
-            set { _sprCGDeduction54EC = value; }
-        }
 
         private SheetView _sprCGDeduction54EC_Sheet1;
         internal SheetView sprCGDeduction54EC_Sheet1
@@ -4297,18 +3486,8 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalDeduction54EC;
-        internal TextBox txtTotalDeduction54EC
-        {
-            get { return _txtTotalDeduction54EC; }
-            set { _txtTotalDeduction54EC = value; }
-        }
 
         private FpSpread _sprCGDeduction54F;
-        internal FpSpread sprCGDeduction54F
-        {
-            get { return _sprCGDeduction54F; }
-            set { _sprCGDeduction54F = value; }
-        }
 
         private SheetView _sprCGDeduction54F_Sheet1;
         internal SheetView sprCGDeduction54F_Sheet1
@@ -4325,11 +3504,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalDeduction54F;
-        internal TextBox txtTotalDeduction54F
-        {
-            get { return _txtTotalDeduction54F; }
-            set { _txtTotalDeduction54F = value; }
-        }
 
         private Label _Label321;
         internal Label Label321
@@ -4339,11 +3513,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprCGDeduction115F;
-        internal FpSpread sprCGDeduction115F
-        {
-            get { return _sprCGDeduction115F; }
-            set { _sprCGDeduction115F = value; }
-        }
 
         private SheetView _sprCGDeduction115F_Sheet1;
         internal SheetView sprCGDeduction115F_Sheet1
@@ -4360,11 +3529,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalDeduction115F;
-        internal TextBox txtTotalDeduction115F
-        {
-            get { return _txtTotalDeduction115F; }
-            set { _txtTotalDeduction115F = value; }
-        }
 
         private Label _Label327;
         internal Label Label327
@@ -4402,18 +3566,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80CCD1BAllowable;
-        internal TextBox txt80CCD1BAllowable
-        {
-            get { return _txt80CCD1BAllowable; }
-            set { _txt80CCD1BAllowable = value; }
-        }
 
         private TextBox _txt80CCD1BAmt;
-        internal TextBox txt80CCD1BAmt
-        {
-            get { return _txt80CCD1BAmt; }
-            set { _txt80CCD1BAmt = value; }
-        }
 
         private Label _Label330;
         internal Label Label330
@@ -4423,18 +3577,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80CCD1EmployeeAllowable;
-        internal TextBox txt80CCD1EmployeeAllowable
-        {
-            get { return _txt80CCD1EmployeeAllowable; }
-            set { _txt80CCD1EmployeeAllowable = value; }
-        }
 
         private TextBox _txt80CCD1EmployeeAmt;
-        internal TextBox txt80CCD1EmployeeAmt
-        {
-            get { return _txt80CCD1EmployeeAmt; }
-            set { _txt80CCD1EmployeeAmt = value; }
-        }
 
         private Label _Label329;
         internal Label Label329
@@ -4444,18 +3588,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80CCCAllowable;
-        internal TextBox txt80CCCAllowable
-        {
-            get { return _txt80CCCAllowable; }
-            set { _txt80CCCAllowable = value; }
-        }
 
         private TextBox _txt80CCCAmt;
-        internal TextBox txt80CCCAmt
-        {
-            get { return _txt80CCCAmt; }
-            set { _txt80CCCAmt = value; }
-        }
 
         private Label _Label328;
         internal Label Label328
@@ -4465,18 +3599,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80CAllowable;
-        internal TextBox txt80CAllowable
-        {
-            get { return _txt80CAllowable; }
-            set { _txt80CAllowable = value; }
-        }
 
         private TextBox _txt80CAmt;
-        internal TextBox txt80CAmt
-        {
-            get { return _txt80CAmt; }
-            set { _txt80CAmt = value; }
-        }
 
         private Label _Label333;
         internal Label Label333
@@ -4486,46 +3610,16 @@ namespace ElveTra
         }
 
         private TextBox _txt80CCD2EmployerAllowable;
-        internal TextBox txt80CCD2EmployerAllowable
-        {
-            get { return _txt80CCD2EmployerAllowable; }
-            set { _txt80CCD2EmployerAllowable = value; }
-        }
 
         private TextBox _txt80CCD2EmployerAmt;
-        internal TextBox txt80CCD2EmployerAmt
-        {
-            get { return _txt80CCD2EmployerAmt; }
-            set { _txt80CCD2EmployerAmt = value; }
-        }
 
         private TextBox _txt80DAllowable;
-        internal TextBox txt80DAllowable
-        {
-            get { return _txt80DAllowable; }
-            set { _txt80DAllowable = value; }
-        }
 
         private TextBox _txt80DAmt;
-        internal TextBox txt80DAmt
-        {
-            get { return _txt80DAmt; }
-            set { _txt80DAmt = value; }
-        }
 
         private TextBox _txt80DDAllowable;
-        internal TextBox txt80DDAllowable
-        {
-            get { return _txt80DDAllowable; }
-            set { _txt80DDAllowable = value; }
-        }
 
         private TextBox _txt80DDAmt;
-        internal TextBox txt80DDAmt
-        {
-            get { return _txt80DDAmt; }
-            set { _txt80DDAmt = value; }
-        }
 
         private ComboBox _cbo80DDType;
         internal ComboBox cbo80DDType
@@ -4542,18 +3636,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80EAllowable;
-        internal TextBox txt80EAllowable
-        {
-            get { return _txt80EAllowable; }
-            set { _txt80EAllowable = value; }
-        }
 
         private TextBox _txt80EAmt;
-        internal TextBox txt80EAmt
-        {
-            get { return _txt80EAmt; }
-            set { _txt80EAmt = value; }
-        }
 
         private Label _Label339;
         internal Label Label339
@@ -4563,18 +3647,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80DDBAllowable;
-        internal TextBox txt80DDBAllowable
-        {
-            get { return _txt80DDBAllowable; }
-            set { _txt80DDBAllowable = value; }
-        }
 
         private TextBox _txt80DDBAmt;
-        internal TextBox txt80DDBAmt
-        {
-            get { return _txt80DDBAmt; }
-            set { _txt80DDBAmt = value; }
-        }
 
         private ComboBox _cbo80DDBType;
         internal ComboBox cbo80DDBType
@@ -4591,18 +3665,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80EEAllowable;
-        internal TextBox txt80EEAllowable
-        {
-            get { return _txt80EEAllowable; }
-            set { _txt80EEAllowable = value; }
-        }
 
         private TextBox _txt80EEAmt;
-        internal TextBox txt80EEAmt
-        {
-            get { return _txt80EEAmt; }
-            set { _txt80EEAmt = value; }
-        }
 
         private Label _Label340;
         internal Label Label340
@@ -4612,18 +3676,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80GGAllowable;
-        internal TextBox txt80GGAllowable
-        {
-            get { return _txt80GGAllowable; }
-            set { _txt80GGAllowable = value; }
-        }
 
         private TextBox _txt80GGAmt;
-        internal TextBox txt80GGAmt
-        {
-            get { return _txt80GGAmt; }
-            set { _txt80GGAmt = value; }
-        }
 
         private Label _Label342;
         internal Label Label342
@@ -4633,18 +3687,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80GAllowable;
-        internal TextBox txt80GAllowable
-        {
-            get { return _txt80GAllowable; }
-            set { _txt80GAllowable = value; }
-        }
 
         private TextBox _txt80GAmt;
-        internal TextBox txt80GAmt
-        {
-            get { return _txt80GAmt; }
-            set { _txt80GAmt = value; }
-        }
 
         private Label _Label341;
         internal Label Label341
@@ -4654,18 +3698,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80GGCAllowable;
-        internal TextBox txt80GGCAllowable
-        {
-            get { return _txt80GGCAllowable; }
-            set { _txt80GGCAllowable = value; }
-        }
 
         private TextBox _txt80GGCAmt;
-        internal TextBox txt80GGCAmt
-        {
-            get { return _txt80GGCAmt; }
-            set { _txt80GGCAmt = value; }
-        }
 
         private Label _Label344;
         internal Label Label344
@@ -4675,18 +3709,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80GGAAllowable;
-        internal TextBox txt80GGAAllowable
-        {
-            get { return _txt80GGAAllowable; }
-            set { _txt80GGAAllowable = value; }
-        }
 
         private TextBox _txt80GGAAmt;
-        internal TextBox txt80GGAAmt
-        {
-            get { return _txt80GGAAmt; }
-            set { _txt80GGAAmt = value; }
-        }
 
         private Label _Label343;
         internal Label Label343
@@ -4703,18 +3727,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80QQBAllowable;
-        internal TextBox txt80QQBAllowable
-        {
-            get { return _txt80QQBAllowable; }
-            set { _txt80QQBAllowable = value; }
-        }
 
         private TextBox _txt80QQBAmt;
-        internal TextBox txt80QQBAmt
-        {
-            get { return _txt80QQBAmt; }
-            set { _txt80QQBAmt = value; }
-        }
 
         private Label _Label346;
         internal Label Label346
@@ -4731,32 +3745,12 @@ namespace ElveTra
         }
 
         private TextBox _txt80RRBAllowable;
-        internal TextBox txt80RRBAllowable
-        {
-            get { return _txt80RRBAllowable; }
-            set { _txt80RRBAllowable = value; }
-        }
 
         private TextBox _txt80RRBAmt;
-        internal TextBox txt80RRBAmt
-        {
-            get { return _txt80RRBAmt; }
-            set { _txt80RRBAmt = value; }
-        }
 
         private TextBox _txt80UAllowable;
-        internal TextBox txt80UAllowable
-        {
-            get { return _txt80UAllowable; }
-            set { _txt80UAllowable = value; }
-        }
 
         private TextBox _txt80UAmt;
-        internal TextBox txt80UAmt
-        {
-            get { return _txt80UAmt; }
-            set { _txt80UAmt = value; }
-        }
 
         private ComboBox _cbo80UType;
         internal ComboBox cbo80UType
@@ -4773,18 +3767,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80TTAAllowable;
-        internal TextBox txt80TTAAllowable
-        {
-            get { return _txt80TTAAllowable; }
-            set { _txt80TTAAllowable = value; }
-        }
 
         private TextBox _txt80TTAAmt;
-        internal TextBox txt80TTAAmt
-        {
-            get { return _txt80TTAAmt; }
-            set { _txt80TTAAmt = value; }
-        }
 
         private Label _Label348;
         internal Label Label348
@@ -4801,11 +3785,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprOtherExemptDetails;
-        internal FpSpread sprOtherExemptDetails
-        {
-            get { return _sprOtherExemptDetails; }
-            set { _sprOtherExemptDetails = value; }
-        }
 
         private SheetView _sprOtherExemptDetails_Sheet1;
         internal SheetView sprOtherExemptDetails_Sheet1
@@ -4850,46 +3829,16 @@ namespace ElveTra
         }
 
         private TextBox _txtOSotherinterest;
-        internal TextBox txtOSotherinterest
-        {
-            get { return _txtOSotherinterest; }
-            set { _txtOSotherinterest = value; }
-        }
 
         private TextBox _txtOSTaxRefund;
-        internal TextBox txtOSTaxRefund
-        {
-            get { return _txtOSTaxRefund; }
-            set { _txtOSTaxRefund = value; }
-        }
 
         private TextBox _txtOSTermDeposit;
-        internal TextBox txtOSTermDeposit
-        {
-            get { return _txtOSTermDeposit; }
-            set { _txtOSTermDeposit = value; }
-        }
 
         private TextBox _txtOSbnksaving;
-        internal TextBox txtOSbnksaving
-        {
-            get { return _txtOSbnksaving; }
-            set { _txtOSbnksaving = value; }
-        }
 
         private TextBox _txtSIincTot;
-        internal TextBox txtSIincTot
-        {
-            get { return _txtSIincTot; }
-            set { _txtSIincTot = value; }
-        }
 
         private Button _btnSaveToComputation;
-        internal Button btnSaveToComputation
-        {
-            get { return _btnSaveToComputation; }
-            set { _btnSaveToComputation = value; }
-        }
 
         private ComboBox _cboSubResident;
         internal ComboBox cboSubResident
@@ -4976,11 +3925,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprDirector;
-        internal FpSpread sprDirector
-        {
-            get { return _sprDirector; }
-            set { _sprDirector = value; }
-        }
 
         private SheetView _sprDirector_Sheet1;
         internal SheetView sprDirector_Sheet1
@@ -5004,11 +3948,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprUnlisted;
-        internal FpSpread sprUnlisted
-        {
-            get { return _sprUnlisted; }
-            set { _sprUnlisted = value; }
-        }
 
         private SheetView _sprUnlisted_Sheet1;
         internal SheetView sprUnlisted_Sheet1
@@ -5151,11 +4090,6 @@ namespace ElveTra
         }
 
         private TextBox _txtOSPFIncome;
-        internal TextBox txtOSPFIncome
-        {
-            get { return _txtOSPFIncome; }
-            set { _txtOSPFIncome = value; }
-        }
 
         private TextBox _txtOSPFAY;
         internal TextBox txtOSPFAY
@@ -5172,11 +4106,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprOSSI;
-        internal FpSpread sprOSSI
-        {
-            get { return _sprOSSI; }
-            set { _sprOSSI = value; }
-        }
 
         private SheetView _sprOSSI_Sheet1;
         internal SheetView sprOSSI_Sheet1
@@ -5193,116 +4122,36 @@ namespace ElveTra
         }
 
         private TextBox _txtanyotherpropinadeqcons562x;
-        internal TextBox txtanyotherpropinadeqcons562x
-        {
-            get { return _txtanyotherpropinadeqcons562x; }
-            set { _txtanyotherpropinadeqcons562x = value; }
-        }
 
         private TextBox _txtanyotherpropwithoutcons562x;
-        internal TextBox txtanyotherpropwithoutcons562x
-        {
-            get { return _txtanyotherpropwithoutcons562x; }
-            set { _txtanyotherpropwithoutcons562x = value; }
-        }
 
         private TextBox _txtimmovpropinadeqcons562x;
-        internal TextBox txtimmovpropinadeqcons562x
-        {
-            get { return _txtimmovpropinadeqcons562x; }
-            set { _txtimmovpropinadeqcons562x = value; }
-        }
 
         private TextBox _txtimmovpropwithoutcons562x;
-        internal TextBox txtimmovpropwithoutcons562x
-        {
-            get { return _txtimmovpropwithoutcons562x; }
-            set { _txtimmovpropwithoutcons562x = value; }
-        }
 
         private TextBox _txtOSaggrtvaluewithoutcons562x;
-        internal TextBox txtOSaggrtvaluewithoutcons562x
-        {
-            get { return _txtOSaggrtvaluewithoutcons562x; }
-            set { _txtOSaggrtvaluewithoutcons562x = value; }
-        }
 
         private TextBox _txtTot562x;
-        internal TextBox txtTot562x
-        {
-            get { return _txtTot562x; }
-            set { _txtTot562x = value; }
-        }
 
         private TextBox _txtOS68;
-        internal TextBox txtOS68
-        {
-            get { return _txtOS68; }
-            set { _txtOS68 = value; }
-        }
 
         private TextBox _txtOS69;
-        internal TextBox txtOS69
-        {
-            get { return _txtOS69; }
-            set { _txtOS69 = value; }
-        }
 
         private TextBox _txtOS69A;
-        internal TextBox txtOS69A
-        {
-            get { return _txtOS69A; }
-            set { _txtOS69A = value; }
-        }
 
         private TextBox _txtOS69B;
-        internal TextBox txtOS69B
-        {
-            get { return _txtOS69B; }
-            set { _txtOS69B = value; }
-        }
 
         private TextBox _txtOS69C;
-        internal TextBox txtOS69C
-        {
-            get { return _txtOS69C; }
-            set { _txtOS69C = value; }
-        }
 
         private TextBox _txtOSTot115BBE;
-        internal TextBox txtOSTot115BBE
-        {
-            get { return _txtOSTot115BBE; }
-            set { _txtOSTot115BBE = value; }
-        }
 
         private TextBox _txtOSTotSI;
-        internal TextBox txtOSTotSI
-        {
-            get { return _txtOSTotSI; }
-            set { _txtOSTotSI = value; }
-        }
 
         private TextBox _txtOS69D;
-        internal TextBox txtOS69D
-        {
-            get { return _txtOS69D; }
-            set { _txtOS69D = value; }
-        }
 
         private TextBox _txtOS_SI_PassIncome;
-        internal TextBox txtOS_SI_PassIncome
-        {
-            get { return _txtOS_SI_PassIncome; }
-            set { _txtOS_SI_PassIncome = value; }
-        }
 
         private TextBox _txtOSOthers;
-        internal TextBox txtOSOthers
-        {
-            get { return _txtOSOthers; }
-            set { _txtOSOthers = value; }
-        }
 
         private Label _Label149;
         internal Label Label149
@@ -5319,18 +4168,8 @@ namespace ElveTra
         }
 
         private TextBox _txt80TTBAllowable;
-        internal TextBox txt80TTBAllowable
-        {
-            get { return _txt80TTBAllowable; }
-            set { _txt80TTBAllowable = value; }
-        }
 
         private TextBox _txt80TTBAmt;
-        internal TextBox txt80TTBAmt
-        {
-            get { return _txt80TTBAmt; }
-            set { _txt80TTBAmt = value; }
-        }
 
         private Label _Label235;
         internal Label Label235
@@ -5354,67 +4193,22 @@ namespace ElveTra
         }
 
         private TextBox _txtOthDonationD;
-        internal TextBox txtOthDonationD
-        {
-            get { return _txtOthDonationD; }
-            set { _txtOthDonationD = value; }
-        }
 
         private TextBox _txtCashDonationd;
-        internal TextBox txtCashDonationd
-        {
-            get { return _txtCashDonationd; }
-            set { _txtCashDonationd = value; }
-        }
 
         private TextBox _txtOthDonationC;
-        internal TextBox txtOthDonationC
-        {
-            get { return _txtOthDonationC; }
-            set { _txtOthDonationC = value; }
-        }
 
         private TextBox _txtCashDonationC;
-        internal TextBox txtCashDonationC
-        {
-            get { return _txtCashDonationC; }
-            set { _txtCashDonationC = value; }
-        }
 
         private TextBox _txtCashDonationB;
-        internal TextBox txtCashDonationB
-        {
-            get { return _txtCashDonationB; }
-            set { _txtCashDonationB = value; }
-        }
 
         private TextBox _txtOthDonationB;
-        internal TextBox txtOthDonationB
-        {
-            get { return _txtOthDonationB; }
-            set { _txtOthDonationB = value; }
-        }
 
         private TextBox _txtOthDonationA;
-        internal TextBox txtOthDonationA
-        {
-            get { return _txtOthDonationA; }
-            set { _txtOthDonationA = value; }
-        }
 
         private TextBox _txtCashDonationA;
-        internal TextBox txtCashDonationA
-        {
-            get { return _txtCashDonationA; }
-            set { _txtCashDonationA = value; }
-        }
 
         private FpSpread _sprEIagri;
-        internal FpSpread sprEIagri
-        {
-            get { return _sprEIagri; }
-            set { _sprEIagri = value; }
-        }
 
         private SheetView _sprEIagri_Sheet1;
         internal SheetView sprEIagri_Sheet1
@@ -5431,11 +4225,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprEmtDTAA;
-        internal FpSpread sprEmtDTAA
-        {
-            get { return _sprEmtDTAA; }
-            set { _sprEmtDTAA = value; }
-        }
 
         private SheetView _sprEmtDTAA_Sheet1;
         internal SheetView sprEmtDTAA_Sheet1
@@ -5487,11 +4276,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprSchAMTC;
-        internal FpSpread sprSchAMTC
-        {
-            get { return _sprSchAMTC; }
-            set { _sprSchAMTC = value; }
-        }
 
         private SheetView _sprSchAMTC_Sheet1;
         internal SheetView sprSchAMTC_Sheet1
@@ -5536,32 +4320,12 @@ namespace ElveTra
         }
 
         private TextBox _txtAMTJC;
-        internal TextBox txtAMTJC
-        {
-            get { return _txtAMTJC; }
-            set { _txtAMTJC = value; }
-        }
 
         private TextBox _txtAMTTotAdj;
-        internal TextBox txtAMTTotAdj
-        {
-            get { return _txtAMTTotAdj; }
-            set { _txtAMTTotAdj = value; }
-        }
 
         private TextBox _txtAMTAdj;
-        internal TextBox txtAMTAdj
-        {
-            get { return _txtAMTAdj; }
-            set { _txtAMTAdj = value; }
-        }
 
         private TextBox _txtAMTTotInc;
-        internal TextBox txtAMTTotInc
-        {
-            get { return _txtAMTTotInc; }
-            set { _txtAMTTotInc = value; }
-        }
 
         private Label _Label385;
         internal Label Label385
@@ -5578,11 +4342,6 @@ namespace ElveTra
         }
 
         private TextBox _txtdeemedTax;
-        internal TextBox txtdeemedTax
-        {
-            get { return _txtdeemedTax; }
-            set { _txtdeemedTax = value; }
-        }
 
         private Label _Label386;
         internal Label Label386
@@ -5606,11 +4365,6 @@ namespace ElveTra
         }
 
         private TextBox _txtDeemedSurcharge;
-        internal TextBox txtDeemedSurcharge
-        {
-            get { return _txtDeemedSurcharge; }
-            set { _txtDeemedSurcharge = value; }
-        }
 
         private Label _Label388;
         internal Label Label388
@@ -5634,11 +4388,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTaxPaid115JD;
-        internal TextBox txtTaxPaid115JD
-        {
-            get { return _txtTaxPaid115JD; }
-            set { _txtTaxPaid115JD = value; }
-        }
 
         private Label _Label391;
         internal Label Label391
@@ -5648,11 +4397,6 @@ namespace ElveTra
         }
 
         private TextBox _txtGrossTaxPayable;
-        internal TextBox txtGrossTaxPayable
-        {
-            get { return _txtGrossTaxPayable; }
-            set { _txtGrossTaxPayable = value; }
-        }
 
         private Label _Label390;
         internal Label Label390
@@ -5662,32 +4406,12 @@ namespace ElveTra
         }
 
         private TextBox _txtTaxPayable115JD;
-        internal TextBox txtTaxPayable115JD
-        {
-            get { return _txtTaxPayable115JD; }
-            set { _txtTaxPayable115JD = value; }
-        }
 
         private TextBox _txtOSPassInc;
-        internal TextBox txtOSPassInc
-        {
-            get { return _txtOSPassInc; }
-            set { _txtOSPassInc = value; }
-        }
 
         private TextBox _txtdeemedIncome;
-        internal TextBox txtdeemedIncome
-        {
-            get { return _txtdeemedIncome; }
-            set { _txtdeemedIncome = value; }
-        }
 
         private TextBox _txtHPPassInc;
-        internal TextBox txtHPPassInc
-        {
-            get { return _txtHPPassInc; }
-            set { _txtHPPassInc = value; }
-        }
 
         private TextBox _txtHPArrears;
         internal TextBox txtHPArrears
@@ -5697,11 +4421,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80GGA;
-        internal FpSpread spr80GGA
-        {
-            get { return _spr80GGA; }
-            set { _spr80GGA = value; }
-        }
 
         private SheetView _spr80GGA_Sheet1;
         internal SheetView spr80GGA_Sheet1
@@ -5746,18 +4465,8 @@ namespace ElveTra
         }
 
         private TextBox _txtExemptDTAA;
-        internal TextBox txtExemptDTAA
-        {
-            get { return _txtExemptDTAA; }
-            set { _txtExemptDTAA = value; }
-        }
 
         private TextBox _txtExemptPass;
-        internal TextBox txtExemptPass
-        {
-            get { return _txtExemptPass; }
-            set { _txtExemptPass = value; }
-        }
 
         private FpSpread _sprOSAccruDtls;
         internal FpSpread sprOSAccruDtls
@@ -5781,11 +4490,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprSchITR2FA2;
-        internal FpSpread sprSchITR2FA2
-        {
-            get { return _sprSchITR2FA2; }
-            set { _sprSchITR2FA2 = value; }
-        }
 
         private SheetView _sprSchITR2FA2_Sheet1;
         internal SheetView sprSchITR2FA2_Sheet1
@@ -5809,11 +4513,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprSchITR2FA3;
-        internal FpSpread sprSchITR2FA3
-        {
-            get { return _sprSchITR2FA3; }
-            set { _sprSchITR2FA3 = value; }
-        }
 
         private SheetView _sprSchITR2FA3_Sheet1;
         internal SheetView sprSchITR2FA3_Sheet1
@@ -5830,11 +4529,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprSchITR2FA4;
-        internal FpSpread sprSchITR2FA4
-        {
-            get { return _sprSchITR2FA4; }
-            set { _sprSchITR2FA4 = value; }
-        }
 
         private SheetView _sprSchITR2FA4_Sheet1;
         internal SheetView sprSchITR2FA4_Sheet1
@@ -5844,11 +4538,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprLTCGBuyer;
-        internal FpSpread sprLTCGBuyer
-        {
-            get { return _sprLTCGBuyer; }
-            set { _sprLTCGBuyer = value; }
-        }
 
         private SheetView _sprLTCGBuyer_Sheet1;
         internal SheetView sprLTCGBuyer_Sheet1
@@ -5865,11 +4554,6 @@ namespace ElveTra
         }
 
         private Button _btnCGBuyer;
-        internal Button btnCGBuyer
-        {
-            get { return _btnCGBuyer; }
-            set { _btnCGBuyer = value; }
-        }
 
         private GroupBox _grbSTCGBuyer;
         internal GroupBox grbSTCGBuyer
@@ -5879,18 +4563,8 @@ namespace ElveTra
         }
 
         private Button _btnSTCGLand;
-        internal Button btnSTCGLand
-        {
-            get { return _btnSTCGLand; }
-            set { _btnSTCGLand = value; }
-        }
 
         private FpSpread _sprSTCGBuyer;
-        internal FpSpread sprSTCGBuyer
-        {
-            get { return _sprSTCGBuyer; }
-            set { _sprSTCGBuyer = value; }
-        }
 
         private SheetView _sprSTCGBuyer_Sheet1;
         internal SheetView sprSTCGBuyer_Sheet1
@@ -5900,11 +4574,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalGrossSalary;
-        internal TextBox txtTotalGrossSalary
-        {
-            get { return _txtTotalGrossSalary; }
-            set { _txtTotalGrossSalary = value; }
-        }
 
         private Label _Label16;
         internal Label Label16
@@ -5928,11 +4597,6 @@ namespace ElveTra
         }
 
         private TextBox _txtNetSalary;
-        internal TextBox txtNetSalary
-        {
-            get { return _txtNetSalary; }
-            set { _txtNetSalary = value; }
-        }
 
         private Label _Label396;
         internal Label Label396
@@ -5963,32 +4627,12 @@ namespace ElveTra
         }
 
         private TextBox _txtDeductionUS16;
-        internal TextBox txtDeductionUS16
-        {
-            get { return _txtDeductionUS16; }
-            set { _txtDeductionUS16 = value; }
-        }
 
         private TextBox _txtSal16ii;
-        internal TextBox txtSal16ii
-        {
-            get { return _txtSal16ii; }
-            set { _txtSal16ii = value; }
-        }
 
         private TextBox _txtSal16iii;
-        internal TextBox txtSal16iii
-        {
-            get { return _txtSal16iii; }
-            set { _txtSal16iii = value; }
-        }
 
         private TextBox _txtSal16ia;
-        internal TextBox txtSal16ia
-        {
-            get { return _txtSal16ia; }
-            set { _txtSal16ia = value; }
-        }
 
         private GroupBox _grbSal171;
         internal GroupBox grbSal171
@@ -5998,11 +4642,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprsal171;
-        internal FpSpread sprsal171
-        {
-            get { return _sprsal171; }
-            set { _sprsal171 = value; }
-        }
 
         private SheetView _sprsal171_Sheet1;
         internal SheetView sprsal171_Sheet1
@@ -6012,11 +4651,6 @@ namespace ElveTra
         }
 
         private Button _btnSal171;
-        internal Button btnSal171
-        {
-            get { return _btnSal171; }
-            set { _btnSal171 = value; }
-        }
 
         private GroupBox _grbSal172;
         internal GroupBox grbSal172
@@ -6026,18 +4660,8 @@ namespace ElveTra
         }
 
         private Button _btnSal172;
-        internal Button btnSal172
-        {
-            get { return _btnSal172; }
-            set { _btnSal172 = value; }
-        }
 
         private FpSpread _sprSal172;
-        internal FpSpread sprSal172
-        {
-            get { return _sprSal172; }
-            set { _sprSal172 = value; }
-        }
 
         private SheetView _sprSal172_Sheet1;
         internal SheetView sprSal172_Sheet1
@@ -6054,18 +4678,8 @@ namespace ElveTra
         }
 
         private Button _btnSal173;
-        internal Button btnSal173
-        {
-            get { return _btnSal173; }
-            set { _btnSal173 = value; }
-        }
 
         private FpSpread _sprSal173;
-        internal FpSpread sprSal173
-        {
-            get { return _sprSal173; }
-            set { _sprSal173 = value; }
-        }
 
         private SheetView _sprSal173_Sheet1;
         internal SheetView sprSal173_Sheet1
@@ -6075,11 +4689,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprSTCGLand;
-        internal FpSpread sprSTCGLand
-        {
-            get { return _sprSTCGLand; }
-            set { _sprSTCGLand = value; }
-        }
 
         private SheetView _sprSTCGLand_Sheet1;
         internal SheetView sprSTCGLand_Sheet1
@@ -6089,11 +4698,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprLTCGLand;
-        internal FpSpread sprLTCGLand
-        {
-            get { return _sprLTCGLand; }
-            set { _sprLTCGLand = value; }
-        }
 
         private SheetView _sprLTCGLand_Sheet1;
         internal SheetView sprLTCGLand_Sheet1
@@ -6110,18 +4714,8 @@ namespace ElveTra
         }
 
         private Button _btnLTCG1;
-        internal Button btnLTCG1
-        {
-            get { return _btnLTCG1; }
-            set { _btnLTCG1 = value; }
-        }
 
         private FpSpread _sprLTCGDeduct1;
-        internal FpSpread sprLTCGDeduct1
-        {
-            get { return _sprLTCGDeduct1; }
-            set { _sprLTCGDeduct1 = value; }
-        }
 
         private SheetView _sprLTCGDeduct1_Sheet1;
         internal SheetView sprLTCGDeduct1_Sheet1
@@ -6131,11 +4725,6 @@ namespace ElveTra
         }
 
         private LinkLabel _LinkLabel1;
-        internal LinkLabel LinkLabel1
-        {
-            get { return _LinkLabel1; }
-            set { _LinkLabel1 = value; }
-        }
 
         private Label _Label130;
         internal Label Label130
@@ -6152,11 +4741,6 @@ namespace ElveTra
         }
 
         private Button _btnITRDetails;
-        internal Button btnITRDetails
-        {
-            get { return _btnITRDetails; }
-            set { _btnITRDetails = value; }
-        }
 
         private TextBox _txtITRDetails;
         internal TextBox txtITRDetails
@@ -6166,11 +4750,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprITRDetails;
-        internal FpSpread sprITRDetails
-        {
-            get { return _sprITRDetails; }
-            set { _sprITRDetails = value; }
-        }
 
         private SheetView _sprITRDetails_Sheet1;
         internal SheetView sprITRDetails_Sheet1
@@ -6194,11 +4773,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprCG112A;
-        internal FpSpread sprCG112A
-        {
-            get { return _sprCG112A; }
-            set { _sprCG112A = value; }
-        }
 
         private SheetView _sprCG112A_Sheet1;
         internal SheetView sprCG112A_Sheet1
@@ -6257,18 +4831,8 @@ namespace ElveTra
         }
 
         private TextBox _txtBalance112A;
-        internal TextBox txtBalance112A
-        {
-            get { return _txtBalance112A; }
-            set { _txtBalance112A = value; }
-        }
 
         private TextBox _txtFamilyPension;
-        internal TextBox txtFamilyPension
-        {
-            get { return _txtFamilyPension; }
-            set { _txtFamilyPension = value; }
-        }
 
         private Label _Label102;
         internal Label Label102
@@ -6362,11 +4926,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprCG115AD;
-        internal FpSpread sprCG115AD
-        {
-            get { return _sprCG115AD; }
-            set { _sprCG115AD = value; }
-        }
 
         private SheetView _sprCG115AD_Sheet1;
         internal SheetView sprCG115AD_Sheet1
@@ -6593,11 +5152,6 @@ namespace ElveTra
         }
 
         private ComboBox _cboSevenProvo;
-        internal ComboBox cboSevenProvo
-        {
-            get { return _cboSevenProvo; }
-            set { _cboSevenProvo = value; }
-        }
 
         private Label _Label414;
         internal Label Label414
@@ -6691,53 +5245,18 @@ namespace ElveTra
         }
 
         private TextBox _txtParentsSeniorCitizen;
-        internal TextBox txtParentsSeniorCitizen
-        {
-            get { return _txtParentsSeniorCitizen; }
-            set { _txtParentsSeniorCitizen = value; }
-        }
 
         private TextBox _txtParents;
-        internal TextBox txtParents
-        {
-            get { return _txtParents; }
-            set { _txtParents = value; }
-        }
 
         private TextBox _txtSelfAndFamilySeniorCitizen;
-        internal TextBox txtSelfAndFamilySeniorCitizen
-        {
-            get { return _txtSelfAndFamilySeniorCitizen; }
-            set { _txtSelfAndFamilySeniorCitizen = value; }
-        }
 
         private TextBox _txtSelfAndFamily;
-        internal TextBox txtSelfAndFamily
-        {
-            get { return _txtSelfAndFamily; }
-            set { _txtSelfAndFamily = value; }
-        }
 
         private ComboBox _cboParentsSeniorCitizenFlag;
-        internal ComboBox cboParentsSeniorCitizenFlag
-        {
-            get { return _cboParentsSeniorCitizenFlag; }
-            set { _cboParentsSeniorCitizenFlag = value; }
-        }
 
         private ComboBox _cboSeniorCitizenFlag;
-        internal ComboBox cboSeniorCitizenFlag
-        {
-            get { return _cboSeniorCitizenFlag; }
-            set { _cboSeniorCitizenFlag = value; }
-        }
 
         private TextBox _txtEligibleAmountOfDedn;
-        internal TextBox txtEligibleAmountOfDedn
-        {
-            get { return _txtEligibleAmountOfDedn; }
-            set { _txtEligibleAmountOfDedn = value; }
-        }
 
         private Label _Label336;
         internal Label Label336
@@ -6747,74 +5266,24 @@ namespace ElveTra
         }
 
         private TextBox _txtMedicalExpParentsSrCtzn;
-        internal TextBox txtMedicalExpParentsSrCtzn
-        {
-            get { return _txtMedicalExpParentsSrCtzn; }
-            set { _txtMedicalExpParentsSrCtzn = value; }
-        }
 
         private TextBox _txtPrevHlthChckUpParentsSrCtzn;
-        internal TextBox txtPrevHlthChckUpParentsSrCtzn
-        {
-            get { return _txtPrevHlthChckUpParentsSrCtzn; }
-            set { _txtPrevHlthChckUpParentsSrCtzn = value; }
-        }
 
         private TextBox _txtHlthInsPremParentsSrCtzn;
-        internal TextBox txtHlthInsPremParentsSrCtzn
-        {
-            get { return _txtHlthInsPremParentsSrCtzn; }
-            set { _txtHlthInsPremParentsSrCtzn = value; }
-        }
 
         private TextBox _txtPrevHlthChckUpParents;
-        internal TextBox txtPrevHlthChckUpParents
-        {
-            get { return _txtPrevHlthChckUpParents; }
-            set { _txtPrevHlthChckUpParents = value; }
-        }
 
         private TextBox _txtHlthInsPremParents;
-        internal TextBox txtHlthInsPremParents
-        {
-            get { return _txtHlthInsPremParents; }
-            set { _txtHlthInsPremParents = value; }
-        }
 
         private TextBox _txtMedicalExpSlfFamSrCtzn;
-        internal TextBox txtMedicalExpSlfFamSrCtzn
-        {
-            get { return _txtMedicalExpSlfFamSrCtzn; }
-            set { _txtMedicalExpSlfFamSrCtzn = value; }
-        }
 
         private TextBox _txtPrevHlthChckUpSlfFamSrCtzn;
-        internal TextBox txtPrevHlthChckUpSlfFamSrCtzn
-        {
-            get { return _txtPrevHlthChckUpSlfFamSrCtzn; }
-            set { _txtPrevHlthChckUpSlfFamSrCtzn = value; }
-        }
 
         private TextBox _txtHlthInsPremSlfFamSrCtzn;
-        internal TextBox txtHlthInsPremSlfFamSrCtzn
-        {
-            get { return _txtHlthInsPremSlfFamSrCtzn; }
-            set { _txtHlthInsPremSlfFamSrCtzn = value; }
-        }
 
         private TextBox _txtPrevHlthChckUpSlfFam;
-        internal TextBox txtPrevHlthChckUpSlfFam
-        {
-            get { return _txtPrevHlthChckUpSlfFam; }
-            set { _txtPrevHlthChckUpSlfFam = value; }
-        }
 
         private TextBox _txtHealthInsPremSlfFam;
-        internal TextBox txtHealthInsPremSlfFam
-        {
-            get { return _txtHealthInsPremSlfFam; }
-            set { _txtHealthInsPremSlfFam = value; }
-        }
 
         private Label _Label406;
         internal Label Label406
@@ -6964,25 +5433,10 @@ namespace ElveTra
         }
 
         private ComboBox _cboNewTaxRegime;
-        internal ComboBox cboNewTaxRegime
-        {
-            get { return _cboNewTaxRegime; }
-            set { _cboNewTaxRegime = value; }
-        }
 
         private TextBox _txtDividendsIncome;
-        internal TextBox txtDividendsIncome
-        {
-            get { return _txtDividendsIncome; }
-            set { _txtDividendsIncome = value; }
-        }
 
         private TextBox _txtDividend22e;
-        internal TextBox txtDividend22e
-        {
-            get { return _txtDividend22e; }
-            set { _txtDividend22e = value; }
-        }
 
         private Label _Label449;
         internal Label Label449
@@ -6992,18 +5446,8 @@ namespace ElveTra
         }
 
         private TextBox _txtTaxDeferred17;
-        internal TextBox txtTaxDeferred17
-        {
-            get { return _txtTaxDeferred17; }
-            set { _txtTaxDeferred17 = value; }
-        }
 
         private TextBox _txtTaxInc17;
-        internal TextBox txtTaxInc17
-        {
-            get { return _txtTaxInc17; }
-            set { _txtTaxInc17 = value; }
-        }
 
         private Label _Label416;
         internal Label Label416
@@ -7083,11 +5527,6 @@ namespace ElveTra
         }
 
         private TextBox _txtIncreliefus89A;
-        internal TextBox txtIncreliefus89A
-        {
-            get { return _txtIncreliefus89A; }
-            set { _txtIncreliefus89A = value; }
-        }
 
         private Label _Label421;
         internal Label Label421
@@ -7097,39 +5536,14 @@ namespace ElveTra
         }
 
         private TextBox _txtIntrstSec10XIISecondProviso;
-        internal TextBox txtIntrstSec10XIISecondProviso
-        {
-            get { return _txtIntrstSec10XIISecondProviso; }
-            set { _txtIntrstSec10XIISecondProviso = value; }
-        }
 
         private TextBox _txtIntrstSec10XIIFirstProviso;
-        internal TextBox txtIntrstSec10XIIFirstProviso
-        {
-            get { return _txtIntrstSec10XIIFirstProviso; }
-            set { _txtIntrstSec10XIIFirstProviso = value; }
-        }
 
         private TextBox _txtIntrstSec10XISecondProviso;
-        internal TextBox txtIntrstSec10XISecondProviso
-        {
-            get { return _txtIntrstSec10XISecondProviso; }
-            set { _txtIntrstSec10XISecondProviso = value; }
-        }
 
         private TextBox _txtIntrstSec10XIFirstProviso;
-        internal TextBox txtIntrstSec10XIFirstProviso
-        {
-            get { return _txtIntrstSec10XIFirstProviso; }
-            set { _txtIntrstSec10XIFirstProviso = value; }
-        }
 
         private FpSpread _sprOS89A;
-        internal FpSpread sprOS89A
-        {
-            get { return _sprOS89A; }
-            set { _sprOS89A = value; }
-        }
 
         private SheetView _sprOS89A_Sheet1;
         internal SheetView sprOS89A_Sheet1
@@ -7146,11 +5560,6 @@ namespace ElveTra
         }
 
         private TextBox _txtOSOthNotified89A;
-        internal TextBox txtOSOthNotified89A
-        {
-            get { return _txtOSOthNotified89A; }
-            set { _txtOSOthNotified89A = value; }
-        }
 
         private Label _Label427;
         internal Label Label427
@@ -7160,18 +5569,8 @@ namespace ElveTra
         }
 
         private TextBox _txtOSNotified89A;
-        internal TextBox txtOSNotified89A
-        {
-            get { return _txtOSNotified89A; }
-            set { _txtOSNotified89A = value; }
-        }
 
         private TextBox _txtIntExp57;
-        internal TextBox txtIntExp57
-        {
-            get { return _txtIntExp57; }
-            set { _txtIntExp57 = value; }
-        }
 
         private Label _Label428;
         internal Label Label428
@@ -7195,11 +5594,6 @@ namespace ElveTra
         }
 
         private TextBox _txtIncreliefus89AOS;
-        internal TextBox txtIncreliefus89AOS
-        {
-            get { return _txtIncreliefus89AOS; }
-            set { _txtIncreliefus89AOS = value; }
-        }
 
         private Label _Label446;
         internal Label Label446
@@ -7237,11 +5631,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprESOP;
-        internal FpSpread sprESOP
-        {
-            get { return _sprESOP; }
-            set { _sprESOP = value; }
-        }
 
         private SheetView _sprESOP_Sheet1;
         internal SheetView sprESOP_Sheet1
@@ -7321,11 +5710,6 @@ namespace ElveTra
         }
 
         private TextBox _txtTotalVDA;
-        internal TextBox txtTotalVDA
-        {
-            get { return _txtTotalVDA; }
-            set { _txtTotalVDA = value; }
-        }
 
         private Label _Label453;
         internal Label Label453
@@ -7335,11 +5719,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprVDA;
-        internal FpSpread sprVDA
-        {
-            get { return _sprVDA; }
-            set { _sprVDA = value; }
-        }
 
         private SheetView _sprVDA_Sheet1;
         internal SheetView sprVDA_Sheet1
@@ -7363,11 +5742,6 @@ namespace ElveTra
         }
 
         private TextBox _txttotVDA;
-        internal TextBox txttotVDA
-        {
-            get { return _txttotVDA; }
-            set { _txttotVDA = value; }
-        }
 
         private TextBox _txtCGC3;
         internal TextBox txtCGC3
@@ -7398,11 +5772,6 @@ namespace ElveTra
         }
 
         private TextBox _txtBTI3d;
-        internal TextBox txtBTI3d
-        {
-            get { return _txtBTI3d; }
-            set { _txtBTI3d = value; }
-        }
 
         private Label _Label460;
         internal Label Label460
@@ -7412,11 +5781,6 @@ namespace ElveTra
         }
 
         private TextBox _txtBTI3e;
-        internal TextBox txtBTI3e
-        {
-            get { return _txtBTI3e; }
-            set { _txtBTI3e = value; }
-        }
 
         private Label _Label461;
         internal Label Label461
@@ -7444,18 +5808,8 @@ namespace ElveTra
         }
 
         private FpSpread _sprTCS;
-        internal FpSpread sprTCS
-        {
-            get { return _sprTCS; }
-            set { _sprTCS = value; }
-        }
 
         private TextBox _txtIncomeNotifiedPrYr89AOS;
-        internal TextBox txtIncomeNotifiedPrYr89AOS
-        {
-            get { return _txtIncomeNotifiedPrYr89AOS; }
-            set { _txtIncomeNotifiedPrYr89AOS = value; }
-        }
 
         private Label _Label462;
         internal Label Label462
@@ -7472,11 +5826,6 @@ namespace ElveTra
         }
 
         private TextBox _txt80CCHAmt;
-        internal TextBox txt80CCHAmt
-        {
-            get { return _txt80CCHAmt; }
-            set { _txt80CCHAmt = value; }
-        }
 
         private Label _Label463;
         internal Label Label463
@@ -7528,11 +5877,6 @@ namespace ElveTra
         }
 
         private ComboBox _cboOutNewTax;
-        internal ComboBox cboOutNewTax
-        {
-            get { return _cboOutNewTax; }
-            set { _cboOutNewTax = value; }
-        }
 
         private Label _Label467;
         internal Label Label467
@@ -7577,11 +5921,6 @@ namespace ElveTra
         }
 
         private TextBox _txtSec562XIII;
-        internal TextBox txtSec562XIII
-        {
-            get { return _txtSec562XIII; }
-            set { _txtSec562XIII = value; }
-        }
 
         private Label _Label471;
         internal Label Label471
@@ -7591,11 +5930,6 @@ namespace ElveTra
         }
 
         private TextBox _txtSec562XII;
-        internal TextBox txtSec562XII
-        {
-            get { return _txtSec562XII; }
-            set { _txtSec562XII = value; }
-        }
 
         private Label _Label319;
         internal Label Label319
@@ -7605,11 +5939,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprOSPTISI;
-        internal FpSpread sprOSPTISI
-        {
-            get { return _sprOSPTISI; }
-            set { _sprOSPTISI = value; }
-        }
 
         private SheetView _sprOSPTISI_Sheet1;
         internal SheetView sprOSPTISI_Sheet1
@@ -7619,11 +5948,6 @@ namespace ElveTra
         }
 
         private TextBox _txtWinningonlinegame;
-        internal TextBox txtWinningonlinegame
-        {
-            get { return _txtWinningonlinegame; }
-            set { _txtWinningonlinegame = value; }
-        }
 
         private Label _Label472;
         internal Label Label472
@@ -7668,11 +5992,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80GGC;
-        internal FpSpread spr80GGC
-        {
-            get { return _spr80GGC; }
-            set { _spr80GGC = value; }
-        }
 
         private SheetView _spr80GGC_Sheet1;
         internal SheetView spr80GGC_Sheet1
@@ -7689,11 +6008,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80DD;
-        internal FpSpread spr80DD
-        {
-            get { return _spr80DD; }
-            set { _spr80DD = value; }
-        }
 
         private SheetView _spr80DD_Sheet1;
         internal SheetView spr80DD_Sheet1
@@ -7766,11 +6080,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80U;
-        internal FpSpread spr80U
-        {
-            get { return _spr80U; }
-            set { _spr80U = value; }
-        }
 
         private SheetView _spr80U_Sheet1;
         internal SheetView spr80U_Sheet1
@@ -7794,11 +6103,6 @@ namespace ElveTra
         }
 
         private CheckBox _chkEditGCSetoff;
-        internal CheckBox chkEditGCSetoff
-        {
-            get { return _chkEditGCSetoff; }
-            set { _chkEditGCSetoff = value; }
-        }
 
         private CheckBox _chkPDF;
         internal CheckBox chkPDF
@@ -7857,11 +6161,6 @@ namespace ElveTra
         }
 
         private TextBox _txtSTCG20Per;
-        internal TextBox txtSTCG20Per
-        {
-            get { return _txtSTCG20Per; }
-            set { _txtSTCG20Per = value; }
-        }
 
         private Label _Label484;
         internal Label Label484
@@ -7871,11 +6170,6 @@ namespace ElveTra
         }
 
         private TextBox _txtLTCG125Per;
-        internal TextBox txtLTCG125Per
-        {
-            get { return _txtLTCG125Per; }
-            set { _txtLTCG125Per = value; }
-        }
 
         private TextBox _txtTotalExcessTax;
         internal TextBox txtTotalExcessTax
@@ -7906,11 +6200,6 @@ namespace ElveTra
         }
 
         private TextBox _txtDividend22f;
-        internal TextBox txtDividend22f
-        {
-            get { return _txtDividend22f; }
-            set { _txtDividend22f = value; }
-        }
 
         private Label _Label487;
         internal Label Label487
@@ -7941,11 +6230,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprHPInterest;
-        internal FpSpread sprHPInterest
-        {
-            get { return _sprHPInterest; }
-            set { _sprHPInterest = value; }
-        }
 
         private SheetView _sprHPInterest_Sheet1;
         internal SheetView sprHPInterest_Sheet1
@@ -7969,11 +6253,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80CDetails;
-        internal FpSpread spr80CDetails
-        {
-            get { return _spr80CDetails; }
-            set { _spr80CDetails = value; }
-        }
 
         private SheetView _spr80CDetails_Sheet1;
         internal SheetView spr80CDetails_Sheet1
@@ -8039,11 +6318,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprInt80EE;
-        internal FpSpread sprInt80EE
-        {
-            get { return _sprInt80EE; }
-            set { _sprInt80EE = value; }
-        }
 
         private SheetView _sprInt80EE_Sheet1;
         internal SheetView sprInt80EE_Sheet1
@@ -8053,11 +6327,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprInt80E;
-        internal FpSpread sprInt80E
-        {
-            get { return _sprInt80E; }
-            set { _sprInt80E = value; }
-        }
 
         private SheetView _sprInt80E_Sheet1;
         internal SheetView sprInt80E_Sheet1
@@ -8095,11 +6364,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprInt80EEA;
-        internal FpSpread sprInt80EEA
-        {
-            get { return _sprInt80EEA; }
-            set { _sprInt80EEA = value; }
-        }
 
         private SheetView _sprInt80EEA_Sheet1;
         internal SheetView sprInt80EEA_Sheet1
@@ -8137,11 +6401,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprInt80EEB;
-        internal FpSpread sprInt80EEB
-        {
-            get { return _sprInt80EEB; }
-            set { _sprInt80EEB = value; }
-        }
 
         private SheetView _sprInt80EEB_Sheet1;
         internal SheetView sprInt80EEB_Sheet1
@@ -8151,11 +6410,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80DHealthIns2a;
-        internal FpSpread spr80DHealthIns2a
-        {
-            get { return _spr80DHealthIns2a; }
-            set { _spr80DHealthIns2a = value; }
-        }
 
         private SheetView _spr80DHealthIns2a_Sheet1;
         internal SheetView spr80DHealthIns2a_Sheet1
@@ -8165,11 +6419,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80DHealthIns1a;
-        internal FpSpread spr80DHealthIns1a
-        {
-            get { return _spr80DHealthIns1a; }
-            set { _spr80DHealthIns1a = value; }
-        }
 
         private SheetView _spr80DHealthIns1a_Sheet1;
         internal SheetView spr80DHealthIns1a_Sheet1
@@ -8179,11 +6428,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80DHealthIns1b;
-        internal FpSpread spr80DHealthIns1b
-        {
-            get { return _spr80DHealthIns1b; }
-            set { _spr80DHealthIns1b = value; }
-        }
 
         private SheetView _spr80DHealthIns1b_Sheet1;
         internal SheetView spr80DHealthIns1b_Sheet1
@@ -8193,11 +6437,6 @@ namespace ElveTra
         }
 
         private FpSpread _spr80DHealthIns2b;
-        internal FpSpread spr80DHealthIns2b
-        {
-            get { return _spr80DHealthIns2b; }
-            set { _spr80DHealthIns2b = value; }
-        }
 
         private SheetView _spr80DHealthIns2b_Sheet1;
         internal SheetView spr80DHealthIns2b_Sheet1
@@ -8221,11 +6460,6 @@ namespace ElveTra
         }
 
         private FpSpread _sprHRACalculation;
-        internal FpSpread sprHRACalculation
-        {
-            get { return _sprHRACalculation; }
-            set { _sprHRACalculation = value; }
-        }
 
         private SheetView _sprHRACalculation_Sheet1;
         internal SheetView sprHRACalculation_Sheet1
@@ -8284,25 +6518,10 @@ namespace ElveTra
         }
 
         private CheckBox _ChkMaxMin;
-        internal CheckBox ChkMaxMin
-        {
-            get { return _ChkMaxMin; }
-            set { _ChkMaxMin = value; }
-        }
 
         private LinkLabel _LinkRefBFLA;
-        internal LinkLabel LinkRefBFLA
-        {
-            get { return _LinkRefBFLA; }
-            set { _LinkRefBFLA = value; }
-        }
 
         private PictureBox _piclocknewregime;
-        internal PictureBox piclocknewregime
-        {
-            get { return _piclocknewregime; }
-            set { _piclocknewregime = value; }
-        }
 
         private Label _Label512;
         internal Label Label512
@@ -8340,18 +6559,8 @@ namespace ElveTra
         }
 
         private LinkLabel _LinkLabel2;
-        internal LinkLabel LinkLabel2
-        {
-            get { return _LinkLabel2; }
-            set { _LinkLabel2 = value; }
-        }
 
         private Button _btnRecal87A;
-        internal Button btnRecal87A
-        {
-            get { return _btnRecal87A; }
-            set { _btnRecal87A = value; }
-        }
 
         private CheckBox _ChkManual;
         internal CheckBox ChkManual
@@ -8424,225 +6633,70 @@ namespace ElveTra
         }
 
         private Label _Label516;
-        internal Label Label516
-        {
-            get { return _Label516; }
-            set { _Label516 = value; }
-        }
 
         private Label _Label517;
-        internal Label Label517
-        {
-            get { return _Label517; }
-            set { _Label517 = value; }
-        }
 
         private Label _Label518;
-        internal Label Label518
-        {
-            get { return _Label518; }
-            set { _Label518 = value; }
-        }
 
         private Label _Label519;
-        internal Label Label519
-        {
-            get { return _Label519; }
-            set { _Label519 = value; }
-        }
 
         private Label _Label520;
-        internal Label Label520
-        {
-            get { return _Label520; }
-            set { _Label520 = value; }
-        }
 
         private Label _Label521;
-        internal Label Label521
-        {
-            get { return _Label521; }
-            set { _Label521 = value; }
-        }
 
         private Label _lblAdhar;
-        internal Label lblAdhar
-        {
-            get { return _lblAdhar; }
-            set { _lblAdhar = value; }
-        }
 
         private ComboBox _cboEmployerCategory;
-        internal ComboBox cboEmployerCategory
-        {
-            get { return _cboEmployerCategory; }
-            set { _cboEmployerCategory = value; }
-        }
 
         private Label _Label522;
-        internal Label Label522
-        {
-            get { return _Label522; }
-            set { _Label522 = value; }
-        }
 
         private Label _Label206;
-        internal Label Label206
-        {
-            get { return _Label206; }
-            set { _Label206 = value; }
-        }
 
         private TextBox _txtReprMobile;
-        internal TextBox txtReprMobile
-        {
-            get { return _txtReprMobile; }
-            set { _txtReprMobile = value; }
-        }
 
         private Label _Label2;
-        internal Label Label2
-        {
-            get { return _Label2; }
-            set { _Label2 = value; }
-        }
 
         private TextBox _txtReprEmail;
-        internal TextBox txtReprEmail
-        {
-            get { return _txtReprEmail; }
-            set { _txtReprEmail = value; }
-        }
 
         private TextBox _txtZipCode1;
-        internal TextBox txtZipCode1
-        {
-            get { return _txtZipCode1; }
-            set { _txtZipCode1 = value; }
-        }
 
         private Label _Label46;
-        internal Label Label46
-        {
-            get { return _Label46; }
-            set { _Label46 = value; }
-        }
 
         private ComboBox _cboCountry1;
-        internal ComboBox cboCountry1
-        {
-            get { return _cboCountry1; }
-            set { _cboCountry1 = value; }
-        }
 
         private Label _Label49;
-        internal Label Label49
-        {
-            get { return _Label49; }
-            set { _Label49 = value; }
-        }
 
         private TextBox _txtInt234I;
-        internal TextBox txtInt234I
-        {
-            get { return _txtInt234I; }
-            set { _txtInt234I = value; }
-        }
 
         private Label _Label170;
-        internal Label Label170
-        {
-            get { return _Label170; }
-            set { _Label170 = value; }
-        }
 
         private FpSpread _spr80cccPensionfund;
-        internal FpSpread spr80cccPensionfund
-        {
-            get { return _spr80cccPensionfund; }
-            set { _spr80cccPensionfund = value; }
-        }
 
         private SheetView _spr80cccPensionfund_Sheet1;
-        internal SheetView spr80cccPensionfund_Sheet1
-        {
-            get { return _spr80cccPensionfund_Sheet1; }
-            set { _spr80cccPensionfund_Sheet1 = value; }
-        }
 
         private TextBox _txtTot80CCC;
-        internal TextBox txtTot80CCC
-        {
-            get { return _txtTot80CCC; }
-            set { _txtTot80CCC = value; }
-        }
 
         private ComboBox _cboSecAdd;
-        internal ComboBox cboSecAdd
-        {
-            get { return _cboSecAdd; }
-            set { _cboSecAdd = value; }
-        }
 
         private Label _Label478;
-        internal Label Label478
-        {
-            get { return _Label478; }
-            set { _Label478 = value; }
-        }
 
         private Label _Label30;
-        internal Label Label30
-        {
-            get { return _Label30; }
-            set { _Label30 = value; }
-        }
 
         /// <summary>
         /// This field has a txt prefix but is a MaskedTextBox, so reading its value follows the
         /// masked-box rules above rather than those of a plain TextBox.
         /// </summary>
         private MaskedTextBox _txtTaxReliefAY;
-        internal MaskedTextBox txtTaxReliefAY
-        {
-            get { return _txtTaxReliefAY; }
-            set { _txtTaxReliefAY = value; }
-        }
 
         private FpSpread _sprPRANNo;
-        internal FpSpread sprPRANNo
-        {
-            get { return _sprPRANNo; }
-            set { _sprPRANNo = value; }
-        }
 
         private SheetView _sprPRANNo_Sheet1;
-        internal SheetView sprPRANNo_Sheet1
-        {
-            get { return _sprPRANNo_Sheet1; }
-            set { _sprPRANNo_Sheet1 = value; }
-        }
 
         private TextBox _txtDTAATotal1;
-        internal TextBox txtDTAATotal1
-        {
-            get { return _txtDTAATotal1; }
-            set { _txtDTAATotal1 = value; }
-        }
 
         private Label _Label85;
-        internal Label Label85
-        {
-            get { return _Label85; }
-            set { _Label85 = value; }
-        }
 
         private Label _Label31;
-        internal Label Label31
-        {
-            get { return _Label31; }
-            set { _Label31 = value; }
-        }
 
         /// <summary>
         /// Form-level state follows. Strings start null and must be checked before use. Doubles

@@ -2,18 +2,6 @@ namespace ElveTra
 {
 	public partial class frmITR2_26 : System.Windows.Forms.Form
 	{
-		internal virtual System.Windows.Forms.Panel pnlSTCG2
-		{
-			get
-			{
-				return this._pnlSTCG2;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._pnlSTCG2 = value;
-			}
-		}
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprSTCG2
 		{
@@ -46,32 +34,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprSTCG2_Sheet1
-		{
-			get
-			{
-				return this._sprSTCG2_Sheet1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._sprSTCG2_Sheet1 = value;
-			}
-		}
-
-		protected virtual System.Windows.Forms.Panel pnlLTCG7
-		{
-			get
-			{
-				return this._pnlLTCG7;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._pnlLTCG7 = value;
-			}
-		}
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprDeduct7
 		{
 			get
@@ -97,32 +59,6 @@ namespace ElveTra
 					this._sprDeduct7.Advance += value3;
 					this._sprDeduct7.Change += value4;
 				}
-			}
-		}
-
-		internal virtual FarPoint.Win.Spread.SheetView sprDeduct7_Sheet1
-		{
-			get
-			{
-				return this._sprDeduct7_Sheet1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._sprDeduct7_Sheet1 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Panel pnlLTCG8
-		{
-			get
-			{
-				return this._pnlLTCG8;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._pnlLTCG8 = value;
 			}
 		}
 
@@ -157,32 +93,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprDeduct8_Sheet1
-		{
-			get
-			{
-				return this._sprDeduct8_Sheet1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._sprDeduct8_Sheet1 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.GroupBox grbTenant
-		{
-			get
-			{
-				return this._grbTenant;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._grbTenant = value;
-			}
-		}
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprTenantDetails
 		{
 			get
@@ -205,19 +115,6 @@ namespace ElveTra
 					this._sprTenantDetails.MouseDown += value2;
 					this._sprTenantDetails.Advance += value3;
 				}
-			}
-		}
-
-		internal virtual FarPoint.Win.Spread.SheetView sprTenantDetails_Sheet1
-		{
-			get
-			{
-				return this._sprTenantDetails_Sheet1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._sprTenantDetails_Sheet1 = value;
 			}
 		}
 
@@ -255,19 +152,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual System.Windows.Forms.Label Label189
-		{
-			get
-			{
-				return this._Label189;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._Label189 = value;
-			}
-		}
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprSTCG
 		{
 			get
@@ -296,19 +180,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprSTCG_Sheet1
-		{
-			get
-			{
-				return this._sprSTCG_Sheet1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._sprSTCG_Sheet1 = value;
-			}
-		}
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprLTCG
 		{
 			get
@@ -334,32 +205,6 @@ namespace ElveTra
 					this._sprLTCG.ButtonClicked += value3;
 					this._sprLTCG.MouseEnter += value4;
 				}
-			}
-		}
-
-		internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1
-		{
-			get
-			{
-				return this._sprLTCG_Sheet1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._sprLTCG_Sheet1 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Panel pnlSTCG1
-		{
-			get
-			{
-				return this._pnlSTCG1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._pnlSTCG1 = value;
 			}
 		}
 
@@ -410,19 +255,6 @@ namespace ElveTra
 					this._sprSTCG1.Change += value3;
 					this._sprSTCG1.MouseDown += value4;
 				}
-			}
-		}
-
-		internal virtual FarPoint.Win.Spread.SheetView sprSTCG1_Sheet1
-		{
-			get
-			{
-				return this._sprSTCG1_Sheet1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._sprSTCG1_Sheet1 = value;
 			}
 		}
 
@@ -542,45 +374,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprHouseProperty_Sheet1
-		{
-			get
-			{
-				return this._sprHouseProperty_Sheet1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._sprHouseProperty_Sheet1 = value;
-			}
-		}
-
-		internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAG_Sheet1
-		{
-			get
-			{
-				return this._sprITR2SchFAG_Sheet1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._sprITR2SchFAG_Sheet1 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label174
-		{
-			get
-			{
-				return this._Label174;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._Label174 = value;
-			}
-		}
-
 		internal virtual System.Windows.Forms.TextBox txtTotalDeductionAllowable
 		{
 			get
@@ -600,45 +393,6 @@ namespace ElveTra
 				{
 					this._txtTotalDeductionAllowable.TextChanged += value2;
 				}
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label200
-		{
-			get
-			{
-				return this._Label200;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._Label200 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label198
-		{
-			get
-			{
-				return this._Label198;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._Label198 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.ContextMenuStrip mnuOption
-		{
-			get
-			{
-				return this._mnuOption;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._mnuOption = value;
 			}
 		}
 
@@ -749,45 +503,6 @@ namespace ElveTra
 				{
 					this._Label112.Click += value2;
 				}
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label141
-		{
-			get
-			{
-				return this._Label141;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._Label141 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.TextBox txtSchPTIIncome
-		{
-			get
-			{
-				return this._txtSchPTIIncome;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._txtSchPTIIncome = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.TextBox txtSchPTITDS
-		{
-			get
-			{
-				return this._txtSchPTITDS;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				this._txtSchPTITDS = value;
 			}
 		}
 

@@ -1,3 +1,4 @@
+using CellType = FarPoint.Win.Spread.CellType;
 using System;
 using System.Drawing;
 using System.Windows.Forms;

@@ -8,9 +8,8 @@ using System.Windows.Forms;
 namespace ElveTra
 {
     [DesignerGenerated]
-    public class frmITR3U_24 : Form
+    public partial class frmITR3U_24 : Form
     {
-        internal virtual SheetView sprBalanceSheet_Sheet1 { get; set; }
 
         private void FillScheduleBS()
         {

@@ -7,7 +7,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3U_24 : System.Windows.Forms.Form
     {
         /// <summary>

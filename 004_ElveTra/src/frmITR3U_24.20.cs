@@ -13,16 +13,8 @@ using Syncfusion.DocIO.DLS;
 using Syncfusion.DocIO;
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR3U_24 : System.Windows.Forms.Form
 	{
-         internal virtual FarPoint.Win.Spread.FpSpread sprTDS16A{ get; set; }
-internal virtual FarPoint.Win.Spread.SheetView sprTDS16A_Sheet1{ get; set; }         internal virtual FarPoint.Win.Spread.FpSpread sprTDS16{ get; set; }
-internal virtual FarPoint.Win.Spread.SheetView sprTDS16_Sheet1{ get; set; }         internal virtual FarPoint.Win.Spread.FpSpread sprAdvanceTax{ get; set; }
-internal virtual FarPoint.Win.Spread.SheetView sprAdvanceTax_Sheet1{ get; set; }         internal virtual FarPoint.Win.Spread.FpSpread sprTDS26QB{ get; set; }
-internal virtual FarPoint.Win.Spread.SheetView sprTDS26QB_Sheet1{ get; set; }         internal virtual FarPoint.Win.Spread.FpSpread s{ get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprTCS{ get; set; }
-internal virtual FarPoint.Win.Spread.SheetView sprTCS_Sheet1{ get; set; }
 
 private static string SqlText(string value)
 {

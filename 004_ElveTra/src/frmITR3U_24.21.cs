@@ -7,75 +7,12 @@ using FarPoint.Win;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using static ElveTra.TPAPIMySql;
-using static ElveTra.TPAPISQL;
-using static ElveTra.TPAPIVariables;
 using static ElveTra.TPITRMod1;
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3U_24 : Form
     {
-
-        internal virtual Label lblFillFrom { get; set; }
-        internal virtual TextBox txtBalanceTotalIncome { get; set; }
-
-        internal virtual SheetView sprBusinessActivity_Sheet1 { get; set; }
-        internal virtual SheetView sprDPM_Sheet1 { get; set; }
-
-
-        internal virtual TextBox txtInt234B { get; set; }
         internal virtual CheckBox chkAutoCalculatrDEM { get; set; }
-
-        internal virtual ComboBox cboITRDueDate { get; set; }
-
-
-        internal virtual FpSpread sprDeduction { get; set; }
-        internal virtual FpSpread spr80GGA { get; set; }
-
-
-        internal virtual MaskedTextBox mskITRUpan { get; set; }
-        internal virtual ComboBox cboITRUITRType { get; set; }
-
-        internal virtual SheetView sprITRUReturn_Sheet1 { get; set; }
-        internal virtual ComboBox cboITRUTaxReturn { get; set; }
-
-        internal virtual SheetView sprITRUReasons_Sheet1 { get; set; }
-        internal virtual ComboBox cboITRUTaxcredit { get; set; }
-        internal virtual ComboBox cboITRUAssyr { get; set; }
-        internal virtual ComboBox cboITRUField139 { get; set; }
-        internal virtual TextBox txtITRUAssesseeName { get; set; }
-        internal virtual ComboBox cboITRUpdatingInc { get; set; }
-        internal virtual ComboBox cboITRUfill139 { get; set; }
-        internal virtual TextBox txtITRUAdhaarId { get; set; }
-        internal virtual TextBox txtITRUAdhaarNo { get; set; }
-        internal virtual MaskedTextBox mskITRUDate { get; set; }
-        internal virtual TextBox txtITRUAck { get; set; }
-        internal virtual SheetView sprITRUTxPayment2_Sheet1 { get; set; }
-        internal virtual TextBox txtITRURelifamt { get; set; }
-        internal virtual SheetView sprITRUTxPayment_Sheet1 { get; set; }
-        internal virtual TextBox txtITRUTax140B { get; set; }
-        internal virtual TextBox txtITRURegularSA { get; set; }
-        internal virtual TextBox txtITRU234F { get; set; }
-        internal virtual TextBox txtITRURefundIssue { get; set; }
-        internal virtual TextBox txtITRURefundClaimed { get; set; }
-        internal virtual TextBox txtITRUAmtPayableonLastValidRet { get; set; }
-        internal virtual TextBox txtITRUAmtPayable { get; set; }
-        internal virtual TextBox txtITRUNetAmtPayable { get; set; }
-        internal virtual TextBox txtITRUAddiTaxLia { get; set; }
-        internal virtual TextBox txtITRUAggTaxLiaRefundNotIssue { get; set; }
-        internal virtual TextBox txtITRUAggTaxLiaRefundIssue { get; set; }
-        internal virtual TextBox txtITRUtotInconLastValidRet { get; set; }
-        internal virtual TextBox txtITRUTotHead { get; set; }
-        internal virtual TextBox txtITRUCG { get; set; }
-        internal virtual TextBox txtITRUHP { get; set; }
-        internal virtual TextBox txtITRUOS { get; set; }
-        internal virtual TextBox txtITRUTotIncPartBTI { get; set; }
-        internal virtual TextBox txtITRUBP { get; set; }
-        internal virtual TextBox txtITRUAmtRefundable { get; set; }
-        internal virtual TextBox txtITRUSal { get; set; }
-        internal virtual MaskedTextBox mskDate148 { get; set; }
-        internal virtual TextBox txtDINNo { get; set; }
 
         private void sprDPM_Change(object sender, ChangeEventArgs e)
         {

@@ -8,7 +8,6 @@ using FarPoint.Win.Spread.CellType;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR3U_24 : System.Windows.Forms.Form
 	{
 		private FarPoint.Win.Spread.FpSpread _sprDeduction;

@@ -12,7 +12,6 @@ using FarPoint.Win.Spread;
 
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR3U_24 : System.Windows.Forms.Form
 	{
 		#region Events

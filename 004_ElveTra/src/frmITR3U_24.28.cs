@@ -2,26 +2,11 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.Windows.Forms;
-using BriteRex.API21.ITR3U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3U_24MainJson.ITRJSon;
 namespace ElveTra
 {
     public partial class frmITR3U_24 : System.Windows.Forms.Form
     {
-        private int i;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprDEP_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprDCG_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchICDS_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtSchICDSTotal { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtSchICDSTotalNegative { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSch10AA_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalSch10AA { get; set; }
 
         /// <summary>
         /// Copies the depreciation summaries of a filed return into column 2 of the DEP and DCG
@@ -258,7 +243,7 @@ namespace ElveTra
 
             // Runs whether or not a 10AA schedule was present, so the handler also refreshes the
             // form when nothing was imported.
-            sprSch10AA_Change(sender, e);
+            sprSch10AA_Change(sender, null);
         }
     }
 }

@@ -2,19 +2,13 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3U_24MainJson.ITRJSon;
-using BriteRex.API21.ITR3U_24MainJson.ITRJSon.Schedule80GGCJson;
+using static BriteRex.API21.ITR3U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3U_24MainJson.ITRJSon.Schedule80GGCJson;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3U_24 : Form
     {
-        internal virtual SheetView spr80U_Sheet1 { get; set; }
-        internal virtual SheetView spr80DD_Sheet1 { get; set; }
-        internal virtual SheetView spr80GGC_Sheet1 { get; set; }
-
-        private int i;
 
         /// <summary>
         /// Cells are only overwritten, never cleared, so values already in a grid survive where the

@@ -9,13 +9,12 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using MySql.Data.MySqlClient;
 using Newtonsoft.Json;
-using BriteRex.API21.ITR3U_24MainJson;
-using BriteRex.API21.ITR3U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3U_24MainJson;
+using static BriteRex.API21.ITR3U_24MainJson.ITRJSon;
 using ElveTra;
 
 namespace ElveTra
 {
-	[Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3U_24 : System.Windows.Forms.Form
     {
         private void ImportLTCG23(ref ITR3JSon ITR3)

@@ -6,7 +6,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class frmITR3U_24 : global::System.Windows.Forms.Form
     {
         private void mnuPrint_Click(object sender, global::System.EventArgs e)

@@ -2,7 +2,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using BriteRex.API21.ITR3U_24MainJson;
+using static BriteRex.API21.ITR3U_24MainJson;
 
 namespace ElveTra
 {

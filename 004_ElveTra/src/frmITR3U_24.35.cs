@@ -3,8 +3,8 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3U_24MainJson.ITRJSon.PartA_139_8AJson.UpdatingIncJson;
-using BriteRex.API21.ITR3U_24MainJson.ITRJSon.PartA_139_8AJson.RetrntoRedCarriedFLJson.UDYearJson;
+using static BriteRex.API21.ITR3U_24MainJson.ITRJSon.PartA_139_8AJson.UpdatingIncJson;
+using static BriteRex.API21.ITR3U_24MainJson.ITRJSon.PartA_139_8AJson.RetrntoRedCarriedFLJson.UDYearJson;
 
 namespace ElveTra
 {

@@ -1,7 +1,7 @@
 namespace ElveTra
 {
     using Microsoft.VisualBasic.CompilerServices;
-    using BriteRex.API21.ITR3U_24MainJson.ITRJSon;
+    using static BriteRex.API21.ITR3U_24MainJson.ITRJSon;
 
     public partial class frmITR3U_24 : System.Windows.Forms.Form
     {

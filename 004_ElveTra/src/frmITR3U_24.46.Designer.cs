@@ -3,36 +3,11 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR3U_24 : System.Windows.Forms.Form
 	{
 		#region Variables Declarations
-
-		private System.Data.DataTable dtSTCG_DeemedCG;
-
-		private System.Data.DataTable dtSTCG_6FDed;
-
-		private System.Data.DataTable dtSTCG_LandDed;
-
-		private System.Data.DataTable dtSTCG_Land;
-
-		private System.Data.DataTable dtSTCG_2a;
-
 		#endregion
-
 		#region Properties
-
-		internal virtual System.Windows.Forms.TextBox txtTotalCGSTCG { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprSTCG_Sheet1 { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprSTCG4_Sheet1 { get; set; }
-
-		internal virtual System.Windows.Forms.TextBox txtSTCGSpecialRateIndiaDTAA { get; set; }
-
-		internal virtual System.Windows.Forms.TextBox txtSTCGNotChargeableToTaxDTAA { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprSTCGLand_Sheet1 { get; set; }
 
 		#endregion
 

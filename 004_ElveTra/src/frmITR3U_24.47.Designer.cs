@@ -7,35 +7,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3U_24 : System.Windows.Forms.Form
     {
-        internal virtual TextBox txtDividendOthThan22e { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprBankForeign_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprCG115AD_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprCG112A_Sheet1 { get; set; }
-        internal virtual TextBox txtBalance112A { get; set; }
-        internal virtual TextBox txtCostAcqWithoutIndx112A { get; set; }
-        internal virtual TextBox txtAcquisitionCost112A { get; set; }
-        internal virtual TextBox txtLTCGBeforelowerB1B2112A { get; set; }
-        internal virtual TextBox txtFairMktValueCapAst112A { get; set; }
-        internal virtual TextBox txtExpExclCnctTransfer112A { get; set; }
-        internal virtual TextBox txtDeductions112A { get; set; }
-        internal virtual TextBox txtSaleValue112A { get; set; }
-        internal virtual TextBox txtBalance115AD { get; set; }
-        internal virtual TextBox txtCostAcqWithoutIndx115AD { get; set; }
-        internal virtual TextBox txtAcquisitionCost115AD { get; set; }
-        internal virtual TextBox txtLTCGBeforelowerB1B2115AD { get; set; }
-        internal virtual TextBox txtFairMktValueCapAst115AD { get; set; }
-        internal virtual TextBox txtExpExclCnctTransfer115AD { get; set; }
-        internal virtual TextBox txtDeductions115AD { get; set; }
-        internal virtual TextBox txtSaleValue115AD { get; set; }
-        internal virtual TextBox txtDividend22e { get; set; }
-        internal virtual TextBox txtDividendsIncome { get; set; }
-        internal virtual TextBox txtTotalVDACG { get; set; }
-        internal virtual TextBox txtTotalVDABP { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprVDA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprclauseiv7provisio139iType_Sheet1 { get; set; }
         System.Data.DataTable dtLTCG_2dDed;
         System.Data.DataTable dtLTCG_10dDed;
         int i;

@@ -3,8 +3,8 @@ using System.Collections.Generic;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3U_24MainJson.ITRJSon;
-using BriteRex.API21.ITR3U_24MainJson;
+using static BriteRex.API21.ITR3U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3U_24MainJson;
 
 namespace ElveTra
 {

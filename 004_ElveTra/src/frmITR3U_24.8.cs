@@ -7,22 +7,14 @@ using System.Windows.Forms;
 using FarPoint.Win;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using ITR3;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using MySql.Data.MySqlClient;
 using OpenQA.Selenium;
 using OpenQA.Selenium.Chrome;
-using OpenQA.Selenium.DevTools.V85.Debugger;
 using OpenQA.Selenium.Interactions;
-using GalreRen;
 using ElveTra.My;
 using ElveTra.My.Resources;
-using GalreRenFunctions;
-using GalreRenValidations;
-using GalreRenConnect;
-using GalreRenDTLib;
-using GalreRenLibrary;
 
 namespace ElveTra
 {

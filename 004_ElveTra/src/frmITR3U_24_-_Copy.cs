@@ -263,7 +263,7 @@ namespace ElveTra
 		{
 			// PAN is required because it is part of the saved file name as well as the printed
 			// content.
-			if (Strings.Compare(txtPAN.Text, "") == 0)
+			if (string.Compare(txtPAN.Text, "") == 0)
 			{
 				Interaction.MsgBox("Enter PAN of the Assessee after that click here.");
 				return;

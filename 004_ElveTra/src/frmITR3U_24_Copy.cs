@@ -7,7 +7,6 @@ using Newtonsoft.Json;
 using Syncfusion.DocIO.DLS;
 using System.Windows.Forms;
 using static ElveTra.TPITRMod1;
-using static ElveTra.TPITRMod2;
 
 
 namespace ElveTra

@@ -1,18 +1,17 @@
 using System.Linq;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.ITR3U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3U_24MainJson.ITRJSon;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using ElvaTec;
-using BriteRex.API21.ITR3U_24MainJson.ITRJSon.ScheduleOSJSon.IncOthThanOwnRaceHorseJson;
+using static BriteRex.API21.ITR3U_24MainJson.ITRJSon.ScheduleOSJSon.IncOthThanOwnRaceHorseJson;
 using FarPoint.Win.Spread;
 using FarPoint.Win;
 using static BriteRex.API21.ITR3U_24MainJson.ITRJSon.ScheduleOSJSon.IncOthThanOwnRaceHorseJson.TaxAccumulatedBalRecPFJson;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3U_24 : System.Windows.Forms.Form
     {
         /// <summary>

@@ -2,7 +2,7 @@ using System;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3U_24MainJson.ITRJSon;
 
 namespace ElveTra
 {

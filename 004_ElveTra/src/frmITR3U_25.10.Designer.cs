@@ -9,8 +9,6 @@ namespace ElveTra
     public partial class frmITR3U_25 : System.Windows.Forms.Form
     {
 
-        private System.Windows.Forms.Label _Label286;
-
         internal virtual System.Windows.Forms.Label Label286
         {
             get
@@ -24,8 +22,6 @@ namespace ElveTra
                 _Label286 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label30;
 
         internal virtual System.Windows.Forms.Label Label30
         {
@@ -41,8 +37,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label289;
-
         internal virtual System.Windows.Forms.Label Label289
         {
             get
@@ -56,8 +50,6 @@ namespace ElveTra
                 _Label289 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label282;
 
         internal virtual System.Windows.Forms.Label Label282
         {
@@ -73,8 +65,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label281;
-
         internal virtual System.Windows.Forms.Label Label281
         {
             get
@@ -88,8 +78,6 @@ namespace ElveTra
                 _Label281 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label280;
 
         internal virtual System.Windows.Forms.Label Label280
         {
@@ -105,8 +93,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label279;
-
         internal virtual System.Windows.Forms.Label Label279
         {
             get
@@ -120,8 +106,6 @@ namespace ElveTra
                 _Label279 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label284;
 
         internal virtual System.Windows.Forms.Label Label284
         {
@@ -137,8 +121,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label283;
-
         internal virtual System.Windows.Forms.Label Label283
         {
             get
@@ -152,8 +134,6 @@ namespace ElveTra
                 _Label283 = value;
             }
         }
-
-        private System.Windows.Forms.Label _lblDITLogin;
 
         internal virtual System.Windows.Forms.Label lblDITLogin
         {
@@ -179,8 +159,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtBP115BBF;
-
         internal virtual System.Windows.Forms.TextBox txtBP115BBF
         {
             get
@@ -205,8 +183,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label177;
-
         internal virtual System.Windows.Forms.Label Label177
         {
             get
@@ -220,8 +196,6 @@ namespace ElveTra
                 _Label177 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label295;
 
         internal virtual System.Windows.Forms.Label Label295
         {
@@ -237,8 +211,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label293;
-
         internal virtual System.Windows.Forms.Label Label293
         {
             get
@@ -252,8 +224,6 @@ namespace ElveTra
                 _Label293 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotSurcharge;
 
         internal virtual System.Windows.Forms.TextBox txtTotSurcharge
         {
@@ -279,8 +249,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtSurcharge25per;
-
         internal virtual System.Windows.Forms.TextBox txtSurcharge25per
         {
             get
@@ -305,8 +273,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtScheduleAL;
-
         internal virtual System.Windows.Forms.TextBox txtScheduleAL
         {
             get
@@ -321,8 +287,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label298;
-
         internal virtual System.Windows.Forms.Label Label298
         {
             get
@@ -336,8 +300,6 @@ namespace ElveTra
                 _Label298 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprImmovableAsset;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprImmovableAsset
         {
@@ -366,8 +328,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprImmovableAsset_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprImmovableAsset_Sheet1
         {
             get
@@ -382,8 +342,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label299;
-
         internal virtual System.Windows.Forms.Label Label299
         {
             get
@@ -397,8 +355,6 @@ namespace ElveTra
                 _Label299 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprAOPDetails;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprAOPDetails
         {
@@ -433,8 +389,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprAOPDetails_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprAOPDetails_Sheet1
         {
             get
@@ -448,8 +402,6 @@ namespace ElveTra
                 _sprAOPDetails_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprSchAlMobable;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprSchAlMobable
         {
@@ -465,8 +417,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprSchAlMobable_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprSchAlMobable_Sheet1
         {
             get
@@ -480,8 +430,6 @@ namespace ElveTra
                 _sprSchAlMobable_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtAuditFirmRegNo;
 
         internal virtual System.Windows.Forms.TextBox txtAuditFirmRegNo
         {
@@ -497,8 +445,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label301;
-
         internal virtual System.Windows.Forms.Label Label301
         {
             get
@@ -512,8 +458,6 @@ namespace ElveTra
                 _Label301 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprBankForeign;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprBankForeign
         {
@@ -542,8 +486,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprBankForeign_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprBankForeign_Sheet1
         {
             get
@@ -557,8 +499,6 @@ namespace ElveTra
                 _sprBankForeign_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label256;
 
         internal virtual System.Windows.Forms.Label Label256
         {
@@ -574,8 +514,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.MaskedTextBox _msk92E;
-
         internal virtual System.Windows.Forms.MaskedTextBox msk92E
         {
             get
@@ -590,8 +528,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.CheckBox _chk92E;
-
         internal virtual System.Windows.Forms.CheckBox chk92E
         {
             get
@@ -605,8 +541,6 @@ namespace ElveTra
                 _chk92E = value;
             }
         }
-
-        private System.Windows.Forms.PictureBox _picFin;
 
         internal virtual System.Windows.Forms.PictureBox picFin
         {
@@ -632,8 +566,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtInt234F;
-
         internal virtual System.Windows.Forms.TextBox txtInt234F
         {
             get
@@ -658,8 +590,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label305;
-
         internal virtual System.Windows.Forms.Label Label305
         {
             get
@@ -674,8 +604,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label110;
-
         internal virtual System.Windows.Forms.Label Label110
         {
             get
@@ -689,8 +617,6 @@ namespace ElveTra
                 _Label110 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtOSDed59;
 
         internal virtual System.Windows.Forms.TextBox txtOSDed59
         {
@@ -716,8 +642,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtOSDed58;
-
         internal virtual System.Windows.Forms.TextBox txtOSDed58
         {
             get
@@ -742,8 +666,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label307;
-
         internal virtual System.Windows.Forms.Label Label307
         {
             get
@@ -758,8 +680,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label308;
-
         internal virtual System.Windows.Forms.Label Label308
         {
             get
@@ -773,8 +693,6 @@ namespace ElveTra
                 _Label308 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtOSDed59RaceHor;
 
         internal virtual System.Windows.Forms.TextBox txtOSDed59RaceHor
         {
@@ -800,8 +718,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtOSDed58RaceHor;
-
         internal virtual System.Windows.Forms.TextBox txtOSDed58RaceHor
         {
             get
@@ -826,8 +742,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label309;
-
         internal virtual System.Windows.Forms.Label Label309
         {
             get
@@ -841,8 +755,6 @@ namespace ElveTra
                 _Label309 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label310;
 
         internal virtual System.Windows.Forms.Label Label310
         {
@@ -858,8 +770,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label311;
-
         internal virtual System.Windows.Forms.Label Label311
         {
             get
@@ -874,8 +784,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtSchICDSTotalNegative;
-
         internal virtual System.Windows.Forms.TextBox txtSchICDSTotalNegative
         {
             get
@@ -889,8 +797,6 @@ namespace ElveTra
                 _txtSchICDSTotalNegative = value;
             }
         }
-
-        private System.Windows.Forms.Button _btnBussMaster;
 
         internal virtual System.Windows.Forms.Button btnBussMaster
         {
@@ -916,8 +822,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtSTCGDTAARate;
-
         internal virtual System.Windows.Forms.TextBox txtSTCGDTAARate
         {
             get
@@ -931,8 +835,6 @@ namespace ElveTra
                 _txtSTCGDTAARate = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label312;
 
         internal virtual System.Windows.Forms.Label Label312
         {
@@ -948,8 +850,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label313;
-
         internal virtual System.Windows.Forms.Label Label313
         {
             get
@@ -963,8 +863,6 @@ namespace ElveTra
                 _Label313 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtLTCGDTAARate;
 
         internal virtual System.Windows.Forms.TextBox txtLTCGDTAARate
         {
@@ -989,8 +887,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprOtherAllowanceDetails;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprOtherAllowanceDetails
         {
@@ -1022,8 +918,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprOtherAllowanceDetails_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprOtherAllowanceDetails_Sheet1
         {
             get
@@ -1037,8 +931,6 @@ namespace ElveTra
                 _sprOtherAllowanceDetails_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalSTCGDTAA;
 
         internal virtual System.Windows.Forms.TextBox txtTotalSTCGDTAA
         {
@@ -1054,8 +946,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label314;
-
         internal virtual System.Windows.Forms.Label Label314
         {
             get
@@ -1069,8 +959,6 @@ namespace ElveTra
                 _Label314 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtSTCGSpecialRateIndiaDTAA;
 
         internal virtual System.Windows.Forms.TextBox txtSTCGSpecialRateIndiaDTAA
         {

@@ -1,6 +1,5 @@
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3U_25 : System.Windows.Forms.Form
     {
         [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label369")]

@@ -2,7 +2,6 @@ using System;
 using System.Drawing;
 using System.Linq;
 using System.Windows.Forms;
-using static ElveTra.ClsMod;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;

@@ -46,7 +46,7 @@ namespace ElveTra
             characterformat.FontSize = 11f;
             characterformat.FontName = "Times New Roman";
             BN.MoveToBookmark("AY");
-            BN.InsertText(Strings.Trim(DORLETIAMod1.strAY));
+            BN.InsertText(Strings.Trim(TPITRMod1.strAY));
             BN.MoveToBookmark("ReceivedWithanks");
             BN.InsertText(Strings.Trim(txtFirstName.Text + " " + txtMiddleName.Text + " " + txtLastName.Text));
             BN.MoveToBookmark("FirstName");
@@ -154,18 +154,18 @@ namespace ElveTra
 
             // The output name is PAN + the first four characters of the AY + "_ITR3U_Ack". The
             // save overwrites any earlier acknowledgement for the same PAN and year.
-            document.Save(Application.StartupPath + "\\ITRWord\\" + txtPAN.Text + Strings.Left(DORLETIAMod1.strAY, 4).ToString() + "_ITR3U_Ack.docx");
+            document.Save(Application.StartupPath + "\\ITRWord\\" + txtPAN.Text + Strings.Left(TPITRMod1.strAY, 4).ToString() + "_ITR3U_Ack.docx");
 
             if (chkPDF.Checked)
             {
                 // ConvertPDF is passed the path without ".docx", while the Word branch opens the
                 // path with the extension.
-                DORLETIAMod1.ConvertPDF(Application.StartupPath + "\\ITRWord\\" + txtPAN.Text + Strings.Left(DORLETIAMod1.strAY, 4).ToString() + "_ITR3U_Ack");
+                TPITRMod1.ConvertPDF(Application.StartupPath + "\\ITRWord\\" + txtPAN.Text + Strings.Left(TPITRMod1.strAY, 4).ToString() + "_ITR3U_Ack");
             }
             else
             {
                 // The saved DOCX is opened with whatever program the shell associates with .docx.
-                Process.Start(Application.StartupPath + "\\ITRWord\\" + txtPAN.Text + Strings.Left(DORLETIAMod1.strAY, 4).ToString() + "_ITR3U_Ack.docx");
+                Process.Start(Application.StartupPath + "\\ITRWord\\" + txtPAN.Text + Strings.Left(TPITRMod1.strAY, 4).ToString() + "_ITR3U_Ack.docx");
             }
             Cursor = Cursors.Default;
         }
@@ -391,10 +391,10 @@ namespace ElveTra
 
         private void cboReturnType_SelectedIndexChanged(object sender, EventArgs e)
         {
-            streReturnFile = DORLETIAMod1.DBPath + "\\ITR\\ITR-3 " + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " " + DORLETIAMod1.strAY;
-            streReturnFileRevised = DORLETIAMod1.DBPath + "\\ITR\\ITR-3 " + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " " + DORLETIAMod1.strAY + "R";
-            streReturnFileIntimation = DORLETIAMod1.DBPath + "\\ITR\\ITR-3 " + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " " + DORLETIAMod1.strAY + "I";
-            streReturnFileDefective = DORLETIAMod1.DBPath + "\\ITR\\ITR-3 " + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " " + DORLETIAMod1.strAY + "D";
+            streReturnFile = TPITRMod1.DBPath + "\\ITR\\ITR-3 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY;
+            streReturnFileRevised = TPITRMod1.DBPath + "\\ITR\\ITR-3 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "R";
+            streReturnFileIntimation = TPITRMod1.DBPath + "\\ITR\\ITR-3 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "I";
+            streReturnFileDefective = TPITRMod1.DBPath + "\\ITR\\ITR-3 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "D";
             // Skipped while the form itself is loading, so the initial load does not trigger
             // imports or prompts.
             if (!blnLoadFormITR)
@@ -431,7 +431,7 @@ namespace ElveTra
                 }
                 else if (string.Compare(cboReturnType.Text, "Rectification") == 0)
                 {
-                    DORLETIAMod1.ShowMessage("A request for rectification can be submitted on the e-Filing portal if there is any mistake apparent from record, in an Intimation issued u/s 143(1) or in an order u/s 154 passed by the CPC. A rectification request can be submitted only for returns that are already processed by CPC.");
+                    TPITRMod1.ShowMessage("A request for rectification can be submitted on the e-Filing portal if there is any mistake apparent from record, in an Intimation issued u/s 143(1) or in an order u/s 154 passed by the CPC. A rectification request can be submitted only for returns that are already processed by CPC.");
                     txtLastName.Focus();
                     if (string.Compare(FileSystem.Dir(streReturnFileIntimation), "") != 0)
                     {
@@ -495,32 +495,32 @@ namespace ElveTra
         {
             // Mouse-down records which grid is active so shared module code acts on the grid last
             // clicked.
-            DORLETIAMod1.activeSpread = sprITRDetails;
+            TPITRMod1.activeSpread = sprITRDetails;
         }
 
         private void sprGST_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprGST;
+            TPITRMod1.activeSpread = sprGST;
         }
 
         private void sprAuditReport_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprAuditReport;
+            TPITRMod1.activeSpread = sprAuditReport;
         }
 
         private void sprsal171_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprsal171;
+            TPITRMod1.activeSpread = sprsal171;
         }
 
         private void sprsal172_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSal172;
+            TPITRMod1.activeSpread = sprSal172;
         }
 
         private void sprsal173_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSal173;
+            TPITRMod1.activeSpread = sprSal173;
         }
 
         private void sprsal171_Advance(object sender, AdvanceEventArgs e)

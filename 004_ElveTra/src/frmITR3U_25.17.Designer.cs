@@ -2,15 +2,12 @@ using System.Windows.Forms;
 using System.Data.OleDb;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using BriteRex21;
 using System.ComponentModel.Design;
 using System.Runtime.CompilerServices;
 using Newtonsoft.Json;
 using HttpWebResponse = System.Net.HttpWebResponse;
 using HttpStatusCode = System.Net.HttpStatusCode;
 using System.Net;
-using static ns_Class_CommonSharedFunctions.GalreRenCommonFuncitons;
-using static ElveTra.Program;
 using System.IO.Compression;
 using Newtonsoft.Json.Linq;
 namespace ElveTra

@@ -1,7 +1,6 @@
 using System.Windows.Forms;
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3U_25 : Form
     {
         private System.Windows.Forms.TextBox _txtAmtDonationB;

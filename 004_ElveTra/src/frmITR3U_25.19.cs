@@ -8,16 +8,13 @@ using Microsoft.VisualBasic.CompilerServices;
 using MySql.Data.MySqlClient;
 using Newtonsoft.Json;
 using OpenQA.Selenium;
-using OpenQA.Selenium.DevTools;
 using OpenQA.Selenium.Firefox;
 using OpenQA.Selenium.Interactions;
 using OpenQA.Selenium.Support.UI;
-using ReadExcel;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
 using ElveTra.My;
-using GalreRenMain;
 
 namespace ElveTra;
 

@@ -1,6 +1,5 @@
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3U_25 : System.Windows.Forms.Form
     {
         private System.Windows.Forms.Panel _Panel1;

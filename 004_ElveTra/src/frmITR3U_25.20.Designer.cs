@@ -91,9 +91,6 @@ namespace ElveTra
                 }
             }
         }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprITRUTxPayment2_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtITRU140B2 { get; set; }
         internal virtual System.Windows.Forms.TextBox txtITRURelifamt { get; set; }
         internal virtual System.Windows.Forms.Label Label553 { get; set; }
         internal virtual System.Windows.Forms.Label Label554 { get; set; }
@@ -125,8 +122,6 @@ namespace ElveTra
                 }
             }
         }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprITRUTxPayment_Sheet1 { get; set; }
 
         private System.Windows.Forms.TextBox withEventsField_txtITRU140B;
         internal virtual System.Windows.Forms.TextBox txtITRU140B
@@ -315,9 +310,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual System.Windows.Forms.TextBox txtITRUTaxDue { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtITRUNetAmtPayable { get; set; }
-
         private System.Windows.Forms.TextBox withEventsField_txtITRUAddiTaxLia;
         internal virtual System.Windows.Forms.TextBox txtITRUAddiTaxLia
         {
@@ -391,7 +383,6 @@ namespace ElveTra
         internal virtual System.Windows.Forms.Label Label560 { get; set; }
         internal virtual System.Windows.Forms.Label Label561 { get; set; }
         internal virtual System.Windows.Forms.Label Label562 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtITRUtotInconLastValidRet { get; set; }
         internal virtual System.Windows.Forms.Label Label563 { get; set; }
 
         private System.Windows.Forms.TextBox withEventsField_txtITRUTotHead;

@@ -8,9 +8,6 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
-using GalreRen.Tax_PayeeSoftware;
-using ElveTra.API21;
-using ElveTra.API21.JSONClasses;
 
 namespace ElveTra
 {

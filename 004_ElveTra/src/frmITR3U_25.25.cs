@@ -8,7 +8,6 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class frmITR3U_25 : System.Windows.Forms.Form
     {
 

@@ -1,5 +1,4 @@
 using BriteRex;
-using BriteRexUtility;
 using FarPoint.Win.Spread;
 using System.Data;
 using System.Linq;

@@ -10,7 +10,6 @@ using Syncfusion.DocToPDFConverter;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3U_25 : Form
     {
         /// <summary>

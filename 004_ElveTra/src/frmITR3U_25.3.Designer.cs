@@ -7,7 +7,6 @@ using Microsoft.VisualBasic;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3U_25 : System.Windows.Forms.Form
     {
         [System.Runtime.CompilerServices.AccessedThroughProperty("Label163")]

@@ -6,18 +6,9 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.Win32;
 using FarPoint.Win.Spread;
-using BriteRex_API.Assessment_Years._2025___26.Forms;
 using FarPoint.Win.Spread.CellType;
-using BriteRex_API.Common.E_Filling;
-using BriteRex_API.Common.Shared;
-using BriteRex_API.Assessment_Years._2025___26.Utility;
-using BriteRex_API.OtherForms.CommonForms;
-using BriteRex_API.Assessment_Years._2025___26.Forms.CYITR2;
-using BriteRex_API.Assessment_Years._2025___26.ValidationTxt;
-using BriteRex_API.Tables;
 using System.Resources;
 using System.Runtime.CompilerServices;
-using ElveTra.resources;
 namespace ElveTra
 {
 	public partial class frmITR3U_25 : System.Windows.Forms.Form

@@ -3,7 +3,6 @@ using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using TPITR24;
 using FarPoint.Win.Spread;
 
 namespace ElveTra

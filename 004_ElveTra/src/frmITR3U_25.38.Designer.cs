@@ -8,7 +8,6 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class frmITR3U_25 : Form
     {
         public void ImportFromJson(string FileName)

@@ -3,10 +3,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3U_25
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprDPM_Sheet1 { get; set; }
 
         private void ImportScheduleDPM(ref BriteRex.API21.ITR3U_25MainJson.ITRJSon.ITR3JSon ITR3)
         {

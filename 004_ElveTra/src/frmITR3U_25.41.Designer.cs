@@ -3,25 +3,10 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3U_25 : System.Windows.Forms.Form
     {
 
         private int i;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchUD_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtUD5 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtUD6 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtUD4 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtUD3 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtUD2 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtUD1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalDeductionAllowable { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtPartBDeductionAllowable { get; set; }
-        internal virtual System.Windows.Forms.TextBox TotAdjustAccTax115BACAmt { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprDeduction_Sheet1 { get; set; }
 
         private void ImportScheduleVIA(ref BriteRex.API21.ITR3U_25MainJson.ITRJSon.ITR3JSon ITR3)
         {

@@ -13,20 +13,11 @@ using Syncfusion.DocIO;
 using Syncfusion.DocIO.Rendering;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.BusinessincoththanspecJSon;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.BusinessincoththanspecJSon.IncCredPLJSon;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.BusinessincoththanspecJSon.IncCredPLJSon.OtherExmptIncDtlJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.BusinessincoththanspecJSon.ProfitFrmActCvrdJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.BusinessincoththanspecJSon.ProfitLossInclRefrdSecJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.DeemedprofitbususJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.DepreciationAllowITActJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.ExpDebToPLOthHeadDtlJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.SpecBusinessIncJson.AddSec28To44DaJson.Additionsec28to44da;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.SpecifiedBusinessIncJson.AdductUs35ADJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.SpecifiedBusinessIncJson.AddSec28to44DA;
-using static ElveTra.GetITR3ReportData;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.BusinessincoththanspecJSon;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.BusinessincoththanspecJSon.IncCredPLJSon;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.Itr3scheduleBPJSon.BusinessincoththanspecJSon.IncCredPLJSon.OtherExmptIncDtlJson;
 
 namespace ElveTra
 {

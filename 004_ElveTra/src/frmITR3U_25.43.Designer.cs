@@ -109,7 +109,7 @@ namespace ElveTra
                 }
             }
 
-            sprOSSI_Change((object)null, (EventArgs)null);
+            sprOSSI_Change((object)null, null);
             txtOS_SI_PassIncome.Text = Conversions.ToString(ITR3.ScheduleOS.IncOthThanOwnRaceHorse.PassThrIncOSChrgblSplRate);
             k = 0;
             if (!Information.IsNothing(ITR3.ScheduleOS.IncOthThanOwnRaceHorse.PTIOthersGrossDtls) && !Information.IsNothing(ITR3.ScheduleOS.IncOthThanOwnRaceHorse.IncChargblSplRateOS))
@@ -138,7 +138,7 @@ namespace ElveTra
                 }
             }
 
-            sprOS2_Change((object)null, (EventArgs)null);
+            sprOS2_Change((object)null, null);
             txtExpensesSec57.Text = Conversions.ToString(ITR3.ScheduleOS.IncOthThanOwnRaceHorse.Deductions.Expenses);
             txtDeductionUs57iia.Text = Conversions.ToString(ITR3.ScheduleOS.IncOthThanOwnRaceHorse.Deductions.DeductionUs57iia);
             txtDepreciationSec57.Text = Conversions.ToString(ITR3.ScheduleOS.IncOthThanOwnRaceHorse.Deductions.Depreciation);

@@ -39,19 +39,7 @@ using OpenQA.Selenium.Support.UI;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
 using BriteRex.API21;
-using BriteRex.API21.Global;
-using BriteRex.API21.ITR3;
-using BriteRex.API21.ITR3U_25;
-using BriteRex.API21.ITR3U_25.MainJson;
-using BriteRex.API21.ITR3U_25.MainJson.ITRJSon;
-using BriteRex.API21.ITRXML.GenFromJSON;
-using BriteRex.API21.JSON;
-using BriteRex.API21.JSON.BriteRexLST2025;
-using BriteRex.API21.JSON.BriteRexMasters2024;
-using BriteRex.API21.JSON.TaxWebTM;
-using Globals = BriteRex.API21.Global.Globals;
 using IT3RJSON = BriteRex.API21.ITR3U_25MainJson.ITRJSon;
-using OfficeLine = BriteRex.API21.ITR1_25.OfficeLine;
 using Rectangle = System.Drawing.Rectangle;
 
 

@@ -5,7 +5,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class frmITR3U_25 : Form
     {
         /// <summary>

@@ -2,14 +2,14 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Data;
 using System.Windows.Forms;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.ExemptionOrDednUs54JSon;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.NRICgDTAAJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.ScheduleCGFor23JSon.ShortTermCapGainFor23JSon;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.ScheduleCGFor23JSon.ShortTermCapGainFor23JSon.CapitalLossBuyBackSharesJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.ScheduleCGFor23JSon.ShortTermCapGainFor23JSon.SaleofLandBuildJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.TrnsfImmblPrprtyJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.UnutilizedCgJson;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.ExemptionOrDednUs54JSon;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.NRICgDTAAJson;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.ScheduleCGFor23JSon.ShortTermCapGainFor23JSon;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.ScheduleCGFor23JSon.ShortTermCapGainFor23JSon.CapitalLossBuyBackSharesJson;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.ScheduleCGFor23JSon.ShortTermCapGainFor23JSon.SaleofLandBuildJson;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.TrnsfImmblPrprtyJson;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.UnutilizedCgJson;
 
 namespace ElveTra
 {

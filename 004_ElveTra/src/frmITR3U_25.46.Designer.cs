@@ -18,7 +18,7 @@ namespace ElveTra;
 public partial class frmITR3U_25 : Form
 {
     #region ImportSchedule80G
-    private void ImportSchedule80G(ref API21.ITR3U_25MainJson.ITRJSon.ITR3JSon ITR3)
+    private void ImportSchedule80G(ref BriteRex.API21.ITR3U_25MainJson.ITRJSon.ITR3JSon ITR3)
     {
         short j;
         if (!Information.IsNothing(ITR3.Schedule80G))
@@ -153,7 +153,7 @@ public partial class frmITR3U_25 : Form
     #endregion
 
     #region ImportSchedule80D
-    private void ImportSchedule80D(ref API21.ITR3U_25MainJson.ITRJSon.ITR3JSon ITR3)
+    private void ImportSchedule80D(ref BriteRex.API21.ITR3U_25MainJson.ITRJSon.ITR3JSon ITR3)
     {
         if (!Information.IsNothing(ITR3.Schedule80D))
         {
@@ -213,7 +213,7 @@ public partial class frmITR3U_25 : Form
     #endregion
 
     #region ImportSchedule80RA
-    private void ImportSchedule80RA(ref API21.ITR3U_25MainJson.ITRJSon.ITR3JSon ITR3)
+    private void ImportSchedule80RA(ref BriteRex.API21.ITR3U_25MainJson.ITRJSon.ITR3JSon ITR3)
     {
         if (!(Information.IsNothing(ITR3.Schedule80RA) || Information.IsNothing(ITR3.Schedule80RA.DonationDtlsRsrchAssctn)))
         {

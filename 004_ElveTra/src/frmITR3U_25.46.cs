@@ -114,7 +114,7 @@ namespace ElveTra
                 this.txtTot112A.Text = Conversions.ToString(Conversion.Val((object)ITR3.Schedule112A.TotalBalance112A));
                 // The change handler runs once after all rows and totals are set, so anything it
                 // derives uses the imported values. It is skipped when Schedule112A is absent.
-                this.sprCG112A_Change((object)null, (EventArgs)null);
+                this.sprCG112A_Change((object)null, null);
             }
             this.i = 0;
             // With no Schedule115AD, its grid, totals and change handler are left untouched.
@@ -160,7 +160,7 @@ namespace ElveTra
             this.txtTot115ADBef23July.Text = Conversions.ToString(Conversion.Val((object)ITR3.Schedule115AD.Balance115ADBE));
             this.txtTot115ADAft23July.Text = Conversions.ToString(Conversion.Val((object)ITR3.Schedule115AD.Balance115ADAE));
             this.txtTot115AD.Text = Conversions.ToString(Conversion.Val((object)ITR3.Schedule115AD.TotalBalance115AD));
-            this.sprCG115AD_Change((object)null, (EventArgs)null);
+            this.sprCG115AD_Change((object)null, null);
         }
 
         /// <summary>
@@ -209,7 +209,7 @@ namespace ElveTra
             }
             // This runs even when ScheduleVDA is absent, so the grid is recalculated with whatever
             // it already holds.
-            this.sprVDA_Change((object)null, (EventArgs)null);
+            this.sprVDA_Change((object)null, null);
         }
     }
 }

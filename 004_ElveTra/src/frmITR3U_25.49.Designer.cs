@@ -10,75 +10,19 @@ namespace ElveTra
 {
     public partial class frmITR3U_25 : Form
     {
-        internal virtual TextBox txtBalanceTotalIncome { get; set; }
-        internal virtual TextBox txtRefund { get; set; }
-
-        internal virtual TextBox txtTaxPayable { get; set; }
-
-        internal virtual MaskedTextBox mskRetDate { get; set; }
-
-        internal virtual TextBox txtReceiptNo { get; set; }
-
-        internal virtual FpSpread sprITRUReturn { get; set; }
-
-        internal virtual SheetView sprITRUReturn_Sheet1 { get; set; }
-
-        internal virtual ComboBox cboITRUTaxReturn { get; set; }
-
-        internal virtual FpSpread sprITRUReasons { get; set; }
-
-        internal virtual SheetView sprITRUReasons_Sheet1 { get; set; }
-
-        internal virtual ComboBox cboITRUAssyr { get; set; }
-
-        internal virtual MaskedTextBox mskITRUDate { get; set; }
-
-        internal virtual TextBox txtITRUAck { get; set; }
-
-        internal virtual FpSpread sprITRUTxPayment2 { get; set; }
 
         internal virtual SheetView sprITRUTxPayment2_Sheet1 { get; set; }
 
         internal virtual TextBox txtITRU140B2 { get; set; }
 
-        internal virtual FpSpread sprITRUTxPayment { get; set; }
-
         internal virtual SheetView sprITRUTxPayment_Sheet1 { get; set; }
-
-        internal virtual TextBox txtITRU140B { get; set; }
-
-        internal virtual TextBox txtITRUTax140B { get; set; }
-
-        internal virtual TextBox txtITRURegularSA { get; set; }
-
-        internal virtual TextBox txtITRU234F { get; set; }
-
-        internal virtual TextBox txtITRURefundIssue { get; set; }
-
-        internal virtual TextBox txtITRURefundClaimed { get; set; }
-
-        internal virtual TextBox txtITRUAmtPayableonLastValidRet { get; set; }
-
-        internal virtual TextBox txtITRUAmtPayable { get; set; }
 
         internal virtual TextBox txtITRUTaxDue { get; set; }
 
 
         internal virtual TextBox txtITRUNetAmtPayable { get; set; }
 
-        internal virtual TextBox txtITRUAddiTaxLia { get; set; }
-
-        internal virtual TextBox txtITRUAggTaxLiaRefundNotIssue { get; set; }
-
-        internal virtual TextBox txtITRUAggTaxLiaRefundIssue { get; set; }
-
         internal virtual TextBox txtITRUtotInconLastValidRet { get; set; }
-
-        internal virtual TextBox txtITRUTotHead { get; set; }
-
-        internal virtual TextBox txtITRUTotIncPartBTI { get; set; }
-
-        internal virtual TextBox txtITRUAmtRefundable { get; set; }
 
         private void txtITRUAmtPayable_TextChanged(object sender, EventArgs e)
         {

@@ -7,7 +7,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3U_25 : Form
     {
         private void cboITRUTaxReturn_SelectedIndexChanged(object sender, EventArgs e)

@@ -4,7 +4,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3U_25MainJson;
+using static BriteRex.API21.ITR3U_25MainJson;
 
 namespace ElveTra
 {

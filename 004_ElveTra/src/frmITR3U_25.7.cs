@@ -15,7 +15,6 @@ using Syncfusion.DocIO.DLS;
 
 namespace ElveTra
 {
-  [DesignerGenerated]
   public partial class frmITR3U_25 : Form
   {
     #region =============== PART A ===============

@@ -7,12 +7,8 @@ using System.Windows.Forms;
     namespace ElveTra
 {
 
-    [DesignerGenerated()]
     public partial class frmITR3U_25 : System.Windows.Forms.Form
 	{
-
-
-		private System.Windows.Forms.Label _Label99;
 
 		internal virtual System.Windows.Forms.Label Label99
 		{
@@ -27,7 +23,6 @@ using System.Windows.Forms;
 				_Label99 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtNetTaxLiability;
 
 		internal virtual System.Windows.Forms.TextBox txtNetTaxLiability
 		{
@@ -53,7 +48,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private System.Windows.Forms.Label _Label98;
 
 		internal virtual System.Windows.Forms.Label Label98
 		{
@@ -68,7 +62,6 @@ using System.Windows.Forms;
 				_Label98 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label97;
 
 		internal virtual System.Windows.Forms.Label Label97
 		{
@@ -83,7 +76,6 @@ using System.Windows.Forms;
 				_Label97 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label141;
 
 		internal virtual System.Windows.Forms.Label Label141
 		{
@@ -98,7 +90,6 @@ using System.Windows.Forms;
 				_Label141 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label272;
 
 		internal virtual System.Windows.Forms.Label Label272
 		{
@@ -113,7 +104,6 @@ using System.Windows.Forms;
 				_Label272 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label273;
 
 		internal virtual System.Windows.Forms.Label Label273
 		{
@@ -128,7 +118,6 @@ using System.Windows.Forms;
 				_Label273 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label274;
 
 		internal virtual System.Windows.Forms.Label Label274
 		{
@@ -143,7 +132,6 @@ using System.Windows.Forms;
 				_Label274 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label275;
 
 		internal virtual System.Windows.Forms.Label Label275
 		{
@@ -158,7 +146,6 @@ using System.Windows.Forms;
 				_Label275 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label276;
 
 		internal virtual System.Windows.Forms.Label Label276
 		{
@@ -173,7 +160,6 @@ using System.Windows.Forms;
 				_Label276 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtSITAXTotal;
 
 		internal virtual System.Windows.Forms.TextBox txtSITAXTotal
 		{
@@ -199,7 +185,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtSchdSITotal;
 
 		internal virtual System.Windows.Forms.TextBox txtSchdSITotal
 		{
@@ -225,7 +210,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private FarPoint.Win.Spread.FpSpread _sprIncChargebleIT3;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprIncChargebleIT3
 		{
@@ -268,7 +252,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private FarPoint.Win.Spread.SheetView _sprIncChargebleIT3_Sheet1;
 
 		internal virtual FarPoint.Win.Spread.SheetView sprIncChargebleIT3_Sheet1
 		{
@@ -283,7 +266,6 @@ using System.Windows.Forms;
 				_sprIncChargebleIT3_Sheet1 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtTaxReliefAY;
 
 		internal virtual System.Windows.Forms.TextBox txtTaxReliefAY
 		{
@@ -298,7 +280,6 @@ using System.Windows.Forms;
 				_txtTaxReliefAY = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtSellerTDS;
 
 		internal virtual System.Windows.Forms.TextBox txtSellerTDS
 		{
@@ -324,7 +305,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private System.Windows.Forms.Label _Label277;
 
 		internal virtual System.Windows.Forms.Label Label277
 		{
@@ -339,7 +319,6 @@ using System.Windows.Forms;
 				_Label277 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label278;
 
 		internal virtual System.Windows.Forms.Label Label278
 		{
@@ -354,7 +333,6 @@ using System.Windows.Forms;
 				_Label278 = value;
 			}
 		}
-		private FarPoint.Win.Spread.FpSpread _sprTDS26QB;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprTDS26QB
 		{
@@ -397,7 +375,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private FarPoint.Win.Spread.SheetView _sprTDS26QB_Sheet1;
 
 		internal virtual FarPoint.Win.Spread.SheetView sprTDS26QB_Sheet1
 		{
@@ -412,7 +389,6 @@ using System.Windows.Forms;
 				_sprTDS26QB_Sheet1 = value;
 			}
 		}
-		private System.Windows.Forms.PictureBox _picValidateXML;
 
 		internal virtual System.Windows.Forms.PictureBox picValidateXML
 		{
@@ -441,7 +417,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private System.Windows.Forms.ToolTip _ToolTip1;
 
 		internal virtual System.Windows.Forms.ToolTip ToolTip1
 		{
@@ -456,7 +431,6 @@ using System.Windows.Forms;
 				_ToolTip1 = value;
 			}
 		}
-		private FarPoint.Win.Spread.FpSpread _sprCGSetOffLOsses;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprCGSetOffLOsses
 		{
@@ -482,7 +456,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private FarPoint.Win.Spread.SheetView _sprCGSetOffLOsses_Sheet1;
 
 		internal virtual FarPoint.Win.Spread.SheetView sprCGSetOffLOsses_Sheet1
 		{
@@ -497,7 +470,6 @@ using System.Windows.Forms;
 				_sprCGSetOffLOsses_Sheet1 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label255;
 
 		internal virtual System.Windows.Forms.Label Label255
 		{
@@ -512,7 +484,6 @@ using System.Windows.Forms;
 				_Label255 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label258;
 
 		internal virtual System.Windows.Forms.Label Label258
 		{
@@ -527,7 +498,6 @@ using System.Windows.Forms;
 				_Label258 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label259;
 
 		internal virtual System.Windows.Forms.Label Label259
 		{
@@ -542,7 +512,6 @@ using System.Windows.Forms;
 				_Label259 = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label260;
 
 		internal virtual System.Windows.Forms.Label Label260
 		{
@@ -557,7 +526,6 @@ using System.Windows.Forms;
 				_Label260 = value;
 			}
 		}
-		private System.Windows.Forms.ComboBox _cboYNOutsideIndia;
 
 		internal virtual System.Windows.Forms.ComboBox cboYNOutsideIndia
 		{
@@ -572,7 +540,6 @@ using System.Windows.Forms;
 				_cboYNOutsideIndia = value;
 			}
 		}
-		private System.Windows.Forms.Label _Label261;
 
 		internal virtual System.Windows.Forms.Label Label261
 		{
@@ -587,7 +554,6 @@ using System.Windows.Forms;
 				_Label261 = value;
 			}
 		}
-		private System.Windows.Forms.Panel _pnlSTCG4;
 
 		internal virtual System.Windows.Forms.Panel pnlSTCG4
 		{
@@ -602,7 +568,6 @@ using System.Windows.Forms;
 				_pnlSTCG4 = value;
 			}
 		}
-		private FarPoint.Win.Spread.FpSpread _sprSTCG4;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprSTCG4
 		{
@@ -639,7 +604,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private FarPoint.Win.Spread.FpSpread _sprDeduct9;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprDeduct9
 		{
@@ -676,7 +640,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private FarPoint.Win.Spread.SheetView _sprSTCG4_Sheet1;
 
 		internal virtual FarPoint.Win.Spread.SheetView sprSTCG4_Sheet1
 		{
@@ -691,7 +654,6 @@ using System.Windows.Forms;
 				_sprSTCG4_Sheet1 = value;
 			}
 		}
-		private System.Windows.Forms.Button _btnSTCG4;
 
 		internal virtual System.Windows.Forms.Button btnSTCG4
 		{
@@ -717,7 +679,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private System.Windows.Forms.Panel _pnlLTCG9;
 
 		internal virtual System.Windows.Forms.Panel pnlLTCG9
 		{
@@ -732,7 +693,6 @@ using System.Windows.Forms;
 				_pnlLTCG9 = value;
 			}
 		}
-		private FarPoint.Win.Spread.SheetView _sprDeduct9_Sheet1;
 
 		internal virtual FarPoint.Win.Spread.SheetView sprDeduct9_Sheet1
 		{
@@ -747,7 +707,6 @@ using System.Windows.Forms;
 				_sprDeduct9_Sheet1 = value;
 			}
 		}
-		private System.Windows.Forms.Button _btnLTCG9;
 
 		internal virtual System.Windows.Forms.Button btnLTCG9
 		{
@@ -773,7 +732,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private FarPoint.Win.Spread.FpSpread _sprOS2;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprOS2
 		{
@@ -816,7 +774,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private FarPoint.Win.Spread.SheetView _sprOS2_Sheet1;
 
 		internal virtual FarPoint.Win.Spread.SheetView sprOS2_Sheet1
 		{
@@ -831,7 +788,6 @@ using System.Windows.Forms;
 				_sprOS2_Sheet1 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtDTAA;
 
 		internal virtual System.Windows.Forms.TextBox txtDTAA
 		{
@@ -860,7 +816,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private System.Windows.Forms.TextBox _txtNetAgriIncome;
 
 		internal virtual System.Windows.Forms.TextBox txtNetAgriIncome
 		{
@@ -886,7 +841,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private System.Windows.Forms.Label _Label111;
 
 		internal virtual System.Windows.Forms.Label Label111
 		{
@@ -901,7 +855,6 @@ using System.Windows.Forms;
 				_Label111 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtUnabsorbedAgriIncome;
 
 		internal virtual System.Windows.Forms.TextBox txtUnabsorbedAgriIncome
 		{
@@ -927,7 +880,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private System.Windows.Forms.Label _Label189;
 
 		internal virtual System.Windows.Forms.Label Label189
 		{
@@ -942,7 +894,6 @@ using System.Windows.Forms;
 				_Label189 = value;
 			}
 		}
-		private System.Windows.Forms.TextBox _txtExpenditureIncome;
 
 		internal virtual System.Windows.Forms.TextBox txtExpenditureIncome
 		{
@@ -968,7 +919,6 @@ using System.Windows.Forms;
 				}
 			}
 		}
-		private System.Windows.Forms.Label _Label201;
 
 		internal virtual System.Windows.Forms.Label Label201
 		{

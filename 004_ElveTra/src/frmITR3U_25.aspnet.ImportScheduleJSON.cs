@@ -4,7 +4,7 @@ using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
-using BriteRex.API21.ITR3U_25MainJson;
+using static BriteRex.API21.ITR3U_25MainJson;
 
 namespace ElveTra
 {

@@ -8,7 +8,6 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 namespace ElveTra
 {
-	[Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR3U_25 : System.Windows.Forms.Form
 	{
 		/// <summary>

@@ -3,7 +3,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Data;
 using FarPoint.Win.Spread;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon;
 namespace ElveTra
 {
 	public partial class frmITR3U_25

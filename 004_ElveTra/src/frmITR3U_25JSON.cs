@@ -10,11 +10,6 @@ namespace ElveTra
     public partial class frmITR3U_25
     {
         private bool blnNewTaxRegime;
-        /// <summary>
-        /// This is a form-level field, and every loop in both methods uses it as its counter. After
-        /// any of these methods returns it holds the row count of the last loop that ran.
-        /// </summary>
-        private int i;
 
         /// <summary>
         /// This fills the 80DD, 80U and 80GGC schedules on the ITR3 object passed by reference. A

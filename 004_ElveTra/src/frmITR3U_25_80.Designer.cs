@@ -1,6 +1,6 @@
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon;
 using System.Collections.Generic;
 using System.Runtime.CompilerServices;
 using System;

@@ -3,12 +3,12 @@ using System;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80EJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80EEJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80EEAJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80EEBJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80DJson.Sec80DSelfFamSrCtznHealthJson;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80CJson;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80EJson;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80EEJson;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80EEAJson;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80EEBJson;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80DJson.Sec80DSelfFamSrCtznHealthJson;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon.Schedule80CJson;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 

@@ -26,71 +26,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual System.Windows.Forms.Label Label396
-		{
-			get
-			{
-				return _Label396;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label396 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label395
-		{
-			get
-			{
-				return _Label395;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label395 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label394
-		{
-			get
-			{
-				return _Label394;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label394 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label360
-		{
-			get
-			{
-				return _Label360;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label360 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label361
-		{
-			get
-			{
-				return _Label361;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label361 = value;
-			}
-		}
-
 		internal virtual System.Windows.Forms.TextBox txtNetSalary
 		{
 			get
@@ -112,32 +47,6 @@ namespace ElveTra
 				{
 					left.TextChanged += obj;
 				}
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label139
-		{
-			get
-			{
-				return _Label139;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label139 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label137
-		{
-			get
-			{
-				return _Label137;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label137 = value;
 			}
 		}
 
@@ -165,19 +74,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual System.Windows.Forms.Label Label140
-		{
-			get
-			{
-				return _Label140;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label140 = value;
-			}
-		}
-
 		internal virtual System.Windows.Forms.TextBox txtTot562x
 		{
 			get
@@ -199,19 +95,6 @@ namespace ElveTra
 				{
 					left.TextChanged += obj;
 				}
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label368
-		{
-			get
-			{
-				return _Label368;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label368 = value;
 			}
 		}
 
@@ -338,71 +221,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual System.Windows.Forms.Label Label367
-		{
-			get
-			{
-				return _Label367;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label367 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label365
-		{
-			get
-			{
-				return _Label365;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label365 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label364
-		{
-			get
-			{
-				return _Label364;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label364 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label363
-		{
-			get
-			{
-				return _Label363;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label363 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label362
-		{
-			get
-			{
-				return _Label362;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label362 = value;
-			}
-		}
-
 		internal virtual System.Windows.Forms.TextBox txtOSOthers
 		{
 			get
@@ -427,19 +245,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual System.Windows.Forms.Label Label150
-		{
-			get
-			{
-				return _Label150;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label150 = value;
-			}
-		}
-
 		internal virtual System.Windows.Forms.TextBox txtOtherGrossIncome
 		{
 			get
@@ -461,19 +266,6 @@ namespace ElveTra
 				{
 					left.TextChanged += obj;
 				}
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label175
-		{
-			get
-			{
-				return _Label175;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label175 = value;
 			}
 		}
 
@@ -510,19 +302,6 @@ namespace ElveTra
 					left.Leave += obj4;
 					left.Change += obj5;
 				}
-			}
-		}
-
-		internal virtual FarPoint.Win.Spread.SheetView sprOSOther_Sheet1
-		{
-			get
-			{
-				return _sprOSOther_Sheet1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprOSOther_Sheet1 = value;
 			}
 		}
 
@@ -745,19 +524,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual System.Windows.Forms.Label Label138
-		{
-			get
-			{
-				return _Label138;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label138 = value;
-			}
-		}
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprOSSI
 		{
 			get
@@ -794,71 +560,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprOSSI_Sheet1
-		{
-			get
-			{
-				return _sprOSSI_Sheet1;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprOSSI_Sheet1 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label378
-		{
-			get
-			{
-				return _Label378;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label378 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label377
-		{
-			get
-			{
-				return _Label377;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label377 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label376
-		{
-			get
-			{
-				return _Label376;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label376 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.TextBox txtOSPFTax
-		{
-			get
-			{
-				return _txtOSPFTax;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtOSPFTax = value;
-			}
-		}
-
 		internal virtual System.Windows.Forms.TextBox txtOSPFIncome
 		{
 			get
@@ -880,84 +581,6 @@ namespace ElveTra
 				{
 					left.TextChanged += obj;
 				}
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label375
-		{
-			get
-			{
-				return _Label375;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label375 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label374
-		{
-			get
-			{
-				return _Label374;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label374 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label373
-		{
-			get
-			{
-				return _Label373;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label373 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label372
-		{
-			get
-			{
-				return _Label372;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label372 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label371
-		{
-			get
-			{
-				return _Label371;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label371 = value;
-			}
-		}
-
-		internal virtual System.Windows.Forms.Label Label370
-		{
-			get
-			{
-				return _Label370;
-			}
-			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label370 = value;
 			}
 		}
 	}

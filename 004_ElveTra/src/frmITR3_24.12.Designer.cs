@@ -37,20 +37,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprITRDetails_Sheet1
-        {
-            get
-            {
-                return _sprITRDetails_Sheet1;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprITRDetails_Sheet1 = value;
-            }
-        }
-
         internal virtual System.Windows.Forms.Button btnITRDetails
         {
             get
@@ -74,76 +60,6 @@ namespace ElveTra
                 {
                     withEventsField__btnITRDetails.Click += Click;
                 }
-            }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtITRDetails
-        {
-            get
-            {
-                return _txtITRDetails;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtITRDetails = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtHPArrears
-        {
-            get
-            {
-                return _txtHPArrears;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtHPArrears = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label328
-        {
-            get
-            {
-                return _Label328;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label328 = value;
-            }
-        }
-
-        internal virtual FarPoint.Win.Spread.FpSpread sprOSAccruDtls
-        {
-            get
-            {
-                return _sprOSAccruDtls;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprOSAccruDtls = value;
-            }
-        }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprOSAccruDtls_Sheet1
-        {
-            get
-            {
-                return _sprOSAccruDtls_Sheet1;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprOSAccruDtls_Sheet1 = value;
             }
         }
 
@@ -176,62 +92,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprGST_Sheet1
-        {
-            get
-            {
-                return _sprGST_Sheet1;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprGST_Sheet1 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label329
-        {
-            get
-            {
-                return _Label329;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label329 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label217
-        {
-            get
-            {
-                return _Label217;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label217 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtDeemedTot115JC
-        {
-            get
-            {
-                return _txtDeemedTot115JC;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtDeemedTot115JC = value;
-            }
-        }
-
         internal virtual FarPoint.Win.Spread.FpSpread sprAuditReport
         {
             get
@@ -258,34 +118,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprAuditReport_Sheet1
-        {
-            get
-            {
-                return _sprAuditReport_Sheet1;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprAuditReport_Sheet1 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label6
-        {
-            get
-            {
-                return _Label6;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label6 = value;
-            }
-        }
-
         internal virtual System.Windows.Forms.TextBox txtDeductionUs57iia
         {
             get
@@ -309,48 +141,6 @@ namespace ElveTra
                 {
                     withEventsField__txtDeductionUs57iia.TextChanged += TextChanged;
                 }
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label224
-        {
-            get
-            {
-                return _Label224;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label224 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.TabPage TabPage30
-        {
-            get
-            {
-                return _TabPage30;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _TabPage30 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.TabPage TabPage31
-        {
-            get
-            {
-                return _TabPage31;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _TabPage31 = value;
             }
         }
 
@@ -392,20 +182,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprCG115AD_Sheet1
-        {
-            get
-            {
-                return _sprCG115AD_Sheet1;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprCG115AD_Sheet1 = value;
-            }
-        }
-
         internal virtual FarPoint.Win.Spread.FpSpread sprCG115AD
         {
             get
@@ -444,188 +220,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual FarPoint.Win.Spread.SheetView sprCG112A_Sheet1
-        {
-            get
-            {
-                return _sprCG112A_Sheet1;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprCG112A_Sheet1 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label408
-        {
-            get
-            {
-                return _Label408;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label408 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label409
-        {
-            get
-            {
-                return _Label409;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label409 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.ComboBox cboInterstAOPFlag
-        {
-            get
-            {
-                return _cboInterstAOPFlag;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _cboInterstAOPFlag = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label257
-        {
-            get
-            {
-                return _Label257;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label257 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label288
-        {
-            get
-            {
-                return _Label288;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label288 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label300
-        {
-            get
-            {
-                return _Label300;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label300 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label382
-        {
-            get
-            {
-                return _Label382;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label382 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label381
-        {
-            get
-            {
-                return _Label381;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label381 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label380
-        {
-            get
-            {
-                return _Label380;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label380 = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.ComboBox cboAgrOFAllPayMade
-        {
-            get
-            {
-                return _cboAgrOFAllPayMade;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _cboAgrOFAllPayMade = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.ComboBox cboAgrOFAllAmtsRcvd
-        {
-            get
-            {
-                return _cboAgrOFAllAmtsRcvd;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _cboAgrOFAllAmtsRcvd = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.ComboBox cboTotalSalesExcOneCr
-        {
-            get
-            {
-                return _cboTotalSalesExcOneCr;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _cboTotalSalesExcOneCr = value;
-            }
-        }
-
         internal virtual System.Windows.Forms.ComboBox cboIncDclrdUs
         {
             get
@@ -649,34 +243,6 @@ namespace ElveTra
                 {
                     withEventsField__cboIncDclrdUs.SelectedIndexChanged += SelectedIndexChanged;
                 }
-            }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtAudFrmAadhaar
-        {
-            get
-            {
-                return _txtAudFrmAadhaar;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtAudFrmAadhaar = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label383
-        {
-            get
-            {
-                return _Label383;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label383 = value;
             }
         }
 
@@ -833,34 +399,6 @@ namespace ElveTra
                 {
                     withEventsField__cboSeniorCitizenFlag.SelectedIndexChanged += SelectedIndexChanged;
                 }
-            }
-        }
-
-        internal virtual System.Windows.Forms.TextBox txtEligibleAmountOfDedn
-        {
-            get
-            {
-                return _txtEligibleAmountOfDedn;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtEligibleAmountOfDedn = value;
-            }
-        }
-
-        internal virtual System.Windows.Forms.Label Label180
-        {
-            get
-            {
-                return _Label180;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label180 = value;
             }
         }
 

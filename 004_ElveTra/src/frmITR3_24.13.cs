@@ -7,11 +7,9 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using MySql.Data.MySqlClient;
-using MySqlX.XDevAPI;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3_24 : Form
     {
         private void txtOtherExemptIncome_TextChanged(object sender, EventArgs e)

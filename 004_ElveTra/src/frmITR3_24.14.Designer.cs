@@ -7,31 +7,6 @@ namespace ElveTra;
 
 public partial class frmITR3_24 : global::System.Windows.Forms.Form
 {
-	internal virtual global::System.Windows.Forms.TextBox txtNetTaxPayable
-	{
-		get
-		{
-			return _txtNetTaxPayable;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_txtNetTaxPayable = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.TextBox txtTaxesPaid
-	{
-		get
-		{
-			return _txtTaxesPaid;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_txtTaxesPaid = value;
-		}
-	}
 
 	internal virtual global::System.Windows.Forms.TextBox txtTotalAdditionalTax
 	{
@@ -129,84 +104,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 		}
 	}
 
-	internal virtual global::System.Windows.Forms.Label Label386
-	{
-		get
-		{
-			return _Label386;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label386 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label387
-	{
-		get
-		{
-			return _Label387;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label387 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label388
-	{
-		get
-		{
-			return _Label388;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label388 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label389
-	{
-		get
-		{
-			return _Label389;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label389 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label390
-	{
-		get
-		{
-			return _Label390;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label390 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label391
-	{
-		get
-		{
-			return _Label391;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label391 = value;
-		}
-	}
-
 	internal virtual global::System.Windows.Forms.TextBox txtAmtPrimaryAdjUs92CE_2A
 	{
 		get
@@ -228,58 +125,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 			{
 				txtAmtPrimaryAdjUs92CE_2A.TextChanged += value2;
 			}
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label392
-	{
-		get
-		{
-			return _Label392;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label392 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.ComboBox cboOSPFAY
-	{
-		get
-		{
-			return _cboOSPFAY;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_cboOSPFAY = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.ComboBox cboScheduleAL
-	{
-		get
-		{
-			return _cboScheduleAL;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_cboScheduleAL = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label393
-	{
-		get
-		{
-			return _Label393;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label393 = value;
 		}
 	}
 
@@ -307,71 +152,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 		}
 	}
 
-	internal virtual global::System.Windows.Forms.Label Label449
-	{
-		get
-		{
-			return _Label449;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label449 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.TextBox txtTaxDeferred17
-	{
-		get
-		{
-			return _txtTaxDeferred17;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_txtTaxDeferred17 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.TextBox txtTaxInc17
-	{
-		get
-		{
-			return _txtTaxInc17;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_txtTaxInc17 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label187
-	{
-		get
-		{
-			return _Label187;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label187 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label406
-	{
-		get
-		{
-			return _Label406;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label406 = value;
-		}
-	}
-
 	internal virtual global::System.Windows.Forms.TextBox txtDividendsIncome
 	{
 		get
@@ -393,19 +173,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 			{
 				txtDividendsIncome.TextChanged += value2;
 			}
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.TextBox TotAdjustAccTax115BACAmt
-	{
-		get
-		{
-			return _TotAdjustAccTax115BACAmt;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_TotAdjustAccTax115BACAmt = value;
 		}
 	}
 
@@ -433,110 +200,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 		}
 	}
 
-	internal virtual global::System.Windows.Forms.TextBox txtUsrIntExp57
-	{
-		get
-		{
-			return _txtUsrIntExp57;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_txtUsrIntExp57 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label337
-	{
-		get
-		{
-			return _Label337;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label337 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label335
-	{
-		get
-		{
-			return _Label335;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label335 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label342
-	{
-		get
-		{
-			return _Label342;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label342 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.TextBox txtSurcharge25ofSIBeforeMarginal
-	{
-		get
-		{
-			return _txtSurcharge25ofSIBeforeMarginal;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_txtSurcharge25ofSIBeforeMarginal = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label340
-	{
-		get
-		{
-			return _Label340;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label340 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.TextBox txtSurchargeOnAboveCroreBeforeMarginal
-	{
-		get
-		{
-			return _txtSurchargeOnAboveCroreBeforeMarginal;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_txtSurchargeOnAboveCroreBeforeMarginal = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label341
-	{
-		get
-		{
-			return _Label341;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label341 = value;
-		}
-	}
-
 	internal virtual global::System.Windows.Forms.Label Label384
 	{
 		get
@@ -558,71 +221,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 			{
 				label.Click += value2;
 			}
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.TextBox txtAgriIncRule7and8
-	{
-		get
-		{
-			return _txtAgriIncRule7and8;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_txtAgriIncRule7and8 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label416
-	{
-		get
-		{
-			return _Label416;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label416 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.CheckBox chkOI
-	{
-		get
-		{
-			return _chkOI;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_chkOI = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label424
-	{
-		get
-		{
-			return _Label424;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label424 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.TextBox txtIncreliefus89A
-	{
-		get
-		{
-			return _txtIncreliefus89A;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_txtIncreliefus89A = value;
 		}
 	}
 
@@ -650,19 +248,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 		}
 	}
 
-	internal virtual global::System.Windows.Forms.Label Label425
-	{
-		get
-		{
-			return _Label425;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label425 = value;
-		}
-	}
-
 	internal virtual global::System.Windows.Forms.TextBox txtIntrstSec10XIIFirstProviso
 	{
 		get
@@ -684,19 +269,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 			{
 				txtIntrstSec10XIIFirstProviso.TextChanged += value2;
 			}
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label426
-	{
-		get
-		{
-			return _Label426;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label426 = value;
 		}
 	}
 
@@ -724,19 +296,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 		}
 	}
 
-	internal virtual global::System.Windows.Forms.Label Label427
-	{
-		get
-		{
-			return _Label427;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label427 = value;
-		}
-	}
-
 	internal virtual global::System.Windows.Forms.TextBox txtIntrstSec10XIFirstProviso
 	{
 		get
@@ -758,19 +317,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 			{
 				txtIntrstSec10XIFirstProviso.TextChanged += value2;
 			}
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label428
-	{
-		get
-		{
-			return _Label428;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label428 = value;
 		}
 	}
 
@@ -798,19 +344,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 		}
 	}
 
-	internal virtual global::System.Windows.Forms.Label Label130
-	{
-		get
-		{
-			return _Label130;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label130 = value;
-		}
-	}
-
 	internal virtual global::System.Windows.Forms.TextBox txtOSOthNotified89A
 	{
 		get
@@ -832,19 +365,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 			{
 				txtOSOthNotified89A.TextChanged += value2;
 			}
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label446
-	{
-		get
-		{
-			return _Label446;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label446 = value;
 		}
 	}
 
@@ -896,32 +416,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 		}
 	}
 
-	internal virtual global::FarPoint.Win.Spread.SheetView sprOS89A_Sheet1
-	{
-		get
-		{
-			return _sprOS89A_Sheet1;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_sprOS89A_Sheet1 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label450
-	{
-		get
-		{
-			return _Label450;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label450 = value;
-		}
-	}
-
 	internal virtual global::System.Windows.Forms.TextBox txtIncreliefus89AOS
 	{
 		get
@@ -943,32 +437,6 @@ public partial class frmITR3_24 : global::System.Windows.Forms.Form
 			{
 				txtIncreliefus89AOS.TextChanged += value2;
 			}
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.Label Label451
-	{
-		get
-		{
-			return _Label451;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_Label451 = value;
-		}
-	}
-
-	internal virtual global::System.Windows.Forms.TextBox txtTaxDeferredPayableCY
-	{
-		get
-		{
-			return _txtTaxDeferredPayableCY;
-		}
-		[MethodImpl(MethodImplOptions.Synchronized)]
-		set
-		{
-			_txtTaxDeferredPayableCY = value;
 		}
 	}
 }

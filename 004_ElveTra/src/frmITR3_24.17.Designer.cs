@@ -45,136 +45,6 @@ public partial class frmITR3_24 : Form
         }
     }
 
-    internal virtual SheetView sprDeduction_Sheet1
-    {
-        get
-        {
-            return _sprDeduction_Sheet1;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _sprDeduction_Sheet1 = value;
-        }
-    }
-
-    internal virtual ToolTip ToolTip2
-    {
-        get
-        {
-            return _ToolTip2;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _ToolTip2 = value;
-        }
-    }
-
-    internal virtual Label Label511
-    {
-        get
-        {
-            return _Label511;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _Label511 = value;
-        }
-    }
-
-    internal virtual CheckBox chk44ABOther
-    {
-        get
-        {
-            return _chk44ABOther;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _chk44ABOther = value;
-        }
-    }
-
-    internal virtual CheckBox chk44ABsales
-    {
-        get
-        {
-            return _chk44ABsales;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _chk44ABsales = value;
-        }
-    }
-
-    internal virtual Label Label513
-    {
-        get
-        {
-            return _Label513;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _Label513 = value;
-        }
-    }
-
-    internal virtual CheckBox chk44BB
-    {
-        get
-        {
-            return _chk44BB;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _chk44BB = value;
-        }
-    }
-
-    internal virtual CheckBox chk44AE
-    {
-        get
-        {
-            return _chk44AE;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _chk44AE = value;
-        }
-    }
-
-    internal virtual CheckBox chk44ADA
-    {
-        get
-        {
-            return _chk44ADA;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _chk44ADA = value;
-        }
-    }
-
-    internal virtual CheckBox chk44AD
-    {
-        get
-        {
-            return _chk44AD;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _chk44AD = value;
-        }
-    }
-
     internal virtual FpSpread sprOSPTI
     {
         get
@@ -211,19 +81,6 @@ public partial class frmITR3_24 : Form
         }
     }
 
-    internal virtual SheetView sprOSPTI_Sheet1
-    {
-        get
-        {
-            return _sprOSPTI_Sheet1;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _sprOSPTI_Sheet1 = value;
-        }
-    }
-
     internal virtual TextBox txtWinningonlinegame
     {
         get
@@ -245,84 +102,6 @@ public partial class frmITR3_24 : Form
             {
                 txtWinningonlinegame.TextChanged += value2;
             }
-        }
-    }
-
-    internal virtual Label Label482
-    {
-        get
-        {
-            return _Label482;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _Label482 = value;
-        }
-    }
-
-    internal virtual TabPage TabPage10
-    {
-        get
-        {
-            return _TabPage10;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _TabPage10 = value;
-        }
-    }
-
-    internal virtual TextBox txt80GGCTotal
-    {
-        get
-        {
-            return _txt80GGCTotal;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txt80GGCTotal = value;
-        }
-    }
-
-    internal virtual TextBox txt80GGCCash
-    {
-        get
-        {
-            return _txt80GGCCash;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txt80GGCCash = value;
-        }
-    }
-
-    internal virtual TextBox txt80GGCOther
-    {
-        get
-        {
-            return _txt80GGCOther;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txt80GGCOther = value;
-        }
-    }
-
-    internal virtual TextBox txt80GGCeligibleamt
-    {
-        get
-        {
-            return _txt80GGCeligibleamt;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txt80GGCeligibleamt = value;
         }
     }
 
@@ -362,97 +141,6 @@ public partial class frmITR3_24 : Form
         }
     }
 
-    internal virtual SheetView spr80GGC_Sheet1
-    {
-        get
-        {
-            return _spr80GGC_Sheet1;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _spr80GGC_Sheet1 = value;
-        }
-    }
-
-    internal virtual Label Label478
-    {
-        get
-        {
-            return _Label478;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _Label478 = value;
-        }
-    }
-
-    internal virtual TextBox txt80GGADonation
-    {
-        get
-        {
-            return _txt80GGADonation;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txt80GGADonation = value;
-        }
-    }
-
-    internal virtual TextBox txt80GGACash
-    {
-        get
-        {
-            return _txt80GGACash;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txt80GGACash = value;
-        }
-    }
-
-    internal virtual TextBox txt80GGAOthMode
-    {
-        get
-        {
-            return _txt80GGAOthMode;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txt80GGAOthMode = value;
-        }
-    }
-
-    internal virtual TextBox txt80GGAEligibleDon
-    {
-        get
-        {
-            return _txt80GGAEligibleDon;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txt80GGAEligibleDon = value;
-        }
-    }
-
-    internal virtual Label Label452
-    {
-        get
-        {
-            return _Label452;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _Label452 = value;
-        }
-    }
-
     internal virtual FpSpread spr80GGA
     {
         get
@@ -486,45 +174,6 @@ public partial class frmITR3_24 : Form
                 spr80GGA.Change += value5;
                 spr80GGA.MouseDown += value6;
             }
-        }
-    }
-
-    internal virtual SheetView spr80GGA_Sheet1
-    {
-        get
-        {
-            return _spr80GGA_Sheet1;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _spr80GGA_Sheet1 = value;
-        }
-    }
-
-    internal virtual TextBox txtTotalOthDonat80G
-    {
-        get
-        {
-            return _txtTotalOthDonat80G;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txtTotalOthDonat80G = value;
-        }
-    }
-
-    internal virtual TextBox txtTotalCashDonat80G
-    {
-        get
-        {
-            return _txtTotalCashDonat80G;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txtTotalCashDonat80G = value;
         }
     }
 
@@ -720,19 +369,6 @@ public partial class frmITR3_24 : Form
         }
     }
 
-    internal virtual TextBox txtTotalElgDonation
-    {
-        get
-        {
-            return _txtTotalElgDonation;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txtTotalElgDonation = value;
-        }
-    }
-
     internal virtual TextBox txtELgAmtDonationD
     {
         get
@@ -802,19 +438,6 @@ public partial class frmITR3_24 : Form
             {
                 txtELgAmtDonationC.TextChanged += value2;
             }
-        }
-    }
-
-    internal virtual TextBox txtTotalDonations
-    {
-        get
-        {
-            return _txtTotalDonations;
-        }
-        [MethodImpl(MethodImplOptions.Synchronized)]
-        set
-        {
-            _txtTotalDonations = value;
         }
     }
 

@@ -7,10 +7,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[DesignerGenerated]
-	public class frmITR3_24 : Form
+	public partial class frmITR3_24 : Form
 	{
-		internal virtual SheetView sprBalanceSheet_Sheet1 { get; set; }
 
 		/// <summary>
 		/// Fills column 6 of the balance sheet grid for the current assessee. It first sums

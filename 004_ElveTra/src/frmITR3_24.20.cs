@@ -10,16 +10,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3_24 : Form
     {
-        private int i;
-
-        internal virtual SheetView sprDPM_Sheet1 { get; set; }
-
-        internal virtual SheetView sprDOA_Sheet1 { get; set; }
-
-        internal virtual SheetView sprDeduction35_Sheet1 { get; set; }
 
         private void FillDepreciation()
         {

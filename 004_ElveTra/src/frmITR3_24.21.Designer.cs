@@ -7,51 +7,6 @@ namespace ElveTra
 {
     public partial class frmITR3_24 : System.Windows.Forms.Form
     {
-        internal virtual FarPoint.Win.Spread.FpSpread sprSalary { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprSchIFPartenerDetail { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCG_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprTDS16A { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprTDS16 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprAdvanceTax { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchdTR { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAF_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprSchUD { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprIncChargebleIT3 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprTDS26QB { get; set; }
-        internal virtual System.Windows.Forms.Panel pnlSTCG4 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCG4_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.Panel pnlLTCG9 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprDeduct9_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprOS2 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprOS2_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtDTAA { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAG_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprHouseProperty { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprHouseProperty_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprPTI { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprOtherAllowanceDetails { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSTCGNotChargeableToTaxDTAA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLTCGNotChargeableTaxDTAA { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprOtherExemptDetails { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprOSOther { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprOSOther_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprOSSI_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread spr80RA { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80RA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprCG112A { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprCG115AD { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprVDA { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprTCS { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboResStatus { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprDeduction { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprOSPTI_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread spr80GGA { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprSch10AA { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread spr80GA { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread spr80GD { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread spr80GC { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread spr80GB { get; set; }
         private void sprITR2SchFAF_KeyUp(object sender, System.Windows.Forms.KeyEventArgs e)
         {
             string temp = "";

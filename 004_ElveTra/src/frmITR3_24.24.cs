@@ -11,10 +11,7 @@ using Newtonsoft.Json.Linq;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
 using ElveTra;
-using WebDriverTestFramework;
 using word = Microsoft.Office.Interop.Word;
-using EncryptionDecryption;
-using ExceptionLogging;
 namespace ElveTra
 {
     public partial class frmITR3_24 : System.Windows.Forms.Form

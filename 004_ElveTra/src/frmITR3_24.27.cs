@@ -5,8 +5,6 @@ using System.Data.SqlClient;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex24;
-using GalreRenCompute;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
 using Syncfusion.Pdf;
@@ -17,7 +15,6 @@ using Syncfusion.DocToPDFConverter;
 using Syncfusion.OfficeChart;
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR3_24 : System.Windows.Forms.Form
 	{
 		#region METHOD 

@@ -5,49 +5,8 @@ namespace ElveTra
   using System.Windows.Forms;
   using FarPoint.Win.Spread;
 
-  [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
   public partial class frmITR3_24 : System.Windows.Forms.Form
   {
-    internal virtual System.Windows.Forms.Label Label173
-    {
-      get {
-        return this._Label173;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label173 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.TabPage TabPage11
-    {
-      get {
-        return this._TabPage11;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._TabPage11 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.TextBox txtISchEITotal
-    {
-      get {
-        return this._txtISchEITotal;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._txtISchEITotal = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label73
-    {
-      get {
-        return this._Label73;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label73 = value;
-      }
-    }
     internal virtual System.Windows.Forms.TextBox txtOtherExemptIncome
     {
       get {
@@ -68,16 +27,6 @@ namespace ElveTra
         {
           textBox.TextChanged += handler;
         }
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label72
-    {
-      get {
-        return this._Label72;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label72 = value;
       }
     }
     internal virtual FarPoint.Win.Spread.FpSpread sprMinorIncome
@@ -104,26 +53,6 @@ namespace ElveTra
         }
       }
     }
-    internal virtual FarPoint.Win.Spread.SheetView sprMinorIncome_Sheet1
-    {
-      get {
-        return this._sprMinorIncome_Sheet1;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._sprMinorIncome_Sheet1 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label71
-    {
-      get {
-        return this._Label71;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label71 = value;
-      }
-    }
     internal virtual System.Windows.Forms.TextBox txtInterestExmptIncome
     {
       get {
@@ -144,46 +73,6 @@ namespace ElveTra
         {
           textBox.TextChanged += handler;
         }
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label194
-    {
-      get {
-        return this._Label194;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label194 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label193
-    {
-      get {
-        return this._Label193;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label193 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label186
-    {
-      get {
-        return this._Label186;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label186 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.TabPage TabPage12
-    {
-      get {
-        return this._TabPage12;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._TabPage12 = value;
       }
     }
     internal virtual System.Windows.Forms.TextBox txtTotalTCS
@@ -208,46 +97,6 @@ namespace ElveTra
         }
       }
     }
-    internal virtual System.Windows.Forms.Label Label172
-    {
-      get {
-        return this._Label172;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label172 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label171
-    {
-      get {
-        return this._Label171;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label171 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.TextBox txtTotalAdvanceTax
-    {
-      get {
-        return this._txtTotalAdvanceTax;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._txtTotalAdvanceTax = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label109
-    {
-      get {
-        return this._Label109;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label109 = value;
-      }
-    }
     internal virtual System.Windows.Forms.TextBox txtTDS16A
     {
       get {
@@ -268,36 +117,6 @@ namespace ElveTra
         {
           textBox.TextChanged += handler;
         }
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label196
-    {
-      get {
-        return this._Label196;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label196 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label76
-    {
-      get {
-        return this._Label76;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label76 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.TextBox txtIncChargableSal
-    {
-      get {
-        return this._txtIncChargableSal;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._txtIncChargableSal = value;
       }
     }
     internal virtual FarPoint.Win.Spread.FpSpread sprTDS16A
@@ -337,16 +156,6 @@ namespace ElveTra
         }
       }
     }
-    internal virtual FarPoint.Win.Spread.SheetView sprTDS16A_Sheet1
-    {
-      get {
-        return this._sprTDS16A_Sheet1;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._sprTDS16A_Sheet1 = value;
-      }
-    }
     internal virtual System.Windows.Forms.TextBox txtTotalTDS16
     {
       get {
@@ -367,36 +176,6 @@ namespace ElveTra
         {
           textBox.TextChanged += handler;
         }
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label75
-    {
-      get {
-        return this._Label75;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label75 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label195
-    {
-      get {
-        return this._Label195;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label195 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label74
-    {
-      get {
-        return this._Label74;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label74 = value;
       }
     }
     internal virtual FarPoint.Win.Spread.FpSpread sprTDS16
@@ -427,16 +206,6 @@ namespace ElveTra
         }
       }
     }
-    internal virtual FarPoint.Win.Spread.SheetView sprTDS16_Sheet1
-    {
-      get {
-        return this._sprTDS16_Sheet1;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._sprTDS16_Sheet1 = value;
-      }
-    }
     internal virtual FarPoint.Win.Spread.FpSpread sprAdvanceTax
     {
       get {
@@ -465,116 +234,6 @@ namespace ElveTra
         }
       }
     }
-    internal virtual FarPoint.Win.Spread.SheetView sprAdvanceTax_Sheet1
-    {
-      get {
-        return this._sprAdvanceTax_Sheet1;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._sprAdvanceTax_Sheet1 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.TabPage TabPage13
-    {
-      get {
-        return this._TabPage13;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._TabPage13 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.ComboBox cboTR
-    {
-      get {
-        return this._cboTR;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._cboTR = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label115
-    {
-      get {
-        return this._Label115;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label115 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label219
-    {
-      get {
-        return this._Label219;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label219 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.TextBox txtTotalTaxRefund
-    {
-      get {
-        return this._txtTotalTaxRefund;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._txtTotalTaxRefund = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label221
-    {
-      get {
-        return this._Label221;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label221 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label218
-    {
-      get {
-        return this._Label218;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label218 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.TextBox txtTxReliefUS90A
-    {
-      get {
-        return this._txtTxReliefUS90A;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._txtTxReliefUS90A = value;
-      }
-    }
-    internal virtual System.Windows.Forms.TextBox txtTotTaxOnFSI
-    {
-      get {
-        return this._txtTotTaxOnFSI;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._txtTotTaxOnFSI = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label114
-    {
-      get {
-        return this._Label114;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label114 = value;
-      }
-    }
     internal virtual System.Windows.Forms.TextBox txtTotIncDTANotAppl
     {
       get {
@@ -595,16 +254,6 @@ namespace ElveTra
         {
           textBox.TextChanged += handler;
         }
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label3
-    {
-      get {
-        return this._Label3;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label3 = value;
       }
     }
     internal virtual System.Windows.Forms.TextBox txtTotIncDTAAppl
@@ -664,46 +313,6 @@ namespace ElveTra
           ((Control)spread).KeyUp += handler5;
           ((Control)spread).MouseDown += handler6;
         }
-      }
-    }
-    internal virtual FarPoint.Win.Spread.SheetView sprITR2SchdTR_Sheet1
-    {
-      get {
-        return this._sprITR2SchdTR_Sheet1;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._sprITR2SchdTR_Sheet1 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label200
-    {
-      get {
-        return this._Label200;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label200 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.Label Label198
-    {
-      get {
-        return this._Label198;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._Label198 = value;
-      }
-    }
-    internal virtual System.Windows.Forms.TabPage TabPage18
-    {
-      get {
-        return this._TabPage18;
-      }
-      [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-      set {
-        this._TabPage18 = value;
       }
     }
   }

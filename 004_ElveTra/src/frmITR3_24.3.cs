@@ -7,196 +7,6 @@ namespace ElveTra
 {
     public partial class frmITR3_24 : Form
     {
-        /// <summary>
-        /// AccessedThroughProperty names the property that wraps this field. If a property is
-        /// renamed, the string here must change with it, or tools that read the attribute will
-        /// point at a name that no longer exists.
-        /// </summary>
-        [AccessedThroughProperty("Label286")]
-        private Label _Label286;
-        [AccessedThroughProperty("Label30")]
-        private Label _Label30;
-        [AccessedThroughProperty("Label289")]
-        private Label _Label289;
-        [AccessedThroughProperty("Label282")]
-        private Label _Label282;
-        [AccessedThroughProperty("Label281")]
-        private Label _Label281;
-        [AccessedThroughProperty("Label280")]
-        private Label _Label280;
-        [AccessedThroughProperty("Label279")]
-        private Label _Label279;
-        [AccessedThroughProperty("Label284")]
-        private Label _Label284;
-        [AccessedThroughProperty("Label283")]
-        private Label _Label283;
-        [AccessedThroughProperty("lblDITLogin")]
-        private Label _lblDITLogin;
-        [AccessedThroughProperty("txtBP115BBF")]
-        private TextBox _txtBP115BBF;
-        [AccessedThroughProperty("Label177")]
-        private Label _Label177;
-        [AccessedThroughProperty("Label295")]
-        private Label _Label295;
-        [AccessedThroughProperty("Label293")]
-        private Label _Label293;
-        [AccessedThroughProperty("txtTotSurcharge")]
-        private TextBox _txtTotSurcharge;
-        [AccessedThroughProperty("txtSurcharge25per")]
-        private TextBox _txtSurcharge25per;
-        [AccessedThroughProperty("txtScheduleAL")]
-        private TextBox _txtScheduleAL;
-        [AccessedThroughProperty("Label298")]
-        private Label _Label298;
-        [AccessedThroughProperty("sprImmovableAsset")]
-        private FpSpread _sprImmovableAsset;
-        [AccessedThroughProperty("sprImmovableAsset_Sheet1")]
-        private SheetView _sprImmovableAsset_Sheet1;
-        [AccessedThroughProperty("Label299")]
-        private Label _Label299;
-        [AccessedThroughProperty("sprAOPDetails")]
-        private FpSpread _sprAOPDetails;
-        [AccessedThroughProperty("sprAOPDetails_Sheet1")]
-        private SheetView _sprAOPDetails_Sheet1;
-        [AccessedThroughProperty("sprSchAlMobable")]
-        private FpSpread _sprSchAlMobable;
-        [AccessedThroughProperty("sprSchAlMobable_Sheet1")]
-        private SheetView _sprSchAlMobable_Sheet1;
-        [AccessedThroughProperty("txtAuditFirmRegNo")]
-        private TextBox _txtAuditFirmRegNo;
-        [AccessedThroughProperty("Label301")]
-        private Label _Label301;
-        [AccessedThroughProperty("sprBankForeign")]
-        private FpSpread _sprBankForeign;
-        [AccessedThroughProperty("sprBankForeign_Sheet1")]
-        private SheetView _sprBankForeign_Sheet1;
-        [AccessedThroughProperty("Label256")]
-        private Label _Label256;
-        [AccessedThroughProperty("msk92E")]
-        private MaskedTextBox _msk92E;
-        [AccessedThroughProperty("chk92E")]
-        private CheckBox _chk92E;
-        [AccessedThroughProperty("picFin")]
-        private PictureBox _picFin;
-        [AccessedThroughProperty("txtInt234F")]
-        private TextBox _txtInt234F;
-        [AccessedThroughProperty("Label305")]
-        private Label _Label305;
-        [AccessedThroughProperty("Label110")]
-        private Label _Label110;
-        [AccessedThroughProperty("txtOSDed59")]
-        private TextBox _txtOSDed59;
-        [AccessedThroughProperty("txtOSDed58")]
-        private TextBox _txtOSDed58;
-        [AccessedThroughProperty("Label307")]
-        private Label _Label307;
-        [AccessedThroughProperty("Label308")]
-        private Label _Label308;
-        [AccessedThroughProperty("txtOSDed59RaceHor")]
-        private TextBox _txtOSDed59RaceHor;
-        [AccessedThroughProperty("txtOSDed58RaceHor")]
-        private TextBox _txtOSDed58RaceHor;
-        [AccessedThroughProperty("Label309")]
-        private Label _Label309;
-        [AccessedThroughProperty("Label310")]
-        private Label _Label310;
-        [AccessedThroughProperty("Label311")]
-        private Label _Label311;
-        [AccessedThroughProperty("txtSchICDSTotalNegative")]
-        private TextBox _txtSchICDSTotalNegative;
-        [AccessedThroughProperty("btnBussMaster")]
-        private Button _btnBussMaster;
-        [AccessedThroughProperty("txtSTCGDTAARate")]
-        private TextBox _txtSTCGDTAARate;
-        [AccessedThroughProperty("Label312")]
-        private Label _Label312;
-        [AccessedThroughProperty("Label313")]
-        private Label _Label313;
-        [AccessedThroughProperty("txtLTCGDTAARate")]
-        private TextBox _txtLTCGDTAARate;
-        [AccessedThroughProperty("sprOtherAllowanceDetails")]
-        private FpSpread _sprOtherAllowanceDetails;
-        [AccessedThroughProperty("sprOtherAllowanceDetails_Sheet1")]
-        private SheetView _sprOtherAllowanceDetails_Sheet1;
-        [AccessedThroughProperty("txtTotalSTCGDTAA")]
-        private TextBox _txtTotalSTCGDTAA;
-        [AccessedThroughProperty("Label314")]
-        private Label _Label314;
-        [AccessedThroughProperty("txtSTCGSpecialRateIndiaDTAA")]
-        private TextBox _txtSTCGSpecialRateIndiaDTAA;
-        [AccessedThroughProperty("txtSTCGNotChargeableToTaxDTAA")]
-        private TextBox _txtSTCGNotChargeableToTaxDTAA;
-
-        /// <summary>
-        /// All control properties follow one pattern. The backing field is set only through the
-        /// property, so any handler wiring stays in step with the control actually held. Properties
-        /// with a one-line setter attach no events here, and changes to those controls raise
-        /// nothing through this part.
-        /// </summary>
-        internal virtual Label Label286
-        {
-            get { return _Label286; }
-            // Synchronized locks on the form instance, so two setters cannot interleave. Getters
-            // take no lock and may read a field while another thread is replacing it.
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label286 = value; }
-        }
-
-        internal virtual Label Label30
-        {
-            get { return _Label30; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label30 = value; }
-        }
-
-        internal virtual Label Label289
-        {
-            get { return _Label289; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label289 = value; }
-        }
-
-        internal virtual Label Label282
-        {
-            get { return _Label282; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label282 = value; }
-        }
-
-        internal virtual Label Label281
-        {
-            get { return _Label281; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label281 = value; }
-        }
-
-        internal virtual Label Label280
-        {
-            get { return _Label280; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label280 = value; }
-        }
-
-        internal virtual Label Label279
-        {
-            get { return _Label279; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label279 = value; }
-        }
-
-        internal virtual Label Label284
-        {
-            get { return _Label284; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label284 = value; }
-        }
-
-        internal virtual Label Label283
-        {
-            get { return _Label283; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label283 = value; }
-        }
 
         internal virtual Label lblDITLogin
         {
@@ -239,27 +49,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label177
-        {
-            get { return _Label177; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label177 = value; }
-        }
-
-        internal virtual Label Label295
-        {
-            get { return _Label295; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label295 = value; }
-        }
-
-        internal virtual Label Label293
-        {
-            get { return _Label293; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label293 = value; }
-        }
-
         internal virtual TextBox txtTotSurcharge
         {
             get { return _txtTotSurcharge; }
@@ -293,20 +82,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual TextBox txtScheduleAL
-        {
-            get { return _txtScheduleAL; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtScheduleAL = value; }
-        }
-
-        internal virtual Label Label298
-        {
-            get { return _Label298; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label298 = value; }
-        }
-
         internal virtual FpSpread sprImmovableAsset
         {
             get { return _sprImmovableAsset; }
@@ -329,25 +104,6 @@ namespace ElveTra
                     _sprImmovableAsset.Advance += advanceHandler;
                 }
             }
-        }
-
-        /// <summary>
-        /// A sheet view is held apart from its spread but raises no events through this part.
-        /// Whatever happens on the sheet reaches the form only through the handlers on the owning
-        /// FpSpread.
-        /// </summary>
-        internal virtual SheetView sprImmovableAsset_Sheet1
-        {
-            get { return _sprImmovableAsset_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprImmovableAsset_Sheet1 = value; }
-        }
-
-        internal virtual Label Label299
-        {
-            get { return _Label299; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label299 = value; }
         }
 
         internal virtual FpSpread sprAOPDetails
@@ -381,45 +137,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual SheetView sprAOPDetails_Sheet1
-        {
-            get { return _sprAOPDetails_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprAOPDetails_Sheet1 = value; }
-        }
-
-        /// <summary>
-        /// This grid has no handlers here. Clicks and edits in it raise nothing through this part,
-        /// unlike the other spreads.
-        /// </summary>
-        internal virtual FpSpread sprSchAlMobable
-        {
-            get { return _sprSchAlMobable; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprSchAlMobable = value; }
-        }
-
-        internal virtual SheetView sprSchAlMobable_Sheet1
-        {
-            get { return _sprSchAlMobable_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprSchAlMobable_Sheet1 = value; }
-        }
-
-        internal virtual TextBox txtAuditFirmRegNo
-        {
-            get { return _txtAuditFirmRegNo; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtAuditFirmRegNo = value; }
-        }
-
-        internal virtual Label Label301
-        {
-            get { return _Label301; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label301 = value; }
-        }
-
         internal virtual FpSpread sprBankForeign
         {
             get { return _sprBankForeign; }
@@ -440,34 +157,6 @@ namespace ElveTra
                     _sprBankForeign.Advance += advanceHandler;
                 }
             }
-        }
-
-        internal virtual SheetView sprBankForeign_Sheet1
-        {
-            get { return _sprBankForeign_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprBankForeign_Sheet1 = value; }
-        }
-
-        internal virtual Label Label256
-        {
-            get { return _Label256; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label256 = value; }
-        }
-
-        internal virtual MaskedTextBox msk92E
-        {
-            get { return _msk92E; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _msk92E = value; }
-        }
-
-        internal virtual CheckBox chk92E
-        {
-            get { return _chk92E; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _chk92E = value; }
         }
 
         internal virtual PictureBox picFin
@@ -504,20 +193,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label305
-        {
-            get { return _Label305; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label305 = value; }
-        }
-
-        internal virtual Label Label110
-        {
-            get { return _Label110; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label110 = value; }
-        }
-
         internal virtual TextBox txtOSDed59
         {
             get { return _txtOSDed59; }
@@ -549,20 +224,6 @@ namespace ElveTra
                 if (_txtOSDed58 != null)
                     _txtOSDed58.TextChanged += textChangedHandler;
             }
-        }
-
-        internal virtual Label Label307
-        {
-            get { return _Label307; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label307 = value; }
-        }
-
-        internal virtual Label Label308
-        {
-            get { return _Label308; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label308 = value; }
         }
 
         internal virtual TextBox txtOSDed59RaceHor
@@ -597,34 +258,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label309
-        {
-            get { return _Label309; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label309 = value; }
-        }
-
-        internal virtual Label Label310
-        {
-            get { return _Label310; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label310 = value; }
-        }
-
-        internal virtual Label Label311
-        {
-            get { return _Label311; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label311 = value; }
-        }
-
-        internal virtual TextBox txtSchICDSTotalNegative
-        {
-            get { return _txtSchICDSTotalNegative; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtSchICDSTotalNegative = value; }
-        }
-
         internal virtual Button btnBussMaster
         {
             get { return _btnBussMaster; }
@@ -640,38 +273,6 @@ namespace ElveTra
                 if (_btnBussMaster != null)
                     _btnBussMaster.Click += clickHandler;
             }
-        }
-
-        /// <summary>
-        /// The treaty-rate boxes and the STCG total have no TextChanged handler, so editing them
-        /// here does not trigger any recalculation through this part.
-        /// </summary>
-        internal virtual TextBox txtSTCGDTAARate
-        {
-            get { return _txtSTCGDTAARate; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtSTCGDTAARate = value; }
-        }
-
-        internal virtual Label Label312
-        {
-            get { return _Label312; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label312 = value; }
-        }
-
-        internal virtual Label Label313
-        {
-            get { return _Label313; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label313 = value; }
-        }
-
-        internal virtual TextBox txtLTCGDTAARate
-        {
-            get { return _txtLTCGDTAARate; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtLTCGDTAARate = value; }
         }
 
         internal virtual FpSpread sprOtherAllowanceDetails
@@ -702,27 +303,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual SheetView sprOtherAllowanceDetails_Sheet1
-        {
-            get { return _sprOtherAllowanceDetails_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprOtherAllowanceDetails_Sheet1 = value; }
-        }
-
-        internal virtual TextBox txtTotalSTCGDTAA
-        {
-            get { return _txtTotalSTCGDTAA; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtTotalSTCGDTAA = value; }
-        }
-
-        internal virtual Label Label314
-        {
-            get { return _Label314; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _Label314 = value; }
-        }
-
         internal virtual TextBox txtSTCGSpecialRateIndiaDTAA
         {
             get { return _txtSTCGSpecialRateIndiaDTAA; }
@@ -738,13 +318,6 @@ namespace ElveTra
                 if (_txtSTCGSpecialRateIndiaDTAA != null)
                     _txtSTCGSpecialRateIndiaDTAA.TextChanged += textChangedHandler;
             }
-        }
-
-        internal virtual TextBox txtSTCGNotChargeableToTaxDTAA
-        {
-            get { return _txtSTCGNotChargeableToTaxDTAA; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _txtSTCGNotChargeableToTaxDTAA = value; }
         }
     }
 }

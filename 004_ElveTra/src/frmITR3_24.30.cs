@@ -9,7 +9,6 @@ using Syncfusion.DocIO.DLS;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3_24 : System.Windows.Forms.Form
     {
 

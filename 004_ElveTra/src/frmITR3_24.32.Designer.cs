@@ -2,10 +2,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3_24 : System.Windows.Forms.Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprBalanceSheet_Sheet1 { get; set; }
         private void ImportPartA_BS(ref BriteRex.API21.ITR3_24MainJson.ITRJSon.ITR3JSon ITR3)
         {
             // BALANCE SHEET

@@ -97,12 +97,12 @@ namespace ElveTra
 
 		private void sprclauseiv7provisio139iType_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprclauseiv7provisio139iType;
+			TPITRMod1.activeSpread = this.sprclauseiv7provisio139iType;
 		}
 
 		private void sprDirector_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprDirector;
+			TPITRMod1.activeSpread = this.sprDirector;
 		}
 
 		private void sprLTCGLand_Advance(object sender, AdvanceEventArgs e)
@@ -112,7 +112,7 @@ namespace ElveTra
 				// These land sheets grow by columns, not rows. SprLandWidth is called after the
 				// count changes so the new column gets its width.
 				this.sprLTCGLand_Sheet1.ColumnCount = checked(this.sprLTCGLand_Sheet1.ColumnCount + 1);
-				DORLETIAMod1.SprLandWidth(this.sprLTCGLand_Sheet1);
+				TPITRMod1.SprLandWidth(this.sprLTCGLand_Sheet1);
 			}
 		}
 
@@ -121,48 +121,48 @@ namespace ElveTra
 			if (e.AdvanceNext)
 			{
 				this.sprSTCGLand_Sheet1.ColumnCount = checked(this.sprSTCGLand_Sheet1.ColumnCount + 1);
-				DORLETIAMod1.SprLandWidth(this.sprSTCGLand_Sheet1);
+				TPITRMod1.SprLandWidth(this.sprSTCGLand_Sheet1);
 			}
 		}
 
 		private void sprCGDeduction54_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprCGDeduction54;
+			TPITRMod1.activeSpread = this.sprCGDeduction54;
 		}
 
 		private void sprCGDeduction54B_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprCGDeduction54B;
+			TPITRMod1.activeSpread = this.sprCGDeduction54B;
 		}
 
 		private void sprCGDeduction54D_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprCGDeduction54D;
+			TPITRMod1.activeSpread = this.sprCGDeduction54D;
 		}
 
 		private void sprCGDeduction54EC_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprCGDeduction54EC;
+			TPITRMod1.activeSpread = this.sprCGDeduction54EC;
 		}
 
 		private void sprCGDeduction54F_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprCGDeduction54F;
+			TPITRMod1.activeSpread = this.sprCGDeduction54F;
 		}
 
 		private void sprCGDeduction54G_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprCGDeduction54G;
+			TPITRMod1.activeSpread = this.sprCGDeduction54G;
 		}
 
 		private void sprCGDeduction54GA_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprCGDeduction54GA;
+			TPITRMod1.activeSpread = this.sprCGDeduction54GA;
 		}
 
 		private void sprCGDeduction115F_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprCGDeduction115F;
+			TPITRMod1.activeSpread = this.sprCGDeduction115F;
 		}
 
 		private void spr80RA_Enter(object sender, EventArgs e)
@@ -177,7 +177,7 @@ namespace ElveTra
 
 		private void sprEIagri_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprEIagri;
+			TPITRMod1.activeSpread = this.sprEIagri;
 		}
 
 		private void sprEmtDTAA_Enter(object sender, EventArgs e)
@@ -192,17 +192,17 @@ namespace ElveTra
 
 		private void sprEmtDTAA_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprEmtDTAA;
+			TPITRMod1.activeSpread = this.sprEmtDTAA;
 		}
 
 		private void sprCG112A_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprCG112A;
+			TPITRMod1.activeSpread = this.sprCG112A;
 		}
 
 		private void sprCG115AD_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = this.sprCG115AD;
+			TPITRMod1.activeSpread = this.sprCG115AD;
 		}
 
 		private void sprITR2SchdFSI_EditChange(object sender, EditorNotifyEventArgs e)
@@ -231,10 +231,10 @@ namespace ElveTra
 		/// </summary>
 		private void SavePL_BS_DetailsinFin(long intFinAss)
 		{
-			DORLETIAMod1.strsql = "delete from FinAmountDetails where AssesseeNo=" + intFinAss.ToString() + " And FY='" + DORLETIAMod1.strFY + "'";
-			Connect.RunSql(DORLETIAMod1.strsql);
-			DORLETIAMod1.strsql = "Select * from FinAmountDetails where AssesseeNo=" + intFinAss.ToString() + " and FY='" + DORLETIAMod1.strFY + "'";
-			DataTable table = Connect.GetTable(DORLETIAMod1.strsql);
+			TPITRMod1.strsql = "delete from FinAmountDetails where AssesseeNo=" + intFinAss.ToString() + " And FY='" + TPITRMod1.strFY + "'";
+			Connect.RunSql(TPITRMod1.strsql);
+			TPITRMod1.strsql = "Select * from FinAmountDetails where AssesseeNo=" + intFinAss.ToString() + " and FY='" + TPITRMod1.strFY + "'";
+			DataTable table = Connect.GetTable(TPITRMod1.strsql);
 			DataRow row;
 			int num = checked(this.dtPL_AOI.Rows.Count - 1);
 			for (int i = 0; i <= num; i = checked(i + 1))
@@ -243,7 +243,7 @@ namespace ElveTra
 				// Every row stores the assessee number as text, and Amount is stored as the string
 				// from Col2, not as a parsed number.
 				row["AssesseeNo"] = intFinAss.ToString();
-				row["FY"] = DORLETIAMod1.strFY;
+				row["FY"] = TPITRMod1.strFY;
 				// Header comes from the source row's Description code and is mapped to a display
 				// label through GetHeaderText.
 				row["Header"] = this.GetHeaderText(this.dtPL_AOI.Rows[i]["Description"].ToString());
@@ -258,7 +258,7 @@ namespace ElveTra
 			{
 				row = table.NewRow();
 				row["AssesseeNo"] = intFinAss.ToString();
-				row["FY"] = DORLETIAMod1.strFY;
+				row["FY"] = TPITRMod1.strFY;
 				row["Header"] = this.GetHeaderText(this.dtPL_OthEx.Rows[i]["Description"].ToString());
 				row["BusinessName"] = "";
 				row["AccountType"] = "PL";
@@ -271,7 +271,7 @@ namespace ElveTra
 			{
 				row = table.NewRow();
 				row["AssesseeNo"] = intFinAss.ToString();
-				row["FY"] = DORLETIAMod1.strFY;
+				row["FY"] = TPITRMod1.strFY;
 				row["Header"] = this.GetHeaderText(this.dtPL_BadD.Rows[i]["Description"].ToString());
 				row["BusinessName"] = "";
 				row["AccountType"] = "PL";
@@ -284,7 +284,7 @@ namespace ElveTra
 			{
 				row = table.NewRow();
 				row["AssesseeNo"] = intFinAss.ToString();
-				row["AY"] = DORLETIAMod1.strFY;
+				row["AY"] = TPITRMod1.strFY;
 				row["Description"] = "PLBaddbts";
 				row["Col1"] = this.dtPL_OthBadD.Rows[i]["Col1"].ToString();
 				row["Col2"] = this.dtPL_OthBadD.Rows[i]["Col2"].ToString();
@@ -304,7 +304,7 @@ namespace ElveTra
 			{
 				row = table.NewRow();
 				row["AssesseeNo"] = intFinAss.ToString();
-				row["FY"] = DORLETIAMod1.strFY;
+				row["FY"] = TPITRMod1.strFY;
 				row["Header"] = this.GetHeaderText(this.dtPL_TR_OOR.Rows[i]["Description"].ToString());
 				row["BusinessName"] = "";
 				row["AccountType"] = "PL";
@@ -317,7 +317,7 @@ namespace ElveTra
 			{
 				row = table.NewRow();
 				row["AssesseeNo"] = intFinAss.ToString();
-				row["FY"] = DORLETIAMod1.strFY;
+				row["FY"] = TPITRMod1.strFY;
 				row["Header"] = this.GetHeaderText(this.dtPL_TR_ODE.Rows[i]["Description"].ToString());
 				row["BusinessName"] = "";
 				row["AccountType"] = "PL";
@@ -325,7 +325,7 @@ namespace ElveTra
 				row["Amount"] = this.dtPL_TR_ODE.Rows[i]["Col2"].ToString();
 				table.Rows.Add(row);
 			}
-			Connect.UpdateDataSet(DORLETIAMod1.strsql, table);
+			Connect.UpdateDataSet(TPITRMod1.strsql, table);
 		}
 
 		/// <summary>

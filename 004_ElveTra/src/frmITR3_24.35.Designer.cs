@@ -5,15 +5,9 @@ using FarPoint.Win.Spread;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3_24 : System.Windows.Forms.Form
     {
         private int i;
-        internal virtual SheetView spr80U_Sheet1 { get; set; }
-
-        internal virtual SheetView spr80DD_Sheet1 { get; set; }
-
-        internal virtual SheetView spr80GGC_Sheet1 { get; set; }
 
         private void Import80DD_80U_80GGC(ref BriteRex.API21.ITR3_24MainJson.ITRJSon.ITR3JSon ITR3)
         {

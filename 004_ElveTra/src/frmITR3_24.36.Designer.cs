@@ -9,7 +9,6 @@ using FarPoint.Win.Spread.Model;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using ElveTra;
-using GalreRenMod;
 
 namespace ElveTra
 {

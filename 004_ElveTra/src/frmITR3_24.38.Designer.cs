@@ -10,7 +10,6 @@ using Newtonsoft.Json;
 using System.Net.NetworkInformation;
 using Microsoft.Win32;
 using MySql.Data.MySqlClient;
-using Mysqlx.XDevAPI;
 namespace ElveTra
 {
     public partial class frmITR3_24 : System.Windows.Forms.Form

@@ -8,7 +8,7 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
-using BriteRex.API21.ITR3_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_24MainJson.ITRJSon;
 
 namespace ElveTra
 {

@@ -8,7 +8,6 @@ namespace ElveTra
 {
 	public partial class frmITR3_24 : System.Windows.Forms.Form
 	{
-		private FarPoint.Win.Spread.FpSpread _sprSchUD;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprSchUD
 		{
@@ -38,23 +37,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _sprSchUD_Sheet1;
-
-		internal virtual FarPoint.Win.Spread.SheetView sprSchUD_Sheet1
-		{
-			get
-			{
-				return _sprSchUD_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprSchUD_Sheet1 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprSetoffBfLosses;
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprSetoffBfLosses
 		{
 			get
@@ -76,128 +58,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private FarPoint.Win.Spread.SheetView _sprSetoffBfLosses_Sheet1;
-
-		internal virtual FarPoint.Win.Spread.SheetView sprSetoffBfLosses_Sheet1
-		{
-			get
-			{
-				return _sprSetoffBfLosses_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprSetoffBfLosses_Sheet1 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtUD5;
-
-		internal virtual System.Windows.Forms.TextBox txtUD5
-		{
-			get
-			{
-				return _txtUD5;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtUD5 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtUD6;
-
-		internal virtual System.Windows.Forms.TextBox txtUD6
-		{
-			get
-			{
-				return _txtUD6;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtUD6 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtUD4;
-
-		internal virtual System.Windows.Forms.TextBox txtUD4
-		{
-			get
-			{
-				return _txtUD4;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtUD4 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtUD3;
-
-		internal virtual System.Windows.Forms.TextBox txtUD3
-		{
-			get
-			{
-				return _txtUD3;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtUD3 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtUD2;
-
-		internal virtual System.Windows.Forms.TextBox txtUD2
-		{
-			get
-			{
-				return _txtUD2;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtUD2 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtUD1;
-
-		internal virtual System.Windows.Forms.TextBox txtUD1
-		{
-			get
-			{
-				return _txtUD1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtUD1 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label174;
-
-		internal virtual System.Windows.Forms.Label Label174
-		{
-			get
-			{
-				return _Label174;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label174 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprPLAccount;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprPLAccount
 		{
@@ -224,8 +84,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtDeduction10A;
-
 		internal virtual System.Windows.Forms.TextBox txtDeduction10A
 		{
 			get
@@ -247,8 +105,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtDeductionChapVIA;
 
 		internal virtual System.Windows.Forms.TextBox txtDeductionChapVIA
 		{
@@ -275,8 +131,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtDeductVIAII;
-
 		internal virtual System.Windows.Forms.TextBox txtDeductVIAII
 		{
 			get
@@ -298,8 +152,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtDeductVIAI;
 
 		internal virtual System.Windows.Forms.TextBox txtDeductVIAI
 		{
@@ -323,8 +175,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtBusinessIncome;
-
 		internal virtual System.Windows.Forms.TextBox txtBusinessIncome
 		{
 			get
@@ -346,23 +196,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.Label _Label178;
-
-		internal virtual System.Windows.Forms.Label Label178
-		{
-			get
-			{
-				return _Label178;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label178 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtPFFromSpecifiedBusiness;
 
 		internal virtual System.Windows.Forms.TextBox txtPFFromSpecifiedBusiness
 		{
@@ -386,8 +219,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtPFFromSpeculativeBusiness;
-
 		internal virtual System.Windows.Forms.TextBox txtPFFromSpeculativeBusiness
 		{
 			get
@@ -410,8 +241,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtPGFromBusiness;
-
 		internal virtual System.Windows.Forms.TextBox txtPGFromBusiness
 		{
 			get
@@ -433,23 +262,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.TabPage _TabPage8;
-
-		internal virtual System.Windows.Forms.TabPage TabPage8
-		{
-			get
-			{
-				return _TabPage8;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_TabPage8 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprSchBP;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprSchBP
 		{
@@ -476,98 +288,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _sprSchBP_Sheet1;
-
-		internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1
-		{
-			get
-			{
-				return _sprSchBP_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprSchBP_Sheet1 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label179;
-
-		internal virtual System.Windows.Forms.Label Label179
-		{
-			get
-			{
-				return _Label179;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label179 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprBPSetOff;
-
-		internal virtual FarPoint.Win.Spread.FpSpread sprBPSetOff
-		{
-			get
-			{
-				return _sprBPSetOff;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprBPSetOff = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.SheetView _sprBPSetOff_Sheet1;
-
-		internal virtual FarPoint.Win.Spread.SheetView sprBPSetOff_Sheet1
-		{
-			get
-			{
-				return _sprBPSetOff_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprBPSetOff_Sheet1 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtNetTotalFromBP;
-
-		internal virtual System.Windows.Forms.TextBox txtNetTotalFromBP
-		{
-			get
-			{
-				return _txtNetTotalFromBP;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_txtNetTotalFromBP = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label270;
-
-		internal virtual System.Windows.Forms.Label Label270
-		{
-			get
-			{
-				return _Label270;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label270 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprDPM;
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprDPM
 		{
 			get
@@ -589,53 +309,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private FarPoint.Win.Spread.SheetView _sprDPM_Sheet1;
-
-		internal virtual FarPoint.Win.Spread.SheetView sprDPM_Sheet1
-		{
-			get
-			{
-				return _sprDPM_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprDPM_Sheet1 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label167;
-
-		internal virtual System.Windows.Forms.Label Label167
-		{
-			get
-			{
-				return _Label167;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label167 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label168;
-
-		internal virtual System.Windows.Forms.Label Label168
-		{
-			get
-			{
-				return _Label168;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label168 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprDOA;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprDOA
 		{
@@ -659,53 +332,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _sprDOA_Sheet1;
-
-		internal virtual FarPoint.Win.Spread.SheetView sprDOA_Sheet1
-		{
-			get
-			{
-				return _sprDOA_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprDOA_Sheet1 = value;
-			}
-		}
-
-		private System.Windows.Forms.TabPage _TabPage17;
-
-		internal virtual System.Windows.Forms.TabPage TabPage17
-		{
-			get
-			{
-				return _TabPage17;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_TabPage17 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label169;
-
-		internal virtual System.Windows.Forms.Label Label169
-		{
-			get
-			{
-				return _Label169;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label169 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprDEP;
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprDEP
 		{
 			get
@@ -727,113 +353,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private FarPoint.Win.Spread.SheetView _sprDEP_Sheet1;
-
-		internal virtual FarPoint.Win.Spread.SheetView sprDEP_Sheet1
-		{
-			get
-			{
-				return _sprDEP_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprDEP_Sheet1 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label170;
-
-		internal virtual System.Windows.Forms.Label Label170
-		{
-			get
-			{
-				return _Label170;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label170 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprDCG;
-
-		internal virtual FarPoint.Win.Spread.FpSpread sprDCG
-		{
-			get
-			{
-				return _sprDCG;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprDCG = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.SheetView _sprDCG_Sheet1;
-
-		internal virtual FarPoint.Win.Spread.SheetView sprDCG_Sheet1
-		{
-			get
-			{
-				return _sprDCG_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprDCG_Sheet1 = value;
-			}
-		}
-
-		private System.Windows.Forms.Label _Label271;
-
-		internal virtual System.Windows.Forms.Label Label271
-		{
-			get
-			{
-				return _Label271;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label271 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprDeduction35;
-
-		internal virtual FarPoint.Win.Spread.FpSpread sprDeduction35
-		{
-			get
-			{
-				return _sprDeduction35;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprDeduction35 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.SheetView _sprDeduction35_Sheet1;
-
-		internal virtual FarPoint.Win.Spread.SheetView sprDeduction35_Sheet1
-		{
-			get
-			{
-				return _sprDeduction35_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprDeduction35_Sheet1 = value;
-			}
-		}
-
-		private FarPoint.Win.Spread.FpSpread _sprLTCG;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprLTCG
 		{
@@ -863,23 +382,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _sprLTCG_Sheet1;
-
-		internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1
-		{
-			get
-			{
-				return _sprLTCG_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprLTCG_Sheet1 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtTaxPayable115JD;
-
 		internal virtual System.Windows.Forms.TextBox txtTaxPayable115JD
 		{
 			get
@@ -901,23 +403,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.Label _Label80;
-
-		internal virtual System.Windows.Forms.Label Label80
-		{
-			get
-			{
-				return _Label80;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label80 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtTaxPaid115JD;
 
 		internal virtual System.Windows.Forms.TextBox txtTaxPaid115JD
 		{
@@ -941,23 +426,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label81;
-
-		internal virtual System.Windows.Forms.Label Label81
-		{
-			get
-			{
-				return _Label81;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label81 = value;
-			}
-		}
-
-		private System.Windows.Forms.TextBox _txtGrossTaxPayable;
-
 		internal virtual System.Windows.Forms.TextBox txtGrossTaxPayable
 		{
 			get
@@ -977,21 +445,6 @@ namespace ElveTra
 				{
 				_txtGrossTaxPayable.TextChanged += __txtGrossTaxPayable_TextChanged;
 				}
-			}
-		}
-
-		private System.Windows.Forms.Label _Label82;
-
-		internal virtual System.Windows.Forms.Label Label82
-		{
-			get
-			{
-				return _Label82;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label82 = value;
 			}
 		}
 	}

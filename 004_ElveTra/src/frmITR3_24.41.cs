@@ -3,7 +3,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.Windows.Forms;
-using BriteRex.API21.ITR3_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_24MainJson.ITRJSon;
 
 namespace ElveTra
 {

@@ -4,12 +4,11 @@ using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
 using System.IO.Compression;
 using BriteRex.API21;
-using BriteRex.API21.ITR3_24MainJson.ITRJSon;
-using BriteRex.API21.ITR3_24MainJson;
+using static BriteRex.API21.ITR3_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_24MainJson;
 using Syncfusion.DocIO;
 using Syncfusion.DocIO.DLS;
 using Newtonsoft.Json;
-using ElveTra.Properties;
 using Word = Microsoft.Office.Interop.Word;
 using FarPoint.Win.Spread.CellType;
 

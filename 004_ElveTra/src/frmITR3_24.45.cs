@@ -7,7 +7,7 @@ using FarPoint.Win.Spread.CellType;
 using MySql.Data.MySqlClient;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
-using BriteRex.API21.ITR3_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_24MainJson.ITRJSon;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 

@@ -6,10 +6,8 @@ using System.Data.OleDb;
 using MySql.Data.MySqlClient;
 using BriteRex.API21;
 using ElvaTec;
-using BriteRex.API21.ITR4_19JSON;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using ITR2019Mig;
 
 namespace ElveTra
 {

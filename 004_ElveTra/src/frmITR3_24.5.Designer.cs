@@ -31,20 +31,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label83
-        {
-            get
-            {
-                return _Label83;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label83 = value;
-            }
-        }
-
         internal virtual TextBox txtdeemedEducation
         {
             get
@@ -65,20 +51,6 @@ namespace ElveTra
                 {
                     _txtdeemedEducation.TextChanged += txtdeemedEducation_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label84
-        {
-            get
-            {
-                return _Label84;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label84 = value;
             }
         }
 
@@ -128,34 +100,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label254
-        {
-            get
-            {
-                return _Label254;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label254 = value;
-            }
-        }
-
-        internal virtual Label Label85
-        {
-            get
-            {
-                return _Label85;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label85 = value;
-            }
-        }
-
         internal virtual TextBox txtTCSPaid
         {
             get
@@ -176,20 +120,6 @@ namespace ElveTra
                 {
                     _txtTCSPaid.TextChanged += txtAdvTaxPaid_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label162
-        {
-            get
-            {
-                return _Label162;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label162 = value;
             }
         }
 
@@ -216,20 +146,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label86
-        {
-            get
-            {
-                return _Label86;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label86 = value;
-            }
-        }
-
         internal virtual TextBox txtSurcharge
         {
             get
@@ -250,48 +166,6 @@ namespace ElveTra
                 {
                     _txtSurcharge.TextChanged += txtSurcharge25per_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label87
-        {
-            get
-            {
-                return _Label87;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label87 = value;
-            }
-        }
-
-        internal virtual Label Label227
-        {
-            get
-            {
-                return _Label227;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label227 = value;
-            }
-        }
-
-        internal virtual Label Label88
-        {
-            get
-            {
-                return _Label88;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label88 = value;
             }
         }
 
@@ -318,20 +192,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label89
-        {
-            get
-            {
-                return _Label89;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label89 = value;
-            }
-        }
-
         internal virtual TextBox txtRebate87A
         {
             get
@@ -352,20 +212,6 @@ namespace ElveTra
                 {
                     _txtRebate87A.TextChanged += txtRebate87A_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label90
-        {
-            get
-            {
-                return _Label90;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label90 = value;
             }
         }
 
@@ -392,20 +238,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label226
-        {
-            get
-            {
-                return _Label226;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label226 = value;
-            }
-        }
-
         internal virtual TextBox txtTaxPayable
         {
             get
@@ -426,20 +258,6 @@ namespace ElveTra
                 {
                     _txtTaxPayable.TextChanged += txtTaxPayable_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label91
-        {
-            get
-            {
-                return _Label91;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label91 = value;
             }
         }
 
@@ -466,20 +284,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label225
-        {
-            get
-            {
-                return _Label225;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label225 = value;
-            }
-        }
-
         internal virtual TextBox txtSATaxPaid
         {
             get
@@ -500,20 +304,6 @@ namespace ElveTra
                 {
                     _txtSATaxPaid.TextChanged += txtAdvTaxPaid_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label92
-        {
-            get
-            {
-                return _Label92;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label92 = value;
             }
         }
 
@@ -540,20 +330,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label93
-        {
-            get
-            {
-                return _Label93;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label93 = value;
-            }
-        }
-
         internal virtual TextBox txtAdvTaxPaid
         {
             get
@@ -574,20 +350,6 @@ namespace ElveTra
                 {
                     _txtAdvTaxPaid.TextChanged += txtAdvTaxPaid_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label94
-        {
-            get
-            {
-                return _Label94;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label94 = value;
             }
         }
 
@@ -634,20 +396,6 @@ namespace ElveTra
                 {
                     _txtTotalInterest.TextChanged += txtNetTaxLiability_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label95
-        {
-            get
-            {
-                return _Label95;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label95 = value;
             }
         }
 
@@ -812,20 +560,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label107
-        {
-            get
-            {
-                return _Label107;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label107 = value;
-            }
-        }
-
         internal virtual TextBox txtRebate
         {
             get
@@ -846,20 +580,6 @@ namespace ElveTra
                 {
                     _txtRebate.TextChanged += txtNormalRateTax_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label106
-        {
-            get
-            {
-                return _Label106;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label106 = value;
             }
         }
 
@@ -886,20 +606,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label105
-        {
-            get
-            {
-                return _Label105;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label105 = value;
-            }
-        }
-
         internal virtual TextBox txtEduCess
         {
             get
@@ -920,20 +626,6 @@ namespace ElveTra
                 {
                     _txtEduCess.TextChanged += txtEduCess_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label104
-        {
-            get
-            {
-                return _Label104;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label104 = value;
             }
         }
 
@@ -960,20 +652,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label103
-        {
-            get
-            {
-                return _Label103;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label103 = value;
-            }
-        }
-
         internal virtual TextBox txtTotalRelief
         {
             get
@@ -994,34 +672,6 @@ namespace ElveTra
                 {
                     _txtTotalRelief.TextChanged += txtTaxPayable115JD_TextChanged;
                 }
-            }
-        }
-
-        internal virtual Label Label101
-        {
-            get
-            {
-                return _Label101;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label101 = value;
-            }
-        }
-
-        internal virtual Label Label100
-        {
-            get
-            {
-                return _Label100;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _Label100 = value;
             }
         }
     }

@@ -36,6 +36,7 @@ namespace ElveTra
         [DebuggerStepThrough()]
         private void InitializeComponent()
         {
+            InitializeComponentViewCreate();
             this.components = new System.ComponentModel.Container();
             this.Label99 = new System.Windows.Forms.Label();
             this.txtNetTaxLiability = new System.Windows.Forms.TextBox();
@@ -357,7 +358,7 @@ namespace ElveTra
             // 
             // picValidateXML
             // 
-            this.picValidateXML.Image = ITR2.Properties.Resources.ValidateXML1;
+            this.picValidateXML.Image = My.Resources.Resources._3__Validate_Data;
             this.picValidateXML.Location = new System.Drawing.Point(421, 204);
             this.picValidateXML.Name = "picValidateXML";
             this.picValidateXML.Size = new System.Drawing.Size(100, 34);
@@ -738,6 +739,7 @@ namespace ElveTra
             this.ResumeLayout(false);
             this.PerformLayout();
 
+            InitializeComponentView();
         }
 
 #endregion

@@ -32,58 +32,6 @@ namespace ElveTra
 			}
 		}
 
-		internal Label Label290
-		{
-			get
-			{
-				return _Label290;
-			}
-
-			set
-			{
-				_Label290 = value;
-			}
-		}
-
-		internal FpSpread s
-		{
-			get
-			{
-				return _s;
-			}
-
-			set
-			{
-				_s = value;
-			}
-		}
-
-		internal SheetView sprITR2SchFAG_Sheet1
-		{
-			get
-			{
-				return _sprITR2SchFAG_Sheet1;
-			}
-
-			set
-			{
-				_sprITR2SchFAG_Sheet1 = value;
-			}
-		}
-
-		internal Label Label291
-		{
-			get
-			{
-				return _Label291;
-			}
-
-			set
-			{
-				_Label291 = value;
-			}
-		}
-
 		internal TextBox txtTotalDeductionAllowable
 		{
 			get
@@ -150,19 +98,6 @@ namespace ElveTra
 			}
 		}
 
-		internal GroupBox grbTenant
-		{
-			get
-			{
-				return _grbTenant;
-			}
-
-			set
-			{
-				_grbTenant = value;
-			}
-		}
-
 		internal FarPoint.Win.Spread.FpSpread sprTenantDetails
 		{
 			get
@@ -187,32 +122,6 @@ namespace ElveTra
 			}
 		}
 
-		internal SheetView sprTenantDetails_Sheet1
-		{
-			get
-			{
-				return _sprTenantDetails_Sheet1;
-			}
-
-			set
-			{
-				_sprTenantDetails_Sheet1 = value;
-			}
-		}
-
-		internal GroupBox grpITR2CoOwnProperty
-		{
-			get
-			{
-				return _grpITR2CoOwnProperty;
-			}
-
-			set
-			{
-				_grpITR2CoOwnProperty = value;
-			}
-		}
-
 		internal FarPoint.Win.Spread.FpSpread sprITR2CoOwnerProp
 		{
 			get
@@ -234,19 +143,6 @@ namespace ElveTra
 					_sprITR2CoOwnerProp.Advance += sprITR2CoOwnerProp_Advance;
 					_sprITR2CoOwnerProp.MouseDown += sprITR2CoOwnerProp_MouseDown;
 				}
-			}
-		}
-
-		internal SheetView sprITR2CoOwnerProp_Sheet1
-		{
-			get
-			{
-				return _sprITR2CoOwnerProp_Sheet1;
-			}
-
-			set
-			{
-				_sprITR2CoOwnerProp_Sheet1 = value;
 			}
 		}
 
@@ -315,32 +211,6 @@ namespace ElveTra
 					_sprITR2SchdFSI.MouseDown += sprITR2SchdFSI_MouseDown;
 					_sprITR2SchdFSI.EditChange += sprITR2SchdFSI_EditChange;
 				}
-			}
-		}
-
-		internal SheetView sprITR2SchdFSI_Sheet1
-		{
-			get
-			{
-				return _sprITR2SchdFSI_Sheet1;
-			}
-
-			set
-			{
-				_sprITR2SchdFSI_Sheet1 = value;
-			}
-		}
-
-		internal ContextMenuStrip mnuOption
-		{
-			get
-			{
-				return _mnuOption;
-			}
-
-			set
-			{
-				_mnuOption = value;
 			}
 		}
 
@@ -460,19 +330,6 @@ namespace ElveTra
 			}
 		}
 
-		internal SheetView sprSchBA_Sheet1
-		{
-			get
-			{
-				return _sprSchBA_Sheet1;
-			}
-
-			set
-			{
-				_sprSchBA_Sheet1 = value;
-			}
-		}
-
 		internal FarPoint.Win.Spread.FpSpread sprHouseProperty
 		{
 			get
@@ -496,19 +353,6 @@ namespace ElveTra
 					_sprHouseProperty.Advance += sprHouseProperty_Advance;
 					_sprHouseProperty.MouseDown += sprHouseProperty_MouseDown;
 				}
-			}
-		}
-
-		internal SheetView sprHouseProperty_Sheet1
-		{
-			get
-			{
-				return _sprHouseProperty_Sheet1;
-			}
-
-			set
-			{
-				_sprHouseProperty_Sheet1 = value;
 			}
 		}
 
@@ -578,32 +422,6 @@ namespace ElveTra
 			}
 		}
 
-		internal SheetView sprSchAMTC16_Sheet1
-		{
-			get
-			{
-				return _sprSchAMTC16_Sheet1;
-			}
-
-			set
-			{
-				_sprSchAMTC16_Sheet1 = value;
-			}
-		}
-
-		internal Label Label32
-		{
-			get
-			{
-				return _Label32;
-			}
-
-			set
-			{
-				_Label32 = value;
-			}
-		}
-
 		internal FarPoint.Win.Spread.FpSpread sprSchICDS
 		{
 			get
@@ -627,84 +445,6 @@ namespace ElveTra
 					_sprSchICDS.Change += sprSchICDS_Change;
 					_sprSchICDS.MouseDown += sprSchICDS_MouseDown;
 				}
-			}
-		}
-
-		internal SheetView sprSchICDS_Sheet1
-		{
-			get
-			{
-				return _sprSchICDS_Sheet1;
-			}
-
-			set
-			{
-				_sprSchICDS_Sheet1 = value;
-			}
-		}
-
-		internal Label Label238
-		{
-			get
-			{
-				return _Label238;
-			}
-
-			set
-			{
-				_Label238 = value;
-			}
-		}
-
-		internal TextBox txtSchICDSTotal
-		{
-			get
-			{
-				return _txtSchICDSTotal;
-			}
-
-			set
-			{
-				_txtSchICDSTotal = value;
-			}
-		}
-
-		internal Label Label253
-		{
-			get
-			{
-				return _Label253;
-			}
-
-			set
-			{
-				_Label253 = value;
-			}
-		}
-
-		internal TextBox txtSchPTIIncome
-		{
-			get
-			{
-				return _txtSchPTIIncome;
-			}
-
-			set
-			{
-				_txtSchPTIIncome = value;
-			}
-		}
-
-		internal TextBox txtSchPTITDS
-		{
-			get
-			{
-				return _txtSchPTITDS;
-			}
-
-			set
-			{
-				_txtSchPTITDS = value;
 			}
 		}
 
@@ -735,45 +475,6 @@ namespace ElveTra
 					_sprPTI.Enter += sprPTI_Enter;
 					_sprPTI.Leave += sprPTI_Leave;
 				}
-			}
-		}
-
-		internal SheetView sprPTI_Sheet1
-		{
-			get
-			{
-				return _sprPTI_Sheet1;
-			}
-
-			set
-			{
-				_sprPTI_Sheet1 = value;
-			}
-		}
-
-		internal Label Label292
-		{
-			get
-			{
-				return _Label292;
-			}
-
-			set
-			{
-				_Label292 = value;
-			}
-		}
-
-		internal Label Label287
-		{
-			get
-			{
-				return _Label287;
-			}
-
-			set
-			{
-				_Label287 = value;
 			}
 		}
 	}

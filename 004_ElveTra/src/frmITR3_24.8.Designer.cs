@@ -5,9 +5,6 @@ namespace ElveTra
 {
     public partial class frmITR3_24 : Form
     {
-        internal virtual Label Label315 { get; set; }
-        internal virtual Label Label316 { get; set; }
-        private TextBox _txtLTCGSpecialRateIndiaDTAA;
         internal virtual TextBox txtLTCGSpecialRateIndiaDTAA
         {
             get { return _txtLTCGSpecialRateIndiaDTAA; }
@@ -21,14 +18,6 @@ namespace ElveTra
                     _txtLTCGSpecialRateIndiaDTAA.TextChanged += handler;
             }
         }
-        internal virtual Label Label317 { get; set; }
-        internal virtual TextBox txtLTCGNotChargeableTaxDTAA { get; set; }
-        internal virtual Label Label318 { get; set; }
-        internal virtual TextBox txtTotalLTCGDTAA { get; set; }
-        internal virtual Label Label319 { get; set; }
-        internal virtual Label Label320 { get; set; }
-        internal virtual Label Label143 { get; set; }
-        private TextBox _txtTotalDeduction54;
         internal virtual TextBox txtTotalDeduction54
         {
             get { return _txtTotalDeduction54; }
@@ -42,7 +31,6 @@ namespace ElveTra
                     _txtTotalDeduction54.TextChanged += handler;
             }
         }
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54
         {
             get { return _sprCGDeduction54; }
@@ -72,9 +60,6 @@ namespace ElveTra
                 }
             }
         }
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54_Sheet1 { get; set; }
-        internal virtual Label Label322 { get; set; }
-        private TextBox _txtTotalDeduction54B;
         internal virtual TextBox txtTotalDeduction54B
         {
             get { return _txtTotalDeduction54B; }
@@ -88,7 +73,6 @@ namespace ElveTra
                     _txtTotalDeduction54B.TextChanged += handler;
             }
         }
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54B;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54B
         {
             get { return _sprCGDeduction54B; }
@@ -118,9 +102,6 @@ namespace ElveTra
                 }
             }
         }
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54B_Sheet1 { get; set; }
-        internal virtual Label Label324 { get; set; }
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54D;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54D
         {
             get { return _sprCGDeduction54D; }
@@ -150,9 +131,6 @@ namespace ElveTra
                 }
             }
         }
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54D_Sheet1 { get; set; }
-        internal virtual Label Label326 { get; set; }
-        private TextBox _txtTotalDeduction54D;
         internal virtual TextBox txtTotalDeduction54D
         {
             get { return _txtTotalDeduction54D; }
@@ -166,7 +144,6 @@ namespace ElveTra
                     _txtTotalDeduction54D.TextChanged += handler;
             }
         }
-        private TextBox _txtTotalDeduction54EC;
         internal virtual TextBox txtTotalDeduction54EC
         {
             get { return _txtTotalDeduction54EC; }
@@ -180,7 +157,6 @@ namespace ElveTra
                     _txtTotalDeduction54EC.TextChanged += handler;
             }
         }
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54EC;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54EC
         {
             get { return _sprCGDeduction54EC; }
@@ -210,9 +186,6 @@ namespace ElveTra
                 }
             }
         }
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54EC_Sheet1 { get; set; }
-        internal virtual Label Label330 { get; set; }
-        private TextBox _txtTotalDeduction54F;
         internal virtual TextBox txtTotalDeduction54F
         {
             get { return _txtTotalDeduction54F; }
@@ -226,7 +199,6 @@ namespace ElveTra
                     _txtTotalDeduction54F.TextChanged += handler;
             }
         }
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54F;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54F
         {
             get { return _sprCGDeduction54F; }
@@ -256,8 +228,6 @@ namespace ElveTra
                 }
             }
         }
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54F_Sheet1 { get; set; }
-        private TextBox _txtTotalDeduction54G;
         internal virtual TextBox txtTotalDeduction54G
         {
             get { return _txtTotalDeduction54G; }
@@ -271,7 +241,6 @@ namespace ElveTra
                     _txtTotalDeduction54G.TextChanged += handler;
             }
         }
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54G;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54G
         {
             get { return _sprCGDeduction54G; }
@@ -301,10 +270,6 @@ namespace ElveTra
                 }
             }
         }
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54G_Sheet1 { get; set; }
-        internal virtual Label Label332 { get; set; }
-        internal virtual Label Label334 { get; set; }
-        private TextBox _txtTotalDeduction54GA;
         internal virtual TextBox txtTotalDeduction54GA
         {
             get { return _txtTotalDeduction54GA; }
@@ -318,7 +283,6 @@ namespace ElveTra
                     _txtTotalDeduction54GA.TextChanged += handler;
             }
         }
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54GA;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54GA
         {
             get { return _sprCGDeduction54GA; }
@@ -348,8 +312,6 @@ namespace ElveTra
                 }
             }
         }
-        internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54GA_Sheet1 { get; set; }
-        private TextBox _txtTotalDeduction115F;
         internal virtual TextBox txtTotalDeduction115F
         {
             get { return _txtTotalDeduction115F; }
@@ -363,7 +325,6 @@ namespace ElveTra
                     _txtTotalDeduction115F.TextChanged += handler;
             }
         }
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction115F;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction115F
         {
             get { return _sprCGDeduction115F; }
@@ -393,6 +354,5 @@ namespace ElveTra
                 }
             }
         }
-        internal virtual Label Label345 { get; set; }
     }
 }

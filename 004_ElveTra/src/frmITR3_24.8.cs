@@ -7,11 +7,10 @@ using Syncfusion.DocIOToDocConversion;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.ITR3_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_24MainJson.ITRJSon;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR3_24 : System.Windows.Forms.Form
     {
         /// <summary>

@@ -8,103 +8,6 @@ namespace ElveTra
 {
 	public partial class frmITR3_24 : Form
 	{
-		private TextBox _txtPartCDeductionAllowable;
-
-		private TextBox _txtPartCDeduction;
-
-		private Label _Label346;
-
-		private TextBox _txtPartBDeductionAllowable;
-
-		private TextBox _txtPartBDeduction;
-
-		private Label _Label348;
-
-		private TextBox _txtPartCAandDDeductionAllowable;
-
-		private TextBox _txtPartCAandDDeduction;
-
-		private Label _Label347;
-
-		private Label _Label343;
-
-		private Label _Label344;
-
-		private FarPoint.Win.Spread.FpSpread _sprOtherExemptDetails;
-
-		private FarPoint.Win.Spread.SheetView _sprOtherExemptDetails_Sheet1;
-
-		private FarPoint.Win.Spread.SheetView _sprCGDeduction115F_Sheet1;
-
-		private Label _Label336;
-
-		private Label _Label338;
-
-		private Label _Label339;
-
-		private TextBox _txtTotalOtherAllowance;
-
-		private Button _btnSavePL;
-
-		private ComboBox _cboCapacity;
-
-		private TextBox _txtOSotherinterest;
-
-		private TextBox _txtOSTaxRefund;
-
-		private TextBox _txtOSTermDeposit;
-
-		private TextBox _txtOSbnksaving;
-
-		private Label _Label355;
-
-		private Label _Label356;
-
-		private Label _Label357;
-
-		private Label _Label358;
-
-		private CheckBox _chkAutoCalculatrDEM;
-
-		private TextBox _txtSITotInc;
-
-		private Button _btnSaveToComputation;
-
-		private GroupBox _grbSal172;
-
-		private Button _btnSal172;
-
-		private FarPoint.Win.Spread.FpSpread _sprSal172;
-
-		private FarPoint.Win.Spread.SheetView _sprSal172_Sheet1;
-
-		private GroupBox _grbSal173;
-
-		private Button _btnSal173;
-
-		private FarPoint.Win.Spread.FpSpread _sprSal173;
-
-		private FarPoint.Win.Spread.SheetView _sprSal173_Sheet1;
-
-		private GroupBox _grbSal171;
-
-		private Button _btnSal171;
-
-		private FarPoint.Win.Spread.FpSpread _sprsal171;
-
-		private FarPoint.Win.Spread.SheetView _sprsal171_Sheet1;
-
-		private TextBox _txtTotalGrossSalary;
-
-		private Label _Label294;
-
-		private Label _Label359;
-
-		private TextBox _txtDeductionUS16;
-
-		private TextBox _txtSal16ii;
-
-		private TextBox _txtSal16iii;
 
 		internal virtual TextBox txtPartCDeductionAllowable
 		{
@@ -151,19 +54,6 @@ namespace ElveTra
 				{
 					txtPartCDeduction.TextChanged += value2;
 				}
-			}
-		}
-
-		internal virtual Label Label346
-		{
-			get
-			{
-				return _Label346;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label346 = value;
 			}
 		}
 
@@ -215,19 +105,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual Label Label348
-		{
-			get
-			{
-				return _Label348;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label348 = value;
-			}
-		}
-
 		internal virtual TextBox txtPartCAandDDeductionAllowable
 		{
 			get
@@ -276,45 +153,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual Label Label347
-		{
-			get
-			{
-				return _Label347;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label347 = value;
-			}
-		}
-
-		internal virtual Label Label343
-		{
-			get
-			{
-				return _Label343;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label343 = value;
-			}
-		}
-
-		internal virtual Label Label344
-		{
-			get
-			{
-				return _Label344;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label344 = value;
-			}
-		}
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprOtherExemptDetails
 		{
 			get
@@ -342,71 +180,6 @@ namespace ElveTra
 					sprOtherExemptDetails.Change += value3;
 					sprOtherExemptDetails.MouseDown += value4;
 				}
-			}
-		}
-
-		internal virtual FarPoint.Win.Spread.SheetView sprOtherExemptDetails_Sheet1
-		{
-			get
-			{
-				return _sprOtherExemptDetails_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprOtherExemptDetails_Sheet1 = value;
-			}
-		}
-
-		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction115F_Sheet1
-		{
-			get
-			{
-				return _sprCGDeduction115F_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprCGDeduction115F_Sheet1 = value;
-			}
-		}
-
-		internal virtual Label Label336
-		{
-			get
-			{
-				return _Label336;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label336 = value;
-			}
-		}
-
-		internal virtual Label Label338
-		{
-			get
-			{
-				return _Label338;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label338 = value;
-			}
-		}
-
-		internal virtual Label Label339
-		{
-			get
-			{
-				return _Label339;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label339 = value;
 			}
 		}
 
@@ -455,19 +228,6 @@ namespace ElveTra
 				{
 					btnSavePL.Click += value2;
 				}
-			}
-		}
-
-		internal virtual ComboBox cboCapacity
-		{
-			get
-			{
-				return _cboCapacity;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_cboCapacity = value;
 			}
 		}
 
@@ -567,58 +327,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual Label Label355
-		{
-			get
-			{
-				return _Label355;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label355 = value;
-			}
-		}
-
-		internal virtual Label Label356
-		{
-			get
-			{
-				return _Label356;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label356 = value;
-			}
-		}
-
-		internal virtual Label Label357
-		{
-			get
-			{
-				return _Label357;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label357 = value;
-			}
-		}
-
-		internal virtual Label Label358
-		{
-			get
-			{
-				return _Label358;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label358 = value;
-			}
-		}
-
 		internal virtual CheckBox chkAutoCalculatrDEM
 		{
 			get
@@ -691,19 +399,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual GroupBox grbSal172
-		{
-			get
-			{
-				return _grbSal172;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_grbSal172 = value;
-			}
-		}
-
 		internal virtual Button btnSal172
 		{
 			get
@@ -755,32 +450,6 @@ namespace ElveTra
 					sprSal.MouseDown += value3;
 					sprSal.Advance += value4;
 				}
-			}
-		}
-
-		internal virtual FarPoint.Win.Spread.SheetView sprSal172_Sheet1
-		{
-			get
-			{
-				return _sprSal172_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprSal172_Sheet1 = value;
-			}
-		}
-
-		internal virtual GroupBox grbSal173
-		{
-			get
-			{
-				return _grbSal173;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_grbSal173 = value;
 			}
 		}
 
@@ -838,32 +507,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprSal173_Sheet1
-		{
-			get
-			{
-				return _sprSal173_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprSal173_Sheet1 = value;
-			}
-		}
-
-		internal virtual GroupBox grbSal171
-		{
-			get
-			{
-				return _grbSal171;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_grbSal171 = value;
-			}
-		}
-
 		internal virtual Button btnSal171
 		{
 			get
@@ -918,19 +561,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprsal171_Sheet1
-		{
-			get
-			{
-				return _sprsal171_Sheet1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_sprsal171_Sheet1 = value;
-			}
-		}
-
 		internal virtual TextBox txtTotalGrossSalary
 		{
 			get
@@ -952,32 +582,6 @@ namespace ElveTra
 				{
 					txtTotalGrossSalary.TextChanged += value2;
 				}
-			}
-		}
-
-		internal virtual Label Label294
-		{
-			get
-			{
-				return _Label294;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label294 = value;
-			}
-		}
-
-		internal virtual Label Label359
-		{
-			get
-			{
-				return _Label359;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_Label359 = value;
 			}
 		}
 

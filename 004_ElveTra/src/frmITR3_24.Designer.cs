@@ -4,29 +4,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR3_24 : System.Windows.Forms.Form
 	{
-
-        //Form overrides dispose to clean up the component list.
-        [System.Diagnostics.DebuggerNonUserCode()]
-		protected override void Dispose (bool disposing)
-		{
-			try
-			{
-				if (disposing && components != null)
-				{
-					components.Dispose();
-				}
-			}
-			finally
-			{
-				base.Dispose(disposing);
-			}
-		}
-
-
-		private System.ComponentModel.IContainer components;
 
 		private Panel _Panel1;
 		private Panel _Panel2;
@@ -1299,138 +1278,6 @@ namespace ElveTra
 				_lblFillFrom = value;
 			}
 		}
-		internal virtual PictureBox PicPrint
-		{
-			get
-			{
-				return _PicPrint;
-			}
-			set
-			{
-				_PicPrint = value;
-			}
-		}
-		internal virtual PictureBox PicFillFrmComputation
-		{
-			get
-			{
-				return _PicFillFrmComputation;
-			}
-			set
-			{
-				_PicFillFrmComputation = value;
-			}
-		}
-		internal virtual PictureBox PicNonEReturnAckno
-		{
-			get
-			{
-				return _PicNonEReturnAckno;
-			}
-			set
-			{
-				_PicNonEReturnAckno = value;
-			}
-		}
-		internal virtual PictureBox PicValidateData
-		{
-			get
-			{
-				return _PicValidateData;
-			}
-			set
-			{
-				_PicValidateData = value;
-			}
-		}
-		internal virtual PictureBox PicUploadReturn
-		{
-			get
-			{
-				return _PicUploadReturn;
-			}
-			set
-			{
-				_PicUploadReturn = value;
-			}
-		}
-		internal virtual PictureBox PicImportJson
-		{
-			get
-			{
-				return _PicImportJson;
-			}
-			set
-			{
-				_PicImportJson = value;
-			}
-		}
-		internal virtual PictureBox PicGenerateXML
-		{
-			get
-			{
-				return _PicGenerateXML;
-			}
-			set
-			{
-				_PicGenerateXML = value;
-			}
-		}
-		internal virtual PictureBox PicPreview
-		{
-			get
-			{
-				return _PicPreview;
-			}
-			set
-			{
-				_PicPreview = value;
-			}
-		}
-		internal virtual PictureBox PicSave
-		{
-			get
-			{
-				return _PicSave;
-			}
-			set
-			{
-				_PicSave = value;
-			}
-		}
-		internal virtual Button btnNext
-		{
-			get
-			{
-				return _btnNext;
-			}
-			set
-			{
-				_btnNext = value;
-			}
-		}
-		internal virtual Button btnPrev
-		{
-			get
-			{
-				return _btnPrev;
-			}
-			set
-			{
-				_btnPrev = value;
-			}
-		}
-		internal virtual TabControl TabControl1
-		{
-			get
-			{
-				return _TabControl1;
-			}
-			set
-			{
-				_TabControl1 = value;
-			}
-		}
 		internal virtual TabPage TabPage2
 		{
 			get
@@ -1451,17 +1298,6 @@ namespace ElveTra
 			set
 			{
 				_Label142 = value;
-			}
-		}
-		internal virtual TextBox txtTotal
-		{
-			get
-			{
-				return _txtTotal;
-			}
-			set
-			{
-				_txtTotal = value;
 			}
 		}
 		internal virtual TextBox txtLossesOfCrYear
@@ -1497,17 +1333,6 @@ namespace ElveTra
 				_Label34 = value;
 			}
 		}
-		internal virtual TextBox txtSTCGAppRate
-		{
-			get
-			{
-				return _txtSTCGAppRate;
-			}
-			set
-			{
-				_txtSTCGAppRate = value;
-			}
-		}
 		internal virtual Label Label222
 		{
 			get
@@ -1517,17 +1342,6 @@ namespace ElveTra
 			set
 			{
 				_Label222 = value;
-			}
-		}
-		internal virtual TextBox txtSalIncome
-		{
-			get
-			{
-				return _txtSalIncome;
-			}
-			set
-			{
-				_txtSalIncome = value;
 			}
 		}
 		internal virtual Label Label35
@@ -1640,50 +1454,6 @@ namespace ElveTra
 				_Label50 = value;
 			}
 		}
-		internal virtual TextBox txtSchSITotalIncome
-		{
-			get
-			{
-				return _txtSchSITotalIncome;
-			}
-			set
-			{
-				_txtSchSITotalIncome = value;
-			}
-		}
-		internal virtual TextBox txtHPIncome
-		{
-			get
-			{
-				return _txtHPIncome;
-			}
-			set
-			{
-				_txtHPIncome = value;
-			}
-		}
-		internal virtual TextBox txtBalanceTotalIncome
-		{
-			get
-			{
-				return _txtBalanceTotalIncome;
-			}
-			set
-			{
-				_txtBalanceTotalIncome = value;
-			}
-		}
-		internal virtual TextBox txtSTCG15Per
-		{
-			get
-			{
-				return _txtSTCG15Per;
-			}
-			set
-			{
-				_txtSTCG15Per = value;
-			}
-		}
 		internal virtual TextBox txtSTCG30Per
 		{
 			get
@@ -1695,149 +1465,6 @@ namespace ElveTra
 				_txtSTCG30Per = value;
 			}
 		}
-		internal virtual TextBox txtSplIncome
-		{
-			get
-			{
-				return _txtSplIncome;
-			}
-			set
-			{
-				_txtSplIncome = value;
-			}
-		}
-		internal virtual TextBox txtTotalSTCG
-		{
-			get
-			{
-				return _txtTotalSTCG;
-			}
-			set
-			{
-				_txtTotalSTCG = value;
-			}
-		}
-		internal virtual TextBox txtGrossTotalIncome
-		{
-			get
-			{
-				return _txtGrossTotalIncome;
-			}
-			set
-			{
-				_txtGrossTotalIncome = value;
-			}
-		}
-		internal virtual TextBox txtLTCG10Per
-		{
-			get
-			{
-				return _txtLTCG10Per;
-			}
-			set
-			{
-				_txtLTCG10Per = value;
-			}
-		}
-		internal virtual TextBox txtBfLossesSetOff
-		{
-			get
-			{
-				return _txtBfLossesSetOff;
-			}
-			set
-			{
-				_txtBfLossesSetOff = value;
-			}
-		}
-		internal virtual TextBox txtLTCG20Per
-		{
-			get
-			{
-				return _txtLTCG20Per;
-			}
-			set
-			{
-				_txtLTCG20Per = value;
-			}
-		}
-		internal virtual TextBox txtBalanceAftSetOff
-		{
-			get
-			{
-				return _txtBalanceAftSetOff;
-			}
-			set
-			{
-				_txtBalanceAftSetOff = value;
-			}
-		}
-		internal virtual TextBox txtLTCG
-		{
-			get
-			{
-				return _txtLTCG;
-			}
-			set
-			{
-				_txtLTCG = value;
-			}
-		}
-		internal virtual TextBox txtLossesOfCurrentYear
-		{
-			get
-			{
-				return _txtLossesOfCurrentYear;
-			}
-			set
-			{
-				_txtLossesOfCurrentYear = value;
-			}
-		}
-		internal virtual TextBox txtTotalOtherSourceIncome
-		{
-			get
-			{
-				return _txtTotalOtherSourceIncome;
-			}
-			set
-			{
-				_txtTotalOtherSourceIncome = value;
-			}
-		}
-		internal virtual TextBox txtRaceHorseIncome
-		{
-			get
-			{
-				return _txtRaceHorseIncome;
-			}
-			set
-			{
-				_txtRaceHorseIncome = value;
-			}
-		}
-		internal virtual TextBox txtCGIncome
-		{
-			get
-			{
-				return _txtCGIncome;
-			}
-			set
-			{
-				_txtCGIncome = value;
-			}
-		}
-		internal virtual TextBox txtIncSplRate
-		{
-			get
-			{
-				return _txtIncSplRate;
-			}
-			set
-			{
-				_txtIncSplRate = value;
-			}
-		}
 		internal virtual Label Label37
 		{
 			get
@@ -1847,17 +1474,6 @@ namespace ElveTra
 			set
 			{
 				_Label37 = value;
-			}
-		}
-		internal virtual TextBox txtOtherIncome
-		{
-			get
-			{
-				return _txtOtherIncome;
-			}
-			set
-			{
-				_txtOtherIncome = value;
 			}
 		}
 		internal virtual Label Label38
@@ -2025,17 +1641,6 @@ namespace ElveTra
 				_TabPage4 = value;
 			}
 		}
-		internal virtual TextBox txtSalaryIncome
-		{
-			get
-			{
-				return _txtSalaryIncome;
-			}
-			set
-			{
-				_txtSalaryIncome = value;
-			}
-		}
 		internal virtual Label Label136
 		{
 			get
@@ -2067,17 +1672,6 @@ namespace ElveTra
 			set
 			{
 				_txtTRPAmount = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSalary
-		{
-			get
-			{
-				return _sprSalary;
-			}
-			set
-			{
-				_sprSalary = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSalary_Sheet1
@@ -2289,17 +1883,6 @@ namespace ElveTra
 				_Label65 = value;
 			}
 		}
-		internal virtual Button cmdDetailsOfCoOwner
-		{
-			get
-			{
-				return _cmdDetailsOfCoOwner;
-			}
-			set
-			{
-				_cmdDetailsOfCoOwner = value;
-			}
-		}
 		internal virtual TextBox txtHPPassInc
 		{
 			get
@@ -2309,17 +1892,6 @@ namespace ElveTra
 			set
 			{
 				_txtHPPassInc = value;
-			}
-		}
-		internal virtual TextBox txtHousePropIncome
-		{
-			get
-			{
-				return _txtHousePropIncome;
-			}
-			set
-			{
-				_txtHousePropIncome = value;
 			}
 		}
 		internal virtual TextBox txtTotalInterestPayable
@@ -2388,17 +1960,6 @@ namespace ElveTra
 				_txtTaxesPaidToLA = value;
 			}
 		}
-		internal virtual TextBox txtTotalHousePropIncome
-		{
-			get
-			{
-				return _txtTotalHousePropIncome;
-			}
-			set
-			{
-				_txtTotalHousePropIncome = value;
-			}
-		}
 		internal virtual TextBox txtTotalBPlusC
 		{
 			get
@@ -2463,17 +2024,6 @@ namespace ElveTra
 			set
 			{
 				_Label164 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSchIFPartenerDetail
-		{
-			get
-			{
-				return _sprSchIFPartenerDetail;
-			}
-			set
-			{
-				_sprSchIFPartenerDetail = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSchIFPartenerDetail_Sheet1
@@ -3191,17 +2741,6 @@ namespace ElveTra
 				_Label73 = value;
 			}
 		}
-		internal virtual TextBox txtOtherExemptIncome
-		{
-			get
-			{
-				return _txtOtherExemptIncome;
-			}
-			set
-			{
-				_txtOtherExemptIncome = value;
-			}
-		}
 		internal virtual Label Label72
 		{
 			get
@@ -3211,17 +2750,6 @@ namespace ElveTra
 			set
 			{
 				_Label72 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprMinorIncome
-		{
-			get
-			{
-				return _sprMinorIncome;
-			}
-			set
-			{
-				_sprMinorIncome = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprMinorIncome_Sheet1
@@ -3244,17 +2772,6 @@ namespace ElveTra
 			set
 			{
 				_Label71 = value;
-			}
-		}
-		internal virtual TextBox txtInterestExmptIncome
-		{
-			get
-			{
-				return _txtInterestExmptIncome;
-			}
-			set
-			{
-				_txtInterestExmptIncome = value;
 			}
 		}
 		internal virtual Label Label194
@@ -3301,17 +2818,6 @@ namespace ElveTra
 				_TabPage12 = value;
 			}
 		}
-		internal virtual TextBox txtTotalTCS
-		{
-			get
-			{
-				return _txtTotalTCS;
-			}
-			set
-			{
-				_txtTotalTCS = value;
-			}
-		}
 		internal virtual Label Label172
 		{
 			get
@@ -3356,17 +2862,6 @@ namespace ElveTra
 				_Label109 = value;
 			}
 		}
-		internal virtual TextBox txtTDS16A
-		{
-			get
-			{
-				return _txtTDS16A;
-			}
-			set
-			{
-				_txtTDS16A = value;
-			}
-		}
 		internal virtual Label Label196
 		{
 			get
@@ -3400,17 +2895,6 @@ namespace ElveTra
 				_txtIncChargableSal = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprTDS16A
-		{
-			get
-			{
-				return _sprTDS16A;
-			}
-			set
-			{
-				_sprTDS16A = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprTDS16A_Sheet1
 		{
 			get
@@ -3420,17 +2904,6 @@ namespace ElveTra
 			set
 			{
 				_sprTDS16A_Sheet1 = value;
-			}
-		}
-		internal virtual TextBox txtTotalTDS16
-		{
-			get
-			{
-				return _txtTotalTDS16;
-			}
-			set
-			{
-				_txtTotalTDS16 = value;
 			}
 		}
 		internal virtual Label Label75
@@ -3466,17 +2939,6 @@ namespace ElveTra
 				_Label74 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprTDS16
-		{
-			get
-			{
-				return _sprTDS16;
-			}
-			set
-			{
-				_sprTDS16 = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprTDS16_Sheet1
 		{
 			get
@@ -3486,17 +2948,6 @@ namespace ElveTra
 			set
 			{
 				_sprTDS16_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprAdvanceTax
-		{
-			get
-			{
-				return _sprAdvanceTax;
-			}
-			set
-			{
-				_sprAdvanceTax = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprAdvanceTax_Sheet1
@@ -3620,17 +3071,6 @@ namespace ElveTra
 				_Label114 = value;
 			}
 		}
-		internal virtual TextBox txtTotIncDTANotAppl
-		{
-			get
-			{
-				return _txtTotIncDTANotAppl;
-			}
-			set
-			{
-				_txtTotIncDTANotAppl = value;
-			}
-		}
 		internal virtual Label Label3
 		{
 			get
@@ -3640,28 +3080,6 @@ namespace ElveTra
 			set
 			{
 				_Label3 = value;
-			}
-		}
-		internal virtual TextBox txtTotIncDTAAppl
-		{
-			get
-			{
-				return _txtTotIncDTAAppl;
-			}
-			set
-			{
-				_txtTotIncDTAAppl = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchdTR
-		{
-			get
-			{
-				return _sprITR2SchdTR;
-			}
-			set
-			{
-				_sprITR2SchdTR = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprITR2SchdTR_Sheet1
@@ -3708,17 +3126,6 @@ namespace ElveTra
 				_TabPage18 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAF
-		{
-			get
-			{
-				return _sprITR2SchFAF;
-			}
-			set
-			{
-				_sprITR2SchFAF = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAF_Sheet1
 		{
 			get
@@ -3728,17 +3135,6 @@ namespace ElveTra
 			set
 			{
 				_sprITR2SchFAF_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAE
-		{
-			get
-			{
-				return _sprITR2SchFAE;
-			}
-			set
-			{
-				_sprITR2SchFAE = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAE_Sheet1
@@ -3752,17 +3148,6 @@ namespace ElveTra
 				_sprITR2SchFAE_Sheet1 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAD
-		{
-			get
-			{
-				return _sprITR2SchFAD;
-			}
-			set
-			{
-				_sprITR2SchFAD = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAD_Sheet1
 		{
 			get
@@ -3772,17 +3157,6 @@ namespace ElveTra
 			set
 			{
 				_sprITR2SchFAD_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAC
-		{
-			get
-			{
-				return _sprITR2SchFAC;
-			}
-			set
-			{
-				_sprITR2SchFAC = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAC_Sheet1
@@ -3796,17 +3170,6 @@ namespace ElveTra
 				_sprITR2SchFAC_Sheet1 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAB
-		{
-			get
-			{
-				return _sprITR2SchFAB;
-			}
-			set
-			{
-				_sprITR2SchFAB = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAB_Sheet1
 		{
 			get
@@ -3816,17 +3179,6 @@ namespace ElveTra
 			set
 			{
 				_sprITR2SchFAB_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSchITR2FAA
-		{
-			get
-			{
-				return _sprSchITR2FAA;
-			}
-			set
-			{
-				_sprSchITR2FAA = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FAA_Sheet1
@@ -4049,17 +3401,6 @@ namespace ElveTra
 				_Label197 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSCHAMT
-		{
-			get
-			{
-				return _sprSCHAMT;
-			}
-			set
-			{
-				_sprSCHAMT = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSCHAMT_Sheet1
 		{
 			get
@@ -4168,17 +3509,6 @@ namespace ElveTra
 			set
 			{
 				_Label208 = value;
-			}
-		}
-		internal virtual ComboBox cboSec44ABabYesNo
-		{
-			get
-			{
-				return _cboSec44ABabYesNo;
-			}
-			set
-			{
-				_cboSec44ABabYesNo = value;
 			}
 		}
 		internal virtual Label Label207
@@ -4346,17 +3676,6 @@ namespace ElveTra
 				_Label216 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprAuditSec
-		{
-			get
-			{
-				return _sprAuditSec;
-			}
-			set
-			{
-				_sprAuditSec = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprAuditSec_Sheet1
 		{
 			get
@@ -4366,17 +3685,6 @@ namespace ElveTra
 			set
 			{
 				_sprAuditSec_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprBusinessActivity
-		{
-			get
-			{
-				return _sprBusinessActivity;
-			}
-			set
-			{
-				_sprBusinessActivity = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprBusinessActivity_Sheet1
@@ -4544,17 +3852,6 @@ namespace ElveTra
 				_Label239 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprGoodsTraded
-		{
-			get
-			{
-				return _sprGoodsTraded;
-			}
-			set
-			{
-				_sprGoodsTraded = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprGoodsTraded_Sheet1
 		{
 			get
@@ -4588,17 +3885,6 @@ namespace ElveTra
 				_Label242 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprRawmaterial
-		{
-			get
-			{
-				return _sprRawmaterial;
-			}
-			set
-			{
-				_sprRawmaterial = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprRawmaterial_Sheet1
 		{
 			get
@@ -4619,17 +3905,6 @@ namespace ElveTra
 			set
 			{
 				_Label243 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprFinishedProduct
-		{
-			get
-			{
-				return _sprFinishedProduct;
-			}
-			set
-			{
-				_sprFinishedProduct = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprFinishedProduct_Sheet1
@@ -4797,17 +4072,6 @@ namespace ElveTra
 				_Label250 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprValidation
-		{
-			get
-			{
-				return _sprValidation;
-			}
-			set
-			{
-				_sprValidation = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprValidation_Sheet1
 		{
 			get
@@ -4896,17 +4160,6 @@ namespace ElveTra
 				_Label265 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSchUD
-		{
-			get
-			{
-				return _sprSchUD;
-			}
-			set
-			{
-				_sprSchUD = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSchUD_Sheet1
 		{
 			get
@@ -4916,17 +4169,6 @@ namespace ElveTra
 			set
 			{
 				_sprSchUD_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSetoffBfLosses
-		{
-			get
-			{
-				return _sprSetoffBfLosses;
-			}
-			set
-			{
-				_sprSetoffBfLosses = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSetoffBfLosses_Sheet1
@@ -5017,72 +4259,6 @@ namespace ElveTra
 				_Label174 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprPLAccount
-		{
-			get
-			{
-				return _sprPLAccount;
-			}
-			set
-			{
-				_sprPLAccount = value;
-			}
-		}
-		internal virtual TextBox txtDeduction10A
-		{
-			get
-			{
-				return _txtDeduction10A;
-			}
-			set
-			{
-				_txtDeduction10A = value;
-			}
-		}
-		internal virtual TextBox txtDeductionChapVIA
-		{
-			get
-			{
-				return _txtDeductionChapVIA;
-			}
-			set
-			{
-				_txtDeductionChapVIA = value;
-			}
-		}
-		internal virtual TextBox txtDeductVIAII
-		{
-			get
-			{
-				return _txtDeductVIAII;
-			}
-			set
-			{
-				_txtDeductVIAII = value;
-			}
-		}
-		internal virtual TextBox txtDeductVIAI
-		{
-			get
-			{
-				return _txtDeductVIAI;
-			}
-			set
-			{
-				_txtDeductVIAI = value;
-			}
-		}
-		internal virtual TextBox txtBusinessIncome
-		{
-			get
-			{
-				return _txtBusinessIncome;
-			}
-			set
-			{
-				_txtBusinessIncome = value;
-			}
-		}
 		internal virtual Label Label178
 		{
 			get
@@ -5094,39 +4270,6 @@ namespace ElveTra
 				_Label178 = value;
 			}
 		}
-		internal virtual TextBox txtPFFromSpecifiedBusiness
-		{
-			get
-			{
-				return _txtPFFromSpecifiedBusiness;
-			}
-			set
-			{
-				_txtPFFromSpecifiedBusiness = value;
-			}
-		}
-		internal virtual TextBox txtPFFromSpeculativeBusiness
-		{
-			get
-			{
-				return _txtPFFromSpeculativeBusiness;
-			}
-			set
-			{
-				_txtPFFromSpeculativeBusiness = value;
-			}
-		}
-		internal virtual TextBox txtPGFromBusiness
-		{
-			get
-			{
-				return _txtPGFromBusiness;
-			}
-			set
-			{
-				_txtPGFromBusiness = value;
-			}
-		}
 		internal virtual TabPage TabPage8
 		{
 			get
@@ -5136,17 +4279,6 @@ namespace ElveTra
 			set
 			{
 				_TabPage8 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSchBP
-		{
-			get
-			{
-				return _sprSchBP;
-			}
-			set
-			{
-				_sprSchBP = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1
@@ -5215,17 +4347,6 @@ namespace ElveTra
 				_Label270 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprDPM
-		{
-			get
-			{
-				return _sprDPM;
-			}
-			set
-			{
-				_sprDPM = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprDPM_Sheet1
 		{
 			get
@@ -5259,17 +4380,6 @@ namespace ElveTra
 				_Label168 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprDOA
-		{
-			get
-			{
-				return _sprDOA;
-			}
-			set
-			{
-				_sprDOA = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprDOA_Sheet1
 		{
 			get
@@ -5301,17 +4411,6 @@ namespace ElveTra
 			set
 			{
 				_Label169 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprDEP
-		{
-			get
-			{
-				return _sprDEP;
-			}
-			set
-			{
-				_sprDEP = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprDEP_Sheet1
@@ -5391,17 +4490,6 @@ namespace ElveTra
 				_sprDeduction35_Sheet1 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprLTCG
-		{
-			get
-			{
-				return _sprLTCG;
-			}
-			set
-			{
-				_sprLTCG = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1
 		{
 			get
@@ -5411,17 +4499,6 @@ namespace ElveTra
 			set
 			{
 				_sprLTCG_Sheet1 = value;
-			}
-		}
-		internal virtual TextBox txtTaxPayable115JD
-		{
-			get
-			{
-				return _txtTaxPayable115JD;
-			}
-			set
-			{
-				_txtTaxPayable115JD = value;
 			}
 		}
 		internal virtual Label Label80
@@ -5435,17 +4512,6 @@ namespace ElveTra
 				_Label80 = value;
 			}
 		}
-		internal virtual TextBox txtTaxPaid115JD
-		{
-			get
-			{
-				return _txtTaxPaid115JD;
-			}
-			set
-			{
-				_txtTaxPaid115JD = value;
-			}
-		}
 		internal virtual Label Label81
 		{
 			get
@@ -5455,17 +4521,6 @@ namespace ElveTra
 			set
 			{
 				_Label81 = value;
-			}
-		}
-		internal virtual TextBox txtGrossTaxPayable
-		{
-			get
-			{
-				return _txtGrossTaxPayable;
-			}
-			set
-			{
-				_txtGrossTaxPayable = value;
 			}
 		}
 		internal virtual Label Label82
@@ -5479,17 +4534,6 @@ namespace ElveTra
 				_Label82 = value;
 			}
 		}
-		internal virtual TextBox txtdeemedTax
-		{
-			get
-			{
-				return _txtdeemedTax;
-			}
-			set
-			{
-				_txtdeemedTax = value;
-			}
-		}
 		internal virtual Label Label83
 		{
 			get
@@ -5501,17 +4545,6 @@ namespace ElveTra
 				_Label83 = value;
 			}
 		}
-		internal virtual TextBox txtdeemedEducation
-		{
-			get
-			{
-				return _txtdeemedEducation;
-			}
-			set
-			{
-				_txtdeemedEducation = value;
-			}
-		}
 		internal virtual Label Label84
 		{
 			get
@@ -5521,28 +4554,6 @@ namespace ElveTra
 			set
 			{
 				_Label84 = value;
-			}
-		}
-		internal virtual TextBox txtDeemedSurcharge
-		{
-			get
-			{
-				return _txtDeemedSurcharge;
-			}
-			set
-			{
-				_txtDeemedSurcharge = value;
-			}
-		}
-		internal virtual TextBox txtdeemedIncome
-		{
-			get
-			{
-				return _txtdeemedIncome;
-			}
-			set
-			{
-				_txtdeemedIncome = value;
 			}
 		}
 		internal virtual Label Label254
@@ -5567,17 +4578,6 @@ namespace ElveTra
 				_Label85 = value;
 			}
 		}
-		internal virtual TextBox txtTCSPaid
-		{
-			get
-			{
-				return _txtTCSPaid;
-			}
-			set
-			{
-				_txtTCSPaid = value;
-			}
-		}
 		internal virtual Label Label162
 		{
 			get
@@ -5589,17 +4589,6 @@ namespace ElveTra
 				_Label162 = value;
 			}
 		}
-		internal virtual TextBox txtNormalRateTax
-		{
-			get
-			{
-				return _txtNormalRateTax;
-			}
-			set
-			{
-				_txtNormalRateTax = value;
-			}
-		}
 		internal virtual Label Label86
 		{
 			get
@@ -5609,17 +4598,6 @@ namespace ElveTra
 			set
 			{
 				_Label86 = value;
-			}
-		}
-		internal virtual TextBox txtSurcharge
-		{
-			get
-			{
-				return _txtSurcharge;
-			}
-			set
-			{
-				_txtSurcharge = value;
 			}
 		}
 		internal virtual Label Label87
@@ -5655,17 +4633,6 @@ namespace ElveTra
 				_Label88 = value;
 			}
 		}
-		internal virtual TextBox txtTaxPybleOnRebate
-		{
-			get
-			{
-				return _txtTaxPybleOnRebate;
-			}
-			set
-			{
-				_txtTaxPybleOnRebate = value;
-			}
-		}
 		internal virtual Label Label89
 		{
 			get
@@ -5675,17 +4642,6 @@ namespace ElveTra
 			set
 			{
 				_Label89 = value;
-			}
-		}
-		internal virtual TextBox txtRebate87A
-		{
-			get
-			{
-				return _txtRebate87A;
-			}
-			set
-			{
-				_txtRebate87A = value;
 			}
 		}
 		internal virtual Label Label90
@@ -5699,17 +4655,6 @@ namespace ElveTra
 				_Label90 = value;
 			}
 		}
-		internal virtual TextBox txtRefund
-		{
-			get
-			{
-				return _txtRefund;
-			}
-			set
-			{
-				_txtRefund = value;
-			}
-		}
 		internal virtual Label Label226
 		{
 			get
@@ -5719,17 +4664,6 @@ namespace ElveTra
 			set
 			{
 				_Label226 = value;
-			}
-		}
-		internal virtual TextBox txtTaxPayable
-		{
-			get
-			{
-				return _txtTaxPayable;
-			}
-			set
-			{
-				_txtTaxPayable = value;
 			}
 		}
 		internal virtual Label Label91
@@ -5743,17 +4677,6 @@ namespace ElveTra
 				_Label91 = value;
 			}
 		}
-		internal virtual TextBox txtTotalTaxesPaid
-		{
-			get
-			{
-				return _txtTotalTaxesPaid;
-			}
-			set
-			{
-				_txtTotalTaxesPaid = value;
-			}
-		}
 		internal virtual Label Label225
 		{
 			get
@@ -5763,17 +4686,6 @@ namespace ElveTra
 			set
 			{
 				_Label225 = value;
-			}
-		}
-		internal virtual TextBox txtSATaxPaid
-		{
-			get
-			{
-				return _txtSATaxPaid;
-			}
-			set
-			{
-				_txtSATaxPaid = value;
 			}
 		}
 		internal virtual Label Label92
@@ -5787,17 +4699,6 @@ namespace ElveTra
 				_Label92 = value;
 			}
 		}
-		internal virtual TextBox txtTDSPaid
-		{
-			get
-			{
-				return _txtTDSPaid;
-			}
-			set
-			{
-				_txtTDSPaid = value;
-			}
-		}
 		internal virtual Label Label93
 		{
 			get
@@ -5807,17 +4708,6 @@ namespace ElveTra
 			set
 			{
 				_Label93 = value;
-			}
-		}
-		internal virtual TextBox txtAdvTaxPaid
-		{
-			get
-			{
-				return _txtAdvTaxPaid;
-			}
-			set
-			{
-				_txtAdvTaxPaid = value;
 			}
 		}
 		internal virtual Label Label94
@@ -5831,28 +4721,6 @@ namespace ElveTra
 				_Label94 = value;
 			}
 		}
-		internal virtual TextBox txtAggregateLiability
-		{
-			get
-			{
-				return _txtAggregateLiability;
-			}
-			set
-			{
-				_txtAggregateLiability = value;
-			}
-		}
-		internal virtual TextBox txtTotalInterest
-		{
-			get
-			{
-				return _txtTotalInterest;
-			}
-			set
-			{
-				_txtTotalInterest = value;
-			}
-		}
 		internal virtual Label Label95
 		{
 			get
@@ -5862,83 +4730,6 @@ namespace ElveTra
 			set
 			{
 				_Label95 = value;
-			}
-		}
-		internal virtual TextBox txtRelief89
-		{
-			get
-			{
-				return _txtRelief89;
-			}
-			set
-			{
-				_txtRelief89 = value;
-			}
-		}
-		internal virtual TextBox txtRelief90
-		{
-			get
-			{
-				return _txtRelief90;
-			}
-			set
-			{
-				_txtRelief90 = value;
-			}
-		}
-		internal virtual TextBox txtInt234C
-		{
-			get
-			{
-				return _txtInt234C;
-			}
-			set
-			{
-				_txtInt234C = value;
-			}
-		}
-		internal virtual TextBox txtRelief91
-		{
-			get
-			{
-				return _txtRelief91;
-			}
-			set
-			{
-				_txtRelief91 = value;
-			}
-		}
-		internal virtual TextBox txtInt234B
-		{
-			get
-			{
-				return _txtInt234B;
-			}
-			set
-			{
-				_txtInt234B = value;
-			}
-		}
-		internal virtual TextBox txtSplRateTax
-		{
-			get
-			{
-				return _txtSplRateTax;
-			}
-			set
-			{
-				_txtSplRateTax = value;
-			}
-		}
-		internal virtual TextBox txtInt234A
-		{
-			get
-			{
-				return _txtInt234A;
-			}
-			set
-			{
-				_txtInt234A = value;
 			}
 		}
 		internal virtual Label Label107
@@ -5952,17 +4743,6 @@ namespace ElveTra
 				_Label107 = value;
 			}
 		}
-		internal virtual TextBox txtRebate
-		{
-			get
-			{
-				return _txtRebate;
-			}
-			set
-			{
-				_txtRebate = value;
-			}
-		}
 		internal virtual Label Label106
 		{
 			get
@@ -5972,17 +4752,6 @@ namespace ElveTra
 			set
 			{
 				_Label106 = value;
-			}
-		}
-		internal virtual TextBox txtTaxPayableOnTotalIncome
-		{
-			get
-			{
-				return _txtTaxPayableOnTotalIncome;
-			}
-			set
-			{
-				_txtTaxPayableOnTotalIncome = value;
 			}
 		}
 		internal virtual Label Label105
@@ -5996,17 +4765,6 @@ namespace ElveTra
 				_Label105 = value;
 			}
 		}
-		internal virtual TextBox txtEduCess
-		{
-			get
-			{
-				return _txtEduCess;
-			}
-			set
-			{
-				_txtEduCess = value;
-			}
-		}
 		internal virtual Label Label104
 		{
 			get
@@ -6018,17 +4776,6 @@ namespace ElveTra
 				_Label104 = value;
 			}
 		}
-		internal virtual TextBox txtGrossTaxLiability
-		{
-			get
-			{
-				return _txtGrossTaxLiability;
-			}
-			set
-			{
-				_txtGrossTaxLiability = value;
-			}
-		}
 		internal virtual Label Label103
 		{
 			get
@@ -6038,17 +4785,6 @@ namespace ElveTra
 			set
 			{
 				_Label103 = value;
-			}
-		}
-		internal virtual TextBox txtTotalRelief
-		{
-			get
-			{
-				return _txtTotalRelief;
-			}
-			set
-			{
-				_txtTotalRelief = value;
 			}
 		}
 		internal virtual Label Label101
@@ -6071,534 +4807,6 @@ namespace ElveTra
 			set
 			{
 				_Label100 = value;
-			}
-		}
-		internal virtual Label Label99
-		{
-			get
-			{
-				return _Label99;
-			}
-			set
-			{
-				_Label99 = value;
-			}
-		}
-		internal virtual TextBox txtNetTaxLiability
-		{
-			get
-			{
-				return _txtNetTaxLiability;
-			}
-			set
-			{
-				_txtNetTaxLiability = value;
-			}
-		}
-		internal virtual Label Label98
-		{
-			get
-			{
-				return _Label98;
-			}
-			set
-			{
-				_Label98 = value;
-			}
-		}
-		internal virtual Label Label97
-		{
-			get
-			{
-				return _Label97;
-			}
-			set
-			{
-				_Label97 = value;
-			}
-		}
-		internal virtual Label Label141
-		{
-			get
-			{
-				return _Label141;
-			}
-			set
-			{
-				_Label141 = value;
-			}
-		}
-		internal virtual Label Label272
-		{
-			get
-			{
-				return _Label272;
-			}
-			set
-			{
-				_Label272 = value;
-			}
-		}
-		internal virtual Label Label273
-		{
-			get
-			{
-				return _Label273;
-			}
-			set
-			{
-				_Label273 = value;
-			}
-		}
-		internal virtual Label Label274
-		{
-			get
-			{
-				return _Label274;
-			}
-			set
-			{
-				_Label274 = value;
-			}
-		}
-		internal virtual Label Label275
-		{
-			get
-			{
-				return _Label275;
-			}
-			set
-			{
-				_Label275 = value;
-			}
-		}
-		internal virtual Label Label276
-		{
-			get
-			{
-				return _Label276;
-			}
-			set
-			{
-				_Label276 = value;
-			}
-		}
-		internal virtual TextBox txtSITAXTotal
-		{
-			get
-			{
-				return _txtSITAXTotal;
-			}
-			set
-			{
-				_txtSITAXTotal = value;
-			}
-		}
-		internal virtual TextBox txtSchdSITotal
-		{
-			get
-			{
-				return _txtSchdSITotal;
-			}
-			set
-			{
-				_txtSchdSITotal = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprIncChargebleIT3
-		{
-			get
-			{
-				return _sprIncChargebleIT3;
-			}
-			set
-			{
-				_sprIncChargebleIT3 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView sprIncChargebleIT3_Sheet1
-		{
-			get
-			{
-				return _sprIncChargebleIT3_Sheet1;
-			}
-			set
-			{
-				_sprIncChargebleIT3_Sheet1 = value;
-			}
-		}
-		internal virtual TextBox txtTaxReliefAY
-		{
-			get
-			{
-				return _txtTaxReliefAY;
-			}
-			set
-			{
-				_txtTaxReliefAY = value;
-			}
-		}
-		internal virtual TextBox txtSellerTDS
-		{
-			get
-			{
-				return _txtSellerTDS;
-			}
-			set
-			{
-				_txtSellerTDS = value;
-			}
-		}
-		internal virtual Label Label277
-		{
-			get
-			{
-				return _Label277;
-			}
-			set
-			{
-				_Label277 = value;
-			}
-		}
-		internal virtual Label Label278
-		{
-			get
-			{
-				return _Label278;
-			}
-			set
-			{
-				_Label278 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprTDS26QB
-		{
-			get
-			{
-				return _sprTDS26QB;
-			}
-			set
-			{
-				_sprTDS26QB = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView sprTDS26QB_Sheet1
-		{
-			get
-			{
-				return _sprTDS26QB_Sheet1;
-			}
-			set
-			{
-				_sprTDS26QB_Sheet1 = value;
-			}
-		}
-		internal virtual PictureBox picValidateXML
-		{
-			get
-			{
-				return _picValidateXML;
-			}
-			set
-			{
-				_picValidateXML = value;
-			}
-		}
-		internal virtual ToolTip ToolTip1
-		{
-			get
-			{
-				return _ToolTip1;
-			}
-			set
-			{
-				_ToolTip1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprCGSetOffLOsses
-		{
-			get
-			{
-				return _sprCGSetOffLOsses;
-			}
-			set
-			{
-				_sprCGSetOffLOsses = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView sprCGSetOffLOsses_Sheet1
-		{
-			get
-			{
-				return _sprCGSetOffLOsses_Sheet1;
-			}
-			set
-			{
-				_sprCGSetOffLOsses_Sheet1 = value;
-			}
-		}
-		internal virtual Label Label255
-		{
-			get
-			{
-				return _Label255;
-			}
-			set
-			{
-				_Label255 = value;
-			}
-		}
-		internal virtual Label Label258
-		{
-			get
-			{
-				return _Label258;
-			}
-			set
-			{
-				_Label258 = value;
-			}
-		}
-		internal virtual Label Label259
-		{
-			get
-			{
-				return _Label259;
-			}
-			set
-			{
-				_Label259 = value;
-			}
-		}
-		internal virtual Label Label260
-		{
-			get
-			{
-				return _Label260;
-			}
-			set
-			{
-				_Label260 = value;
-			}
-		}
-		internal virtual ComboBox cboYNOutsideIndia
-		{
-			get
-			{
-				return _cboYNOutsideIndia;
-			}
-			set
-			{
-				_cboYNOutsideIndia = value;
-			}
-		}
-		internal virtual Label Label261
-		{
-			get
-			{
-				return _Label261;
-			}
-			set
-			{
-				_Label261 = value;
-			}
-		}
-		internal virtual Panel pnlSTCG4
-		{
-			get
-			{
-				return _pnlSTCG4;
-			}
-			set
-			{
-				_pnlSTCG4 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSTCG4
-		{
-			get
-			{
-				return _sprSTCG4;
-			}
-			set
-			{
-				_sprSTCG4 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprDeduct9
-		{
-			get
-			{
-				return _sprDeduct9;
-			}
-			set
-			{
-				_sprDeduct9 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView sprSTCG4_Sheet1
-		{
-			get
-			{
-				return _sprSTCG4_Sheet1;
-			}
-			set
-			{
-				_sprSTCG4_Sheet1 = value;
-			}
-		}
-		internal virtual Button btnSTCG4
-		{
-			get
-			{
-				return _btnSTCG4;
-			}
-			set
-			{
-				_btnSTCG4 = value;
-			}
-		}
-		internal virtual Panel pnlLTCG9
-		{
-			get
-			{
-				return _pnlLTCG9;
-			}
-			set
-			{
-				_pnlLTCG9 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView sprDeduct9_Sheet1
-		{
-			get
-			{
-				return _sprDeduct9_Sheet1;
-			}
-			set
-			{
-				_sprDeduct9_Sheet1 = value;
-			}
-		}
-		internal virtual Button btnLTCG9
-		{
-			get
-			{
-				return _btnLTCG9;
-			}
-			set
-			{
-				_btnLTCG9 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprOS2
-		{
-			get
-			{
-				return _sprOS2;
-			}
-			set
-			{
-				_sprOS2 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView sprOS2_Sheet1
-		{
-			get
-			{
-				return _sprOS2_Sheet1;
-			}
-			set
-			{
-				_sprOS2_Sheet1 = value;
-			}
-		}
-		internal virtual TextBox txtDTAA
-		{
-			get
-			{
-				return _txtDTAA;
-			}
-			set
-			{
-				_txtDTAA = value;
-			}
-		}
-		internal virtual TextBox txtNetAgriIncome
-		{
-			get
-			{
-				return _txtNetAgriIncome;
-			}
-			set
-			{
-				_txtNetAgriIncome = value;
-			}
-		}
-		internal virtual Label Label111
-		{
-			get
-			{
-				return _Label111;
-			}
-			set
-			{
-				_Label111 = value;
-			}
-		}
-		internal virtual TextBox txtUnabsorbedAgriIncome
-		{
-			get
-			{
-				return _txtUnabsorbedAgriIncome;
-			}
-			set
-			{
-				_txtUnabsorbedAgriIncome = value;
-			}
-		}
-		internal virtual Label Label189
-		{
-			get
-			{
-				return _Label189;
-			}
-			set
-			{
-				_Label189 = value;
-			}
-		}
-		internal virtual TextBox txtExpenditureIncome
-		{
-			get
-			{
-				return _txtExpenditureIncome;
-			}
-			set
-			{
-				_txtExpenditureIncome = value;
-			}
-		}
-		internal virtual Label Label201
-		{
-			get
-			{
-				return _Label201;
-			}
-			set
-			{
-				_Label201 = value;
-			}
-		}
-		internal virtual TextBox txtGrossAgri
-		{
-			get
-			{
-				return _txtGrossAgri;
-			}
-			set
-			{
-				_txtGrossAgri = value;
 			}
 		}
 		internal virtual Label Label290
@@ -6645,39 +4853,6 @@ namespace ElveTra
 				_Label291 = value;
 			}
 		}
-		internal virtual TextBox txtTotalDeductionAllowable
-		{
-			get
-			{
-				return _txtTotalDeductionAllowable;
-			}
-			set
-			{
-				_txtTotalDeductionAllowable = value;
-			}
-		}
-		internal virtual ComboBox txtAuditorName
-		{
-			get
-			{
-				return _txtAuditorName;
-			}
-			set
-			{
-				_txtAuditorName = value;
-			}
-		}
-		internal virtual Button btnTenantDetails
-		{
-			get
-			{
-				return _btnTenantDetails;
-			}
-			set
-			{
-				_btnTenantDetails = value;
-			}
-		}
 		internal virtual GroupBox grbTenant
 		{
 			get
@@ -6687,17 +4862,6 @@ namespace ElveTra
 			set
 			{
 				_grbTenant = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprTenantDetails
-		{
-			get
-			{
-				return _sprTenantDetails;
-			}
-			set
-			{
-				_sprTenantDetails = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprTenantDetails_Sheet1
@@ -6722,17 +4886,6 @@ namespace ElveTra
 				_grpITR2CoOwnProperty = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprITR2CoOwnerProp
-		{
-			get
-			{
-				return _sprITR2CoOwnerProp;
-			}
-			set
-			{
-				_sprITR2CoOwnerProp = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprITR2CoOwnerProp_Sheet1
 		{
 			get
@@ -6742,28 +4895,6 @@ namespace ElveTra
 			set
 			{
 				_sprITR2CoOwnerProp_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAG
-		{
-			get
-			{
-				return _sprITR2SchFAG;
-			}
-			set
-			{
-				_sprITR2SchFAG = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchdFSI
-		{
-			get
-			{
-				return _sprITR2SchdFSI;
-			}
-			set
-			{
-				_sprITR2SchdFSI = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprITR2SchdFSI_Sheet1
@@ -6788,61 +4919,6 @@ namespace ElveTra
 				_mnuOption = value;
 			}
 		}
-		internal virtual ToolStripMenuItem mnuInsertRow
-		{
-			get
-			{
-				return _mnuInsertRow;
-			}
-			set
-			{
-				_mnuInsertRow = value;
-			}
-		}
-		internal virtual ToolStripMenuItem mnuDeleteRow
-		{
-			get
-			{
-				return _mnuDeleteRow;
-			}
-			set
-			{
-				_mnuDeleteRow = value;
-			}
-		}
-		internal virtual ToolStripMenuItem mnuPreview
-		{
-			get
-			{
-				return _mnuPreview;
-			}
-			set
-			{
-				_mnuPreview = value;
-			}
-		}
-		internal virtual ToolStripMenuItem mnuPrint
-		{
-			get
-			{
-				return _mnuPrint;
-			}
-			set
-			{
-				_mnuPrint = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSchBA
-		{
-			get
-			{
-				return _sprSchBA;
-			}
-			set
-			{
-				_sprSchBA = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSchBA_Sheet1
 		{
 			get
@@ -6854,17 +4930,6 @@ namespace ElveTra
 				_sprSchBA_Sheet1 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprHouseProperty
-		{
-			get
-			{
-				return _sprHouseProperty;
-			}
-			set
-			{
-				_sprHouseProperty = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprHouseProperty_Sheet1
 		{
 			get
@@ -6874,39 +4939,6 @@ namespace ElveTra
 			set
 			{
 				_sprHouseProperty_Sheet1 = value;
-			}
-		}
-		internal virtual PictureBox PicDSC
-		{
-			get
-			{
-				return _PicDSC;
-			}
-			set
-			{
-				_PicDSC = value;
-			}
-		}
-		internal virtual Label Label112
-		{
-			get
-			{
-				return _Label112;
-			}
-			set
-			{
-				_Label112 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSchAMTC16
-		{
-			get
-			{
-				return _sprSchAMTC16;
-			}
-			set
-			{
-				_sprSchAMTC16 = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSchAMTC16_Sheet1
@@ -6929,17 +4961,6 @@ namespace ElveTra
 			set
 			{
 				_Label32 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSchICDS
-		{
-			get
-			{
-				return _sprSchICDS;
-			}
-			set
-			{
-				_sprSchICDS = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSchICDS_Sheet1
@@ -7006,17 +5027,6 @@ namespace ElveTra
 			set
 			{
 				_txtSchPTITDS = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprPTI
-		{
-			get
-			{
-				return _sprPTI;
-			}
-			set
-			{
-				_sprPTI = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprPTI_Sheet1
@@ -7151,28 +5161,6 @@ namespace ElveTra
 				_Label283 = value;
 			}
 		}
-		internal virtual Label lblDITLogin
-		{
-			get
-			{
-				return _lblDITLogin;
-			}
-			set
-			{
-				_lblDITLogin = value;
-			}
-		}
-		internal virtual TextBox txtBP115BBF
-		{
-			get
-			{
-				return _txtBP115BBF;
-			}
-			set
-			{
-				_txtBP115BBF = value;
-			}
-		}
 		internal virtual Label Label177
 		{
 			get
@@ -7206,28 +5194,6 @@ namespace ElveTra
 				_Label293 = value;
 			}
 		}
-		internal virtual TextBox txtTotSurcharge
-		{
-			get
-			{
-				return _txtTotSurcharge;
-			}
-			set
-			{
-				_txtTotSurcharge = value;
-			}
-		}
-		internal virtual TextBox txtSurcharge25per
-		{
-			get
-			{
-				return _txtSurcharge25per;
-			}
-			set
-			{
-				_txtSurcharge25per = value;
-			}
-		}
 		internal virtual TextBox txtScheduleAL
 		{
 			get
@@ -7250,17 +5216,6 @@ namespace ElveTra
 				_Label298 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprImmovableAsset
-		{
-			get
-			{
-				return _sprImmovableAsset;
-			}
-			set
-			{
-				_sprImmovableAsset = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprImmovableAsset_Sheet1
 		{
 			get
@@ -7281,17 +5236,6 @@ namespace ElveTra
 			set
 			{
 				_Label299 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprAOPDetails
-		{
-			get
-			{
-				return _sprAOPDetails;
-			}
-			set
-			{
-				_sprAOPDetails = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprAOPDetails_Sheet1
@@ -7349,17 +5293,6 @@ namespace ElveTra
 				_Label301 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprBankForeign
-		{
-			get
-			{
-				return _sprBankForeign;
-			}
-			set
-			{
-				_sprBankForeign = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprBankForeign_Sheet1
 		{
 			get
@@ -7404,28 +5337,6 @@ namespace ElveTra
 				_chk92E = value;
 			}
 		}
-		internal virtual PictureBox picFin
-		{
-			get
-			{
-				return _picFin;
-			}
-			set
-			{
-				_picFin = value;
-			}
-		}
-		internal virtual TextBox txtInt234F
-		{
-			get
-			{
-				return _txtInt234F;
-			}
-			set
-			{
-				_txtInt234F = value;
-			}
-		}
 		internal virtual Label Label305
 		{
 			get
@@ -7448,28 +5359,6 @@ namespace ElveTra
 				_Label110 = value;
 			}
 		}
-		internal virtual TextBox txtOSDed59
-		{
-			get
-			{
-				return _txtOSDed59;
-			}
-			set
-			{
-				_txtOSDed59 = value;
-			}
-		}
-		internal virtual TextBox txtOSDed58
-		{
-			get
-			{
-				return _txtOSDed58;
-			}
-			set
-			{
-				_txtOSDed58 = value;
-			}
-		}
 		internal virtual Label Label307
 		{
 			get
@@ -7490,28 +5379,6 @@ namespace ElveTra
 			set
 			{
 				_Label308 = value;
-			}
-		}
-		internal virtual TextBox txtOSDed59RaceHor
-		{
-			get
-			{
-				return _txtOSDed59RaceHor;
-			}
-			set
-			{
-				_txtOSDed59RaceHor = value;
-			}
-		}
-		internal virtual TextBox txtOSDed58RaceHor
-		{
-			get
-			{
-				return _txtOSDed58RaceHor;
-			}
-			set
-			{
-				_txtOSDed58RaceHor = value;
 			}
 		}
 		internal virtual Label Label309
@@ -7558,17 +5425,6 @@ namespace ElveTra
 				_txtSchICDSTotalNegative = value;
 			}
 		}
-		internal virtual Button btnBussMaster
-		{
-			get
-			{
-				return _btnBussMaster;
-			}
-			set
-			{
-				_btnBussMaster = value;
-			}
-		}
 		internal virtual TextBox txtSTCGDTAARate
 		{
 			get
@@ -7613,17 +5469,6 @@ namespace ElveTra
 				_txtLTCGDTAARate = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprOtherAllowanceDetails
-		{
-			get
-			{
-				return _sprOtherAllowanceDetails;
-			}
-			set
-			{
-				_sprOtherAllowanceDetails = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprOtherAllowanceDetails_Sheet1
 		{
 			get
@@ -7657,17 +5502,6 @@ namespace ElveTra
 				_Label314 = value;
 			}
 		}
-		internal virtual TextBox txtSTCGSpecialRateIndiaDTAA
-		{
-			get
-			{
-				return _txtSTCGSpecialRateIndiaDTAA;
-			}
-			set
-			{
-				_txtSTCGSpecialRateIndiaDTAA = value;
-			}
-		}
 		internal virtual TextBox txtSTCGNotChargeableToTaxDTAA
 		{
 			get
@@ -7699,17 +5533,6 @@ namespace ElveTra
 			set
 			{
 				_Label316 = value;
-			}
-		}
-		internal virtual TextBox txtLTCGSpecialRateIndiaDTAA
-		{
-			get
-			{
-				return _txtLTCGSpecialRateIndiaDTAA;
-			}
-			set
-			{
-				_txtLTCGSpecialRateIndiaDTAA = value;
 			}
 		}
 		internal virtual Label Label317
@@ -7789,28 +5612,6 @@ namespace ElveTra
 				_Label143 = value;
 			}
 		}
-		internal virtual TextBox txtTotalDeduction54
-		{
-			get
-			{
-				return _txtTotalDeduction54;
-			}
-			set
-			{
-				_txtTotalDeduction54 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54
-		{
-			get
-			{
-				return _sprCGDeduction54;
-			}
-			set
-			{
-				_sprCGDeduction54 = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54_Sheet1
 		{
 			get
@@ -7831,28 +5632,6 @@ namespace ElveTra
 			set
 			{
 				_Label322 = value;
-			}
-		}
-		internal virtual TextBox txtTotalDeduction54B
-		{
-			get
-			{
-				return _txtTotalDeduction54B;
-			}
-			set
-			{
-				_txtTotalDeduction54B = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54B
-		{
-			get
-			{
-				return _sprCGDeduction54B;
-			}
-			set
-			{
-				_sprCGDeduction54B = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54B_Sheet1
@@ -7877,17 +5656,6 @@ namespace ElveTra
 				_Label324 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54D
-		{
-			get
-			{
-				return _sprCGDeduction54D;
-			}
-			set
-			{
-				_sprCGDeduction54D = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54D_Sheet1
 		{
 			get
@@ -7908,39 +5676,6 @@ namespace ElveTra
 			set
 			{
 				_Label326 = value;
-			}
-		}
-		internal virtual TextBox txtTotalDeduction54D
-		{
-			get
-			{
-				return _txtTotalDeduction54D;
-			}
-			set
-			{
-				_txtTotalDeduction54D = value;
-			}
-		}
-		internal virtual TextBox txtTotalDeduction54EC
-		{
-			get
-			{
-				return _txtTotalDeduction54EC;
-			}
-			set
-			{
-				_txtTotalDeduction54EC = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54EC
-		{
-			get
-			{
-				return _sprCGDeduction54EC;
-			}
-			set
-			{
-				_sprCGDeduction54EC = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54EC_Sheet1
@@ -7965,28 +5700,6 @@ namespace ElveTra
 				_Label330 = value;
 			}
 		}
-		internal virtual TextBox txtTotalDeduction54F
-		{
-			get
-			{
-				return _txtTotalDeduction54F;
-			}
-			set
-			{
-				_txtTotalDeduction54F = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54F
-		{
-			get
-			{
-				return _sprCGDeduction54F;
-			}
-			set
-			{
-				_sprCGDeduction54F = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54F_Sheet1
 		{
 			get
@@ -7996,28 +5709,6 @@ namespace ElveTra
 			set
 			{
 				_sprCGDeduction54F_Sheet1 = value;
-			}
-		}
-		internal virtual TextBox txtTotalDeduction54G
-		{
-			get
-			{
-				return _txtTotalDeduction54G;
-			}
-			set
-			{
-				_txtTotalDeduction54G = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54G
-		{
-			get
-			{
-				return _sprCGDeduction54G;
-			}
-			set
-			{
-				_sprCGDeduction54G = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54G_Sheet1
@@ -8053,28 +5744,6 @@ namespace ElveTra
 				_Label334 = value;
 			}
 		}
-		internal virtual TextBox txtTotalDeduction54GA
-		{
-			get
-			{
-				return _txtTotalDeduction54GA;
-			}
-			set
-			{
-				_txtTotalDeduction54GA = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54GA
-		{
-			get
-			{
-				return _sprCGDeduction54GA;
-			}
-			set
-			{
-				_sprCGDeduction54GA = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54GA_Sheet1
 		{
 			get
@@ -8084,28 +5753,6 @@ namespace ElveTra
 			set
 			{
 				_sprCGDeduction54GA_Sheet1 = value;
-			}
-		}
-		internal virtual TextBox txtTotalDeduction115F
-		{
-			get
-			{
-				return _txtTotalDeduction115F;
-			}
-			set
-			{
-				_txtTotalDeduction115F = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction115F
-		{
-			get
-			{
-				return _sprCGDeduction115F;
-			}
-			set
-			{
-				_sprCGDeduction115F = value;
 			}
 		}
 		internal virtual Label Label345
@@ -8119,28 +5766,6 @@ namespace ElveTra
 				_Label345 = value;
 			}
 		}
-		internal virtual TextBox txtPartCDeductionAllowable
-		{
-			get
-			{
-				return _txtPartCDeductionAllowable;
-			}
-			set
-			{
-				_txtPartCDeductionAllowable = value;
-			}
-		}
-		internal virtual TextBox txtPartCDeduction
-		{
-			get
-			{
-				return _txtPartCDeduction;
-			}
-			set
-			{
-				_txtPartCDeduction = value;
-			}
-		}
 		internal virtual Label Label346
 		{
 			get
@@ -8152,28 +5777,6 @@ namespace ElveTra
 				_Label346 = value;
 			}
 		}
-		internal virtual TextBox txtPartBDeductionAllowable
-		{
-			get
-			{
-				return _txtPartBDeductionAllowable;
-			}
-			set
-			{
-				_txtPartBDeductionAllowable = value;
-			}
-		}
-		internal virtual TextBox txtPartBDeduction
-		{
-			get
-			{
-				return _txtPartBDeduction;
-			}
-			set
-			{
-				_txtPartBDeduction = value;
-			}
-		}
 		internal virtual Label Label348
 		{
 			get
@@ -8183,28 +5786,6 @@ namespace ElveTra
 			set
 			{
 				_Label348 = value;
-			}
-		}
-		internal virtual TextBox txtPartCAandDDeductionAllowable
-		{
-			get
-			{
-				return _txtPartCAandDDeductionAllowable;
-			}
-			set
-			{
-				_txtPartCAandDDeductionAllowable = value;
-			}
-		}
-		internal virtual TextBox txtPartCAandDDeduction
-		{
-			get
-			{
-				return _txtPartCAandDDeduction;
-			}
-			set
-			{
-				_txtPartCAandDDeduction = value;
 			}
 		}
 		internal virtual Label Label347
@@ -8238,17 +5819,6 @@ namespace ElveTra
 			set
 			{
 				_Label344 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprOtherExemptDetails
-		{
-			get
-			{
-				return _sprOtherExemptDetails;
-			}
-			set
-			{
-				_sprOtherExemptDetails = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprOtherExemptDetails_Sheet1
@@ -8306,28 +5876,6 @@ namespace ElveTra
 				_Label339 = value;
 			}
 		}
-		internal virtual TextBox txtTotalOtherAllowance
-		{
-			get
-			{
-				return _txtTotalOtherAllowance;
-			}
-			set
-			{
-				_txtTotalOtherAllowance = value;
-			}
-		}
-		internal virtual Button btnSavePL
-		{
-			get
-			{
-				return _btnSavePL;
-			}
-			set
-			{
-				_btnSavePL = value;
-			}
-		}
 		internal virtual ComboBox cboCapacity
 		{
 			get
@@ -8337,50 +5885,6 @@ namespace ElveTra
 			set
 			{
 				_cboCapacity = value;
-			}
-		}
-		internal virtual TextBox txtOSotherinterest
-		{
-			get
-			{
-				return _txtOSotherinterest;
-			}
-			set
-			{
-				_txtOSotherinterest = value;
-			}
-		}
-		internal virtual TextBox txtOSTaxRefund
-		{
-			get
-			{
-				return _txtOSTaxRefund;
-			}
-			set
-			{
-				_txtOSTaxRefund = value;
-			}
-		}
-		internal virtual TextBox txtOSTermDeposit
-		{
-			get
-			{
-				return _txtOSTermDeposit;
-			}
-			set
-			{
-				_txtOSTermDeposit = value;
-			}
-		}
-		internal virtual TextBox txtOSbnksaving
-		{
-			get
-			{
-				return _txtOSbnksaving;
-			}
-			set
-			{
-				_txtOSbnksaving = value;
 			}
 		}
 		internal virtual Label Label355
@@ -8427,39 +5931,6 @@ namespace ElveTra
 				_Label358 = value;
 			}
 		}
-		internal virtual CheckBox chkAutoCalculatrDEM
-		{
-			get
-			{
-				return _chkAutoCalculatrDEM;
-			}
-			set
-			{
-				_chkAutoCalculatrDEM = value;
-			}
-		}
-		internal virtual TextBox txtSITotInc
-		{
-			get
-			{
-				return _txtSITotInc;
-			}
-			set
-			{
-				_txtSITotInc = value;
-			}
-		}
-		internal virtual Button btnSaveToComputation
-		{
-			get
-			{
-				return _btnSaveToComputation;
-			}
-			set
-			{
-				_btnSaveToComputation = value;
-			}
-		}
 		internal virtual GroupBox grbSal172
 		{
 			get
@@ -8469,28 +5940,6 @@ namespace ElveTra
 			set
 			{
 				_grbSal172 = value;
-			}
-		}
-		internal virtual Button btnSal172
-		{
-			get
-			{
-				return _btnSal172;
-			}
-			set
-			{
-				_btnSal172 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSal172
-		{
-			get
-			{
-				return _sprSal172;
-			}
-			set
-			{
-				_sprSal172 = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSal172_Sheet1
@@ -8515,28 +5964,6 @@ namespace ElveTra
 				_grbSal173 = value;
 			}
 		}
-		internal virtual Button btnSal173
-		{
-			get
-			{
-				return _btnSal173;
-			}
-			set
-			{
-				_btnSal173 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSal173
-		{
-			get
-			{
-				return _sprSal173;
-			}
-			set
-			{
-				_sprSal173 = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSal173_Sheet1
 		{
 			get
@@ -8559,28 +5986,6 @@ namespace ElveTra
 				_grbSal171 = value;
 			}
 		}
-		internal virtual Button btnSal171
-		{
-			get
-			{
-				return _btnSal171;
-			}
-			set
-			{
-				_btnSal171 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprsal171
-		{
-			get
-			{
-				return _sprsal171;
-			}
-			set
-			{
-				_sprsal171 = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprsal171_Sheet1
 		{
 			get
@@ -8590,17 +5995,6 @@ namespace ElveTra
 			set
 			{
 				_sprsal171_Sheet1 = value;
-			}
-		}
-		internal virtual TextBox txtTotalGrossSalary
-		{
-			get
-			{
-				return _txtTotalGrossSalary;
-			}
-			set
-			{
-				_txtTotalGrossSalary = value;
 			}
 		}
 		internal virtual Label Label294
@@ -8623,50 +6017,6 @@ namespace ElveTra
 			set
 			{
 				_Label359 = value;
-			}
-		}
-		internal virtual TextBox txtDeductionUS16
-		{
-			get
-			{
-				return _txtDeductionUS16;
-			}
-			set
-			{
-				_txtDeductionUS16 = value;
-			}
-		}
-		internal virtual TextBox txtSal16ii
-		{
-			get
-			{
-				return _txtSal16ii;
-			}
-			set
-			{
-				_txtSal16ii = value;
-			}
-		}
-		internal virtual TextBox txtSal16iii
-		{
-			get
-			{
-				return _txtSal16iii;
-			}
-			set
-			{
-				_txtSal16iii = value;
-			}
-		}
-		internal virtual TextBox txtSal16ia
-		{
-			get
-			{
-				return _txtSal16ia;
-			}
-			set
-			{
-				_txtSal16ia = value;
 			}
 		}
 		internal virtual Label Label396
@@ -8724,17 +6074,6 @@ namespace ElveTra
 				_Label361 = value;
 			}
 		}
-		internal virtual TextBox txtNetSalary
-		{
-			get
-			{
-				return _txtNetSalary;
-			}
-			set
-			{
-				_txtNetSalary = value;
-			}
-		}
 		internal virtual Label Label139
 		{
 			get
@@ -8757,17 +6096,6 @@ namespace ElveTra
 				_Label137 = value;
 			}
 		}
-		internal virtual TextBox txtOSPassInc
-		{
-			get
-			{
-				return _txtOSPassInc;
-			}
-			set
-			{
-				_txtOSPassInc = value;
-			}
-		}
 		internal virtual Label Label140
 		{
 			get
@@ -8779,17 +6107,6 @@ namespace ElveTra
 				_Label140 = value;
 			}
 		}
-		internal virtual TextBox txtTot562x
-		{
-			get
-			{
-				return _txtTot562x;
-			}
-			set
-			{
-				_txtTot562x = value;
-			}
-		}
 		internal virtual Label Label368
 		{
 			get
@@ -8799,61 +6116,6 @@ namespace ElveTra
 			set
 			{
 				_Label368 = value;
-			}
-		}
-		internal virtual TextBox txtanyotherpropinadeqcons562x
-		{
-			get
-			{
-				return _txtanyotherpropinadeqcons562x;
-			}
-			set
-			{
-				_txtanyotherpropinadeqcons562x = value;
-			}
-		}
-		internal virtual TextBox txtanyotherpropwithoutcons562x
-		{
-			get
-			{
-				return _txtanyotherpropwithoutcons562x;
-			}
-			set
-			{
-				_txtanyotherpropwithoutcons562x = value;
-			}
-		}
-		internal virtual TextBox txtimmovpropinadeqcons562x
-		{
-			get
-			{
-				return _txtimmovpropinadeqcons562x;
-			}
-			set
-			{
-				_txtimmovpropinadeqcons562x = value;
-			}
-		}
-		internal virtual TextBox txtimmovpropwithoutcons562x
-		{
-			get
-			{
-				return _txtimmovpropwithoutcons562x;
-			}
-			set
-			{
-				_txtimmovpropwithoutcons562x = value;
-			}
-		}
-		internal virtual TextBox txtOSaggrtvaluewithoutcons562x
-		{
-			get
-			{
-				return _txtOSaggrtvaluewithoutcons562x;
-			}
-			set
-			{
-				_txtOSaggrtvaluewithoutcons562x = value;
 			}
 		}
 		internal virtual Label Label367
@@ -8911,17 +6173,6 @@ namespace ElveTra
 				_Label362 = value;
 			}
 		}
-		internal virtual TextBox txtOSOthers
-		{
-			get
-			{
-				return _txtOSOthers;
-			}
-			set
-			{
-				_txtOSOthers = value;
-			}
-		}
 		internal virtual Label Label150
 		{
 			get
@@ -8931,17 +6182,6 @@ namespace ElveTra
 			set
 			{
 				_Label150 = value;
-			}
-		}
-		internal virtual TextBox txtOtherGrossIncome
-		{
-			get
-			{
-				return _txtOtherGrossIncome;
-			}
-			set
-			{
-				_txtOtherGrossIncome = value;
 			}
 		}
 		internal virtual Label Label175
@@ -8955,17 +6195,6 @@ namespace ElveTra
 				_Label175 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprOSOther
-		{
-			get
-			{
-				return _sprOSOther;
-			}
-			set
-			{
-				_sprOSOther = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprOSOther_Sheet1
 		{
 			get
@@ -8977,105 +6206,6 @@ namespace ElveTra
 				_sprOSOther_Sheet1 = value;
 			}
 		}
-		internal virtual TextBox txtOS_SI_PassIncome
-		{
-			get
-			{
-				return _txtOS_SI_PassIncome;
-			}
-			set
-			{
-				_txtOS_SI_PassIncome = value;
-			}
-		}
-		internal virtual TextBox txtOS69D
-		{
-			get
-			{
-				return _txtOS69D;
-			}
-			set
-			{
-				_txtOS69D = value;
-			}
-		}
-		internal virtual TextBox txtOSTotSI
-		{
-			get
-			{
-				return _txtOSTotSI;
-			}
-			set
-			{
-				_txtOSTotSI = value;
-			}
-		}
-		internal virtual TextBox txtOS68
-		{
-			get
-			{
-				return _txtOS68;
-			}
-			set
-			{
-				_txtOS68 = value;
-			}
-		}
-		internal virtual TextBox txtOS69
-		{
-			get
-			{
-				return _txtOS69;
-			}
-			set
-			{
-				_txtOS69 = value;
-			}
-		}
-		internal virtual TextBox txtOS69A
-		{
-			get
-			{
-				return _txtOS69A;
-			}
-			set
-			{
-				_txtOS69A = value;
-			}
-		}
-		internal virtual TextBox txtOS69B
-		{
-			get
-			{
-				return _txtOS69B;
-			}
-			set
-			{
-				_txtOS69B = value;
-			}
-		}
-		internal virtual TextBox txtOS69C
-		{
-			get
-			{
-				return _txtOS69C;
-			}
-			set
-			{
-				_txtOS69C = value;
-			}
-		}
-		internal virtual TextBox txtOSTot115BBE
-		{
-			get
-			{
-				return _txtOSTot115BBE;
-			}
-			set
-			{
-				_txtOSTot115BBE = value;
-			}
-		}
 		internal virtual Label Label138
 		{
 			get
@@ -9085,17 +6215,6 @@ namespace ElveTra
 			set
 			{
 				_Label138 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprOSSI
-		{
-			get
-			{
-				return _sprOSSI;
-			}
-			set
-			{
-				_sprOSSI = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprOSSI_Sheet1
@@ -9151,17 +6270,6 @@ namespace ElveTra
 			set
 			{
 				_txtOSPFTax = value;
-			}
-		}
-		internal virtual TextBox txtOSPFIncome
-		{
-			get
-			{
-				return _txtOSPFIncome;
-			}
-			set
-			{
-				_txtOSPFIncome = value;
 			}
 		}
 		internal virtual Label Label375
@@ -9263,28 +6371,6 @@ namespace ElveTra
 				_Label234 = value;
 			}
 		}
-		internal virtual TextBox txtIncChrgAtSpecialRate
-		{
-			get
-			{
-				return _txtIncChrgAtSpecialRate;
-			}
-			set
-			{
-				_txtIncChrgAtSpecialRate = value;
-			}
-		}
-		internal virtual TextBox txtWinningFromLotteries
-		{
-			get
-			{
-				return _txtWinningFromLotteries;
-			}
-			set
-			{
-				_txtWinningFromLotteries = value;
-			}
-		}
 		internal virtual Label Label233
 		{
 			get
@@ -9327,17 +6413,6 @@ namespace ElveTra
 			set
 			{
 				_Label154 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread spr80RA
-		{
-			get
-			{
-				return _spr80RA;
-			}
-			set
-			{
-				_spr80RA = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView spr80RA_Sheet1
@@ -9406,28 +6481,6 @@ namespace ElveTra
 				_Label235 = value;
 			}
 		}
-		internal virtual TextBox txtExemptDTAA
-		{
-			get
-			{
-				return _txtExemptDTAA;
-			}
-			set
-			{
-				_txtExemptDTAA = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprEmtDTAA
-		{
-			get
-			{
-				return _sprEmtDTAA;
-			}
-			set
-			{
-				_sprEmtDTAA = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprEmtDTAA_Sheet1
 		{
 			get
@@ -9450,17 +6503,6 @@ namespace ElveTra
 				_Label236 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprEIagri
-		{
-			get
-			{
-				return _sprEIagri;
-			}
-			set
-			{
-				_sprEIagri = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprEIagri_Sheet1
 		{
 			get
@@ -9481,17 +6523,6 @@ namespace ElveTra
 			set
 			{
 				_Label188 = value;
-			}
-		}
-		internal virtual TextBox txtExemptPass
-		{
-			get
-			{
-				return _txtExemptPass;
-			}
-			set
-			{
-				_txtExemptPass = value;
 			}
 		}
 		internal virtual Label Label296
@@ -9538,17 +6569,6 @@ namespace ElveTra
 				_Label297 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSchITR2FA4
-		{
-			get
-			{
-				return _sprSchITR2FA4;
-			}
-			set
-			{
-				_sprSchITR2FA4 = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA4_Sheet1
 		{
 			get
@@ -9560,17 +6580,6 @@ namespace ElveTra
 				_sprSchITR2FA4_Sheet1 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSchITR2FA3
-		{
-			get
-			{
-				return _sprSchITR2FA3;
-			}
-			set
-			{
-				_sprSchITR2FA3 = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA3_Sheet1
 		{
 			get
@@ -9580,17 +6589,6 @@ namespace ElveTra
 			set
 			{
 				_sprSchITR2FA3_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSchITR2FA2
-		{
-			get
-			{
-				return _sprSchITR2FA2;
-			}
-			set
-			{
-				_sprSchITR2FA2 = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA2_Sheet1
@@ -9615,17 +6613,6 @@ namespace ElveTra
 				_TabPage29 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprManuAc
-		{
-			get
-			{
-				return _sprManuAc;
-			}
-			set
-			{
-				_sprManuAc = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprManuAc_Sheet1
 		{
 			get
@@ -9635,17 +6622,6 @@ namespace ElveTra
 			set
 			{
 				_sprManuAc_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprTrading
-		{
-			get
-			{
-				return _sprTrading;
-			}
-			set
-			{
-				_sprTrading = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprTrading_Sheet1
@@ -9659,17 +6635,6 @@ namespace ElveTra
 				_sprTrading_Sheet1 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSTCGLand
-		{
-			get
-			{
-				return _sprSTCGLand;
-			}
-			set
-			{
-				_sprSTCGLand = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprSTCGLand_Sheet1
 		{
 			get
@@ -9679,17 +6644,6 @@ namespace ElveTra
 			set
 			{
 				_sprSTCGLand_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprLTCGLand
-		{
-			get
-			{
-				return _sprLTCGLand;
-			}
-			set
-			{
-				_sprLTCGLand = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprLTCGLand_Sheet1
@@ -9714,17 +6668,6 @@ namespace ElveTra
 				_grbITRDetails = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprITRDetails
-		{
-			get
-			{
-				return _sprITRDetails;
-			}
-			set
-			{
-				_sprITRDetails = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprITRDetails_Sheet1
 		{
 			get
@@ -9734,17 +6677,6 @@ namespace ElveTra
 			set
 			{
 				_sprITRDetails_Sheet1 = value;
-			}
-		}
-		internal virtual Button btnITRDetails
-		{
-			get
-			{
-				return _btnITRDetails;
-			}
-			set
-			{
-				_btnITRDetails = value;
 			}
 		}
 		internal virtual TextBox txtITRDetails
@@ -9802,17 +6734,6 @@ namespace ElveTra
 				_sprOSAccruDtls_Sheet1 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprGST
-		{
-			get
-			{
-				return _sprGST;
-			}
-			set
-			{
-				_sprGST = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprGST_Sheet1
 		{
 			get
@@ -9857,17 +6778,6 @@ namespace ElveTra
 				_txtDeemedTot115JC = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprAuditReport
-		{
-			get
-			{
-				return _sprAuditReport;
-			}
-			set
-			{
-				_sprAuditReport = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprAuditReport_Sheet1
 		{
 			get
@@ -9888,17 +6798,6 @@ namespace ElveTra
 			set
 			{
 				_Label6 = value;
-			}
-		}
-		internal virtual TextBox txtDeductionUs57iia
-		{
-			get
-			{
-				return _txtDeductionUs57iia;
-			}
-			set
-			{
-				_txtDeductionUs57iia = value;
 			}
 		}
 		internal virtual Label Label224
@@ -9934,17 +6833,6 @@ namespace ElveTra
 				_TabPage31 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprCG112A
-		{
-			get
-			{
-				return _sprCG112A;
-			}
-			set
-			{
-				_sprCG112A = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprCG115AD_Sheet1
 		{
 			get
@@ -9954,17 +6842,6 @@ namespace ElveTra
 			set
 			{
 				_sprCG115AD_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprCG115AD
-		{
-			get
-			{
-				return _sprCG115AD;
-			}
-			set
-			{
-				_sprCG115AD = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprCG112A_Sheet1
@@ -10110,17 +6987,6 @@ namespace ElveTra
 				_cboTotalSalesExcOneCr = value;
 			}
 		}
-		internal virtual ComboBox cboIncDclrdUs
-		{
-			get
-			{
-				return _cboIncDclrdUs;
-			}
-			set
-			{
-				_cboIncDclrdUs = value;
-			}
-		}
 		internal virtual TextBox txtAudFrmAadhaar
 		{
 			get
@@ -10143,72 +7009,6 @@ namespace ElveTra
 				_Label383 = value;
 			}
 		}
-		internal virtual TextBox txtParentsSeniorCitizen
-		{
-			get
-			{
-				return _txtParentsSeniorCitizen;
-			}
-			set
-			{
-				_txtParentsSeniorCitizen = value;
-			}
-		}
-		internal virtual TextBox txtParents
-		{
-			get
-			{
-				return _txtParents;
-			}
-			set
-			{
-				_txtParents = value;
-			}
-		}
-		internal virtual TextBox txtSelfAndFamilySeniorCitizen
-		{
-			get
-			{
-				return _txtSelfAndFamilySeniorCitizen;
-			}
-			set
-			{
-				_txtSelfAndFamilySeniorCitizen = value;
-			}
-		}
-		internal virtual TextBox txtSelfAndFamily
-		{
-			get
-			{
-				return _txtSelfAndFamily;
-			}
-			set
-			{
-				_txtSelfAndFamily = value;
-			}
-		}
-		internal virtual ComboBox cboParentsSeniorCitizenFlag
-		{
-			get
-			{
-				return _cboParentsSeniorCitizenFlag;
-			}
-			set
-			{
-				_cboParentsSeniorCitizenFlag = value;
-			}
-		}
-		internal virtual ComboBox cboSeniorCitizenFlag
-		{
-			get
-			{
-				return _cboSeniorCitizenFlag;
-			}
-			set
-			{
-				_cboSeniorCitizenFlag = value;
-			}
-		}
 		internal virtual TextBox txtEligibleAmountOfDedn
 		{
 			get
@@ -10229,116 +7029,6 @@ namespace ElveTra
 			set
 			{
 				_Label180 = value;
-			}
-		}
-		internal virtual TextBox txtMedicalExpParentsSrCtzn
-		{
-			get
-			{
-				return _txtMedicalExpParentsSrCtzn;
-			}
-			set
-			{
-				_txtMedicalExpParentsSrCtzn = value;
-			}
-		}
-		internal virtual TextBox txtPrevHlthChckUpParentsSrCtzn
-		{
-			get
-			{
-				return _txtPrevHlthChckUpParentsSrCtzn;
-			}
-			set
-			{
-				_txtPrevHlthChckUpParentsSrCtzn = value;
-			}
-		}
-		internal virtual TextBox txtHlthInsPremParentsSrCtzn
-		{
-			get
-			{
-				return _txtHlthInsPremParentsSrCtzn;
-			}
-			set
-			{
-				_txtHlthInsPremParentsSrCtzn = value;
-			}
-		}
-		internal virtual TextBox txtPrevHlthChckUpParents
-		{
-			get
-			{
-				return _txtPrevHlthChckUpParents;
-			}
-			set
-			{
-				_txtPrevHlthChckUpParents = value;
-			}
-		}
-		internal virtual TextBox txtHlthInsPremParents
-		{
-			get
-			{
-				return _txtHlthInsPremParents;
-			}
-			set
-			{
-				_txtHlthInsPremParents = value;
-			}
-		}
-		internal virtual TextBox txtMedicalExpSlfFamSrCtzn
-		{
-			get
-			{
-				return _txtMedicalExpSlfFamSrCtzn;
-			}
-			set
-			{
-				_txtMedicalExpSlfFamSrCtzn = value;
-			}
-		}
-		internal virtual TextBox txtPrevHlthChckUpSlfFamSrCtzn
-		{
-			get
-			{
-				return _txtPrevHlthChckUpSlfFamSrCtzn;
-			}
-			set
-			{
-				_txtPrevHlthChckUpSlfFamSrCtzn = value;
-			}
-		}
-		internal virtual TextBox txtHlthInsPremSlfFamSrCtzn
-		{
-			get
-			{
-				return _txtHlthInsPremSlfFamSrCtzn;
-			}
-			set
-			{
-				_txtHlthInsPremSlfFamSrCtzn = value;
-			}
-		}
-		internal virtual TextBox txtPrevHlthChckUpSlfFam
-		{
-			get
-			{
-				return _txtPrevHlthChckUpSlfFam;
-			}
-			set
-			{
-				_txtPrevHlthChckUpSlfFam = value;
-			}
-		}
-		internal virtual TextBox txtHealthInsPremSlfFam
-		{
-			get
-			{
-				return _txtHealthInsPremSlfFam;
-			}
-			set
-			{
-				_txtHealthInsPremSlfFam = value;
 			}
 		}
 		internal virtual Label Label262
@@ -10968,17 +7658,6 @@ namespace ElveTra
 				_Label385 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprTPSAPaymentDetails
-		{
-			get
-			{
-				return _sprTPSAPaymentDetails;
-			}
-			set
-			{
-				_sprTPSAPaymentDetails = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprTPSAPaymentDetails_Sheet1
 		{
 			get
@@ -11021,50 +7700,6 @@ namespace ElveTra
 			set
 			{
 				_txtTaxesPaid = value;
-			}
-		}
-		internal virtual TextBox txtTotalAdditionalTax
-		{
-			get
-			{
-				return _txtTotalAdditionalTax;
-			}
-			set
-			{
-				_txtTotalAdditionalTax = value;
-			}
-		}
-		internal virtual TextBox txtHealthEducationCess
-		{
-			get
-			{
-				return _txtHealthEducationCess;
-			}
-			set
-			{
-				_txtHealthEducationCess = value;
-			}
-		}
-		internal virtual TextBox txtSurcharge12Perc
-		{
-			get
-			{
-				return _txtSurcharge12Perc;
-			}
-			set
-			{
-				_txtSurcharge12Perc = value;
-			}
-		}
-		internal virtual TextBox txtAdditionalIncTax18PercAbove
-		{
-			get
-			{
-				return _txtAdditionalIncTax18PercAbove;
-			}
-			set
-			{
-				_txtAdditionalIncTax18PercAbove = value;
 			}
 		}
 		internal virtual Label Label386
@@ -11133,17 +7768,6 @@ namespace ElveTra
 				_Label391 = value;
 			}
 		}
-		internal virtual TextBox txtAmtPrimaryAdjUs92CE_2A
-		{
-			get
-			{
-				return _txtAmtPrimaryAdjUs92CE_2A;
-			}
-			set
-			{
-				_txtAmtPrimaryAdjUs92CE_2A = value;
-			}
-		}
 		internal virtual Label Label392
 		{
 			get
@@ -11186,17 +7810,6 @@ namespace ElveTra
 			set
 			{
 				_Label393 = value;
-			}
-		}
-		internal virtual TextBox txtDividend22e
-		{
-			get
-			{
-				return _txtDividend22e;
-			}
-			set
-			{
-				_txtDividend22e = value;
 			}
 		}
 		internal virtual Label Label449
@@ -11254,17 +7867,6 @@ namespace ElveTra
 				_Label406 = value;
 			}
 		}
-		internal virtual TextBox txtDividendsIncome
-		{
-			get
-			{
-				return _txtDividendsIncome;
-			}
-			set
-			{
-				_txtDividendsIncome = value;
-			}
-		}
 		internal virtual TextBox TotAdjustAccTax115BACAmt
 		{
 			get
@@ -11274,17 +7876,6 @@ namespace ElveTra
 			set
 			{
 				_TotAdjustAccTax115BACAmt = value;
-			}
-		}
-		internal virtual TextBox txtIntExp57
-		{
-			get
-			{
-				return _txtIntExp57;
-			}
-			set
-			{
-				_txtIntExp57 = value;
 			}
 		}
 		internal virtual TextBox txtUsrIntExp57
@@ -11375,17 +7966,6 @@ namespace ElveTra
 				_Label341 = value;
 			}
 		}
-		internal virtual Label Label384
-		{
-			get
-			{
-				return _Label384;
-			}
-			set
-			{
-				_Label384 = value;
-			}
-		}
 		internal virtual TextBox txtAgriIncRule7and8
 		{
 			get
@@ -11441,17 +8021,6 @@ namespace ElveTra
 				_txtIncreliefus89A = value;
 			}
 		}
-		internal virtual TextBox txtIntrstSec10XIISecondProviso
-		{
-			get
-			{
-				return _txtIntrstSec10XIISecondProviso;
-			}
-			set
-			{
-				_txtIntrstSec10XIISecondProviso = value;
-			}
-		}
 		internal virtual Label Label425
 		{
 			get
@@ -11461,17 +8030,6 @@ namespace ElveTra
 			set
 			{
 				_Label425 = value;
-			}
-		}
-		internal virtual TextBox txtIntrstSec10XIIFirstProviso
-		{
-			get
-			{
-				return _txtIntrstSec10XIIFirstProviso;
-			}
-			set
-			{
-				_txtIntrstSec10XIIFirstProviso = value;
 			}
 		}
 		internal virtual Label Label426
@@ -11485,17 +8043,6 @@ namespace ElveTra
 				_Label426 = value;
 			}
 		}
-		internal virtual TextBox txtIntrstSec10XISecondProviso
-		{
-			get
-			{
-				return _txtIntrstSec10XISecondProviso;
-			}
-			set
-			{
-				_txtIntrstSec10XISecondProviso = value;
-			}
-		}
 		internal virtual Label Label427
 		{
 			get
@@ -11505,17 +8052,6 @@ namespace ElveTra
 			set
 			{
 				_Label427 = value;
-			}
-		}
-		internal virtual TextBox txtIntrstSec10XIFirstProviso
-		{
-			get
-			{
-				return _txtIntrstSec10XIFirstProviso;
-			}
-			set
-			{
-				_txtIntrstSec10XIFirstProviso = value;
 			}
 		}
 		internal virtual Label Label428
@@ -11529,17 +8065,6 @@ namespace ElveTra
 				_Label428 = value;
 			}
 		}
-		internal virtual TextBox txtFamilyPension
-		{
-			get
-			{
-				return _txtFamilyPension;
-			}
-			set
-			{
-				_txtFamilyPension = value;
-			}
-		}
 		internal virtual Label Label130
 		{
 			get
@@ -11551,17 +8076,6 @@ namespace ElveTra
 				_Label130 = value;
 			}
 		}
-		internal virtual TextBox txtOSOthNotified89A
-		{
-			get
-			{
-				return _txtOSOthNotified89A;
-			}
-			set
-			{
-				_txtOSOthNotified89A = value;
-			}
-		}
 		internal virtual Label Label446
 		{
 			get
@@ -11571,28 +8085,6 @@ namespace ElveTra
 			set
 			{
 				_Label446 = value;
-			}
-		}
-		internal virtual TextBox txtOSNotified89A
-		{
-			get
-			{
-				return _txtOSNotified89A;
-			}
-			set
-			{
-				_txtOSNotified89A = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprOS89A
-		{
-			get
-			{
-				return _sprOS89A;
-			}
-			set
-			{
-				_sprOS89A = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprOS89A_Sheet1
@@ -11615,17 +8107,6 @@ namespace ElveTra
 			set
 			{
 				_Label450 = value;
-			}
-		}
-		internal virtual TextBox txtIncreliefus89AOS
-		{
-			get
-			{
-				return _txtIncreliefus89AOS;
-			}
-			set
-			{
-				_txtIncreliefus89AOS = value;
 			}
 		}
 		internal virtual Label Label451
@@ -11705,17 +8186,6 @@ namespace ElveTra
 				_Label417 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprESOP
-		{
-			get
-			{
-				return _sprESOP;
-			}
-			set
-			{
-				_sprESOP = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprESOP_Sheet1
 		{
 			get
@@ -11771,17 +8241,6 @@ namespace ElveTra
 				_Label379 = value;
 			}
 		}
-		internal virtual TextBox txtTotalVDACG
-		{
-			get
-			{
-				return _txtTotalVDACG;
-			}
-			set
-			{
-				_txtTotalVDACG = value;
-			}
-		}
 		internal virtual Label Label155
 		{
 			get
@@ -11813,17 +8272,6 @@ namespace ElveTra
 			set
 			{
 				_Label252 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprVDA
-		{
-			get
-			{
-				return _sprVDA;
-			}
-			set
-			{
-				_sprVDA = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprVDA_Sheet1
@@ -11881,17 +8329,6 @@ namespace ElveTra
 				_Label458 = value;
 			}
 		}
-		internal virtual TextBox txtCGC2
-		{
-			get
-			{
-				return _txtCGC2;
-			}
-			set
-			{
-				_txtCGC2 = value;
-			}
-		}
 		internal virtual Label Label459
 		{
 			get
@@ -11901,17 +8338,6 @@ namespace ElveTra
 			set
 			{
 				_Label459 = value;
-			}
-		}
-		internal virtual TextBox txtBTI4d
-		{
-			get
-			{
-				return _txtBTI4d;
-			}
-			set
-			{
-				_txtBTI4d = value;
 			}
 		}
 		internal virtual Label Label461
@@ -11925,17 +8351,6 @@ namespace ElveTra
 				_Label461 = value;
 			}
 		}
-		internal virtual TextBox txtBTI4e
-		{
-			get
-			{
-				return _txtBTI4e;
-			}
-			set
-			{
-				_txtBTI4e = value;
-			}
-		}
 		internal virtual Label Label460
 		{
 			get
@@ -11945,17 +8360,6 @@ namespace ElveTra
 			set
 			{
 				_Label460 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprTCS
-		{
-			get
-			{
-				return _sprTCS;
-			}
-			set
-			{
-				_sprTCS = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprTCS_Sheet1
@@ -12066,17 +8470,6 @@ namespace ElveTra
 			set
 			{
 				_Label419 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprclauseiv7provisio139iType
-		{
-			get
-			{
-				return _sprclauseiv7provisio139iType;
-			}
-			set
-			{
-				_sprclauseiv7provisio139iType = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprclauseiv7provisio139iType_Sheet1
@@ -12453,17 +8846,6 @@ namespace ElveTra
 				_Label413 = value;
 			}
 		}
-		internal virtual ComboBox cboSevenProvo
-		{
-			get
-			{
-				return _cboSevenProvo;
-			}
-			set
-			{
-				_cboSevenProvo = value;
-			}
-		}
 		internal virtual Label Label414
 		{
 			get
@@ -12530,17 +8912,6 @@ namespace ElveTra
 				_cboBenefitUs115HFlg = value;
 			}
 		}
-		internal virtual ComboBox cboResStatus
-		{
-			get
-			{
-				return _cboResStatus;
-			}
-			set
-			{
-				_cboResStatus = value;
-			}
-		}
 		internal virtual ComboBox cboRepCapacity
 		{
 			get
@@ -12563,17 +8934,6 @@ namespace ElveTra
 				_Label350 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprUnlisted
-		{
-			get
-			{
-				return _sprUnlisted;
-			}
-			set
-			{
-				_sprUnlisted = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprUnlisted_Sheet1
 		{
 			get
@@ -12594,17 +8954,6 @@ namespace ElveTra
 			set
 			{
 				_Label16 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprDirector
-		{
-			get
-			{
-				return _sprDirector;
-			}
-			set
-			{
-				_sprDirector = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprDirector_Sheet1
@@ -12913,17 +9262,6 @@ namespace ElveTra
 			set
 			{
 				_Label31 = value;
-			}
-		}
-		internal virtual ComboBox cboReturnCode
-		{
-			get
-			{
-				return _cboReturnCode;
-			}
-			set
-			{
-				_cboReturnCode = value;
 			}
 		}
 		internal virtual Label Label230
@@ -13289,17 +9627,6 @@ namespace ElveTra
 				_cboState = value;
 			}
 		}
-		internal virtual TextBox txtCity
-		{
-			get
-			{
-				return _txtCity;
-			}
-			set
-			{
-				_txtCity = value;
-			}
-		}
 		internal virtual Label Label14
 		{
 			get
@@ -13485,17 +9812,6 @@ namespace ElveTra
 			set
 			{
 				_Label467 = value;
-			}
-		}
-		internal virtual TextBox txtIncomeNotifiedPrYr89AOS
-		{
-			get
-			{
-				return _txtIncomeNotifiedPrYr89AOS;
-			}
-			set
-			{
-				_txtIncomeNotifiedPrYr89AOS = value;
 			}
 		}
 		internal virtual Label Label469
@@ -13718,17 +10034,6 @@ namespace ElveTra
 				_Label475 = value;
 			}
 		}
-		internal virtual TextBox txtLifeIsur56xiii
-		{
-			get
-			{
-				return _txtLifeIsur56xiii;
-			}
-			set
-			{
-				_txtLifeIsur56xiii = value;
-			}
-		}
 		internal virtual Label Label476
 		{
 			get
@@ -13738,17 +10043,6 @@ namespace ElveTra
 			set
 			{
 				_Label476 = value;
-			}
-		}
-		internal virtual TextBox txtBussTrust56xii
-		{
-			get
-			{
-				return _txtBussTrust56xii;
-			}
-			set
-			{
-				_txtBussTrust56xii = value;
 			}
 		}
 		internal virtual Label Label477
@@ -13773,17 +10067,6 @@ namespace ElveTra
 				_Label480 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread spr80U
-		{
-			get
-			{
-				return _spr80U;
-			}
-			set
-			{
-				_spr80U = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView spr80U_Sheet1
 		{
 			get
@@ -13806,17 +10089,6 @@ namespace ElveTra
 				_Label479 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread spr80DD
-		{
-			get
-			{
-				return _spr80DD;
-			}
-			set
-			{
-				_spr80DD = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView spr80DD_Sheet1
 		{
 			get
@@ -13837,17 +10109,6 @@ namespace ElveTra
 			set
 			{
 				_Label481 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprDeduction
-		{
-			get
-			{
-				return _sprDeduction;
-			}
-			set
-			{
-				_sprDeduction = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView sprDeduction_Sheet1
@@ -13960,17 +10221,6 @@ namespace ElveTra
 				_chk44AD = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprOSPTI
-		{
-			get
-			{
-				return _sprOSPTI;
-			}
-			set
-			{
-				_sprOSPTI = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView sprOSPTI_Sheet1
 		{
 			get
@@ -13980,17 +10230,6 @@ namespace ElveTra
 			set
 			{
 				_sprOSPTI_Sheet1 = value;
-			}
-		}
-		internal virtual TextBox txtWinningonlinegame
-		{
-			get
-			{
-				return _txtWinningonlinegame;
-			}
-			set
-			{
-				_txtWinningonlinegame = value;
 			}
 		}
 		internal virtual Label Label482
@@ -14057,17 +10296,6 @@ namespace ElveTra
 			set
 			{
 				_txt80GGCeligibleamt = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread spr80GGC
-		{
-			get
-			{
-				return _spr80GGC;
-			}
-			set
-			{
-				_spr80GGC = value;
 			}
 		}
 		internal virtual FarPoint.Win.Spread.SheetView spr80GGC_Sheet1
@@ -14147,17 +10375,6 @@ namespace ElveTra
 				_Label452 = value;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread spr80GGA
-		{
-			get
-			{
-				return _spr80GGA;
-			}
-			set
-			{
-				_spr80GGA = value;
-			}
-		}
 		internal virtual FarPoint.Win.Spread.SheetView spr80GGA_Sheet1
 		{
 			get
@@ -14191,94 +10408,6 @@ namespace ElveTra
 				_txtTotalCashDonat80G = value;
 			}
 		}
-		internal virtual TextBox txtOthDonationD
-		{
-			get
-			{
-				return _txtOthDonationD;
-			}
-			set
-			{
-				_txtOthDonationD = value;
-			}
-		}
-		internal virtual TextBox txtCashDonationd
-		{
-			get
-			{
-				return _txtCashDonationd;
-			}
-			set
-			{
-				_txtCashDonationd = value;
-			}
-		}
-		internal virtual TextBox txtOthDonationC
-		{
-			get
-			{
-				return _txtOthDonationC;
-			}
-			set
-			{
-				_txtOthDonationC = value;
-			}
-		}
-		internal virtual TextBox txtCashDonationC
-		{
-			get
-			{
-				return _txtCashDonationC;
-			}
-			set
-			{
-				_txtCashDonationC = value;
-			}
-		}
-		internal virtual TextBox txtCashDonationB
-		{
-			get
-			{
-				return _txtCashDonationB;
-			}
-			set
-			{
-				_txtCashDonationB = value;
-			}
-		}
-		internal virtual TextBox txtOthDonationB
-		{
-			get
-			{
-				return _txtOthDonationB;
-			}
-			set
-			{
-				_txtOthDonationB = value;
-			}
-		}
-		internal virtual TextBox txtOthDonationA
-		{
-			get
-			{
-				return _txtOthDonationA;
-			}
-			set
-			{
-				_txtOthDonationA = value;
-			}
-		}
-		internal virtual TextBox txtCashDonationA
-		{
-			get
-			{
-				return _txtCashDonationA;
-			}
-			set
-			{
-				_txtCashDonationA = value;
-			}
-		}
 		internal virtual TextBox txtTotalElgDonation
 		{
 			get
@@ -14290,39 +10419,6 @@ namespace ElveTra
 				_txtTotalElgDonation = value;
 			}
 		}
-		internal virtual TextBox txtELgAmtDonationD
-		{
-			get
-			{
-				return _txtELgAmtDonationD;
-			}
-			set
-			{
-				_txtELgAmtDonationD = value;
-			}
-		}
-		internal virtual TextBox txtELgAmtDonationA
-		{
-			get
-			{
-				return _txtELgAmtDonationA;
-			}
-			set
-			{
-				_txtELgAmtDonationA = value;
-			}
-		}
-		internal virtual TextBox txtELgAmtDonationC
-		{
-			get
-			{
-				return _txtELgAmtDonationC;
-			}
-			set
-			{
-				_txtELgAmtDonationC = value;
-			}
-		}
 		internal virtual TextBox txtTotalDonations
 		{
 			get
@@ -14332,545 +10428,6 @@ namespace ElveTra
 			set
 			{
 				_txtTotalDonations = value;
-			}
-		}
-		internal virtual TextBox txtELgAmtDonationB
-		{
-			get
-			{
-				return _txtELgAmtDonationB;
-			}
-			set
-			{
-				_txtELgAmtDonationB = value;
-			}
-		}
-		internal virtual TextBox txtAmtDonationD
-		{
-			get
-			{
-				return _txtAmtDonationD;
-			}
-			set
-			{
-				_txtAmtDonationD = value;
-			}
-		}
-		internal virtual TextBox txtAmtDonationC
-		{
-			get
-			{
-				return _txtAmtDonationC;
-			}
-			set
-			{
-				_txtAmtDonationC = value;
-			}
-		}
-		internal virtual TextBox txtAmtDonationA
-		{
-			get
-			{
-				return _txtAmtDonationA;
-			}
-			set
-			{
-				_txtAmtDonationA = value;
-			}
-		}
-		internal virtual TextBox txtAmtDonationB
-		{
-			get
-			{
-				return _txtAmtDonationB;
-			}
-			set
-			{
-				_txtAmtDonationB = value;
-			}
-		}
-		internal virtual Label Label269
-		{
-			get
-			{
-				return _Label269;
-			}
-			set
-			{
-				_Label269 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprSch10AA
-		{
-			get
-			{
-				return _sprSch10AA;
-			}
-			set
-			{
-				_sprSch10AA = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView sprSch10AA_Sheet1
-		{
-			get
-			{
-				return _sprSch10AA_Sheet1;
-			}
-			set
-			{
-				_sprSch10AA_Sheet1 = value;
-			}
-		}
-		internal virtual TextBox txtTotalSch10AA
-		{
-			get
-			{
-				return _txtTotalSch10AA;
-			}
-			set
-			{
-				_txtTotalSch10AA = value;
-			}
-		}
-		internal virtual Label Label267
-		{
-			get
-			{
-				return _Label267;
-			}
-			set
-			{
-				_Label267 = value;
-			}
-		}
-		internal virtual Label Label70
-		{
-			get
-			{
-				return _Label70;
-			}
-			set
-			{
-				_Label70 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread spr80GA
-		{
-			get
-			{
-				return _spr80GA;
-			}
-			set
-			{
-				_spr80GA = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView spr80GA_Sheet1
-		{
-			get
-			{
-				return _spr80GA_Sheet1;
-			}
-			set
-			{
-				_spr80GA_Sheet1 = value;
-			}
-		}
-		internal virtual Label Label181
-		{
-			get
-			{
-				return _Label181;
-			}
-			set
-			{
-				_Label181 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread spr80GD
-		{
-			get
-			{
-				return _spr80GD;
-			}
-			set
-			{
-				_spr80GD = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView spr80GD_Sheet1
-		{
-			get
-			{
-				return _spr80GD_Sheet1;
-			}
-			set
-			{
-				_spr80GD_Sheet1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread spr80GC
-		{
-			get
-			{
-				return _spr80GC;
-			}
-			set
-			{
-				_spr80GC = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView spr80GC_Sheet1
-		{
-			get
-			{
-				return _spr80GC_Sheet1;
-			}
-			set
-			{
-				_spr80GC_Sheet1 = value;
-			}
-		}
-		internal virtual Label Label185
-		{
-			get
-			{
-				return _Label185;
-			}
-			set
-			{
-				_Label185 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread spr80GB
-		{
-			get
-			{
-				return _spr80GB;
-			}
-			set
-			{
-				_spr80GB = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView spr80GB_Sheet1
-		{
-			get
-			{
-				return _spr80GB_Sheet1;
-			}
-			set
-			{
-				_spr80GB_Sheet1 = value;
-			}
-		}
-		internal virtual Label Label184
-		{
-			get
-			{
-				return _Label184;
-			}
-			set
-			{
-				_Label184 = value;
-			}
-		}
-		internal virtual Label Label183
-		{
-			get
-			{
-				return _Label183;
-			}
-			set
-			{
-				_Label183 = value;
-			}
-		}
-		internal virtual Label Label182
-		{
-			get
-			{
-				return _Label182;
-			}
-			set
-			{
-				_Label182 = value;
-			}
-		}
-		internal virtual PictureBox piclocknewregime
-		{
-			get
-			{
-				return _piclocknewregime;
-			}
-			set
-			{
-				_piclocknewregime = value;
-			}
-		}
-		internal virtual CheckBox chkprintdate
-		{
-			get
-			{
-				return _chkprintdate;
-			}
-			set
-			{
-				_chkprintdate = value;
-			}
-		}
-		internal virtual CheckBox ChkuploadITR
-		{
-			get
-			{
-				return _ChkuploadITR;
-			}
-			set
-			{
-				_ChkuploadITR = value;
-			}
-		}
-		internal virtual Label Label28
-		{
-			get
-			{
-				return _Label28;
-			}
-			set
-			{
-				_Label28 = value;
-			}
-		}
-		internal virtual Label Label2
-		{
-			get
-			{
-				return _Label2;
-			}
-			set
-			{
-				_Label2 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.FpSpread FpSpread1
-		{
-			get
-			{
-				return _FpSpread1;
-			}
-			set
-			{
-				_FpSpread1 = value;
-			}
-		}
-		internal virtual FarPoint.Win.Spread.SheetView SheetView1
-		{
-			get
-			{
-				return _SheetView1;
-			}
-			set
-			{
-				_SheetView1 = value;
-			}
-		}
-		internal virtual Label Label483
-		{
-			get
-			{
-				return _Label483;
-			}
-			set
-			{
-				_Label483 = value;
-			}
-		}
-		internal virtual TextBox txtESOPDpiit
-		{
-			get
-			{
-				return _txtESOPDpiit;
-			}
-			set
-			{
-				_txtESOPDpiit = value;
-			}
-		}
-		internal virtual Label Label485
-		{
-			get
-			{
-				return _Label485;
-			}
-			set
-			{
-				_Label485 = value;
-			}
-		}
-		internal virtual TextBox txtESOPPan
-		{
-			get
-			{
-				return _txtESOPPan;
-			}
-			set
-			{
-				_txtESOPPan = value;
-			}
-		}
-		internal virtual Label Label484
-		{
-			get
-			{
-				return _Label484;
-			}
-			set
-			{
-				_Label484 = value;
-			}
-		}
-		internal virtual ComboBox cboCYLAFlag
-		{
-			get
-			{
-				return _cboCYLAFlag;
-			}
-			set
-			{
-				_cboCYLAFlag = value;
-			}
-		}
-		internal virtual Label Label486
-		{
-			get
-			{
-				return _Label486;
-			}
-			set
-			{
-				_Label486 = value;
-			}
-		}
-		internal virtual ComboBox cboAuditAct
-		{
-			get
-			{
-				return _cboAuditAct;
-			}
-			set
-			{
-				_cboAuditAct = value;
-			}
-		}
-		internal virtual Label Label102
-		{
-			get
-			{
-				return _Label102;
-			}
-			set
-			{
-				_Label102 = value;
-			}
-		}
-		internal virtual Label Label491
-		{
-			get
-			{
-				return _Label491;
-			}
-			set
-			{
-				_Label491 = value;
-			}
-		}
-		internal virtual Label Label490
-		{
-			get
-			{
-				return _Label490;
-			}
-			set
-			{
-				_Label490 = value;
-			}
-		}
-		internal virtual Label Label489
-		{
-			get
-			{
-				return _Label489;
-			}
-			set
-			{
-				_Label489 = value;
-			}
-		}
-		internal virtual Label Label488
-		{
-			get
-			{
-				return _Label488;
-			}
-			set
-			{
-				_Label488 = value;
-			}
-		}
-		internal virtual Label Label487
-		{
-			get
-			{
-				return _Label487;
-			}
-			set
-			{
-				_Label487 = value;
-			}
-		}
-		internal virtual Label Label492
-		{
-			get
-			{
-				return _Label492;
-			}
-			set
-			{
-				_Label492 = value;
-			}
-		}
-		internal virtual CheckBox ChkMultipleIncomeFromFirm
-		{
-			get
-			{
-				return _ChkMultipleIncomeFromFirm;
-			}
-			set
-			{
-				_ChkMultipleIncomeFromFirm = value;
-			}
-		}
-		internal virtual CheckBox chkEditGCSetoff
-		{
-			get
-			{
-				return _chkEditGCSetoff;
-			}
-			set
-			{
-				_chkEditGCSetoff = value;
-			}
-		}
-		internal virtual CheckBox chkPDF
-		{
-			get
-			{
-				return _chkPDF;
-			}
-			set
-			{
-				_chkPDF = value;
 			}
 		}
 		public string strFileName;
@@ -14889,7 +10446,6 @@ namespace ElveTra
 		private string dblDeduction1;
 		private string dblDeduction2;
 		private string strVerDate;
-		private string ITRDetailsTag;
 
 		private string str10IEAck;
 		private string strForm10IEDate;
@@ -14932,8 +10488,6 @@ namespace ElveTra
 
 		private System.Data.DataTable dt1;
 		private Microsoft.Office.Interop.Word.Document ITRDoc;
-
-		private int i;
 		private int j;
 		private const int ROMAN_CAPITAL = 1;
 

@@ -9,32 +9,6 @@ namespace ElveTra
 {
     public partial class frmITR3_24 : Form
     {
-        /// <summary>
-        /// Every control on this form is exposed through a property like this one. Each setter
-        /// carries MethodImplOptions.Synchronized, so a set takes a lock on this form instance for
-        /// its duration. Setters that wire events detach handlers from the old control before
-        /// attaching them to the new one.
-        /// </summary>
-        internal virtual Panel Panel1
-        {
-            get { return this._Panel1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Panel1 = value; }
-        }
-
-        internal virtual Panel Panel2
-        {
-            get { return this._Panel2; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Panel2 = value; }
-        }
-
-        internal virtual Label lblFillFrom
-        {
-            get { return this._lblFillFrom; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._lblFillFrom = value; }
-        }
 
         /// <summary>
         /// Reassigning this property moves the Click and MouseEnter handlers to the new PictureBox.
@@ -401,20 +375,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual TabPage TabPage2
-        {
-            get { return this._TabPage2; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._TabPage2 = value; }
-        }
-
-        internal virtual Label Label142
-        {
-            get { return this._Label142; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label142 = value; }
-        }
-
         /// <summary>
         /// TextChanged runs txtTotal_TextChanged. txtLossesOfCurrentYear is wired to the same
         /// handler, so edits to either box run the same code.
@@ -440,27 +400,6 @@ namespace ElveTra
                     txtTotal.TextChanged += eventHandler;
                 }
             }
-        }
-
-        internal virtual TextBox txtLossesOfCrYear
-        {
-            get { return this._txtLossesOfCrYear; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._txtLossesOfCrYear = value; }
-        }
-
-        internal virtual TextBox txtAggregateIncome
-        {
-            get { return this._txtAggregateIncome; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._txtAggregateIncome = value; }
-        }
-
-        internal virtual Label Label34
-        {
-            get { return this._Label34; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label34 = value; }
         }
 
         /// <summary>
@@ -496,13 +435,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual Label Label222
-        {
-            get { return this._Label222; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label222 = value; }
-        }
-
         /// <summary>
         /// txtSalIncome_TextChanged is shared with txtHPIncome and txtTotalOtherSourceIncome. A
         /// change to any of the three runs the same handler, so the handler must not assume the
@@ -529,76 +461,6 @@ namespace ElveTra
                     txtSalIncome.TextChanged += eventHandler;
                 }
             }
-        }
-
-        internal virtual Label Label35
-        {
-            get { return this._Label35; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label35 = value; }
-        }
-
-        internal virtual Label Label36
-        {
-            get { return this._Label36; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label36 = value; }
-        }
-
-        internal virtual Label Label44
-        {
-            get { return this._Label44; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label44 = value; }
-        }
-
-        internal virtual Label Label45
-        {
-            get { return this._Label45; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label45 = value; }
-        }
-
-        internal virtual Label Label46
-        {
-            get { return this._Label46; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label46 = value; }
-        }
-
-        internal virtual Label Label47
-        {
-            get { return this._Label47; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label47 = value; }
-        }
-
-        internal virtual Label Label48
-        {
-            get { return this._Label48; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label48 = value; }
-        }
-
-        internal virtual Label Label49
-        {
-            get { return this._Label49; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label49 = value; }
-        }
-
-        internal virtual TextBox txtAgriIncome
-        {
-            get { return this._txtAgriIncome; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._txtAgriIncome = value; }
-        }
-
-        internal virtual Label Label50
-        {
-            get { return this._Label50; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._Label50 = value; }
         }
 
         /// <summary>
@@ -711,13 +573,6 @@ namespace ElveTra
                     txtSTCG15Per.TextChanged += eventHandler;
                 }
             }
-        }
-
-        internal virtual TextBox txtSTCG30Per
-        {
-            get { return this._txtSTCG30Per; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { this._txtSTCG30Per = value; }
         }
 
         /// <summary>

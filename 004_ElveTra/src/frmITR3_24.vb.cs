@@ -1,11 +1,11 @@
 using System;
 using FarPoint.Win.Spread;
-using BriteRex.API21.ITR3_24MainJson.ITRJSon.PartB_TTIJson;
-using BriteRex.API21.ITR3_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_24MainJson.ITRJSon.PartB_TTIJson;
+using static BriteRex.API21.ITR3_24MainJson.ITRJSon;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3_24MainJson.ITRJSon.ScheduleALJson;
-using BriteRex.API21.ITR3_24MainJson.ITRJSon.PartB_TTIJson.RefundJSon.BankAccountDtlsJson;
+using static BriteRex.API21.ITR3_24MainJson.ITRJSon.ScheduleALJson;
+using static BriteRex.API21.ITR3_24MainJson.ITRJSon.PartB_TTIJson.RefundJSon.BankAccountDtlsJson;
 using System.Windows.Forms;
 
 namespace ElveTra

@@ -47,13 +47,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual SheetView sprITR2SchFAF_Sheet1
-        {
-            get => _sprITR2SchFAF_Sheet1;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _sprITR2SchFAF_Sheet1 = value;
-        }
-
         internal virtual FpSpread sprITR2SchFAE
         {
             get => _sprITR2SchFAE;
@@ -86,13 +79,6 @@ namespace ElveTra
                     fpSpread.Leave += handler5;
                 }
             }
-        }
-
-        internal virtual SheetView sprITR2SchFAE_Sheet1
-        {
-            get => _sprITR2SchFAE_Sheet1;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _sprITR2SchFAE_Sheet1 = value;
         }
 
         internal virtual FpSpread sprITR2SchFAD
@@ -135,13 +121,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual SheetView sprITR2SchFAD_Sheet1
-        {
-            get => _sprITR2SchFAD_Sheet1;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _sprITR2SchFAD_Sheet1 = value;
-        }
-
         internal virtual FpSpread sprITR2SchFAC
         {
             get => _sprITR2SchFAC;
@@ -180,13 +159,6 @@ namespace ElveTra
                     fpSpread.Leave += handler7;
                 }
             }
-        }
-
-        internal virtual SheetView sprITR2SchFAC_Sheet1
-        {
-            get => _sprITR2SchFAC_Sheet1;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _sprITR2SchFAC_Sheet1 = value;
         }
 
         internal virtual FpSpread sprITR2SchFAB
@@ -229,13 +201,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual SheetView sprITR2SchFAB_Sheet1
-        {
-            get => _sprITR2SchFAB_Sheet1;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _sprITR2SchFAB_Sheet1 = value;
-        }
-
         internal virtual FpSpread sprSchITR2FAA
         {
             get => _sprSchITR2FAA;
@@ -276,146 +241,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual SheetView sprSchITR2FAA_Sheet1
-        {
-            get => _sprSchITR2FAA_Sheet1;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _sprSchITR2FAA_Sheet1 = value;
-        }
-
-        internal virtual Label Label121
-        {
-            get => _Label121;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label121 = value;
-        }
-
-        internal virtual Label Label120
-        {
-            get => _Label120;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label120 = value;
-        }
-
-        internal virtual Label Label119
-        {
-            get => _Label119;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label119 = value;
-        }
-
-        internal virtual Label Label118
-        {
-            get => _Label118;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label118 = value;
-        }
-
-        internal virtual Label Label117
-        {
-            get => _Label117;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label117 = value;
-        }
-
-        internal virtual Label Label116
-        {
-            get => _Label116;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label116 = value;
-        }
-
-        internal virtual Label Label113
-        {
-            get => _Label113;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label113 = value;
-        }
-
-        internal virtual TabPage TabPage19
-        {
-            get => _TabPage19;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _TabPage19 = value;
-        }
-
-        internal virtual Label Label132
-        {
-            get => _Label132;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label132 = value;
-        }
-
-        internal virtual Label Label128
-        {
-            get => _Label128;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label128 = value;
-        }
-
-        internal virtual ComboBox cboSch5A
-        {
-            get => _cboSch5A;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _cboSch5A = value;
-        }
-
-        internal virtual Label Label124
-        {
-            get => _Label124;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label124 = value;
-        }
-
-        internal virtual Label Label220
-        {
-            get => _Label220;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label220 = value;
-        }
-
-        internal virtual FpSpread sprITR2Sch5A
-        {
-            get => _sprITR2Sch5A;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _sprITR2Sch5A = value;
-        }
-
-        internal virtual SheetView sprITR2Sch5A_Sheet1
-        {
-            get => _sprITR2Sch5A_Sheet1;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _sprITR2Sch5A_Sheet1 = value;
-        }
-
-        internal virtual TabPage TabPage14
-        {
-            get => _TabPage14;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _TabPage14 = value;
-        }
-
-        internal virtual Label Label125
-        {
-            get => _Label125;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label125 = value;
-        }
-
-        internal virtual TabPage TabPage21
-        {
-            get => _TabPage21;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _TabPage21 = value;
-        }
-
-        internal virtual Label Label197
-        {
-            get => _Label197;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label197 = value;
-        }
-
         internal virtual FpSpread sprSCHAMT
         {
             get => _sprSCHAMT;
@@ -438,76 +263,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual SheetView sprSCHAMT_Sheet1
-        {
-            get => _sprSCHAMT_Sheet1;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _sprSCHAMT_Sheet1 = value;
-        }
-
-        internal virtual Label Label199
-        {
-            get => _Label199;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label199 = value;
-        }
-
-        internal virtual TabPage TabPage22
-        {
-            get => _TabPage22;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _TabPage22 = value;
-        }
-
-        internal virtual FpSpread spr80ICIE
-        {
-            get => _spr80ICIE;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _spr80ICIE = value;
-        }
-
-        internal virtual SheetView spr80ICIE_Sheet1
-        {
-            get => _spr80ICIE_Sheet1;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _spr80ICIE_Sheet1 = value;
-        }
-
-        internal virtual Label Label202
-        {
-            get => _Label202;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label202 = value;
-        }
-
-        internal virtual Label Label205
-        {
-            get => _Label205;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label205 = value;
-        }
-
-        internal virtual ComboBox cboSec44AAYesNo
-        {
-            get => _cboSec44AAYesNo;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _cboSec44AAYesNo = value;
-        }
-
-        internal virtual Label Label206
-        {
-            get => _Label206;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label206 = value;
-        }
-
-        internal virtual Label Label208
-        {
-            get => _Label208;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label208 = value;
-        }
-
         internal virtual ComboBox cboSec44ABabYesNo
         {
             get => _cboSec44ABabYesNo;
@@ -528,27 +283,6 @@ namespace ElveTra
                     comboBox.SelectedIndexChanged += handler;
                 }
             }
-        }
-
-        internal virtual Label Label207
-        {
-            get => _Label207;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label207 = value;
-        }
-
-        internal virtual MaskedTextBox mskFurnishingDate
-        {
-            get => _mskFurnishingDate;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _mskFurnishingDate = value;
-        }
-
-        internal virtual Label Label210
-        {
-            get => _Label210;
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set => _Label210 = value;
         }
     }
 }

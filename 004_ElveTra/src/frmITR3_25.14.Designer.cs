@@ -226,19 +226,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual global::System.Windows.Forms.TextBox txtTotalVDABP
-        {
-            get
-            {
-                return this._txtTotalVDABP;
-            }
-            [global::System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                this._txtTotalVDABP = value;
-            }
-        }
-
         internal virtual global::System.Windows.Forms.Label Label252
         {
             get
@@ -249,49 +236,6 @@ namespace ElveTra
             set
             {
                 this._Label252 = value;
-            }
-        }
-
-        internal virtual global::FarPoint.Win.Spread.FpSpread sprVDA
-        {
-            get
-            {
-                return this._sprVDA;
-            }
-            [global::System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                global::FarPoint.Win.Spread.AdvanceEventHandler value2 = new global::FarPoint.Win.Spread.AdvanceEventHandler(this.sprVDA_Advance);
-                global::FarPoint.Win.Spread.ChangeEventHandler value3 = new global::FarPoint.Win.Spread.ChangeEventHandler(this.sprVDA_Change);
-                global::System.Windows.Forms.MouseEventHandler value4 = new global::System.Windows.Forms.MouseEventHandler(this.sprVDA_MouseDown);
-                global::FarPoint.Win.Spread.FpSpread fpSpread = this._sprVDA;
-                if (fpSpread != null)
-                {
-                    fpSpread.Advance -= value2;
-                    fpSpread.Change -= value3;
-                    fpSpread.MouseDown -= value4;
-                }
-                this._sprVDA = value;
-                fpSpread = this._sprVDA;
-                if (fpSpread != null)
-                {
-                    fpSpread.Advance += value2;
-                    fpSpread.Change += value3;
-                    fpSpread.MouseDown += value4;
-                }
-            }
-        }
-
-        internal virtual global::FarPoint.Win.Spread.SheetView sprVDA_Sheet1
-        {
-            get
-            {
-                return this._sprVDA_Sheet1;
-            }
-            [global::System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                this._sprVDA_Sheet1 = value;
             }
         }
 
@@ -318,19 +262,6 @@ namespace ElveTra
             set
             {
                 this._Label457 = value;
-            }
-        }
-
-        internal virtual global::System.Windows.Forms.TextBox txtCGC3
-        {
-            get
-            {
-                return this._txtCGC3;
-            }
-            [global::System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                this._txtCGC3 = value;
             }
         }
 
@@ -384,30 +315,6 @@ namespace ElveTra
             set
             {
                 this._Label459 = value;
-            }
-        }
-
-        internal virtual global::System.Windows.Forms.TextBox txtBTI4d
-        {
-            get
-            {
-                return this._txtBTI4d;
-            }
-            [global::System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                EventHandler value2 = new EventHandler(this.txtBTI4d_TextChanged);
-                global::System.Windows.Forms.TextBox textBox = this._txtBTI4d;
-                if (textBox != null)
-                {
-                    textBox.TextChanged -= value2;
-                }
-                this._txtBTI4d = value;
-                textBox = this._txtBTI4d;
-                if (textBox != null)
-                {
-                    textBox.TextChanged += value2;
-                }
             }
         }
 
@@ -497,19 +404,6 @@ namespace ElveTra
                     fpSpread.Leave += value6;
                     fpSpread.ComboCloseUp += value7;
                 }
-            }
-        }
-
-        internal virtual global::FarPoint.Win.Spread.SheetView sprTCS_Sheet1
-        {
-            get
-            {
-                return this._sprTCS_Sheet1;
-            }
-            [global::System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                this._sprTCS_Sheet1 = value;
             }
         }
 
@@ -732,19 +626,6 @@ namespace ElveTra
             set
             {
                 this._Label448 = value;
-            }
-        }
-
-        internal virtual global::System.Windows.Forms.ComboBox cboNewTaxRegime
-        {
-            get
-            {
-                return this._cboNewTaxRegime;
-            }
-            [global::System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                this._cboNewTaxRegime = value;
             }
         }
 
@@ -980,23 +861,11 @@ namespace ElveTra
         [AccessedThroughProperty("Label379")]
         private global::System.Windows.Forms.Label _Label379;
 
-        [AccessedThroughProperty("txtTotalVDACG")]
-        private global::System.Windows.Forms.TextBox _txtTotalVDACG;
-
         [AccessedThroughProperty("Label155")]
         private global::System.Windows.Forms.Label _Label155;
 
-        [AccessedThroughProperty("txtTotalVDABP")]
-        private global::System.Windows.Forms.TextBox _txtTotalVDABP;
-
         [AccessedThroughProperty("Label252")]
         private global::System.Windows.Forms.Label _Label252;
-
-        [AccessedThroughProperty("sprVDA")]
-        private global::FarPoint.Win.Spread.FpSpread _sprVDA;
-
-        [AccessedThroughProperty("sprVDA_Sheet1")]
-        private global::FarPoint.Win.Spread.SheetView _sprVDA_Sheet1;
 
         [AccessedThroughProperty("Label400")]
         private global::System.Windows.Forms.Label _Label400;
@@ -1004,35 +873,20 @@ namespace ElveTra
         [AccessedThroughProperty("Label457")]
         private global::System.Windows.Forms.Label _Label457;
 
-        [AccessedThroughProperty("txtCGC3")]
-        private global::System.Windows.Forms.TextBox _txtCGC3;
-
         [AccessedThroughProperty("Label458")]
         private global::System.Windows.Forms.Label _Label458;
-
-        [AccessedThroughProperty("txtCGC2")]
-        private global::System.Windows.Forms.TextBox _txtCGC2;
 
         [AccessedThroughProperty("Label459")]
         private global::System.Windows.Forms.Label _Label459;
 
-        [AccessedThroughProperty("txtBTI4d")]
-        private global::System.Windows.Forms.TextBox _txtBTI4d;
-
         [AccessedThroughProperty("Label461")]
         private global::System.Windows.Forms.Label _Label461;
-
-        [AccessedThroughProperty("txtBTI4e")]
-        private global::System.Windows.Forms.TextBox _txtBTI4e;
 
         [AccessedThroughProperty("Label460")]
         private global::System.Windows.Forms.Label _Label460;
 
         [AccessedThroughProperty("sprTCS")]
         private global::FarPoint.Win.Spread.FpSpread _sprTCS;
-
-        [AccessedThroughProperty("sprTCS_Sheet1")]
-        private global::FarPoint.Win.Spread.SheetView _sprTCS_Sheet1;
 
         [AccessedThroughProperty("TabPage1")]
         private global::System.Windows.Forms.TabPage _TabPage1;
@@ -1081,9 +935,6 @@ namespace ElveTra
 
         [AccessedThroughProperty("Label448")]
         private global::System.Windows.Forms.Label _Label448;
-
-        [AccessedThroughProperty("cboNewTaxRegime")]
-        private global::System.Windows.Forms.ComboBox _cboNewTaxRegime;
 
         [AccessedThroughProperty("cboSubResident")]
         private global::System.Windows.Forms.ComboBox _cboSubResident;

@@ -3,7 +3,6 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using ITR2024_Schedules;
 using Microsoft.VisualBasic.CompilerServices;
 using ElveTra.My;
 using ElveTra.My.Resources;

@@ -1,6 +1,5 @@
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR3_25 : System.Windows.Forms.Form
 	{
 		internal virtual System.Windows.Forms.Label Label163

@@ -3,12 +3,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
 	public partial class frmITR3_25 : System.Windows.Forms.Form
 	{
-		internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtBP115BBF { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtAgriIncRule7and8 { get; set; }
 
 		/// <summary>
 		/// Recomputes every derived cell of column 5 on any cell change, in one fixed top-down

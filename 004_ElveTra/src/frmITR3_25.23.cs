@@ -12,7 +12,6 @@ using MySql.Data.MySqlClient;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3_25 : Form
     {
         private void sprRawmaterial_MouseDown(object sender, MouseEventArgs e)

@@ -1,16 +1,11 @@
 using System.Data;
-using ImportCompoTax;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Windows.Forms;
-using static ElveTra.TPITRMod2;
 using System.Security.Policy;
-using static ElveTra.BriteRex2021BAL.clsBAL_AIR004;
 using OpenQA.Selenium;
-using StringConcatOpt;
 using System.Linq;
 using MySql.Data.MySqlClient;
-using InternetSecurityOption;
 
 namespace ElveTra
 {

@@ -8,15 +8,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR3_25 : System.Windows.Forms.Form
 	{
-		int i;
-		internal virtual FarPoint.Win.Spread.SheetView sprDPM_Sheet1 { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprDOA_Sheet1 { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprDeduction35_Sheet1 { get; set; }
 
 		private void FillDepreciation()
 		{

@@ -4,7 +4,6 @@ using System.Data;
 using System.Resources;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using FarPoint.Win.SPTabStrip;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 namespace ElveTra

@@ -2,10 +2,8 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 
-using ClsDataBase;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using ClsDataBase.Commondb;
 using mshtml;
 using Syncfusion.DocIO.DLS;
 namespace ElveTra

@@ -4,7 +4,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_25MainJson.ITRJSon;
 namespace ElveTra
 {
     public partial class frmITR3_25

@@ -4,24 +4,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR3_25 : System.Windows.Forms.Form
 	{
-		internal virtual System.Windows.Forms.TextBox txtAggregateIncome { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtNormalRateTax { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtRebate87A { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtRebate { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprLTCGLand { get; set; }
-		internal virtual System.Windows.Forms.ComboBox cboSubResident { get; set; }
-		internal virtual System.Windows.Forms.ComboBox cboStatus { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtCity { get; set; }
-		public virtual System.Windows.Forms.TextBox txtVerificationCity { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtTotalAfter23July { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtTotalBefore23July { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtTotalLTCGImmblPrprty { get; set; }
-
-		internal virtual System.Windows.Forms.CheckBox ChkMaxMin { get; set; }
 
 		private void ImportScheduleCYLA(ref BriteRex.API21.ITR3_25MainJson.ITRJSon.ITR3JSon ref_ITR3)
 		{

@@ -6,7 +6,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR3_25 : Form
     {
         private void SaveITRDetailsSQL()

@@ -1,6 +1,6 @@
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3_25MainJson;
+using static BriteRex.API21.ITR3_25MainJson;
 
 namespace ElveTra
 {

@@ -13,7 +13,6 @@ namespace ElveTra
     using OpenQA.Selenium.Edge;
     using OpenQA.Selenium.Firefox;
     using OpenQA.Selenium.Support.UI;
-    using BriteRex.Data;
 
     public partial class frmITR3_25 : Form
     {

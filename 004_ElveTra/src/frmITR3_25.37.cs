@@ -11,7 +11,6 @@ using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
 using Word = Microsoft.Office.Interop.Word;
 using Syncfusion.Pdf.Security;
-using BriteRexeR2023;
 
 namespace ElveTra
 {

@@ -1,6 +1,5 @@
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using ElveTra.Properties;
 using System;
 using System.CodeDom.Compiler;
 using System.Runtime.CompilerServices;

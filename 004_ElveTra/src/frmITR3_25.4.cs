@@ -17,7 +17,6 @@ using System.Resources;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3_25 : System.Windows.Forms.Form
     {
         private FarPoint.Win.Spread.FpSpread _sprSchUD;
@@ -445,14 +444,6 @@ namespace ElveTra
                     sprSchBPVal.ButtonClicked += value_ButtonClicked;
                 }
             }
-        }
-        private FarPoint.Win.Spread.SheetView _sprSchBP_Sheet1;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1
-        {
-            get { return _sprSchBP_Sheet1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _sprSchBP_Sheet1 = value; }
         }
         private System.Windows.Forms.Label _Label179;
 

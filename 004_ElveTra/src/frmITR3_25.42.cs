@@ -3,7 +3,7 @@ using Microsoft.VisualBasic.CompilerServices;
 using System.ComponentModel;
 using System.Diagnostics;
 using System.Windows.Forms;
-using BriteRex.API21.ITR3_25MainJson;
+using static BriteRex.API21.ITR3_25MainJson;
 
 namespace ElveTra
 {

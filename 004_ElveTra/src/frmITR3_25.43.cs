@@ -2,18 +2,13 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.ITR3_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_25MainJson.ITRJSon;
 using FarPoint.Win.Spread;
 
 namespace ElveTra
 {
     public partial class frmITR3_25 : System.Windows.Forms.Form
     {
-        /// <summary>
-        /// Grid sheet that receives the depreciation schedule: rows are schedule fields and columns
-        /// 1 to 4 are rate blocks.
-        /// </summary>
-        internal virtual FarPoint.Win.Spread.SheetView sprDPM_Sheet1 { get; set; }
 
         /// <summary>
         /// Copies the plant and machinery depreciation schedule of an imported return into the

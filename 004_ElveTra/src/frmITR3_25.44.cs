@@ -12,10 +12,7 @@ using System.Runtime.CompilerServices;
 using System.Runtime.Versioning;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.Authenticate_Profile;
-using BriteRex.API21.Core_API;
-using BriteRex.API21.ITR3_25MainJson;
-using BriteRex.API21.SearchChallan;
+using static BriteRex.API21.ITR3_25MainJson;
 using Microsoft.Win32;
 using SHDocVw;
 

@@ -1,7 +1,7 @@
 using System.Windows.Forms;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
-using BriteRex.API21.ITR3_25MainJson;
+using static BriteRex.API21.ITR3_25MainJson;
 
 namespace ElveTra
 {

@@ -90,7 +90,7 @@ namespace ElveTra
             // Raising the change handler with null sender and args recalculates the donation
             // totals. It must run after all rows are written, or the totals miss the imported
             // entries.
-            spr80GGC_Change((object)null, (EventArgs)null);
+            spr80GGC_Change((object)null, null);
         }
     }
 }

@@ -6,7 +6,7 @@ using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_25MainJson.ITRJSon;
 using static BriteRex.API21.ITR3_25MainJson.ITRJSon.ScheduleCGFor23JSon.ShortTermCapGainFor23JSon;
 using static BriteRex.API21.ITR3_25MainJson.ITRJSon.ScheduleCGFor23JSon.ShortTermCapGainFor23JSon.SaleofLandBuildJson;
 

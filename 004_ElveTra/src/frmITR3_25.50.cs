@@ -7,7 +7,6 @@ using ElvaTec;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread.Model;
-using FarPoint.Win.Spread.UndoRedo;
 
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
@@ -19,7 +18,7 @@ using Newtonsoft.Json.Linq;
 using ElveTra.My;
 
 using BriteRex.API21;
-using BriteRex.API21.ITR3_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_25MainJson.ITRJSon;
 
 using MySql.Data.MySqlClient;
 

@@ -7,7 +7,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR3_25 : System.Windows.Forms.Form
     {
 
@@ -35,38 +34,6 @@ namespace ElveTra
         private FarPoint.Win.Spread.SheetView _sprTCS_Sheet1;
         private System.Windows.Forms.ComboBox _cboNewTaxRegime;
         private System.Windows.Forms.ComboBox _cboOutNewTax;
-        internal virtual System.Windows.Forms.TextBox txtCGIncome
-        {
-            get
-            {
-                return _txtCGIncome;
-            }
-            set
-            {
-                _txtCGIncome = value;
-                if (_txtCGIncome != null)
-                {
-                    // This box shares txtBTI4d's handler, so txtBTI4e is recomputed when either of
-                    // its two addends changes.
-                    _txtCGIncome.TextChanged += txtBTI4d_TextChanged;
-                }
-            }
-        }
-        internal virtual System.Windows.Forms.TextBox txtTotalCG
-        {
-            get
-            {
-                return _txtTotalCG;
-            }
-            set
-            {
-                _txtTotalCG = value;
-                if (_txtTotalCG != null)
-                {
-                    _txtTotalCG.TextChanged += txtTotalCG_TextChanged;
-                }
-            }
-        }
         internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1
         {
             get
@@ -76,227 +43,6 @@ namespace ElveTra
             set
             {
                 _sprSchBP_Sheet1 = value;
-            }
-        }
-        internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54
-        {
-            get
-            {
-                return _sprCGDeduction54;
-            }
-            set
-            {
-                // The old grid's handlers are detached before the swap, so a replaced grid stops
-                // raising Enter and Leave into this form. The other grid setters follow the same
-                // order.
-                if (_sprCGDeduction54 != null)
-                {
-                    _sprCGDeduction54.Enter -= sprCGDeduction54_Enter;
-                    _sprCGDeduction54.Leave -= sprCGDeduction54_Leave;
-                }
-
-                _sprCGDeduction54 = value;
-                if (_sprCGDeduction54 != null)
-                {
-                    _sprCGDeduction54.Enter += sprCGDeduction54_Enter;
-                    _sprCGDeduction54.Leave += sprCGDeduction54_Leave;
-                }
-            }
-        }
-        internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54B
-        {
-            get
-            {
-                return _sprCGDeduction54B;
-            }
-            set
-            {
-                if (_sprCGDeduction54B != null)
-                {
-                    _sprCGDeduction54B.Enter -= sprCGDeduction54B_Enter;
-                    _sprCGDeduction54B.Leave -= sprCGDeduction54B_Leave;
-                }
-
-                _sprCGDeduction54B = value;
-                if (_sprCGDeduction54B != null)
-                {
-                    _sprCGDeduction54B.Enter += sprCGDeduction54B_Enter;
-                    _sprCGDeduction54B.Leave += sprCGDeduction54B_Leave;
-                }
-            }
-        }
-        internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54D
-        {
-            get
-            {
-                return _sprCGDeduction54D;
-            }
-            set
-            {
-                if (_sprCGDeduction54D != null)
-                {
-                    _sprCGDeduction54D.Enter -= sprCGDeduction54D_Enter;
-                    _sprCGDeduction54D.Leave -= sprCGDeduction54D_Leave;
-                }
-
-                _sprCGDeduction54D = value;
-                if (_sprCGDeduction54D != null)
-                {
-                    _sprCGDeduction54D.Enter += sprCGDeduction54D_Enter;
-                    _sprCGDeduction54D.Leave += sprCGDeduction54D_Leave;
-                }
-            }
-        }
-        internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54EC
-        {
-            get
-            {
-                return _sprCGDeduction54EC;
-            }
-            set
-            {
-                if (_sprCGDeduction54EC != null)
-                {
-                    _sprCGDeduction54EC.Enter -= sprCGDeduction54EC_Enter;
-                    _sprCGDeduction54EC.Leave -= sprCGDeduction54EC_Leave;
-                }
-
-                _sprCGDeduction54EC = value;
-                if (_sprCGDeduction54EC != null)
-                {
-                    _sprCGDeduction54EC.Enter += sprCGDeduction54EC_Enter;
-                    _sprCGDeduction54EC.Leave += sprCGDeduction54EC_Leave;
-                }
-            }
-        }
-        internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54F
-        {
-            get
-            {
-                return _sprCGDeduction54F;
-            }
-            set
-            {
-                if (_sprCGDeduction54F != null)
-                {
-                    _sprCGDeduction54F.Enter -= sprCGDeduction54F_Enter;
-                    _sprCGDeduction54F.Leave -= sprCGDeduction54F_Leave;
-                }
-
-                _sprCGDeduction54F = value;
-                if (_sprCGDeduction54F != null)
-                {
-                    _sprCGDeduction54F.Enter += sprCGDeduction54F_Enter;
-                    _sprCGDeduction54F.Leave += sprCGDeduction54F_Leave;
-                }
-            }
-        }
-        internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54G
-        {
-            get
-            {
-                return _sprCGDeduction54G;
-            }
-            set
-            {
-                if (_sprCGDeduction54G != null)
-                {
-                    _sprCGDeduction54G.Enter -= sprCGDeduction54G_Enter;
-                    _sprCGDeduction54G.Leave -= sprCGDeduction54G_Leave;
-                }
-
-                _sprCGDeduction54G = value;
-                if (_sprCGDeduction54G != null)
-                {
-                    _sprCGDeduction54G.Enter += sprCGDeduction54G_Enter;
-                    _sprCGDeduction54G.Leave += sprCGDeduction54G_Leave;
-                }
-            }
-        }
-        internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54GA
-        {
-            get
-            {
-                return _sprCGDeduction54GA;
-            }
-            set
-            {
-                if (_sprCGDeduction54GA != null)
-                {
-                    _sprCGDeduction54GA.Enter -= sprCGDeduction54GA_Enter;
-                    _sprCGDeduction54GA.Leave -= sprCGDeduction54GA_Leave;
-                }
-
-                _sprCGDeduction54GA = value;
-                if (_sprCGDeduction54GA != null)
-                {
-                    _sprCGDeduction54GA.Enter += sprCGDeduction54GA_Enter;
-                    _sprCGDeduction54GA.Leave += sprCGDeduction54GA_Leave;
-                }
-            }
-        }
-        internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction115F
-        {
-            get
-            {
-                return _sprCGDeduction115F;
-            }
-            set
-            {
-                if (_sprCGDeduction115F != null)
-                {
-                    _sprCGDeduction115F.Enter -= sprCGDeduction115F_Enter;
-                    _sprCGDeduction115F.Leave -= sprCGDeduction115F_Leave;
-                }
-
-                _sprCGDeduction115F = value;
-                if (_sprCGDeduction115F != null)
-                {
-                    _sprCGDeduction115F.Enter += sprCGDeduction115F_Enter;
-                    _sprCGDeduction115F.Leave += sprCGDeduction115F_Leave;
-                }
-            }
-        }
-        internal virtual System.Windows.Forms.TextBox txtOS_SI_PassIncome
-        {
-            get
-            {
-                return _txtOS_SI_PassIncome;
-            }
-            set
-            {
-                _txtOS_SI_PassIncome = value;
-            }
-        }
-        internal virtual FarPoint.Win.Spread.FpSpread sprTPSAPaymentDetails
-        {
-            get
-            {
-                return _sprTPSAPaymentDetails;
-            }
-            set
-            {
-                if (_sprTPSAPaymentDetails != null)
-                {
-                    _sprTPSAPaymentDetails.MouseDown -= sprTPSAPaymentDetails_MouseDown;
-                }
-
-                _sprTPSAPaymentDetails = value;
-                if (_sprTPSAPaymentDetails != null)
-                {
-                    _sprTPSAPaymentDetails.MouseDown += sprTPSAPaymentDetails_MouseDown;
-                }
-            }
-        }
-        internal virtual System.Windows.Forms.TextBox txtTotalVDACG
-        {
-            get
-            {
-                return _txtTotalVDACG;
-            }
-            set
-            {
-                _txtTotalVDACG = value;
             }
         }
         internal virtual System.Windows.Forms.TextBox txtTotalVDABP
@@ -358,21 +104,6 @@ namespace ElveTra
                 _txtCGC3 = value;
             }
         }
-        internal virtual System.Windows.Forms.TextBox txtCGC2
-        {
-            get
-            {
-                return _txtCGC2;
-            }
-            set
-            {
-                _txtCGC2 = value;
-                if (_txtCGC2 != null)
-                {
-                    _txtCGC2.TextChanged += txtCGC2_TextChanged;
-                }
-            }
-        }
         internal virtual System.Windows.Forms.TextBox txtBTI4d
         {
             get
@@ -386,17 +117,6 @@ namespace ElveTra
                 {
                     _txtBTI4d.TextChanged += txtBTI4d_TextChanged;
                 }
-            }
-        }
-        internal virtual System.Windows.Forms.TextBox txtBTI4e
-        {
-            get
-            {
-                return _txtBTI4e;
-            }
-            set
-            {
-                _txtBTI4e = value;
             }
         }
         internal virtual FarPoint.Win.Spread.SheetView sprTCS_Sheet1
@@ -421,17 +141,6 @@ namespace ElveTra
                 _cboNewTaxRegime = value;
             }
         }
-        internal virtual System.Windows.Forms.ComboBox cboOutNewTax
-        {
-            get
-            {
-                return _cboOutNewTax;
-            }
-            set
-            {
-                _cboOutNewTax = value;
-            }
-        }
         private FarPoint.Win.Spread.FpSpread _spr80U;
         private FarPoint.Win.Spread.FpSpread _spr80DD;
         private FarPoint.Win.Spread.SheetView _sprOSPTI_Sheet1;
@@ -443,57 +152,6 @@ namespace ElveTra
         private FarPoint.Win.Spread.SheetView _spr80GGC_Sheet1;
         private FarPoint.Win.Spread.FpSpread _spr80GGA;
         private System.Windows.Forms.GroupBox _PanelNewTR;
-        internal virtual FarPoint.Win.Spread.FpSpread spr80U
-        {
-            get
-            {
-                return _spr80U;
-            }
-
-            set
-            {
-                if (_spr80U != null)
-                {
-                    _spr80U.Enter -= spr80U_Enter;
-                    _spr80U.Leave -= spr80U_Leave;
-                    _spr80U.MouseDown -= spr80U_MouseDown;
-                }
-
-                _spr80U = value;
-                if (_spr80U != null)
-                {
-                    _spr80U.Enter += spr80U_Enter;
-                    _spr80U.Leave += spr80U_Leave;
-                    _spr80U.MouseDown += spr80U_MouseDown;
-                }
-            }
-        }
-
-        internal virtual FarPoint.Win.Spread.FpSpread spr80DD
-        {
-            get
-            {
-                return _spr80DD;
-            }
-
-            set
-            {
-                if (_spr80DD != null)
-                {
-                    _spr80DD.Enter -= spr80DD_Enter;
-                    _spr80DD.Leave -= spr80DD_Leave;
-                    _spr80DD.MouseDown -= spr80DD_MouseDown;
-                }
-
-                _spr80DD = value;
-                if (_spr80DD != null)
-                {
-                    _spr80DD.Enter += spr80DD_Enter;
-                    _spr80DD.Leave += spr80DD_Leave;
-                    _spr80DD.MouseDown += spr80DD_MouseDown;
-                }
-            }
-        }
 
         internal virtual FarPoint.Win.Spread.SheetView sprOSPTI_Sheet1
         {

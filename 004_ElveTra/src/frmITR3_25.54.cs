@@ -5,8 +5,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3_25MainJson.ITRJSon;
-using BriteRex.API21.ITR3_25MainJson.ITRJSon.PartB_TTIJson.RefundJSon.BankAccountDtlsJson;
+using static BriteRex.API21.ITR3_25MainJson.ITRJSon;
 using ElveTra;
 
 namespace ElveTra

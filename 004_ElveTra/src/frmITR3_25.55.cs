@@ -6,13 +6,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3_25 : Form
     {
-        internal virtual TabPage TabPage13 { get; set; }
-        internal virtual GroupBox grbITRDetails { get; set; }
-        internal virtual SheetView sprESOP_Sheet1 { get; set; }
-        internal virtual TextBox txtTotalTaxAttributedAmt { get; set; }
         internal virtual TextBox txtOthDonationD { get; set; }
         internal virtual TextBox txtCashDonationd { get; set; }
         internal virtual TextBox txtOthDonationC { get; set; }

@@ -7,10 +7,8 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3_25 : System.Windows.Forms.Form
     {
-        private System.Windows.Forms.TextBox _txtSTCGNotChargeableToTaxDTAA;
         internal virtual System.Windows.Forms.TextBox txtSTCGNotChargeableToTaxDTAA
         {
             get
@@ -24,8 +22,6 @@ namespace ElveTra
                 _txtSTCGNotChargeableToTaxDTAA = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label315;
         internal virtual System.Windows.Forms.Label Label315
         {
             get
@@ -39,8 +35,6 @@ namespace ElveTra
                 _Label315 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label316;
         internal virtual System.Windows.Forms.Label Label316
         {
             get
@@ -54,8 +48,6 @@ namespace ElveTra
                 _Label316 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtLTCGSpecialRateIndiaDTAA;
         internal virtual System.Windows.Forms.TextBox txtLTCGSpecialRateIndiaDTAA
         {
             get
@@ -79,8 +71,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private System.Windows.Forms.Label _Label317;
         internal virtual System.Windows.Forms.Label Label317
         {
             get
@@ -94,8 +84,6 @@ namespace ElveTra
                 _Label317 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtLTCGNotChargeableTaxDTAA;
         internal virtual System.Windows.Forms.TextBox txtLTCGNotChargeableTaxDTAA
         {
             get
@@ -109,8 +97,6 @@ namespace ElveTra
                 _txtLTCGNotChargeableTaxDTAA = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label318;
         internal virtual System.Windows.Forms.Label Label318
         {
             get
@@ -124,8 +110,6 @@ namespace ElveTra
                 _Label318 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalLTCGDTAA;
         internal virtual System.Windows.Forms.TextBox txtTotalLTCGDTAA
         {
             get
@@ -139,8 +123,6 @@ namespace ElveTra
                 _txtTotalLTCGDTAA = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label319;
         internal virtual System.Windows.Forms.Label Label319
         {
             get
@@ -154,8 +136,6 @@ namespace ElveTra
                 _Label319 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label320;
         internal virtual System.Windows.Forms.Label Label320
         {
             get
@@ -169,8 +149,6 @@ namespace ElveTra
                 _Label320 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label143;
         internal virtual System.Windows.Forms.Label Label143
         {
             get
@@ -184,8 +162,6 @@ namespace ElveTra
                 _Label143 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalDeduction54;
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction54
         {
             get
@@ -209,8 +185,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54
         {
             get
@@ -242,8 +216,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction54_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54_Sheet1
         {
             get
@@ -257,8 +229,6 @@ namespace ElveTra
                 _sprCGDeduction54_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label322;
         internal virtual System.Windows.Forms.Label Label322
         {
             get
@@ -272,8 +242,6 @@ namespace ElveTra
                 _Label322 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalDeduction54B;
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction54B
         {
             get
@@ -297,8 +265,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54B;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54B
         {
             get
@@ -330,8 +296,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction54B_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54B_Sheet1
         {
             get
@@ -345,8 +309,6 @@ namespace ElveTra
                 _sprCGDeduction54B_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label324;
         internal virtual System.Windows.Forms.Label Label324
         {
             get
@@ -360,8 +322,6 @@ namespace ElveTra
                 _Label324 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54D;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54D
         {
             get
@@ -393,8 +353,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction54D_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54D_Sheet1
         {
             get
@@ -408,8 +366,6 @@ namespace ElveTra
                 _sprCGDeduction54D_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label326;
         internal virtual System.Windows.Forms.Label Label326
         {
             get
@@ -423,8 +379,6 @@ namespace ElveTra
                 _Label326 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalDeduction54D;
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction54D
         {
             get
@@ -448,8 +402,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalDeduction54EC;
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction54EC
         {
             get
@@ -473,8 +425,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54EC;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54EC
         {
             get
@@ -506,8 +456,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction54EC_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54EC_Sheet1
         {
             get
@@ -521,8 +469,6 @@ namespace ElveTra
                 _sprCGDeduction54EC_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label330;
         internal virtual System.Windows.Forms.Label Label330
         {
             get
@@ -536,8 +482,6 @@ namespace ElveTra
                 _Label330 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalDeduction54F;
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction54F
         {
             get
@@ -561,8 +505,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54F;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54F
         {
             get
@@ -594,8 +536,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction54F_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54F_Sheet1
         {
             get
@@ -609,8 +549,6 @@ namespace ElveTra
                 _sprCGDeduction54F_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalDeduction54G;
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction54G
         {
             get
@@ -634,8 +572,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54G;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54G
         {
             get
@@ -667,8 +603,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction54G_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54G_Sheet1
         {
             get
@@ -682,8 +616,6 @@ namespace ElveTra
                 _sprCGDeduction54G_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label332;
         internal virtual System.Windows.Forms.Label Label332
         {
             get
@@ -697,8 +629,6 @@ namespace ElveTra
                 _Label332 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label334;
         internal virtual System.Windows.Forms.Label Label334
         {
             get
@@ -712,8 +642,6 @@ namespace ElveTra
                 _Label334 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalDeduction54GA;
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction54GA
         {
             get
@@ -737,8 +665,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54GA;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54GA
         {
             get
@@ -770,8 +696,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction54GA_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54GA_Sheet1
         {
             get
@@ -785,8 +709,6 @@ namespace ElveTra
                 _sprCGDeduction54GA_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtTotalDeduction115F;
         internal virtual System.Windows.Forms.TextBox txtTotalDeduction115F
         {
             get
@@ -810,8 +732,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction115F;
         internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction115F
         {
             get

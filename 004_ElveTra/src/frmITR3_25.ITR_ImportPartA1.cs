@@ -1,13 +1,11 @@
+using Interaction = Microsoft.VisualBasic.Interaction;
 using Newtonsoft.Json;
 using System;
 using System.Data;
 using System.Windows.Forms;
-using TaxPro;
-using TaxPro.My;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread.Model;
-using TaxPro.Module1;
 using System.Security.Cryptography;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.VisualBasic;

@@ -1,7 +1,7 @@
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_25MainJson.ITRJSon;
 using ScheduleAMTCDtlsJson = BriteRex.API21.ITR3_25MainJson.ITRJSon.ScheduleAMTCJSon.ScheduleAMTCDtlsJson;
 using DonationDtlsSciRsrchRuralDevJson = BriteRex.API21.ITR3_25MainJson.ITRJSon.Schedule80GGAJson.DonationDtlsSciRsrchRuralDevJson;
 namespace ElveTra;

@@ -1,8 +1,6 @@
 #pragma warning disable 0219
 using System.Data.SqlClient;
-using ElveTra.Properties;
 using FarPoint.Win.Spread.CellType;
-using C = DITUtility.Common;
 using FarPoint.Win.Spread;
 using System.Data;
 using Microsoft.VisualBasic.CompilerServices;
@@ -11,7 +9,7 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()] public partial class frmITR3_25 : System.Windows.Forms.Form
+    public partial class frmITR3_25 : System.Windows.Forms.Form
     {
         // Required by the Windows Form Designer
         private System.ComponentModel.IContainer components;
@@ -70,7 +68,6 @@ namespace ElveTra
         private System.Windows.Forms.TextBox _txtLossesOfCurrentYear;
         private System.Windows.Forms.TextBox _txtTotalOtherSourceIncome;
         private System.Windows.Forms.TextBox _txtRaceHorseIncome;
-        private System.Windows.Forms.TextBox _txtCGIncome;
         private System.Windows.Forms.TextBox _txtIncSplRate;
         private System.Windows.Forms.Label _Label37;
         private System.Windows.Forms.TextBox _txtOtherIncome;
@@ -152,7 +149,6 @@ namespace ElveTra
         private FarPoint.Win.Spread.FpSpread _sprSetOffCY;
         private FarPoint.Win.Spread.SheetView _sprSetOffCY_Sheet1;
         private System.Windows.Forms.Label _Label108;
-        private System.Windows.Forms.TextBox _txtTotalCG;
         private System.Windows.Forms.Label _Label96;
         private System.Windows.Forms.Label _Label79;
         private System.Windows.Forms.TextBox _txtDeductPAN;
@@ -246,52 +242,6 @@ namespace ElveTra
         private System.Windows.Forms.Label _Label200;
         private System.Windows.Forms.Label _Label198;
         private System.Windows.Forms.TabPage _TabPage18;
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAF;
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAF_Sheet1;
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAE;
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAE_Sheet1;
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAD;
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAD_Sheet1;
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAC;
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAC_Sheet1;
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAB;
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAB_Sheet1;
-        private FarPoint.Win.Spread.FpSpread _sprSchITR2FAA;
-        private FarPoint.Win.Spread.SheetView _sprSchITR2FAA_Sheet1;
-        private System.Windows.Forms.Label _Label121;
-        private System.Windows.Forms.Label _Label120;
-        private System.Windows.Forms.Label _Label119;
-        private System.Windows.Forms.Label _Label118;
-        private System.Windows.Forms.Label _Label117;
-        private System.Windows.Forms.Label _Label116;
-        private System.Windows.Forms.Label _Label113;
-        private System.Windows.Forms.TabPage _TabPage19;
-        private System.Windows.Forms.Label _Label132;
-        private System.Windows.Forms.Label _Label128;
-        private System.Windows.Forms.ComboBox _cboSch5A;
-        private System.Windows.Forms.Label _Label124;
-        private System.Windows.Forms.Label _Label220;
-        private FarPoint.Win.Spread.FpSpread _sprITR2Sch5A;
-        private FarPoint.Win.Spread.SheetView _sprITR2Sch5A_Sheet1;
-        private System.Windows.Forms.TabPage _TabPage14;
-        private System.Windows.Forms.Label _Label125;
-        private System.Windows.Forms.TabPage _TabPage21;
-        private System.Windows.Forms.Label _Label197;
-        private FarPoint.Win.Spread.FpSpread _sprSCHAMT;
-        private FarPoint.Win.Spread.SheetView _sprSCHAMT_Sheet1;
-        private System.Windows.Forms.Label _Label199;
-        private System.Windows.Forms.TabPage _TabPage22;
-        private FarPoint.Win.Spread.FpSpread _spr80ICIE;
-        private FarPoint.Win.Spread.SheetView _spr80ICIE_Sheet1;
-        private System.Windows.Forms.Label _Label202;
-        private System.Windows.Forms.Label _Label205;
-        private System.Windows.Forms.ComboBox _cboSec44AAYesNo;
-        private System.Windows.Forms.Label _Label206;
-        private System.Windows.Forms.Label _Label208;
-        private System.Windows.Forms.ComboBox _cboSec44ABabYesNo;
-        private System.Windows.Forms.Label _Label207;
-        private System.Windows.Forms.MaskedTextBox _mskFurnishingDate;
-        private System.Windows.Forms.Label _Label210;
         private System.Windows.Forms.ComboBox _cboAccountant;
         private System.Windows.Forms.Label _Label215;
         private System.Windows.Forms.Label _Label214;
@@ -362,62 +312,6 @@ namespace ElveTra
         private System.Windows.Forms.Label _Label264;
         private System.Windows.Forms.TabPage _TabPage23;
         private System.Windows.Forms.Label _Label265;
-        private FarPoint.Win.Spread.FpSpread _sprSchUD;
-        private FarPoint.Win.Spread.SheetView _sprSchUD_Sheet1;
-        private FarPoint.Win.Spread.FpSpread _sprSetoffBfLosses;
-        private FarPoint.Win.Spread.SheetView _sprSetoffBfLosses_Sheet1;
-        private System.Windows.Forms.TextBox _txtUD5;
-        private System.Windows.Forms.TextBox _txtUD6;
-        private System.Windows.Forms.TextBox _txtUD4;
-        private System.Windows.Forms.TextBox _txtUD3;
-        private System.Windows.Forms.TextBox _txtUD2;
-        private System.Windows.Forms.TextBox _txtUD1;
-        private System.Windows.Forms.Label _Label174;
-        /// <summary>
-        /// This is the control that owns _sprPLAccount_Sheet1.
-        /// </summary>
-        private FarPoint.Win.Spread.FpSpread _sprPLAccount;
-        private System.Windows.Forms.TextBox _txtDeduction10A;
-        private System.Windows.Forms.TextBox _txtDeductionChapVIA;
-        private System.Windows.Forms.TextBox _txtDeductVIAII;
-        private System.Windows.Forms.TextBox _txtDeductVIAI;
-        private System.Windows.Forms.TextBox _txtBusinessIncome;
-        private System.Windows.Forms.Label _Label178;
-        private System.Windows.Forms.TextBox _txtPFFromSpecifiedBusiness;
-        private System.Windows.Forms.TextBox _txtPFFromSpeculativeBusiness;
-        private System.Windows.Forms.TextBox _txtPGFromBusiness;
-        private System.Windows.Forms.TabPage _TabPage8;
-        private FarPoint.Win.Spread.FpSpread _sprSchBP;
-        private FarPoint.Win.Spread.SheetView _sprSchBP_Sheet1;
-        private System.Windows.Forms.Label _Label179;
-        private FarPoint.Win.Spread.FpSpread _sprBPSetOff;
-        private FarPoint.Win.Spread.SheetView _sprBPSetOff_Sheet1;
-        private System.Windows.Forms.TextBox _txtNetTotalFromBP;
-        private System.Windows.Forms.Label _Label270;
-        private FarPoint.Win.Spread.FpSpread _sprDPM;
-        private FarPoint.Win.Spread.SheetView _sprDPM_Sheet1;
-        private System.Windows.Forms.Label _Label167;
-        private System.Windows.Forms.Label _Label168;
-        private FarPoint.Win.Spread.FpSpread _sprDOA;
-        private FarPoint.Win.Spread.SheetView _sprDOA_Sheet1;
-        private System.Windows.Forms.TabPage _TabPage17;
-        private System.Windows.Forms.Label _Label169;
-        private FarPoint.Win.Spread.FpSpread _sprDEP;
-        private FarPoint.Win.Spread.SheetView _sprDEP_Sheet1;
-        private System.Windows.Forms.Label _Label170;
-        private FarPoint.Win.Spread.FpSpread _sprDCG;
-        private FarPoint.Win.Spread.SheetView _sprDCG_Sheet1;
-        private System.Windows.Forms.Label _Label271;
-        private FarPoint.Win.Spread.FpSpread _sprDeduction35;
-        private FarPoint.Win.Spread.SheetView _sprDeduction35_Sheet1;
-        private FarPoint.Win.Spread.FpSpread _sprLTCG;
-        private FarPoint.Win.Spread.SheetView _sprLTCG_Sheet1;
-        private System.Windows.Forms.TextBox _txtTaxPayable115JD;
-        private System.Windows.Forms.Label _Label80;
-        private System.Windows.Forms.TextBox _txtTaxPaid115JD;
-        private System.Windows.Forms.Label _Label81;
-        private System.Windows.Forms.TextBox _txtGrossTaxPayable;
-        private System.Windows.Forms.Label _Label82;
         private System.Windows.Forms.TextBox _txtdeemedTax;
         private System.Windows.Forms.Label _Label83;
         private System.Windows.Forms.TextBox _txtdeemedEducation;
@@ -519,56 +413,6 @@ namespace ElveTra
         private System.Windows.Forms.Label _Label189;
         private System.Windows.Forms.TextBox _txtExpenditureIncome;
         private System.Windows.Forms.Label _Label201;
-        private System.Windows.Forms.TextBox _txtGrossAgri;
-        private System.Windows.Forms.Label _Label290;
-        private FarPoint.Win.Spread.FpSpread _s;
-        /// <summary>
-        /// This SheetView's FpSpread, _sprITR2SchFAG, is declared further down. It is a separate
-        /// field from _s.
-        /// </summary>
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAG_Sheet1;
-        private System.Windows.Forms.Label _Label291;
-        private System.Windows.Forms.TextBox _txtTotalDeductionAllowable;
-        /// <summary>
-        /// Despite the txt prefix, this field is a ComboBox. Reading it goes through Text or the
-        /// selected item, not the TextBox API.
-        /// </summary>
-        private System.Windows.Forms.ComboBox _txtAuditorName;
-        private System.Windows.Forms.Button _btnTenantDetails;
-        private System.Windows.Forms.GroupBox _grbTenant;
-        private FarPoint.Win.Spread.FpSpread _sprTenantDetails;
-        private FarPoint.Win.Spread.SheetView _sprTenantDetails_Sheet1;
-        private System.Windows.Forms.GroupBox _grpITR2CoOwnProperty;
-        private FarPoint.Win.Spread.FpSpread _sprITR2CoOwnerProp;
-        private FarPoint.Win.Spread.SheetView _sprITR2CoOwnerProp_Sheet1;
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAG;
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchdFSI;
-        private FarPoint.Win.Spread.SheetView _sprITR2SchdFSI_Sheet1;
-        private System.Windows.Forms.ContextMenuStrip _mnuOption;
-        private System.Windows.Forms.ToolStripMenuItem _mnuInsertRow;
-        private System.Windows.Forms.ToolStripMenuItem _mnuDeleteRow;
-        private System.Windows.Forms.ToolStripMenuItem _mnuPreview;
-        private System.Windows.Forms.ToolStripMenuItem _mnuPrint;
-        private FarPoint.Win.Spread.FpSpread _sprSchBA;
-        private FarPoint.Win.Spread.SheetView _sprSchBA_Sheet1;
-        private FarPoint.Win.Spread.FpSpread _sprHouseProperty;
-        private FarPoint.Win.Spread.SheetView _sprHouseProperty_Sheet1;
-        private System.Windows.Forms.PictureBox _PicDSC;
-        private System.Windows.Forms.Label _Label112;
-        private FarPoint.Win.Spread.FpSpread _sprSchAMTC16;
-        private FarPoint.Win.Spread.SheetView _sprSchAMTC16_Sheet1;
-        private System.Windows.Forms.Label _Label32;
-        private FarPoint.Win.Spread.FpSpread _sprSchICDS;
-        private FarPoint.Win.Spread.SheetView _sprSchICDS_Sheet1;
-        private System.Windows.Forms.Label _Label238;
-        private System.Windows.Forms.TextBox _txtSchICDSTotal;
-        private System.Windows.Forms.Label _Label253;
-        private System.Windows.Forms.TextBox _txtSchPTIIncome;
-        private System.Windows.Forms.TextBox _txtSchPTITDS;
-        private FarPoint.Win.Spread.FpSpread _sprPTI;
-        private FarPoint.Win.Spread.SheetView _sprPTI_Sheet1;
-        private System.Windows.Forms.Label _Label292;
-        private System.Windows.Forms.Label _Label287;
         private System.Windows.Forms.Label _Label286;
         private System.Windows.Forms.Label _Label30;
         private System.Windows.Forms.Label _Label289;
@@ -637,84 +481,26 @@ namespace ElveTra
         private System.Windows.Forms.Label _Label320;
         private System.Windows.Forms.Label _Label143;
         private System.Windows.Forms.TextBox _txtTotalDeduction54;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54;
         private FarPoint.Win.Spread.SheetView _sprCGDeduction54_Sheet1;
         private System.Windows.Forms.Label _Label322;
         private System.Windows.Forms.TextBox _txtTotalDeduction54B;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54B;
         private FarPoint.Win.Spread.SheetView _sprCGDeduction54B_Sheet1;
         private System.Windows.Forms.Label _Label324;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54D;
         private FarPoint.Win.Spread.SheetView _sprCGDeduction54D_Sheet1;
         private System.Windows.Forms.Label _Label326;
         private System.Windows.Forms.TextBox _txtTotalDeduction54D;
         private System.Windows.Forms.TextBox _txtTotalDeduction54EC;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54EC;
         private FarPoint.Win.Spread.SheetView _sprCGDeduction54EC_Sheet1;
         private System.Windows.Forms.Label _Label330;
         private System.Windows.Forms.TextBox _txtTotalDeduction54F;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54F;
         private FarPoint.Win.Spread.SheetView _sprCGDeduction54F_Sheet1;
         private System.Windows.Forms.TextBox _txtTotalDeduction54G;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54G;
         private FarPoint.Win.Spread.SheetView _sprCGDeduction54G_Sheet1;
         private System.Windows.Forms.Label _Label332;
         private System.Windows.Forms.Label _Label334;
         private System.Windows.Forms.TextBox _txtTotalDeduction54GA;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54GA;
         private FarPoint.Win.Spread.SheetView _sprCGDeduction54GA_Sheet1;
         private System.Windows.Forms.TextBox _txtTotalDeduction115F;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction115F;
-        private System.Windows.Forms.Label _Label345;
-        private System.Windows.Forms.TextBox _txtPartCDeductionAllowable;
-        private System.Windows.Forms.TextBox _txtPartCDeduction;
-        private System.Windows.Forms.Label _Label346;
-        private System.Windows.Forms.TextBox _txtPartBDeductionAllowable;
-        private System.Windows.Forms.TextBox _txtPartBDeduction;
-        private System.Windows.Forms.Label _Label348;
-        private System.Windows.Forms.TextBox _txtPartCAandDDeductionAllowable;
-        private System.Windows.Forms.TextBox _txtPartCAandDDeduction;
-        private System.Windows.Forms.Label _Label347;
-        private System.Windows.Forms.Label _Label343;
-        private System.Windows.Forms.Label _Label344;
-        private FarPoint.Win.Spread.FpSpread _sprOtherExemptDetails;
-        private FarPoint.Win.Spread.SheetView _sprOtherExemptDetails_Sheet1;
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction115F_Sheet1;
-        private System.Windows.Forms.Label _Label336;
-        private System.Windows.Forms.Label _Label338;
-        private System.Windows.Forms.Label _Label339;
-        private System.Windows.Forms.TextBox _txtTotalOtherAllowance;
-        private System.Windows.Forms.Button _btnSavePL;
-        private System.Windows.Forms.ComboBox _cboCapacity;
-        private System.Windows.Forms.TextBox _txtOSotherinterest;
-        private System.Windows.Forms.TextBox _txtOSTaxRefund;
-        private System.Windows.Forms.TextBox _txtOSTermDeposit;
-        private System.Windows.Forms.TextBox _txtOSbnksaving;
-        private System.Windows.Forms.Label _Label355;
-        private System.Windows.Forms.Label _Label356;
-        private System.Windows.Forms.Label _Label357;
-        private System.Windows.Forms.Label _Label358;
-        private System.Windows.Forms.CheckBox _chkAutoCalculatrDEM;
-        private System.Windows.Forms.TextBox _txtSITotInc;
-        private System.Windows.Forms.Button _btnSaveToComputation;
-        private System.Windows.Forms.GroupBox _grbSal172;
-        private System.Windows.Forms.Button _btnSal172;
-        private FarPoint.Win.Spread.FpSpread _sprSal172;
-        private FarPoint.Win.Spread.SheetView _sprSal172_Sheet1;
-        private System.Windows.Forms.GroupBox _grbSal173;
-        private System.Windows.Forms.Button _btnSal173;
-        private FarPoint.Win.Spread.FpSpread _sprSal173;
-        private FarPoint.Win.Spread.SheetView _sprSal173_Sheet1;
-        private System.Windows.Forms.GroupBox _grbSal171;
-        private System.Windows.Forms.Button _btnSal171;
-        private FarPoint.Win.Spread.FpSpread _sprsal171;
-        private FarPoint.Win.Spread.SheetView _sprsal171_Sheet1;
-        private System.Windows.Forms.TextBox _txtTotalGrossSalary;
-        private System.Windows.Forms.Label _Label294;
-        private System.Windows.Forms.Label _Label359;
-        private System.Windows.Forms.TextBox _txtDeductionUS16;
-        private System.Windows.Forms.TextBox _txtSal16ii;
-        private System.Windows.Forms.TextBox _txtSal16iii;
         private System.Windows.Forms.TextBox _txtSal16ia;
         private System.Windows.Forms.Label _Label396;
         private System.Windows.Forms.Label _Label395;
@@ -744,7 +530,6 @@ namespace ElveTra
         private System.Windows.Forms.Label _Label175;
         private FarPoint.Win.Spread.FpSpread _sprOSOther;
         private FarPoint.Win.Spread.SheetView _sprOSOther_Sheet1;
-        private System.Windows.Forms.TextBox _txtOS_SI_PassIncome;
         private System.Windows.Forms.TextBox _txtOS69D;
         private System.Windows.Forms.TextBox _txtOSTotSI;
         private System.Windows.Forms.TextBox _txtOS68;
@@ -930,7 +715,6 @@ namespace ElveTra
         private System.Windows.Forms.TextBox _txtDeductions115AD;
         private System.Windows.Forms.TextBox _txtSaleValue115AD;
         private System.Windows.Forms.Label _Label385;
-        private FarPoint.Win.Spread.FpSpread _sprTPSAPaymentDetails;
         private FarPoint.Win.Spread.SheetView _sprTPSAPaymentDetails_Sheet1;
         private System.Windows.Forms.Label _lblDDTPayment;
         private System.Windows.Forms.TextBox _txtNetTaxPayable;
@@ -990,68 +774,6 @@ namespace ElveTra
         private FarPoint.Win.Spread.SheetView _sprOS89A_Sheet1;
         private System.Windows.Forms.Label _Label450;
         private System.Windows.Forms.TextBox _txtIncreliefus89AOS;
-        private System.Windows.Forms.Label _Label451;
-        private System.Windows.Forms.TextBox _txtTaxDeferredPayableCY;
-        private System.Windows.Forms.Label _Label454;
-        private System.Windows.Forms.Label _Label455;
-        private System.Windows.Forms.TextBox _txtSchedule80IA;
-        private System.Windows.Forms.Label _Label456;
-        private System.Windows.Forms.Label _Label417;
-        private FarPoint.Win.Spread.FpSpread _sprESOP;
-        private FarPoint.Win.Spread.SheetView _sprESOP_Sheet1;
-        private System.Windows.Forms.TextBox _txtTotalTaxAttributedAmt;
-        private System.Windows.Forms.Label _lblITR3;
-        private System.Windows.Forms.TabPage _TabPage32;
-        private System.Windows.Forms.Label _Label379;
-        private System.Windows.Forms.TextBox _txtTotalVDACG;
-        private System.Windows.Forms.Label _Label155;
-        private System.Windows.Forms.TextBox _txtTotalVDABP;
-        private System.Windows.Forms.Label _Label252;
-        private FarPoint.Win.Spread.FpSpread _sprVDA;
-        private FarPoint.Win.Spread.SheetView _sprVDA_Sheet1;
-        private System.Windows.Forms.Label _Label400;
-        private System.Windows.Forms.Label _Label457;
-        private System.Windows.Forms.TextBox _txtCGC3;
-        private System.Windows.Forms.Label _Label458;
-        private System.Windows.Forms.TextBox _txtCGC2;
-        private System.Windows.Forms.Label _Label459;
-        private System.Windows.Forms.TextBox _txtBTI4d;
-        private System.Windows.Forms.Label _Label461;
-        private System.Windows.Forms.TextBox _txtBTI4e;
-        private System.Windows.Forms.Label _Label460;
-        private FarPoint.Win.Spread.FpSpread _sprTCS;
-        private FarPoint.Win.Spread.SheetView _sprTCS_Sheet1;
-        private System.Windows.Forms.TabPage _TabPage1;
-        private System.Windows.Forms.MaskedTextBox _mskDOBC;
-        private System.Windows.Forms.TextBox _txtAggrPaymentTrans;
-        private System.Windows.Forms.TextBox _txtNumberOfUsers;
-        private System.Windows.Forms.Label _Label423;
-        private System.Windows.Forms.Label _Label422;
-        private System.Windows.Forms.Label _Label421;
-        private System.Windows.Forms.ComboBox _cboSEP;
-        private System.Windows.Forms.Label _Label419;
-        private FarPoint.Win.Spread.FpSpread _sprclauseiv7provisio139iType;
-        private FarPoint.Win.Spread.SheetView _sprclauseiv7provisio139iType_Sheet1;
-        private System.Windows.Forms.ComboBox _cboclauseiv7provisio139i;
-        private System.Windows.Forms.Label _Label420;
-        private System.Windows.Forms.MaskedTextBox _mskForm10IEADate;
-        private System.Windows.Forms.TextBox _txtForm10IEAAckNo;
-        private System.Windows.Forms.Label _Label448;
-        private System.Windows.Forms.ComboBox _cboNewTaxRegime;
-        private System.Windows.Forms.ComboBox _cboSubResident;
-        private System.Windows.Forms.GroupBox _grbnonResident;
-        private System.Windows.Forms.Label _Label352;
-        private System.Windows.Forms.ComboBox _cboNonResJuri;
-        private System.Windows.Forms.Label _Label353;
-        private System.Windows.Forms.TextBox _txtNonResPeriod;
-        private System.Windows.Forms.TextBox _txtNonResTIN;
-        private System.Windows.Forms.Label _Label354;
-        private System.Windows.Forms.Label _Label29;
-        private System.Windows.Forms.Label _Label228;
-        private System.Windows.Forms.TextBox _txtNonResTIN2;
-        private System.Windows.Forms.Label _Label203;
-        private System.Windows.Forms.ComboBox _cboRep;
-        private System.Windows.Forms.TextBox _txtReprAadhar;
         private System.Windows.Forms.Label _Label429;
         private System.Windows.Forms.Label _Label415;
         private System.Windows.Forms.TextBox _txtNoticeNumber;
@@ -1169,7 +891,6 @@ namespace ElveTra
         private System.Windows.Forms.TextBox _txtVerificationCity;
         private System.Windows.Forms.Label _Label466;
         private System.Windows.Forms.ComboBox _cboITRDueDate;
-        private System.Windows.Forms.ComboBox _cboOutNewTax;
         private System.Windows.Forms.Label _Label470;
         private System.Windows.Forms.Label _Label472;
         private System.Windows.Forms.Label _Label471;
@@ -1186,10 +907,8 @@ namespace ElveTra
         private System.Windows.Forms.TextBox _txtBussTrust56xii;
         private System.Windows.Forms.Label _Label477;
         private System.Windows.Forms.Label _Label480;
-        private FarPoint.Win.Spread.FpSpread _spr80U;
         private FarPoint.Win.Spread.SheetView _spr80U_Sheet1;
         private System.Windows.Forms.Label _Label479;
-        private FarPoint.Win.Spread.FpSpread _spr80DD;
         private FarPoint.Win.Spread.SheetView _spr80DD_Sheet1;
         private System.Windows.Forms.Label _Label481;
         private FarPoint.Win.Spread.FpSpread _sprDeduction;
@@ -1209,23 +928,15 @@ namespace ElveTra
         private System.Windows.Forms.CheckBox _chk44ADA;
         private System.Windows.Forms.CheckBox _chk44AD;
         private FarPoint.Win.Spread.FpSpread _sprOSPTI;
-        private FarPoint.Win.Spread.SheetView _sprOSPTI_Sheet1;
         private System.Windows.Forms.TextBox _txtWinningonlinegame;
         private System.Windows.Forms.Label _Label482;
         private System.Windows.Forms.TabPage _TabPage10;
-        private System.Windows.Forms.TextBox _txt80GGCTotal;
-        private System.Windows.Forms.TextBox _txt80GGCCash;
-        private System.Windows.Forms.TextBox _txt80GGCOther;
-        private System.Windows.Forms.TextBox _txt80GGCeligibleamt;
-        private FarPoint.Win.Spread.FpSpread _spr80GGC;
-        private FarPoint.Win.Spread.SheetView _spr80GGC_Sheet1;
         private System.Windows.Forms.Label _Label478;
         private System.Windows.Forms.TextBox _txt80GGADonation;
         private System.Windows.Forms.TextBox _txt80GGACash;
         private System.Windows.Forms.TextBox _txt80GGAOthMode;
         private System.Windows.Forms.TextBox _txt80GGAEligibleDon;
         private System.Windows.Forms.Label _Label452;
-        private FarPoint.Win.Spread.FpSpread _spr80GGA;
         private FarPoint.Win.Spread.SheetView _spr80GGA_Sheet1;
         private System.Windows.Forms.TextBox _txtTotalOthDonat80G;
         private System.Windows.Forms.TextBox _txtTotalCashDonat80G;
@@ -1294,7 +1005,6 @@ namespace ElveTra
         private System.Windows.Forms.CheckBox _ChkMultipleIncomeFromFirm;
         private System.Windows.Forms.CheckBox _chkEditGCSetoff;
         private System.Windows.Forms.CheckBox _chkPDF;
-        private System.Windows.Forms.GroupBox _PanelNewTR;
         private System.Windows.Forms.Label _Label493;
         private System.Windows.Forms.Label _Label494;
         private System.Windows.Forms.Label _Label495;
@@ -1435,7 +1145,6 @@ namespace ElveTra
         private string dblDeduction1;
         private string dblDeduction2;
         private string strVerDate;
-        private string ITRDetailsTag;
         /// <summary>
         /// All four strings are declared together and start as null.
         /// </summary>
@@ -1519,10 +1228,5 @@ namespace ElveTra
         private double dblSTCGBuyBackShare30;
         private double dblSTCGBuyBackShareApp;
         #endregion
-
-        /// <summary>
-        /// This flag is declared outside the region and starts as false.
-        /// </summary>
-        private bool blnRecalculate87ARebate;
     }
 }

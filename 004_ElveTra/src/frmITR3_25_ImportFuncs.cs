@@ -1,9 +1,6 @@
-using DITGlobal;
-using ErrorHandler;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3_25MainJson.ITRJSon.ScheduleESOPJson;
 namespace ElveTra
 {
     public partial class frmITR3_25 : System.Windows.Forms.Form

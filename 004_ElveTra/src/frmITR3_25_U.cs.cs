@@ -4,8 +4,7 @@ using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
-using BriteRex.API21.ITR3U_25MainJson.ITRJSon;
-using TPTPITRUtility.DITUtility;
+using static BriteRex.API21.ITR3U_25MainJson.ITRJSon;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocIO;
 using Syncfusion.DocToPDFConverter;
@@ -21,7 +20,6 @@ using Document = Microsoft.Office.Interop.Word.Document;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3U_25 : System.Windows.Forms.Form
     {
         /// <summary>

@@ -4,8 +4,6 @@ namespace ElveTra
     using System.Windows.Forms;
     using System.Runtime.CompilerServices;
     using FarPoint.Win.Spread;
-    using ComputedXml_2024;
-    using clsProGeneral;
 
     public partial class frmITR3_26
     {

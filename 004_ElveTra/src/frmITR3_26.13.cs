@@ -3,7 +3,7 @@ using System.Collections.Generic;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_26MainJson.ITRJSon;
 
 namespace ElveTra
 {

@@ -4,7 +4,6 @@ namespace ElveTra
     using Microsoft.VisualBasic;
     using System.Runtime.CompilerServices;
     using System.Windows.Forms;
-    using GalreRen;
 
     public partial class frmITR3_26 : System.Windows.Forms.Form
     {

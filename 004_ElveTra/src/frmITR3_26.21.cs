@@ -1,3 +1,4 @@
+using Interaction = Microsoft.VisualBasic.Interaction;
 using System;
 using System.Data.Odbc;
 using System.Drawing;
@@ -6,7 +7,6 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread.Model;
-using FarPoint.Win.Spread.UndoRedo;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using MySql.Data.MySqlClient;

@@ -9,10 +9,6 @@ namespace ElveTra
 {
     public partial class frmITR3_26 : System.Windows.Forms.Form
     {
-        private static string SqlText(string value)
-        {
-            return (value ?? "").Replace("'", "''");
-        }
 
         private void FillDeduction80E_80EE_80EEA_80EEB_Details()
         {

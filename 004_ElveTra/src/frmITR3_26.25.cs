@@ -8,7 +8,6 @@ using FarPoint.Win;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using MySql.Data.MySqlClient;
-using ElveTra.Properties;
 using System.Linq;
 using ElvaTec;
 

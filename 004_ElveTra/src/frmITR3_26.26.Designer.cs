@@ -6,7 +6,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3_26 : Form
     {
         private object GetOtherAllowanceNatureDesc(string strCode)

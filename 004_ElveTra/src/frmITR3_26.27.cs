@@ -21,7 +21,7 @@ namespace ElveTra
             string fontsize = null;
             // activeSpread is set by the MouseDown handlers of each grid. Until the user clicks a
             // grid there is nothing to print, so the user is asked to click one first.
-            if (DORLETIAMod1.activeSpread == null)
+            if (TPITRMod1.activeSpread == null)
             {
                 MessageBox.Show("Click on sheet after that Click here.");
                 return;
@@ -30,22 +30,22 @@ namespace ElveTra
             // name, the assessment year, the form name and the Tag of the focused control.
             // Operators.AddObject is needed because Tag is an object. A null Tag adds nothing, so
             // the header still prints.
-            string header = Conversions.ToString(Operators.AddObject(Operators.AddObject((object)("/n /n Assessee Name : " + txtFullName.Text + "/n /n A. Y.  : " + DORLETIAMod1.strAY + "/n /n Return of Income : ITR-3 /n /n"), ActiveControl.Tag), "/n"));
+            string header = Conversions.ToString(Operators.AddObject(Operators.AddObject((object)("/n /n Assessee Name : " + txtFullName.Text + "/n /n A. Y.  : " + TPITRMod1.strAY + "/n /n Return of Income : ITR-3 /n /n"), ActiveControl.Tag), "/n"));
             // The grid is matched by its control Name. A grid that is clicked but has no case
             // here, such as sprImmovableAsset or spr80GA, reaches no branch, so nothing prints.
-            switch (DORLETIAMod1.activeSpread.Name)
+            switch (TPITRMod1.activeSpread.Name)
             {
                 case "sprAuditSec":
                     // Grids without a total box print only when at least one row holds data. An
                     // empty grid is skipped without telling the user.
                     if (sprAuditSec_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprBusinessActivity":
                     if (sprBusinessActivity_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 // These grids are listed but print nothing.
                 case "sprPLDetails1":
@@ -53,17 +53,17 @@ namespace ElveTra
                 case "sprGoodsTraded":
                     if (sprGoodsTraded_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprFinishedProduct":
                     if (sprFinishedProduct_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprRawmaterial":
                     if (sprRawmaterial_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprSalary":
                     // Grids that have a matching total box print only when that total is above 0.
@@ -75,7 +75,7 @@ namespace ElveTra
                         // footer, taken straight from the form's total box, so it prints exactly
                         // as displayed.
                         fontsize = "/fz\"9\"/fb1/rTotal: " + txtSalaryIncome.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -83,7 +83,7 @@ namespace ElveTra
                     if (Conversion.Val(txtHousePropIncome.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal: " + txtHousePropIncome.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -94,25 +94,25 @@ namespace ElveTra
                 case "sprSTCG3":
                     if (sprITRDetails_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprSTCG4":
                     if (sprSTCG4_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprDeduct1":
                     break;
                 case "sprDeduct9":
                     if (sprDeduct9_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprCGDeduct":
                     if (Conversion.Val(txtTotalDeductClaim.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtTotalDeductClaim.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -120,7 +120,7 @@ namespace ElveTra
                     if (Conversion.Val(txtOtherGrossIncome.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtOtherGrossIncome.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -128,7 +128,7 @@ namespace ElveTra
                     if (Conversion.Val(txtDTAA.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtDTAA.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -136,7 +136,7 @@ namespace ElveTra
                     if (Conversion.Val(txtUD1.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtUD1.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -144,20 +144,20 @@ namespace ElveTra
                     if (Conversion.Val(txtTotalDeduction.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtTotalDeduction.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
                 case "sprSchIFPartenerDetail":
                     if (sprSchIFPartenerDetail_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprIncChargebleIT3":
                     if (Conversion.Val(txtSITAXTotal.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtSITAXTotal.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -165,7 +165,7 @@ namespace ElveTra
                     if (Conversion.Val(txtTotalAdvanceTax.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtTotalAdvanceTax.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -173,7 +173,7 @@ namespace ElveTra
                     if (Conversion.Val(txtTotalTDS16.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtTotalTDS16.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -181,7 +181,7 @@ namespace ElveTra
                     if (Conversion.Val(txtTDS16A.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtTDS16A.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -189,7 +189,7 @@ namespace ElveTra
                     if (Conversion.Val(txtSellerTDS.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtSellerTDS.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -197,7 +197,7 @@ namespace ElveTra
                     if (Conversion.Val(txtTotalTCS.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtTotalTCS.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
@@ -205,70 +205,70 @@ namespace ElveTra
                     if (Conversion.Val(txtTotTaxOnFSI.Text) > 0.0)
                     {
                         fontsize = "/fz\"9\"/fb1/rTotal:" + txtTotTaxOnFSI.Text;
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                         break;
                     }
                     break;
                 case "sprSchBA":
                     if (sprSchBA_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprMinorIncome":
                     if (sprMinorIncome_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprITR2SchdFSI":
                     if (sprITR2SchdFSI_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprITR2SchFAC":
                     if (sprITR2SchFAC_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprITR2SchFAD":
                     if (sprITR2SchFAD_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprITR2SchFAE":
                     if (sprITR2SchFAE_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprITR2SchFAF":
                     if (sprITR2SchFAF_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprITR2SchFAG":
                     if (sprITR2SchFAG_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprSchITR2FAA":
                     if (sprSchITR2FAA_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprITR2SchFAB":
                     if (sprITR2SchFAB_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 case "sprITR2CoOwnerProp":
                     if (sprITR2CoOwnerProp_Sheet1.NonEmptyRowCount <= 0)
                         break;
-                    DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                    TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
                 // Same rule as the other row-count cases, written with the test the other way
                 // round.
                 case "sprTenantDetails":
                     if (sprTenantDetails_Sheet1.NonEmptyRowCount > 0)
-                        DORLETIAMod1.PrintSpreadSheet(DORLETIAMod1.activeSpread, header, fontsize);
+                        TPITRMod1.PrintSpreadSheet(TPITRMod1.activeSpread, header, fontsize);
                     break;
             }
         }
@@ -322,107 +322,107 @@ namespace ElveTra
         /// </summary>
         private void sprImmovableAsset_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprImmovableAsset;
+            TPITRMod1.activeSpread = sprImmovableAsset;
         }
 
         private void sprAOPDetails_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprAOPDetails;
+            TPITRMod1.activeSpread = sprAOPDetails;
         }
 
         private void sprSchITR2FA2_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSchITR2FA2;
+            TPITRMod1.activeSpread = sprSchITR2FA2;
         }
 
         private void sprSchITR2FA4_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSchITR2FA4;
+            TPITRMod1.activeSpread = sprSchITR2FA4;
         }
 
         private void sprSchITR2FA3_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSchITR2FA3;
+            TPITRMod1.activeSpread = sprSchITR2FA3;
         }
 
         private void spr80GA_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = spr80GA;
+            TPITRMod1.activeSpread = spr80GA;
         }
 
         private void spr80GB_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = spr80GB;
+            TPITRMod1.activeSpread = spr80GB;
         }
 
         private void spr80GC_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = spr80GC;
+            TPITRMod1.activeSpread = spr80GC;
         }
 
         private void spr80GD_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = spr80GD;
+            TPITRMod1.activeSpread = spr80GD;
         }
 
         private void sprAdvanceTax_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprAdvanceTax;
+            TPITRMod1.activeSpread = sprAdvanceTax;
         }
 
         private void sprAuditSec_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprAuditSec;
+            TPITRMod1.activeSpread = sprAuditSec;
         }
 
         private void sprBusinessActivity_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprBusinessActivity;
+            TPITRMod1.activeSpread = sprBusinessActivity;
         }
 
         private void sprDeduct9_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprDeduct9;
+            TPITRMod1.activeSpread = sprDeduct9;
         }
 
         private void sprFinishedProduct_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprFinishedProduct;
+            TPITRMod1.activeSpread = sprFinishedProduct;
         }
 
         private void sprGoodsTraded_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprGoodsTraded;
+            TPITRMod1.activeSpread = sprGoodsTraded;
         }
 
         private void sprHouseProperty_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprHouseProperty;
+            TPITRMod1.activeSpread = sprHouseProperty;
         }
 
         private void sprIncChargebleIT3_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprIncChargebleIT3;
+            TPITRMod1.activeSpread = sprIncChargebleIT3;
         }
 
         private void sprITR2CoOwnerProp_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprITR2CoOwnerProp;
+            TPITRMod1.activeSpread = sprITR2CoOwnerProp;
         }
 
         private void sprITR2SchdTR_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprITR2SchdTR;
+            TPITRMod1.activeSpread = sprITR2SchdTR;
         }
 
         private void sprITR2SchFAB_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprITR2SchFAB;
+            TPITRMod1.activeSpread = sprITR2SchFAB;
         }
 
         private void sprITR2SchFAC_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprITR2SchFAC;
+            TPITRMod1.activeSpread = sprITR2SchFAC;
         }
 
         private void txtPGFromBusiness_TextChanged(object sender, EventArgs e)
@@ -436,117 +436,117 @@ namespace ElveTra
 
         private void sprITR2SchFAD_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprITR2SchFAD;
+            TPITRMod1.activeSpread = sprITR2SchFAD;
         }
 
         private void sprITR2SchFAE_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprITR2SchFAE;
+            TPITRMod1.activeSpread = sprITR2SchFAE;
         }
 
         private void sprITR2SchFAF_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprITR2SchFAF;
+            TPITRMod1.activeSpread = sprITR2SchFAF;
         }
 
         private void sprITR2SchFAG_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprITR2SchFAG;
+            TPITRMod1.activeSpread = sprITR2SchFAG;
         }
 
         private void sprMinorIncome_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprMinorIncome;
+            TPITRMod1.activeSpread = sprMinorIncome;
         }
 
         private void sprOSOther_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprOSOther;
+            TPITRMod1.activeSpread = sprOSOther;
         }
 
         private void sprOSSI_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprOSSI;
+            TPITRMod1.activeSpread = sprOSSI;
         }
 
         private void sprOSPTI_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprOSPTI;
+            TPITRMod1.activeSpread = sprOSPTI;
         }
 
         private void sprOS2_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprOS2;
+            TPITRMod1.activeSpread = sprOS2;
         }
 
         private void sprRawmaterial_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprRawmaterial;
+            TPITRMod1.activeSpread = sprRawmaterial;
         }
 
         private void sprSalary_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSalary;
+            TPITRMod1.activeSpread = sprSalary;
         }
 
         private void sprSch10AA_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSch10AA;
+            TPITRMod1.activeSpread = sprSch10AA;
         }
 
         private void sprSchBA_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSchBA;
+            TPITRMod1.activeSpread = sprSchBA;
         }
 
         private void sprSchIFPartenerDetail_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSchIFPartenerDetail;
+            TPITRMod1.activeSpread = sprSchIFPartenerDetail;
         }
 
         private void sprSchITR2FAA_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSchITR2FAA;
+            TPITRMod1.activeSpread = sprSchITR2FAA;
         }
 
         private void sprSchUD_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSchUD;
+            TPITRMod1.activeSpread = sprSchUD;
         }
 
         private void sprSTCG4_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprSTCG4;
+            TPITRMod1.activeSpread = sprSTCG4;
         }
 
         private void sprTCS_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprTCS;
+            TPITRMod1.activeSpread = sprTCS;
         }
 
         private void sprTDS16_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprTDS16;
+            TPITRMod1.activeSpread = sprTDS16;
         }
 
         private void sprTDS16A_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprTDS16A;
+            TPITRMod1.activeSpread = sprTDS16A;
         }
 
         private void sprTDS26QB_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprTDS26QB;
+            TPITRMod1.activeSpread = sprTDS26QB;
         }
 
         private void sprTenantDetails_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprTenantDetails;
+            TPITRMod1.activeSpread = sprTenantDetails;
         }
 
         private void sprITR2SchdFSI_MouseDown(object sender, MouseEventArgs e)
         {
-            DORLETIAMod1.activeSpread = sprITR2SchdFSI;
+            TPITRMod1.activeSpread = sprITR2SchdFSI;
         }
 
         /// <summary>

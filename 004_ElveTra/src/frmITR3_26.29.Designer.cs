@@ -1,11 +1,8 @@
 using Microsoft.VisualBasic.CompilerServices;
-using GalreRenConsole;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.DrawingSpace;
 using FarPoint.Win.Spread.Model;
 using Newtonsoft.Json.Linq;
-using GalreRen.Exceptions;
 using Microsoft.Office.Interop.Word;
 using Newtonsoft.Json;
 using Syncfusion.DocIO.DLS;

@@ -4,10 +4,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3_26 : System.Windows.Forms.Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprBalanceSheet_Sheet1 { get; set; }
 
         /// <summary>
         /// Fills the balance-sheet grid for TPITRMod1.intAssesseeNo: saved detail rows, matched by

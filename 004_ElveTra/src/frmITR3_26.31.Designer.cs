@@ -6,7 +6,7 @@ namespace ElveTra
 public partial class frmITR3_26 : System.Windows.Forms.Form
 {
 	private void ImportPartA_OI(
-		ref API21.ITR3_26MainJson.ITRJSon.ITR3JSon ITR3)
+		ref BriteRex.API21.ITR3_26MainJson.ITRJSon.ITR3JSon ITR3)
 	{
 		int num = 4;
 		if (!Microsoft.VisualBasic.Information.IsNothing((object)ITR3.PARTA_OI))
@@ -128,24 +128,24 @@ public partial class frmITR3_26 : System.Windows.Forms.Form
 	}
 
 	private void ImportPARTA_QD(
-		ref API21.ITR3_26MainJson.ITRJSon.ITR3JSon ITR3)
+		ref BriteRex.API21.ITR3_26MainJson.ITRJSon.ITR3JSon ITR3)
 	{
-		API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson quantitDetJson1;
-		List<API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator enumerator1 = default(List<API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator);
-		List<API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator enumerator2 = default(List<API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator);
-		List<API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator enumerator3 = default(List<API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator);
+		BriteRex.API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson quantitDetJson1;
+		List<BriteRex.API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator enumerator1 = default(List<BriteRex.API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator);
+		List<BriteRex.API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator enumerator2 = default(List<BriteRex.API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator);
+		List<BriteRex.API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator enumerator3 = default(List<BriteRex.API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson>.Enumerator);
 		if (!Microsoft.VisualBasic.Information.IsNothing((object)ITR3.PARTA_QD))
 		{
 			if (!Microsoft.VisualBasic.Information.IsNothing((object)ITR3.PARTA_QD.TradingConcern))
 			{
-				quantitDetJson1 = new API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson();
+				quantitDetJson1 = new BriteRex.API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson();
 				this.i = 0;
 				try
 				{
 					enumerator1 = ITR3.PARTA_QD.TradingConcern.QuantitDet.GetEnumerator();
 					while (enumerator1.MoveNext())
 					{
-						API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson current = enumerator1.Current;
+						BriteRex.API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson current = enumerator1.Current;
 						if (this.i >= checked(this.sprGoodsTraded_Sheet1.RowCount - 1))
 						{
 							FarPoint.Win.Spread.SheetView sheetView = this.sprGoodsTraded_Sheet1;
@@ -176,7 +176,7 @@ public partial class frmITR3_26 : System.Windows.Forms.Form
 						enumerator2 = ITR3.PARTA_QD.ManfactrConcern.RawMaterial.QuantitDet.GetEnumerator();
 						while (enumerator2.MoveNext())
 						{
-							API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson current = enumerator2.Current;
+							BriteRex.API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson current = enumerator2.Current;
 							if (this.i >= checked(this.sprRawmaterial_Sheet1.RowCount - 1))
 							{
 								FarPoint.Win.Spread.SheetView sheetView = this.sprRawmaterial_Sheet1;
@@ -208,7 +208,7 @@ public partial class frmITR3_26 : System.Windows.Forms.Form
 						enumerator3 = ITR3.PARTA_QD.ManfactrConcern.FinishrByProd.QuantitDet.GetEnumerator();
 						while (enumerator3.MoveNext())
 						{
-							API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson current = enumerator3.Current;
+							BriteRex.API21.ITR3_26MainJson.ITRJSon.PARTA_QDJSon.QuantitDetJson current = enumerator3.Current;
 							if (this.i >= checked(this.sprFinishedProduct_Sheet1.RowCount - 1))
 							{
 								FarPoint.Win.Spread.SheetView sheetView = this.sprFinishedProduct_Sheet1;

@@ -13,32 +13,6 @@ namespace ElveTra
     {
         private int i;
 
-        internal virtual SheetView sprSchUD_Sheet1 { get; set; }
-
-        internal virtual TextBox txtUD5 { get; set; }
-
-        internal virtual TextBox txtUD6 { get; set; }
-
-        internal virtual TextBox txtUD4 { get; set; }
-
-        internal virtual TextBox txtUD3 { get; set; }
-
-        internal virtual TextBox txtUD2 { get; set; }
-
-        internal virtual TextBox txtUD1 { get; set; }
-
-        internal virtual TextBox txtTotalDeductionAllowable { get; set; }
-
-        internal virtual TextBox txtPartBDeductionAllowable { get; set; }
-
-        internal virtual TextBox TotAdjustAccTax115BACAmt { get; set; }
-
-        internal virtual SheetView sprDeduction_Sheet1 { get; set; }
-
-        internal virtual SheetView spr80cccPensionfund_Sheet1 { get; set; }
-
-        internal virtual SheetView sprPRANNo_Sheet1 { get; set; }
-
         private void ImportScheduleVIA(ref BriteRex.API21.ITR3_26MainJson.ITRJSon.ITR3JSon ITR3)
         {
             SheetView sheet;

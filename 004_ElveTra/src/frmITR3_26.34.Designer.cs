@@ -1,49 +1,7 @@
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
 	public partial class frmITR3_26 : global::System.Windows.Forms.Form
 	{
-		internal virtual global::System.Windows.Forms.TextBox txtDividendOthThan22e { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView sprBankForeign_Sheet1 { get; set; }
-
-		internal virtual global::System.Windows.Forms.TextBox txtHlthInsPremParentsSrCtzn { get; set; }
-
-		internal virtual global::System.Windows.Forms.TextBox txtHlthInsPremParents { get; set; }
-
-		internal virtual global::System.Windows.Forms.TextBox txtHlthInsPremSlfFamSrCtzn { get; set; }
-
-		internal virtual global::System.Windows.Forms.TextBox txtHealthInsPremSlfFam { get; set; }
-
-		internal virtual global::System.Windows.Forms.TextBox txtDividend22e { get; set; }
-
-		internal virtual global::System.Windows.Forms.TextBox txtDividendsIncome { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView sprclauseiv7provisio139iType_Sheet1 { get; set; }
-
-		internal virtual global::System.Windows.Forms.TextBox txtDividend22f { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView sprHRACalculation_Sheet1 { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView spr80DHealthIns2a_Sheet1 { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView spr80DHealthIns1a_Sheet1 { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView spr80DHealthIns1b_Sheet1 { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView spr80DHealthIns2b_Sheet1 { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView sprInt80EE_Sheet1 { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView sprInt80E_Sheet1 { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView sprInt80EEA_Sheet1 { get; set; }
-
-		internal virtual global::System.Windows.Forms.TextBox txt80EEAStampValue { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView sprInt80EEB_Sheet1 { get; set; }
-
-		internal virtual global::FarPoint.Win.Spread.SheetView spr80CDetails_Sheet1 { get; set; }
 
         #region Helpers
 

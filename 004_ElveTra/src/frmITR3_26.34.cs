@@ -7,10 +7,8 @@ using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using GalrerenIncomeTax2024.GalreRenAPI21;
 using ElveTra;
 using ElveTra.My;
-using ElveTra.GalreRenAPI21;
 
 namespace ElveTra
 {

@@ -5,31 +5,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3_26 : System.Windows.Forms.Form
     {
-        internal virtual System.Windows.Forms.TextBox txtAggregateIncome { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox mskAudFrmPAN { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAuditorNameProprietorshipFirm { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprDEP_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtNormalRateTax { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRebate87A { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRebate { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprLTCGLand { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboSubResident { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAadharNo { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboStatus { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCity { get; set; }
-        public virtual System.Windows.Forms.TextBox txtVerificationCity { get; set; }
-        internal virtual System.Windows.Forms.CheckBox ChkMaxMin { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread spr80cccPensionfund { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80cccPensionfund_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTot80CCC { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprPRANNo { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprPRANNo_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.ComboBox txtAuditorName { get; set; }
 
         private void ImportScheduleCYLA(ref BriteRex.API21.ITR3_26MainJson.ITRJSon.ITR3JSon ITR3)
         {

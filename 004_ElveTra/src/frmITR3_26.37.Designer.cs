@@ -1,7 +1,7 @@
 using Microsoft.VisualBasic.CompilerServices;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_26MainJson.ITRJSon;
 using FarPoint.Win.Spread;
 
 namespace ElveTra

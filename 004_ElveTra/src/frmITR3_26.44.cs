@@ -9,30 +9,8 @@ using Newtonsoft.Json;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3_26 : Form
     {
-        internal virtual FarPoint.Win.Spread.FpSpread sprSchIFPartenerDetail { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprTDS16A { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprTDS16 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprAdvanceTax { get; set; }
-        internal virtual ComboBox cboTR { get; set; }
-        internal virtual TextBox txtTotalTaxRefund { get; set; }
-        internal virtual TextBox txtTotTaxOnFSI { get; set; }
-        internal virtual TextBox txtTotIncDTANotAppl { get; set; }
-        internal virtual TextBox txtTotIncDTAAppl { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchdTR { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2SchdTR_Sheet1 { get; set; }
-        internal virtual ComboBox cboSch5A { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2Sch5A_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprDeduction35_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprIncChargebleIT3 { get; set; }
-        internal virtual TextBox txtTaxReliefAY { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprTDS26QB { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2SchdFSI_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprTCS { get; set; }
-        internal virtual ComboBox cboReturnType { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprSch10AA { get; set; }
 
         /// <summary>
         /// Loads an ITR-3 JSON file into the form. The file is read and deserialized in one step,

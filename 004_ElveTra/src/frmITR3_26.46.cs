@@ -3,12 +3,10 @@ using System;
 using System.Diagnostics;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using DITFormValidations;
-using DITServicesDB;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_26MainJson.ITRJSon;
 using static ElveTra.TPITRMod1;
 #endregion
 

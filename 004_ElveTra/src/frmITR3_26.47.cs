@@ -6,7 +6,6 @@ using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using System.Windows.Forms;
 using MySql.Data.MySqlClient;
-using DITWebApp;
 using ElvaTec;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Bson;

@@ -8,20 +8,16 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using ElveTra;
-using GalreRen.ITR2022;
-using GalreRen.ITR2024Utilities;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
 
 
 using System.Net.NetworkInformation;
 using System.Linq;
-using static GalreRen.ITR2024Utilities.GalreRenMainUtilities;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_26MainJson.ITRJSon;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR3_26 : System.Windows.Forms.Form
     {
 

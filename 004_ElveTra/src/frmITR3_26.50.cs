@@ -1,15 +1,13 @@
 using System;
 using System.Windows.Forms;
-using BriteRex.API21.ITR3_26MainJson;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon.Schedule10AAJSon;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon.Schedule10AAJSon.DeductSEZJson.DedUs10DetailJson.UndertakingJson.DedFromUndertakingWithAyJson;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon.ScheduleICDSJson;
+using static BriteRex.API21.ITR3_26MainJson;
+using static BriteRex.API21.ITR3_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_26MainJson.ITRJSon.Schedule10AAJSon;
+using static BriteRex.API21.ITR3_26MainJson.ITRJSon.Schedule10AAJSon.DeductSEZJson.DedUs10DetailJson.UndertakingJson.DedFromUndertakingWithAyJson;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using FarPoint.Win.Spread;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon.ScheduleDEPJson;
 
 
 

@@ -16,14 +16,9 @@ using Syncfusion.DocIO;
 
 using System.Data.SqlClient;
 using WD = Microsoft.Office.Interop.Word;
-using MSHTML;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
 using static ElveTra.frmITR3_26;
-using static ElveTra.ITR3_2023;
-using static ElveTra.ITR3_2024;
-using static ElveTra.ITR3_2025;
-using static ElveTra.ITR3_2026;
 
 
 namespace ElveTra

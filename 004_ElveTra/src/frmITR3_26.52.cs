@@ -4,9 +4,9 @@ using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon.ExemptionOrDednUs54JSon;
-using BriteRex.API21.ITR3_26MainJson.ITRJSon.ScheduleCGFor23JSon.ShortTermCapGainFor23JSon;
+using static BriteRex.API21.ITR3_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR3_26MainJson.ITRJSon.ExemptionOrDednUs54JSon;
+using static BriteRex.API21.ITR3_26MainJson.ITRJSon.ScheduleCGFor23JSon.ShortTermCapGainFor23JSon;
 
 namespace ElveTra
 {

@@ -3,9 +3,7 @@ using Microsoft.VisualBasic.CompilerServices;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.ITR3_26.Domain;
 using System.Linq;
-using GalreRen.Controls;
 
 namespace ElveTra
 {

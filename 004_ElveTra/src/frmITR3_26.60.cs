@@ -6,34 +6,9 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR3_26 : System.Windows.Forms.Form
 	{
 		private string ITRDetailsTag;
-		internal virtual System.Windows.Forms.TabPage TabPage13 { get; set; }
-		internal virtual System.Windows.Forms.GroupBox grbITRDetails { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprESOP_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtTotalTaxAttributedAmt { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOthDonationD { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtCashDonationd { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOthDonationC { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtCashDonationC { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtCashDonationB { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOthDonationB { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOthDonationA { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtCashDonationA { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtELgAmtDonationD { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtELgAmtDonationA { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtELgAmtDonationC { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtELgAmtDonationB { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtAmtDonationD { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtAmtDonationC { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtAmtDonationA { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtAmtDonationB { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView spr80GA_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView spr80GD_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView spr80GC_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView spr80GB_Sheet1 { get; set; }
 
 		private void sprESOP_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
 		{

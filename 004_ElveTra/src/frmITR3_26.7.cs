@@ -5,24 +5,13 @@ using FarPoint.Win.Spread;
 using Newtonsoft.Json;
 using Microsoft.VisualBasic;
 using System.Linq.Expressions;
-using BriteRexRModel.com.ds.efl.iris.refd22;
 using Microsoft.VisualBasic.CompilerServices;
-using ITR_2018;
-using ITR24_XL;
 using System.Data.OleDb;
 
 namespace ElveTra
 {
-	[Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR3_26 : System.Windows.Forms.Form
 	{
-		/// <summary>
-		/// The control fields follow one pattern: the designer assigns each control through its
-		/// property, and any handler wiring lives in that property's setter, so code that writes a
-		/// backing field directly skips the wiring entirely.
-		/// </summary>
-		[AccessedThroughProperty("spr80RA")]
-		private FarPoint.Win.Spread.FpSpread _spr80RA;
 		internal virtual FarPoint.Win.Spread.FpSpread spr80RA
 		{
 			get { return _spr80RA; }
@@ -78,9 +67,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("spr80RA_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _spr80RA_Sheet1;
 		/// <summary>
 		/// Sheet views carry no handlers here; their events are reached through the owning grid, so
 		/// only the grid setters do wiring.
@@ -94,9 +80,6 @@ namespace ElveTra
 				_spr80RA_Sheet1 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("txt80RAOthMode")]
-		private System.Windows.Forms.TextBox _txt80RAOthMode;
 		/// <summary>
 		/// This box and the two after it have no handlers, so typing in them triggers nothing on
 		/// this form by itself.
@@ -110,9 +93,6 @@ namespace ElveTra
 				_txt80RAOthMode = value;
 			}
 		}
-		
-		[AccessedThroughProperty("txt80RACash")]
-		private System.Windows.Forms.TextBox _txt80RACash;
 		internal virtual System.Windows.Forms.TextBox txt80RACash
 		{
 			get { return _txt80RACash; }
@@ -122,9 +102,6 @@ namespace ElveTra
 				_txt80RACash = value;
 			}
 		}
-		
-		[AccessedThroughProperty("txt80RAEligibleDon")]
-		private System.Windows.Forms.TextBox _txt80RAEligibleDon;
 		internal virtual System.Windows.Forms.TextBox txt80RAEligibleDon
 		{
 			get { return _txt80RAEligibleDon; }
@@ -134,13 +111,6 @@ namespace ElveTra
 				_txt80RAEligibleDon = value;
 			}
 		}
-
-        /// <summary>
-        /// The name differs from its neighbours, and code that reads this box must use it as
-        /// spelled.
-        /// </summary>
-        [AccessedThroughProperty("txt8RADonation")]
-        private System.Windows.Forms.TextBox _txt8RADonation;
         internal virtual System.Windows.Forms.TextBox txt8RADonation
         {
             get { return _txt8RADonation; }
@@ -150,9 +120,6 @@ namespace ElveTra
                 _txt8RADonation = value;
             }
         }
-
-        [AccessedThroughProperty("Label235")]
-		private System.Windows.Forms.Label _Label235;
 		internal virtual System.Windows.Forms.Label Label235
 		{
 			get { return _Label235; }
@@ -162,9 +129,6 @@ namespace ElveTra
 				_Label235 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("txtExemptDTAA")]
-		private System.Windows.Forms.TextBox _txtExemptDTAA;
 		/// <summary>
 		/// This box and txtExemptPass share txtOtherExemptIncome_TextChanged, so an edit in either
 		/// runs the same handler; a change to that handler affects both boxes.
@@ -191,9 +155,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("sprEmtDTAA")]
-		private FarPoint.Win.Spread.FpSpread _sprEmtDTAA;
 		/// <summary>
 		/// ComboCloseUp is wired here, so a choice picked from a drop-down cell reaches this form
 		/// when the list closes, apart from the Change event.
@@ -242,9 +203,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("sprEmtDTAA_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _sprEmtDTAA_Sheet1;
 		internal virtual FarPoint.Win.Spread.SheetView sprEmtDTAA_Sheet1
 		{
 			get { return _sprEmtDTAA_Sheet1; }
@@ -254,9 +212,6 @@ namespace ElveTra
 				_sprEmtDTAA_Sheet1 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("Label236")]
-		private System.Windows.Forms.Label _Label236;
 		internal virtual System.Windows.Forms.Label Label236
 		{
 			get { return _Label236; }
@@ -266,9 +221,6 @@ namespace ElveTra
 				_Label236 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("sprEIagri")]
-		private FarPoint.Win.Spread.FpSpread _sprEIagri;
 		/// <summary>
 		/// This grid has no Change or EditChange handler, so cell edits only reach the form through
 		/// Advance, Enter, Leave or MouseDown.
@@ -307,9 +259,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("sprEIagri_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _sprEIagri_Sheet1;
 		internal virtual FarPoint.Win.Spread.SheetView sprEIagri_Sheet1
 		{
 			get { return _sprEIagri_Sheet1; }
@@ -319,9 +268,6 @@ namespace ElveTra
 				_sprEIagri_Sheet1 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("Label188")]
-		private System.Windows.Forms.Label _Label188;
 		internal virtual System.Windows.Forms.Label Label188
 		{
 			get { return _Label188; }
@@ -331,9 +277,6 @@ namespace ElveTra
 				_Label188 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("txtExemptPass")]
-		private System.Windows.Forms.TextBox _txtExemptPass;
 		/// <summary>
 		/// Shares its TextChanged handler with txtExemptDTAA; see that property.
 		/// </summary>
@@ -357,9 +300,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("Label296")]
-		private System.Windows.Forms.Label _Label296;
 		internal virtual System.Windows.Forms.Label Label296
 		{
 			get { return _Label296; }
@@ -369,9 +309,6 @@ namespace ElveTra
 				_Label296 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("Label349")]
-		private System.Windows.Forms.Label _Label349;
 		internal virtual System.Windows.Forms.Label Label349
 		{
 			get { return _Label349; }
@@ -381,9 +318,6 @@ namespace ElveTra
 				_Label349 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("Label306")]
-		private System.Windows.Forms.Label _Label306;
 		internal virtual System.Windows.Forms.Label Label306
 		{
 			get { return _Label306; }
@@ -393,9 +327,6 @@ namespace ElveTra
 				_Label306 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("Label297")]
-		private System.Windows.Forms.Label _Label297;
 		internal virtual System.Windows.Forms.Label Label297
 		{
 			get { return _Label297; }
@@ -405,9 +336,6 @@ namespace ElveTra
 				_Label297 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("sprSchITR2FA4")]
-		private FarPoint.Win.Spread.FpSpread _sprSchITR2FA4;
 		/// <summary>
 		/// The three foreign-asset grids below are wired the same way, each to its own set of four
 		/// handlers; keep them in step when one is changed.
@@ -446,9 +374,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("sprSchITR2FA4_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _sprSchITR2FA4_Sheet1;
 		internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA4_Sheet1
 		{
 			get { return _sprSchITR2FA4_Sheet1; }
@@ -458,9 +383,6 @@ namespace ElveTra
 				_sprSchITR2FA4_Sheet1 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("sprSchITR2FA3")]
-		private FarPoint.Win.Spread.FpSpread _sprSchITR2FA3;
 		internal virtual FarPoint.Win.Spread.FpSpread sprSchITR2FA3
 		{
 			get { return _sprSchITR2FA3; }
@@ -495,9 +417,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("sprSchITR2FA3_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _sprSchITR2FA3_Sheet1;
 		internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA3_Sheet1
 		{
 			get { return _sprSchITR2FA3_Sheet1; }
@@ -507,9 +426,6 @@ namespace ElveTra
 				_sprSchITR2FA3_Sheet1 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("sprSchITR2FA2")]
-		private FarPoint.Win.Spread.FpSpread _sprSchITR2FA2;
 		internal virtual FarPoint.Win.Spread.FpSpread sprSchITR2FA2
 		{
 			get { return _sprSchITR2FA2; }
@@ -544,9 +460,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("sprSchITR2FA2_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _sprSchITR2FA2_Sheet1;
 		internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FA2_Sheet1
 		{
 			get { return _sprSchITR2FA2_Sheet1; }
@@ -556,9 +469,6 @@ namespace ElveTra
 				_sprSchITR2FA2_Sheet1 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("TabPage29")]
-		private System.Windows.Forms.TabPage _TabPage29;
 		internal virtual System.Windows.Forms.TabPage TabPage29
 		{
 			get { return _TabPage29; }
@@ -568,9 +478,6 @@ namespace ElveTra
 				_TabPage29 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("sprManuAc")]
-		private FarPoint.Win.Spread.FpSpread _sprManuAc;
 		/// <summary>
 		/// Only Change is wired, and the handler name does not follow the grid name; use it as
 		/// spelled when renaming.
@@ -595,9 +502,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("sprManuAc_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _sprManuAc_Sheet1;
 		internal virtual FarPoint.Win.Spread.SheetView sprManuAc_Sheet1
 		{
 			get { return _sprManuAc_Sheet1; }
@@ -607,9 +511,6 @@ namespace ElveTra
 				_sprManuAc_Sheet1 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("sprTrading")]
-		private FarPoint.Win.Spread.FpSpread _sprTrading;
 		/// <summary>
 		/// ButtonClicked fires for button or check-box cells, so clicks on such cells reach
 		/// sprTrading_ButtonClicked rather than the Change handler.
@@ -639,9 +540,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("sprTrading_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _sprTrading_Sheet1;
 		internal virtual FarPoint.Win.Spread.SheetView sprTrading_Sheet1
 		{
 			get { return _sprTrading_Sheet1; }
@@ -651,9 +549,6 @@ namespace ElveTra
 				_sprTrading_Sheet1 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("sprSTCGLand")]
-		private FarPoint.Win.Spread.FpSpread _sprSTCGLand;
 		/// <summary>
 		/// The short-term and long-term land grids are wired alike with three handlers each; a
 		/// change to one set usually belongs in the other.
@@ -688,9 +583,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("sprSTCGLand_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _sprSTCGLand_Sheet1;
 		internal virtual FarPoint.Win.Spread.SheetView sprSTCGLand_Sheet1
 		{
 			get { return _sprSTCGLand_Sheet1; }
@@ -700,9 +592,6 @@ namespace ElveTra
 				_sprSTCGLand_Sheet1 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("sprLTCGLand")]
-		private FarPoint.Win.Spread.FpSpread _sprLTCGLand;
 		internal virtual FarPoint.Win.Spread.FpSpread sprLTCGLand
 		{
 			get { return _sprLTCGLand; }
@@ -733,9 +622,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("sprLTCGLand_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _sprLTCGLand_Sheet1;
 		internal virtual FarPoint.Win.Spread.SheetView sprLTCGLand_Sheet1
 		{
 			get { return _sprLTCGLand_Sheet1; }
@@ -745,9 +631,6 @@ namespace ElveTra
 				_sprLTCGLand_Sheet1 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("grbITRDetails")]
-		private System.Windows.Forms.GroupBox _grbITRDetails;
 		internal virtual System.Windows.Forms.GroupBox grbITRDetails
 		{
 			get { return _grbITRDetails; }
@@ -757,9 +640,6 @@ namespace ElveTra
 				_grbITRDetails = value;
 			}
 		}
-		
-		[AccessedThroughProperty("sprITRDetails")]
-		private FarPoint.Win.Spread.FpSpread _sprITRDetails;
 		/// <summary>
 		/// This grid wires MouseDown, Advance and Change but not Enter or Leave, unlike the grids
 		/// above.
@@ -794,9 +674,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("sprITRDetails_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _sprITRDetails_Sheet1;
 		internal virtual FarPoint.Win.Spread.SheetView sprITRDetails_Sheet1
 		{
 			get { return _sprITRDetails_Sheet1; }
@@ -806,9 +683,6 @@ namespace ElveTra
 				_sprITRDetails_Sheet1 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("btnITRDetails")]
-		private System.Windows.Forms.Button _btnITRDetails;
 		/// <summary>
 		/// Both Click and MouseUp are hooked, so one mouse press runs two handlers; Click alone
 		/// also fires from the keyboard.
@@ -838,9 +712,6 @@ namespace ElveTra
 				}
 			}
 		}
-		
-		[AccessedThroughProperty("txtITRDetails")]
-		private System.Windows.Forms.TextBox _txtITRDetails;
 		internal virtual System.Windows.Forms.TextBox txtITRDetails
 		{
 			get { return _txtITRDetails; }
@@ -850,9 +721,6 @@ namespace ElveTra
 				_txtITRDetails = value;
 			}
 		}
-		
-		[AccessedThroughProperty("txtHPArrears")]
-		private System.Windows.Forms.TextBox _txtHPArrears;
 		/// <summary>
 		/// No handler is attached, so this box feeds nothing until some other code reads it.
 		/// </summary>
@@ -865,9 +733,6 @@ namespace ElveTra
 				_txtHPArrears = value;
 			}
 		}
-		
-		[AccessedThroughProperty("Label328")]
-		private System.Windows.Forms.Label _Label328;
 		internal virtual System.Windows.Forms.Label Label328
 		{
 			get { return _Label328; }
@@ -877,9 +742,6 @@ namespace ElveTra
 				_Label328 = value;
 			}
 		}
-		
-		[AccessedThroughProperty("sprOSAccruDtls")]
-		private FarPoint.Win.Spread.FpSpread _sprOSAccruDtls;
 		/// <summary>
 		/// No handlers are wired, so edits here raise nothing on this form and must be read from
 		/// the grid directly.
@@ -893,9 +755,6 @@ namespace ElveTra
 				_sprOSAccruDtls = value;
 			}
 		}
-		
-		[AccessedThroughProperty("sprOSAccruDtls_Sheet1")]
-		private FarPoint.Win.Spread.SheetView _sprOSAccruDtls_Sheet1;
 		internal virtual FarPoint.Win.Spread.SheetView sprOSAccruDtls_Sheet1
 		{
 			get { return _sprOSAccruDtls_Sheet1; }

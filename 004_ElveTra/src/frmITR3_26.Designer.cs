@@ -7,8 +7,6 @@ using System.Net.NetworkInformation;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread.Model;
-using DITExcelUtility;
-using BriteRex2.API21;
 using OpenQA.Selenium;
 using Newtonsoft.Json.Linq;
 using OpenQA.Selenium.Support.UI;

@@ -8,7 +8,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR3_26 : Form
     {
         /// <summary>

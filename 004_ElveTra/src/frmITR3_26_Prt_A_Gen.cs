@@ -3,7 +3,7 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
-using BriteRex.API21.ITR3_26MainJson;
+using static BriteRex.API21.ITR3_26MainJson;
 
 
 namespace ElveTra

@@ -1,4 +1,3 @@
-using FarPoint.Util.Runtime;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.VisualBasic;
@@ -9,10 +8,8 @@ using Syncfusion.DocIO.DLS;
 using System.Runtime.CompilerServices;
 using System.Security.Cryptography;
 using System.Windows.Forms;
-using static ElveTra.TPCommonModule;
 using static ElveTra.TPITRMod1;
 using Cell = FarPoint.Win.Spread.Cell;
-using FarPoint.Excel;
 
 namespace ElveTra
 {

@@ -54,16 +54,16 @@ namespace ElveTra
             objJU.ITR.ITR4.PersonalInfo.Address.StateCode = TPITRMod1.EncodeState(cboState.Text);
             objJU.ITR.ITR4.PersonalInfo.Address.CountryCode = TPITRMod1.GetCountryCode(cboCountry.Text);
             objJU.ITR.ITR4.PersonalInfo.Address.PinCode = (long)System.Math.Round(Conversion.Val(txtPIN.Text));
-            if (Strings.UCase(cboCountry.Text) != "INDIA" & Strings.Compare(txtZipCode.Text, "") == 0)
+            if (Strings.UCase(cboCountry.Text) != "INDIA" & string.Compare(txtZipCode.Text, "") == 0)
             {
                 objJU.ITR.ITR4.PersonalInfo.Address.ZipCode = "XXXXXX";
             }
-            else if (Strings.UCase(cboCountry.Text) != "INDIA" & Strings.Compare(txtZipCode.Text, "") != 0)
+            else if (Strings.UCase(cboCountry.Text) != "INDIA" & string.Compare(txtZipCode.Text, "") != 0)
             {
                 objJU.ITR.ITR4.PersonalInfo.Address.ZipCode = txtZipCode.Text;
             }
 
-            if (Strings.Compare(txtPhoneNo.Text.Trim(), "") != 0)
+            if (string.Compare(txtPhoneNo.Text.Trim(), "") != 0)
             {
                 objJU.ITR.ITR4.PersonalInfo.Address.Phone = new ITR4U_24MainJson.ITRJson.PersonalInfoJson.AddressJSON.PhoneJson();
                 objJU.ITR.ITR4.PersonalInfo.Address.Phone.STDcode = (long)System.Math.Round(Conversion.Val(txtSTDCode.Text));
@@ -72,7 +72,7 @@ namespace ElveTra
 
             objJU.ITR.ITR4.PersonalInfo.Address.CountryCodeMobile = (long)System.Math.Round(Conversion.Val(txtMobCon.Text));
             objJU.ITR.ITR4.PersonalInfo.Address.MobileNo = (long)System.Math.Round(Conversion.Val(txtMobileNo1.Text));
-            if (Strings.Compare(txtMobileNo2.Text, "") != 0)
+            if (string.Compare(txtMobileNo2.Text, "") != 0)
             {
                 objJU.ITR.ITR4.PersonalInfo.Address.CountryCodeMobileNoSec = (long)System.Math.Round(Conversion.Val(txtMobCon1.Text));
                 objJU.ITR.ITR4.PersonalInfo.Address.MobileNoSec = (long)System.Math.Round(Conversion.Val(Strings.Trim(txtMobileNo2.Text)));
@@ -89,16 +89,16 @@ namespace ElveTra
             {
                 objJU.ITR.ITR4.PersonalInfo.EmployerCategory = Strings.Trim(cboEmployerCategory.Text.Split(':')[1]);
             }
-            else if (Strings.Compare(cboEmployerCategory.Text, "") == 0)
+            else if (string.Compare(cboEmployerCategory.Text, "") == 0)
             {
                 objJU.ITR.ITR4.PersonalInfo.EmployerCategory = "NA";
             }
 
-            if (Strings.Compare(cboStatus.Text, "HUF") == 0)
+            if (string.Compare(cboStatus.Text, "HUF") == 0)
             {
                 objJU.ITR.ITR4.PersonalInfo.Status = "H";
             }
-            else if (Strings.Compare(cboStatus.Text, "Firm") == 0)
+            else if (string.Compare(cboStatus.Text, "Firm") == 0)
             {
                 objJU.ITR.ITR4.PersonalInfo.Status = "F";
             }
@@ -107,18 +107,18 @@ namespace ElveTra
                 objJU.ITR.ITR4.PersonalInfo.Status = "I";
             }
 
-            if (Strings.Compare(txtAadharNo.Text, "") != 0)
+            if (string.Compare(txtAadharNo.Text, "") != 0)
             {
                 objJU.ITR.ITR4.PersonalInfo.AadhaarCardNo = txtAadharNo.Text;
             }
 
-            if (Strings.Compare(txtAadharId.Text, "") != 0)
+            if (string.Compare(txtAadharId.Text, "") != 0)
             {
                 objJU.ITR.ITR4.PersonalInfo.AadhaarEnrolmentId = txtAadharId.Text;
             }
 
             objJU.ITR.ITR4.FilingStatus = new ITR4U_24MainJson.ITRJson.FilingstatusJson();
-            if (Strings.Compare(cboReturnCode.Text, "") == 0)
+            if (string.Compare(cboReturnCode.Text, "") == 0)
             {
                 objJU.ITR.ITR4.FilingStatus.ReturnFileSec = Conversions.ToLong("21");
             }
@@ -151,16 +151,16 @@ namespace ElveTra
                     objJU.ITR.ITR4.FilingStatus.Form10IEADate = Strings.Format(Conversions.ToDate(mskForm10IEADate.Text), "yyyy-MM-dd");
                 }
 
-                if (Strings.Compare(Strings.Trim(txtForm10IEAAckNo.Text), "") != 0)
+                if (string.Compare(Strings.Trim(txtForm10IEAAckNo.Text), "") != 0)
                 {
                     objJU.ITR.ITR4.FilingStatus.Form10IEAAckNo = Conversions.ToLong(Strings.Trim(txtForm10IEAAckNo.Text));
                 }
             }
 
-            if (Strings.Compare(cboSevenProvo.Text, "Yes") == 0)
+            if (string.Compare(cboSevenProvo.Text, "Yes") == 0)
             {
                 objJU.ITR.ITR4.FilingStatus.SeventhProvisio139 = "Y";
-                if (Strings.Compare(cboDiposited1Crore.Text, "Yes") == 0 | Conversion.Val(txtDiposited1Crore.Text) > 0)
+                if (string.Compare(cboDiposited1Crore.Text, "Yes") == 0 | Conversion.Val(txtDiposited1Crore.Text) > 0)
                 {
                     objJU.ITR.ITR4.FilingStatus.DepAmtAggAmtExcd1CrPrYrFlg = "Y";
                     objJU.ITR.ITR4.FilingStatus.AmtSeventhProvisio139i = (long)System.Math.Round(Conversion.Val(txtDiposited1Crore.Text));
@@ -170,7 +170,7 @@ namespace ElveTra
                     objJU.ITR.ITR4.FilingStatus.DepAmtAggAmtExcd1CrPrYrFlg = "N";
                 }
 
-                if (Strings.Compare(cboTravelExpenses.Text, "Yes") == 0)
+                if (string.Compare(cboTravelExpenses.Text, "Yes") == 0)
                 {
                     objJU.ITR.ITR4.FilingStatus.IncrExpAggAmt2LkTrvFrgnCntryFlg = "Y";
                     objJU.ITR.ITR4.FilingStatus.AmtSeventhProvisio139ii = (long)System.Math.Round(Conversion.Val(txtTravelExpenses.Text));
@@ -180,7 +180,7 @@ namespace ElveTra
                     objJU.ITR.ITR4.FilingStatus.IncrExpAggAmt2LkTrvFrgnCntryFlg = "N";
                 }
 
-                if (Strings.Compare(cboElectric.Text, "Yes") == 0)
+                if (string.Compare(cboElectric.Text, "Yes") == 0)
                 {
                     objJU.ITR.ITR4.FilingStatus.IncrExpAggAmt1LkElctrctyPrYrFlg = "Y";
                     objJU.ITR.ITR4.FilingStatus.AmtSeventhProvisio139iii = (long)System.Math.Round(Conversion.Val(txtElectric.Text));
@@ -190,7 +190,7 @@ namespace ElveTra
                     objJU.ITR.ITR4.FilingStatus.IncrExpAggAmt1LkElctrctyPrYrFlg = "N";
                 }
 
-                if (Strings.Compare(cboclauseiv7provisio139i.Text, "Yes") == 0)
+                if (string.Compare(cboclauseiv7provisio139i.Text, "Yes") == 0)
                 {
                     objJU.ITR.ITR4.FilingStatus.clauseiv7provisio139i = "Y";
                 }
@@ -216,12 +216,12 @@ namespace ElveTra
                 objJU.ITR.ITR4.FilingStatus.SeventhProvisio139 = "N";
             }
 
-            if (Strings.Compare(txtAcknowNo.Text.Trim(), "") != 0)
+            if (string.Compare(txtAcknowNo.Text.Trim(), "") != 0)
             {
                 objJU.ITR.ITR4.FilingStatus.ReceiptNo = Strings.Trim(txtAcknowNo.Text);
             }
 
-            if (Strings.Compare(txtNoticeNo.Text.Trim(), "") != 0)
+            if (string.Compare(txtNoticeNo.Text.Trim(), "") != 0)
             {
                 objJU.ITR.ITR4.FilingStatus.NoticeNo = Strings.Trim(txtNoticeNo.Text);
             }
@@ -236,12 +236,12 @@ namespace ElveTra
                 objJU.ITR.ITR4.FilingStatus.NoticeDateUnderSec = Strings.Format(Conversions.ToDate(mskNoticeDate.Text), "yyyy-MM-dd");
             }
 
-            if (Strings.Compare(cboAsseseeRepFlg.Text, "Yes") == 0)
+            if (string.Compare(cboAsseseeRepFlg.Text, "Yes") == 0)
             {
                 objJU.ITR.ITR4.FilingStatus.AsseseeRepFlg = "Y";
                 objJU.ITR.ITR4.FilingStatus.AssesseeRep = new ITR4U_24MainJson.ITRJson.AssesseeRepJson();
                 objJU.ITR.ITR4.FilingStatus.AssesseeRep.RepName = Strings.Trim(txtReprName.Text);
-                if (Strings.Compare(cboRepCapacity.Text, "") != 0)
+                if (string.Compare(cboRepCapacity.Text, "") != 0)
                 {
                     objJU.ITR.ITR4.FilingStatus.AssesseeRep.RepCapacity = Strings.UCase(cboRepCapacity.Text.Substring(0, 1).ToString());
                 }
@@ -315,9 +315,9 @@ namespace ElveTra
             objJU.ITR.ITR4.IncomeDeductions.EntertainmntalwncUs16ii = (long)System.Math.Round(Conversion.Val(txtSal16iiDed.Text));
             objJU.ITR.ITR4.IncomeDeductions.ProfessionalTaxUs16iii = (long)System.Math.Round(Conversion.Val(txtSal16iiiDed.Text));
             objJU.ITR.ITR4.IncomeDeductions.IncomeFromSal = (long)System.Math.Round(Conversion.Val(txtSalIncome.Text));
-            if (Conversion.Val(txtHouseIncome.Text) != 0 | Conversion.Val(txtHpInterest.Text) != 0 | Conversion.Val(txtHPRent.Text) != 0 | Strings.Compare(cboHPType.Text, "") != 0)
+            if (Conversion.Val(txtHouseIncome.Text) != 0 | Conversion.Val(txtHpInterest.Text) != 0 | Conversion.Val(txtHPRent.Text) != 0 | string.Compare(cboHPType.Text, "") != 0)
             {
-                if (Strings.Compare(cboHPType.Text, "") == 0)
+                if (string.Compare(cboHPType.Text, "") == 0)
                 {
                     objJU.ITR.ITR4.IncomeDeductions.TypeOfHP = "";
                 }
@@ -811,15 +811,15 @@ namespace ElveTra
                 objJU.ITR.ITR4.Schedule80G.TotalEligibleDonationsUs80G = (long)System.Math.Round(Conversion.Val(txtTotEligibleDonat80G.Text));
             }
 
-            if (Strings.Compare(cboStatus.Text, "Firm") != 0)
+            if (string.Compare(cboStatus.Text, "Firm") != 0)
             {
                 objJU.ITR.ITR4.Schedule80D = new ITR4U_24MainJson.ITRJson.Schedule80dJson();
                 objJU.ITR.ITR4.Schedule80D.Sec80DSelfFamSrCtznHealth = new ITR4U_24MainJson.ITRJson.Schedule80dJson.Sec80dselffamsrctznhealthJson();
-                if (Strings.Compare(cboSeniorCitizenFlag.Text, "Yes") == 0)
+                if (string.Compare(cboSeniorCitizenFlag.Text, "Yes") == 0)
                 {
                     objJU.ITR.ITR4.Schedule80D.Sec80DSelfFamSrCtznHealth.SeniorCitizenFlag = "Y";
                 }
-                else if (Strings.Compare(cboSeniorCitizenFlag.Text, "No") == 0)
+                else if (string.Compare(cboSeniorCitizenFlag.Text, "No") == 0)
                 {
                     objJU.ITR.ITR4.Schedule80D.Sec80DSelfFamSrCtznHealth.SeniorCitizenFlag = "N";
                 }
@@ -836,11 +836,11 @@ namespace ElveTra
                 objJU.ITR.ITR4.Schedule80D.Sec80DSelfFamSrCtznHealth.HlthInsPremSlfFamSrCtzn = (long)System.Math.Round(Conversion.Val(txtHlthInsPremSlfFamSrCtzn.Text));
                 objJU.ITR.ITR4.Schedule80D.Sec80DSelfFamSrCtznHealth.PrevHlthChckUpSlfFamSrCtzn = (long)System.Math.Round(Conversion.Val(txtPrevHlthChckUpSlfFamSrCtzn.Text));
                 objJU.ITR.ITR4.Schedule80D.Sec80DSelfFamSrCtznHealth.MedicalExpSlfFamSrCtzn = (long)System.Math.Round(Conversion.Val(txtMedicalExpSlfFamSrCtzn.Text));
-                if (Strings.Compare(cboParentsSeniorCitizenFlag.Text, "Yes") == 0)
+                if (string.Compare(cboParentsSeniorCitizenFlag.Text, "Yes") == 0)
                 {
                     objJU.ITR.ITR4.Schedule80D.Sec80DSelfFamSrCtznHealth.ParentsSeniorCitizenFlag = "Y";
                 }
-                else if (Strings.Compare(cboParentsSeniorCitizenFlag.Text, "No") == 0)
+                else if (string.Compare(cboParentsSeniorCitizenFlag.Text, "No") == 0)
                 {
                     objJU.ITR.ITR4.Schedule80D.Sec80DSelfFamSrCtznHealth.ParentsSeniorCitizenFlag = "N";
                 }
@@ -932,7 +932,7 @@ namespace ElveTra
                 for (i = 0, loopTo14 = sprExemptIncome_Sheet1.NonEmptyRowCount - 1; i <= loopTo14; i++)
                 {
                     var objETOI = new ITR4U_24MainJson.ITRJson.TaxexmpintincdtlsJson.OthersIncJson.OthersIncDtlsJson();
-                    if (sprExemptIncome_Sheet1.Cells[i, 0].Text.StartsWith("Sec") | Strings.Compare(sprExemptIncome_Sheet1.Cells[i, 0].Text, "Agriculture Income") == 0)
+                    if (sprExemptIncome_Sheet1.Cells[i, 0].Text.StartsWith("Sec") | string.Compare(sprExemptIncome_Sheet1.Cells[i, 0].Text, "Agriculture Income") == 0)
                     {
                         objETOI.NatureDesc = Conversions.ToString(sprExemptIncome_Sheet1.Cells[i, 0].Value);
                     }
@@ -964,7 +964,7 @@ namespace ElveTra
             }
 
             objJU.ITR.ITR4.Verification.Place = txtFormPlace.Text.Trim();
-            if (Strings.Compare(txtTRPIDNo.Text, "") != 0)
+            if (string.Compare(txtTRPIDNo.Text, "") != 0)
             {
                 objJU.ITR.ITR4.TaxReturnPreparer = new ITR4U_24MainJson.ITRJson.TaxReturnPreparerJson();
                 objJU.ITR.ITR4.TaxReturnPreparer.IdentificationNoOfTRP = txtTRPIDNo.Text;
@@ -979,7 +979,7 @@ namespace ElveTra
                 objJU.ITR.ITR4.ScheduleBP.NatOfBus44AD = new List<ITR4U_24MainJson.ITRJson.SchedulebpJson.Natofbus44adJson>();
                 for (i = 0, loopTo15 = sprNatureOfBusiness_Sheet1.NonEmptyRowCount - 1; i <= loopTo15; i++)
                 {
-                    if (Strings.Compare(sprNatureOfBusiness_Sheet1.Cells[i, 3].Text, "44AD") == 0)
+                    if (string.Compare(sprNatureOfBusiness_Sheet1.Cells[i, 3].Text, "44AD") == 0)
                     {
                         var objITR = new ITR4U_24MainJson.ITRJson.SchedulebpJson.Natofbus44adJson();
                         objScheduleBPnearAD = Strings.Replace(sprNatureOfBusiness_Sheet1.Cells[i, 1].Text, "–", "", 1, -1, Constants.vbBinaryCompare);
@@ -1005,7 +1005,7 @@ namespace ElveTra
                 objJU.ITR.ITR4.ScheduleBP.NatOfBus44ADA = new List<ITR4U_24MainJson.ITRJson.SchedulebpJson.Natofbus44adaJson>();
                 for (i = 0, loopTo16 = sprNatureOfBusiness_Sheet1.NonEmptyRowCount - 1; i <= loopTo16; i++)
                 {
-                    if (Strings.Compare(sprNatureOfBusiness_Sheet1.Cells[i, 3].Text, "44ADA") == 0)
+                    if (string.Compare(sprNatureOfBusiness_Sheet1.Cells[i, 3].Text, "44ADA") == 0)
                     {
                         var objITR = new ITR4U_24MainJson.ITRJson.SchedulebpJson.Natofbus44adaJson();
                         objScheduleBPnearAD = Strings.Replace(sprNatureOfBusiness_Sheet1.Cells[i, 1].Text, "–", "", 1, -1, Constants.vbBinaryCompare);
@@ -1029,7 +1029,7 @@ namespace ElveTra
                 objJU.ITR.ITR4.ScheduleBP.NatOfBus44AE = new List<ITR4U_24MainJson.ITRJson.SchedulebpJson.Natofbus44aeJson>();
                 for (i = 0, loopTo17 = sprNatureOfBusiness_Sheet1.NonEmptyRowCount - 1; i <= loopTo17; i++)
                 {
-                    if (Strings.Compare(sprNatureOfBusiness_Sheet1.Cells[i, 3].Text, "44AE") == 0)
+                    if (string.Compare(sprNatureOfBusiness_Sheet1.Cells[i, 3].Text, "44AE") == 0)
                     {
                         var objITR = new ITR4U_24MainJson.ITRJson.SchedulebpJson.Natofbus44aeJson();
                         objScheduleBPnearAD = Strings.Replace(sprNatureOfBusiness_Sheet1.Cells[i, 1].Text, "–", "", 1, -1, Constants.vbBinaryCompare);
@@ -1059,7 +1059,7 @@ namespace ElveTra
 
             objJU.ITR.ITR4.ScheduleBP.PersumptiveInc44AE = new ITR4U_24MainJson.ITRJson.SchedulebpJson.Persumptiveinc44aeJson();
             objJU.ITR.ITR4.ScheduleBP.PersumptiveInc44AE.TotPersumInc44AE = (long)System.Math.Round(Conversion.Val(txtPIncFrmHVehicles.Text));
-            if (Strings.Compare(cboStatus.Text, "Firm") == 0)
+            if (string.Compare(cboStatus.Text, "Firm") == 0)
             {
                 objJU.ITR.ITR4.ScheduleBP.PersumptiveInc44AE.SalInterestByFirm = (long)System.Math.Round(Conversion.Val(txtSalaryInterestPaid.Text));
             }
@@ -1150,7 +1150,7 @@ namespace ElveTra
                         objScheduleIT.DateDep = Strings.Format(Conversions.ToDate(sprTaxPayment_Sheet1.Cells[i, 2].Text), "yyyy-MM-dd");
                     }
 
-                    objScheduleIT.SrlNoOfChaln = Conversions.ToLong(Interaction.IIf(Strings.Compare(sprTaxPayment_Sheet1.Cells[i, 3].Text, "") == 0, 0, sprTaxPayment_Sheet1.Cells[i, 3].Text));
+                    objScheduleIT.SrlNoOfChaln = Conversions.ToLong(Interaction.IIf(string.Compare(sprTaxPayment_Sheet1.Cells[i, 3].Text, "") == 0, 0, sprTaxPayment_Sheet1.Cells[i, 3].Text));
                     objScheduleIT.Amt = (long)System.Math.Round(Conversion.Val(sprTaxPayment_Sheet1.Cells[i, 4].Value));
                     objJU.ITR.ITR4.ScheduleIT.TaxPayment.Add(objScheduleIT);
                 }
@@ -1228,7 +1228,7 @@ namespace ElveTra
                 {
                     var objtds26qc = new ITR4U_24MainJson.ITRJson.Scheduletds3dtlsJson.TDS3DetailsJson();
                     objtds26qc.PANofTenant = sprTDS26QC_Sheet1.Cells[i, 0].Text;
-                    if (Strings.Compare(sprTDS26QC_Sheet1.Cells[i, 1].Text, "") != 0)
+                    if (string.Compare(sprTDS26QC_Sheet1.Cells[i, 1].Text, "") != 0)
                     {
                         objtds26qc.AadhaarofTenant = sprTDS26QC_Sheet1.Cells[i, 1].Text;
                     }
@@ -1254,16 +1254,16 @@ namespace ElveTra
             objJU.ITR.ITR4.PartA_139_8A.PAN = mskITRUpan.Text;
             objJU.ITR.ITR4.PartA_139_8A.Name = Strings.Trim(txtITRUAssesseeName.Text);
             objJU.ITR.ITR4.PartA_139_8A.AadhaarCardNo = txtITRUAdhaarNo.Text;
-            if (Strings.Compare(txtAadharId.Text, "") != 0)
+            if (string.Compare(txtAadharId.Text, "") != 0)
             {
                 objJU.ITR.ITR4.PartA_139_8A.AadhaarEnrolmentId = txtITRUAdhaarId.Text;
             }
 
             objJU.ITR.ITR4.PartA_139_8A.AadhaarEnrolmentId = txtITRUAdhaarId.Text;
             objJU.ITR.ITR4.PartA_139_8A.AssessmentYear = Strings.Left(TPITRMod1.strAY, 4);
-            objJU.ITR.ITR4.PartA_139_8A.PreviouslyFiledForThisAY = Conversions.ToString(Interaction.IIf(Strings.Compare(cboITRUAssyr.Text, "Yes") == 0, "Y", "N"));
+            objJU.ITR.ITR4.PartA_139_8A.PreviouslyFiledForThisAY = Conversions.ToString(Interaction.IIf(string.Compare(cboITRUAssyr.Text, "Yes") == 0, "Y", "N"));
             objJU.ITR.ITR4.PartA_139_8A.PreviouslyFiledForThisAY_139_8A = cboITRUField139.Text.Split('-')[0];
-            if (Strings.Compare(cboITRUField139.Text, "") != 0)
+            if (string.Compare(cboITRUField139.Text, "") != 0)
             {
                 objJU.ITR.ITR4.PartA_139_8A.Applicable_139_8A = new ITR4U_24MainJson.ITRJson.ITR4Json.PartA_139_8AJson.Applicable_139_8AJson();
                 objJU.ITR.ITR4.PartA_139_8A.Applicable_139_8A.ITRForm = cboITRUITRType.Text;
@@ -1274,7 +1274,7 @@ namespace ElveTra
                 }
             }
 
-            objJU.ITR.ITR4.PartA_139_8A.LaidOutIn_139_8A = Conversions.ToString(Interaction.IIf(Strings.Compare(cboITRUfill139.Text, "Yes") == 0, "Y", "N"));
+            objJU.ITR.ITR4.PartA_139_8A.LaidOutIn_139_8A = Conversions.ToString(Interaction.IIf(string.Compare(cboITRUfill139.Text, "Yes") == 0, "Y", "N"));
             objJU.ITR.ITR4.PartA_139_8A.ITRFormUpdatingInc = "ITR4";
             if (sprITRUReasons_Sheet1.NonEmptyRowCount > 0)
             {
@@ -1295,10 +1295,10 @@ namespace ElveTra
             }
 
             objJU.ITR.ITR4.PartA_139_8A.UpdatedReturnDuringPeriod = cboITRUTaxReturn.Text.Split('-')[0];
-            if (Strings.Compare(cboITRUTaxcredit.Text, "") != 0 | sprITRUReturn_Sheet1.NonEmptyRowCount > 0)
+            if (string.Compare(cboITRUTaxcredit.Text, "") != 0 | sprITRUReturn_Sheet1.NonEmptyRowCount > 0)
             {
                 objJU.ITR.ITR4.PartA_139_8A.RetrntoRedCarriedFL = new ITR4U_24MainJson.ITRJson.ITR4Json.PartA_139_8AJson.RetrntoRedCarriedFLJson();
-                objJU.ITR.ITR4.PartA_139_8A.RetrntoRedCarriedFL.UnabsorbedDepreciation = Conversions.ToString(Interaction.IIf(Strings.Compare(cboITRUTaxcredit.Text, "Yes") == 0, "Y", "N"));
+                objJU.ITR.ITR4.PartA_139_8A.RetrntoRedCarriedFL.UnabsorbedDepreciation = Conversions.ToString(Interaction.IIf(string.Compare(cboITRUTaxcredit.Text, "Yes") == 0, "Y", "N"));
                 if (sprITRUReturn_Sheet1.NonEmptyRowCount > 0)
                 {
                     objJU.ITR.ITR4.PartA_139_8A.RetrntoRedCarriedFL.UDYear = new ITR4U_24MainJson.ITRJson.ITR4Json.PartA_139_8AJson.RetrntoRedCarriedFLJson.UDYearJson();
@@ -1346,7 +1346,7 @@ namespace ElveTra
                 {
                     var objTX87 = new ITR4U_24MainJson.ITRJson.ITR4Json.PartB_ATIJson.ITTaxPaymentsJson();
                     objTX87.slno = (long)Conversion.Val((i + 1).ToString());
-                    objTX87.BSRCode = Conversions.ToString(Interaction.IIf(Strings.Compare(sprITRUTxPayment_Sheet1.Cells[i, 0].Text, "") == 0, 0, sprITRUTxPayment_Sheet1.Cells[i, 0].Text));
+                    objTX87.BSRCode = Conversions.ToString(Interaction.IIf(string.Compare(sprITRUTxPayment_Sheet1.Cells[i, 0].Text, "") == 0, 0, sprITRUTxPayment_Sheet1.Cells[i, 0].Text));
                     if (Information.IsDate(sprITRUTxPayment_Sheet1.Cells[i, 1].Text))
                     {
                         objTX87.DateDep = Strings.Format(Conversions.ToDate(sprITRUTxPayment_Sheet1.Cells[i, 1].Text), "yyyy-MM-dd");
@@ -1369,7 +1369,7 @@ namespace ElveTra
                 {
                     var objTX87 = new ITR4U_24MainJson.ITRJson.ITR4Json.PartB_ATIJson.ITTaxPaymentsJson();
                     objTX87.slno = Conversions.ToLong((i + 1).ToString());
-                    objTX87.BSRCode = Conversions.ToString(Interaction.IIf(Strings.Compare(sprITRUTxPayment2_Sheet1.Cells[i, 0].Text, "") == 0, 0, sprITRUTxPayment2_Sheet1.Cells[i, 0].Text));
+                    objTX87.BSRCode = Conversions.ToString(Interaction.IIf(string.Compare(sprITRUTxPayment2_Sheet1.Cells[i, 0].Text, "") == 0, 0, sprITRUTxPayment2_Sheet1.Cells[i, 0].Text));
                     if (Information.IsDate(sprITRUTxPayment2_Sheet1.Cells[i, 1].Text))
                     {
                         objTX87.DateDep = Strings.Format(Conversions.ToDate(sprITRUTxPayment2_Sheet1.Cells[i, 1].Text), "yyyy-MM-dd");

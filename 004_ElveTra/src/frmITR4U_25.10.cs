@@ -5,7 +5,6 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using System.IO;
 using FarPoint.Win.Spread.CellType;
-using static BriteRex.API21.API21Utils;
 using BriteRex.API21;
 using static ElveTra.TPITRMod1;
 using Microsoft.VisualBasic;

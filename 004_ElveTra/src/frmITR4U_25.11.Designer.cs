@@ -190,7 +190,7 @@ namespace ElveTra
         {
             if (Operators.ConditionalCompareObjectEqual(this.sprOS_Sheet1.Cells[e.Row, 0].Value, "NOT89A", false))
             {
-                TPITRMod1.Set80ComboCellTypeText("89A", (short)e.Row, ref sprOS_Sheet1);
+                { var sprOS_Sheet1Ref = sprOS_Sheet1; TPITRMod1.Set80ComboCellTypeText("89A", (short)e.Row, ref sprOS_Sheet1Ref); }
             }
         }
 

@@ -4,7 +4,6 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using static ElveTra.modItrForm;
 
 namespace ElveTra
 {

@@ -10,7 +10,6 @@ namespace ElveTra
     [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR4_24 : System.Windows.Forms.Form
     {
-        private TextBox _txtIncreliefus89AOS;
 
         internal virtual TextBox txtIncreliefus89AOS
         {
@@ -30,16 +29,12 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label183;
-
         internal virtual Label Label183
         {
             get { return _Label183; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label183 = value; }
         }
-
-        private System.Windows.Forms.ComboBox _cboNewTaxRegime;
 
         internal virtual ComboBox cboNewTaxRegime
         {
@@ -59,8 +54,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _lblITR4;
-
         internal virtual Label lblITR4
         {
             get { return _lblITR4; }
@@ -68,16 +61,12 @@ namespace ElveTra
             set { _lblITR4 = value; }
         }
 
-        private System.Windows.Forms.Label _Label185;
-
         internal virtual Label Label185
         {
             get { return _Label185; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label185 = value; }
         }
-
-        private System.Windows.Forms.ComboBox _cboOutNewTax;
 
         internal virtual ComboBox cboOutNewTax
         {
@@ -97,16 +86,12 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label1;
-
         internal virtual Label Label1
         {
             get { return _Label1; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label1 = value; }
         }
-
-        private System.Windows.Forms.TextBox _txtForm10IEAAckNo;
 
         internal virtual TextBox txtForm10IEAAckNo
         {
@@ -115,16 +100,12 @@ namespace ElveTra
             set { _txtForm10IEAAckNo = value; }
         }
 
-        private System.Windows.Forms.MaskedTextBox _mskForm10IEADate;
-
         internal virtual MaskedTextBox mskForm10IEADate
         {
             get { return _mskForm10IEADate; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _mskForm10IEADate = value; }
         }
-
-        private System.Windows.Forms.Label _Label173;
 
         internal virtual Label Label173
         {
@@ -133,16 +114,12 @@ namespace ElveTra
             set { _Label173 = value; }
         }
 
-        private System.Windows.Forms.Label _Label174;
-
         internal virtual Label Label174
         {
             get { return _Label174; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label174 = value; }
         }
-
-        private System.Windows.Forms.Label _Label186;
 
         internal virtual Label Label186
         {
@@ -151,16 +128,12 @@ namespace ElveTra
             set { _Label186 = value; }
         }
 
-        private System.Windows.Forms.Label _Label187;
-
         internal virtual Label Label187
         {
             get { return _Label187; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label187 = value; }
         }
-
-        private System.Windows.Forms.Label _Label188;
 
         internal virtual Label Label188
         {
@@ -169,16 +142,12 @@ namespace ElveTra
             set { _Label188 = value; }
         }
 
-        private System.Windows.Forms.Label _Label189;
-
         internal virtual Label Label189
         {
             get { return _Label189; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label189 = value; }
         }
-
-        private System.Windows.Forms.PictureBox _piclocknewregime;
 
         internal virtual PictureBox piclocknewregime
         {
@@ -198,8 +167,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtGTO44ADACash;
-
         internal virtual TextBox txtGTO44ADACash
         {
             get { return _txtGTO44ADACash; }
@@ -217,8 +184,6 @@ namespace ElveTra
                     x.TextChanged += a;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtGTO44ADAOther;
 
         internal virtual TextBox txtGTO44ADAOther
         {
@@ -238,8 +203,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.TextBox _txtGTO44ADAaccount;
-
         internal virtual TextBox txtGTO44ADAaccount
         {
             get { return _txtGTO44ADAaccount; }
@@ -257,8 +220,6 @@ namespace ElveTra
                     x.TextChanged += a;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtGTOCash;
 
         internal virtual TextBox txtGTOCash
         {
@@ -278,16 +239,12 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label480;
-
         internal virtual Label Label480
         {
             get { return _Label480; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label480 = value; }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80U;
 
         internal virtual FarPoint.Win.Spread.FpSpread spr80U
         {
@@ -321,8 +278,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _spr80U_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView spr80U_Sheet1
         {
             get { return _spr80U_Sheet1; }
@@ -330,16 +285,12 @@ namespace ElveTra
             set { _spr80U_Sheet1 = value; }
         }
 
-        private System.Windows.Forms.Label _Label474;
-
         internal virtual Label Label474
         {
             get { return _Label474; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label474 = value; }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80DD;
 
         internal virtual FarPoint.Win.Spread.FpSpread spr80DD
         {
@@ -373,16 +324,12 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _spr80DD_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView spr80DD_Sheet1
         {
             get { return _spr80DD_Sheet1; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _spr80DD_Sheet1 = value; }
         }
-
-        private TextBox _txt80GGCOther;
 
         internal virtual TextBox txt80GGCOther
         {
@@ -391,16 +338,12 @@ namespace ElveTra
             set { _txt80GGCOther = value; }
         }
 
-        private TextBox _txt80GGCCash;
-
         internal virtual TextBox txt80GGCCash
         {
             get { return _txt80GGCCash; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _txt80GGCCash = value; }
         }
-
-        private TextBox _txt80GGCeligibleamt;
 
         internal virtual TextBox txt80GGCeligibleamt
         {
@@ -409,8 +352,6 @@ namespace ElveTra
             set { _txt80GGCeligibleamt = value; }
         }
 
-        private TextBox _txt80GGCTotal;
-
         internal virtual TextBox txt80GGCTotal
         {
             get { return _txt80GGCTotal; }
@@ -418,16 +359,12 @@ namespace ElveTra
             set { _txt80GGCTotal = value; }
         }
 
-        private System.Windows.Forms.Label _Label473;
-
         internal virtual Label Label473
         {
             get { return _Label473; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label473 = value; }
         }
-
-        private FarPoint.Win.Spread.FpSpread _spr80GGC;
 
         internal virtual FarPoint.Win.Spread.FpSpread spr80GGC
         {
@@ -464,16 +401,12 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _spr80GGC_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView spr80GGC_Sheet1
         {
             get { return _spr80GGC_Sheet1; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _spr80GGC_Sheet1 = value; }
         }
-
-        private System.Windows.Forms.ComboBox _cboITRDueDate;
 
         internal virtual System.Windows.Forms.ComboBox cboITRDueDate
         {
@@ -482,16 +415,12 @@ namespace ElveTra
             set { _cboITRDueDate = value; }
         }
 
-        private System.Windows.Forms.Label _Label466;
-
         internal virtual Label Label466
         {
             get { return _Label466; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _Label466 = value; }
         }
-
-        private System.Windows.Forms.TextBox _txtGTO44AD;
 
         internal virtual TextBox txtGTO44AD
         {
@@ -500,8 +429,6 @@ namespace ElveTra
             set { _txtGTO44AD = value; }
         }
 
-        private System.Windows.Forms.CheckBox _chkprintdate;
-
         internal virtual System.Windows.Forms.CheckBox chkprintdate
         {
             get { return _chkprintdate; }
@@ -509,16 +436,12 @@ namespace ElveTra
             set { _chkprintdate = value; }
         }
 
-        private System.Windows.Forms.CheckBox _ChkuploadITR;
-
         internal virtual System.Windows.Forms.CheckBox ChkuploadITR
         {
             get { return _ChkuploadITR; }
             [MethodImpl(MethodImplOptions.Synchronized)]
             set { _ChkuploadITR = value; }
         }
-
-        private System.Windows.Forms.CheckBox _chkPDF;
 
         internal virtual System.Windows.Forms.CheckBox chkPDF
         {

@@ -42,7 +42,7 @@ namespace ElveTra
             foreach (System.Windows.Forms.TabPage tabPage in TabControl1.TabPages)
             {
                 object Ctrl = tabPage;
-                DORLETIAMod1.ClearControlText(ref Ctrl);
+                TPITRMod1.ClearControlText(ref Ctrl);
             }
         }
 

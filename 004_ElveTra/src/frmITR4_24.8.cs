@@ -12,7 +12,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR4_24 : Form
     {
 

@@ -44,13 +44,7 @@ namespace ElveTra
             this.InitializeComponent();
         }
         #endregion
-
         #region Global Declarations
-        DataTable dtAssesseeInfo;
-        DataTable dtTaxDetails;
-
-        int intM;
-        DataTable dtBusCode;
         #endregion
 
         #region Events & Triggers

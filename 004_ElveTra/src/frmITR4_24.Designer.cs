@@ -6,7 +6,6 @@ namespace ElveTra
 {
 	public partial class frmITR4_24 : System.Windows.Forms.Form
 	{
-		private System.Windows.Forms.Panel _Panel1;
 
 		internal virtual System.Windows.Forms.Panel Panel1
 		{
@@ -21,8 +20,6 @@ namespace ElveTra
 				_Panel1 = value;
 			}
 		}
-
-		private System.Windows.Forms.TabControl _TabControl1;
 
 		internal virtual System.Windows.Forms.TabControl TabControl1
 		{
@@ -48,8 +45,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TabPage _TabPage1;
-
 		internal virtual System.Windows.Forms.TabPage TabPage1
 		{
 			get
@@ -64,8 +59,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TabPage _TabPage2;
-
 		internal virtual System.Windows.Forms.TabPage TabPage2
 		{
 			get
@@ -79,8 +72,6 @@ namespace ElveTra
 				_TabPage2 = value;
 			}
 		}
-
-		private System.Windows.Forms.Button _btnNext;
 
 		internal virtual System.Windows.Forms.Button btnNext
 		{
@@ -106,8 +97,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Button _btnPrev;
-
 		internal virtual System.Windows.Forms.Button btnPrev
 		{
 			get
@@ -132,8 +121,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TabPage _TabPage3;
-
 		internal virtual System.Windows.Forms.TabPage TabPage3
 		{
 			get
@@ -147,8 +134,6 @@ namespace ElveTra
 				_TabPage3 = value;
 			}
 		}
-
-		private System.Windows.Forms.TabPage _TabPage5;
 
 		internal virtual System.Windows.Forms.TabPage TabPage5
 		{
@@ -164,8 +149,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TabPage _TabPage6;
-
 		internal virtual System.Windows.Forms.TabPage TabPage6
 		{
 			get
@@ -179,8 +162,6 @@ namespace ElveTra
 				_TabPage6 = value;
 			}
 		}
-
-		private System.Windows.Forms.TabPage _TabPage7;
 
 		internal virtual System.Windows.Forms.TabPage TabPage7
 		{
@@ -196,8 +177,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label65;
-
 		internal virtual System.Windows.Forms.Label Label65
 		{
 			get
@@ -211,8 +190,6 @@ namespace ElveTra
 				_Label65 = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label3;
 
 		internal virtual System.Windows.Forms.Label Label3
 		{
@@ -228,8 +205,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.ComboBox _cboStatus;
-
 		internal virtual System.Windows.Forms.ComboBox cboStatus
 		{
 			get
@@ -243,8 +218,6 @@ namespace ElveTra
 				_cboStatus = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label85;
 
 		internal virtual System.Windows.Forms.Label Label85
 		{
@@ -260,8 +233,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtAddress2;
-
 		internal virtual System.Windows.Forms.TextBox txtAddress2
 		{
 			get
@@ -275,8 +246,6 @@ namespace ElveTra
 				_txtAddress2 = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label16;
 
 		internal virtual System.Windows.Forms.Label Label16
 		{
@@ -292,8 +261,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtMobileNo2;
-
 		internal virtual System.Windows.Forms.TextBox txtMobileNo2
 		{
 			get
@@ -307,8 +274,6 @@ namespace ElveTra
 				_txtMobileNo2 = value;
 			}
 		}
-
-		private System.Windows.Forms.ComboBox _cboCountry;
 
 		internal virtual System.Windows.Forms.ComboBox cboCountry
 		{
@@ -324,8 +289,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtMobileNo1;
-
 		internal virtual System.Windows.Forms.TextBox txtMobileNo1
 		{
 			get
@@ -339,8 +302,6 @@ namespace ElveTra
 				_txtMobileNo1 = value;
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtPhoneNo;
 
 		internal virtual System.Windows.Forms.TextBox txtPhoneNo
 		{
@@ -356,8 +317,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtSTDCode;
-
 		internal virtual System.Windows.Forms.TextBox txtSTDCode
 		{
 			get
@@ -371,8 +330,6 @@ namespace ElveTra
 				_txtSTDCode = value;
 			}
 		}
-
-		private System.Windows.Forms.ComboBox _cboState;
 
 		internal virtual System.Windows.Forms.ComboBox cboState
 		{
@@ -388,8 +345,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtAddress4;
-
 		internal virtual System.Windows.Forms.TextBox txtAddress4
 		{
 			get
@@ -403,8 +358,6 @@ namespace ElveTra
 				_txtAddress4 = value;
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtEmail;
 
 		internal virtual System.Windows.Forms.TextBox txtEmail
 		{
@@ -420,8 +373,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtPIN;
-
 		internal virtual System.Windows.Forms.TextBox txtPIN
 		{
 			get
@@ -435,8 +386,6 @@ namespace ElveTra
 				_txtPIN = value;
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtCity;
 
 		internal virtual System.Windows.Forms.TextBox txtCity
 		{
@@ -452,8 +401,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtAddress3;
-
 		internal virtual System.Windows.Forms.TextBox txtAddress3
 		{
 			get
@@ -467,8 +414,6 @@ namespace ElveTra
 				_txtAddress3 = value;
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtAddress1;
 
 		internal virtual System.Windows.Forms.TextBox txtAddress1
 		{
@@ -484,8 +429,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label19;
-
 		internal virtual System.Windows.Forms.Label Label19
 		{
 			get
@@ -499,8 +442,6 @@ namespace ElveTra
 				_Label19 = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label18;
 
 		internal virtual System.Windows.Forms.Label Label18
 		{
@@ -516,8 +457,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label17;
-
 		internal virtual System.Windows.Forms.Label Label17
 		{
 			get
@@ -531,8 +470,6 @@ namespace ElveTra
 				_Label17 = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label14;
 
 		internal virtual System.Windows.Forms.Label Label14
 		{
@@ -548,8 +485,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label13;
-
 		internal virtual System.Windows.Forms.Label Label13
 		{
 			get
@@ -563,8 +498,6 @@ namespace ElveTra
 				_Label13 = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label12;
 
 		internal virtual System.Windows.Forms.Label Label12
 		{
@@ -580,8 +513,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label11;
-
 		internal virtual System.Windows.Forms.Label Label11
 		{
 			get
@@ -595,8 +526,6 @@ namespace ElveTra
 				_Label11 = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label10;
 
 		internal virtual System.Windows.Forms.Label Label10
 		{
@@ -612,8 +541,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label9;
-
 		internal virtual System.Windows.Forms.Label Label9
 		{
 			get
@@ -627,8 +554,6 @@ namespace ElveTra
 				_Label9 = value;
 			}
 		}
-
-		private System.Windows.Forms.MaskedTextBox _mskDOB;
 
 		internal virtual System.Windows.Forms.MaskedTextBox mskDOB
 		{
@@ -644,8 +569,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label8;
-
 		internal virtual System.Windows.Forms.Label Label8
 		{
 			get
@@ -659,8 +582,6 @@ namespace ElveTra
 				_Label8 = value;
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtLastName;
 
 		internal virtual System.Windows.Forms.TextBox txtLastName
 		{
@@ -676,8 +597,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtMiddleName;
-
 		internal virtual System.Windows.Forms.TextBox txtMiddleName
 		{
 			get
@@ -691,8 +610,6 @@ namespace ElveTra
 				_txtMiddleName = value;
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtFirstName;
 
 		internal virtual System.Windows.Forms.TextBox txtFirstName
 		{
@@ -708,8 +625,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label6;
-
 		internal virtual System.Windows.Forms.Label Label6
 		{
 			get
@@ -723,8 +638,6 @@ namespace ElveTra
 				_Label6 = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label5;
 
 		internal virtual System.Windows.Forms.Label Label5
 		{
@@ -740,8 +653,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label2;
-
 		internal virtual System.Windows.Forms.Label Label2
 		{
 			get
@@ -755,8 +666,6 @@ namespace ElveTra
 				_Label2 = value;
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtIntermediaryCity;
 
 		internal virtual System.Windows.Forms.TextBox txtIntermediaryCity
 		{
@@ -772,8 +681,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtIntemediaryName;
-
 		internal virtual System.Windows.Forms.TextBox txtIntemediaryName
 		{
 			get
@@ -787,8 +694,6 @@ namespace ElveTra
 				_txtIntemediaryName = value;
 			}
 		}
-
-		private System.Windows.Forms.CheckBox _chkERI;
 
 		internal virtual System.Windows.Forms.CheckBox chkERI
 		{
@@ -804,8 +709,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.ComboBox _cboReturnCode;
-
 		internal virtual System.Windows.Forms.ComboBox cboReturnCode
 		{
 			get
@@ -819,8 +722,6 @@ namespace ElveTra
 				_cboReturnCode = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label28;
 
 		internal virtual System.Windows.Forms.Label Label28
 		{
@@ -836,8 +737,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.ComboBox _cboReturnType;
-
 		internal virtual System.Windows.Forms.ComboBox cboReturnType
 		{
 			get
@@ -851,8 +750,6 @@ namespace ElveTra
 				_cboReturnType = value;
 			}
 		}
-
-		private System.Windows.Forms.MaskedTextBox _txtRetDate;
 
 		internal virtual System.Windows.Forms.MaskedTextBox txtRetDate
 		{
@@ -868,8 +765,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtAcknowNo;
-
 		internal virtual System.Windows.Forms.TextBox txtAcknowNo
 		{
 			get
@@ -883,8 +778,6 @@ namespace ElveTra
 				_txtAcknowNo = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label24;
 
 		internal virtual System.Windows.Forms.Label Label24
 		{
@@ -900,8 +793,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label23;
-
 		internal virtual System.Windows.Forms.Label Label23
 		{
 			get
@@ -916,8 +807,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label22;
-
 		internal virtual System.Windows.Forms.Label Label22
 		{
 			get
@@ -931,8 +820,6 @@ namespace ElveTra
 				_Label22 = value;
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtGrossTotalIncome;
 
 		internal virtual System.Windows.Forms.TextBox txtGrossTotalIncome
 		{
@@ -959,8 +846,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtOtherIncom;
-
 		internal virtual System.Windows.Forms.TextBox txtOtherIncom
 		{
 			get
@@ -985,8 +870,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtHouseIncome;
 
 		internal virtual System.Windows.Forms.TextBox txtHouseIncome
 		{
@@ -1013,8 +896,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label32;
-
 		internal virtual System.Windows.Forms.Label Label32
 		{
 			get
@@ -1028,8 +909,6 @@ namespace ElveTra
 				_Label32 = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label31;
 
 		internal virtual System.Windows.Forms.Label Label31
 		{
@@ -1045,8 +924,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.TextBox _txtTotalIncome;
-
 		internal virtual System.Windows.Forms.TextBox txtTotalIncome
 		{
 			get
@@ -1060,8 +937,6 @@ namespace ElveTra
 				_txtTotalIncome = value;
 			}
 		}
-
-		private FarPoint.Win.Spread.FpSpread _sprDeduction;
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprDeduction
 		{
@@ -1102,8 +977,6 @@ namespace ElveTra
 			}
 		}
 
-		private FarPoint.Win.Spread.SheetView _sprDeduction_Sheet1;
-
 		internal virtual FarPoint.Win.Spread.SheetView sprDeduction_Sheet1
 		{
 			get
@@ -1117,8 +990,6 @@ namespace ElveTra
 				_sprDeduction_Sheet1 = value;
 			}
 		}
-
-		private System.Windows.Forms.TextBox _txtTotalDeduction;
 
 		internal virtual System.Windows.Forms.TextBox txtTotalDeduction
 		{
@@ -1144,8 +1015,6 @@ namespace ElveTra
 			}
 		}
 
-		private System.Windows.Forms.Label _Label35;
-
 		internal virtual System.Windows.Forms.Label Label35
 		{
 			get
@@ -1159,8 +1028,6 @@ namespace ElveTra
 				_Label35 = value;
 			}
 		}
-
-		private System.Windows.Forms.Label _Label36;
 
 		internal virtual System.Windows.Forms.Label Label36
 		{

@@ -4,7 +4,6 @@ using FarPoint.Win.Spread;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class frmITR4_24 : Form
     {
         private System.ComponentModel.IContainer components;
@@ -290,58 +289,6 @@ namespace ElveTra
         private TextBox _txtFinSecured;
         private TextBox _txtFinUnsecured;
         private TextBox _txtFinAdvance;
-        private TextBox _txtFinSundryCre;
-        private TextBox _txtFinLia;
-        private TextBox _txtFinTotCapi;
-        private TextBox _txtFinFixed;
-        private TextBox _txtFinPartner;
-        private Label _Label157;
-        private Label _Label156;
-        private Label _Label155;
-        private Label _Label154;
-        private Label _Label153;
-        private Label _Label152;
-        private Label _Label151;
-        private Label _Label150;
-        private Label _Label92;
-        private TextBox _txtFinInventory;
-        private TextBox _txtFinDebtors;
-        private TextBox _txtFinBankBalance;
-        private TextBox _txtFinCash;
-        private TextBox _txtFinLoans;
-        private TextBox _txtFinOtherAsset;
-        private TextBox _txtFinTotAsset;
-        private TextBox _txtGSTTot;
-        private Label _Label68;
-        private Label _Label67;
-        private Label _Label69;
-        private TextBox _txtExemptOth;
-        private FpSpread _sprExemptIncome;
-        private SheetView _sprExemptIncome_Sheet1;
-        private Label _Label15;
-        private TextBox _txtTDS26QC;
-        private FpSpread _sprTDS26QC;
-        private SheetView _sprTDS26QC_Sheet1;
-        private Label _Label87;
-        private TextBox _txtMobCon;
-        private TextBox _txtMobCon1;
-        private Button _btnBussMaster;
-        private FpSpread _sprGST;
-        private SheetView _sprGST_Sheet1;
-        private ComboBox _cboCapacity;
-        private Button _btnSaveToComputation;
-        private TextBox _txtSalNet;
-        private TextBox _txtSal16iiDed;
-        private TextBox _txtSal16iiiDed;
-        private Label _Label29;
-        private Label _Label131;
-        private Label _Label132;
-        private Label _Label133;
-        private TextBox _txtSalLieu;
-        private TextBox _txtSalAllow;
-        private TextBox _txtSalPer;
-        private TextBox _txtSal16iaDed;
-        private TextBox _txtSal;
         private Label _Label134;
         private Label _Label149;
         private Label _Label161;

@@ -7,7 +7,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR4_25 : System.Windows.Forms.Form
 	{
 		internal virtual TextBox txtAddress2 { get; set; }
@@ -25,40 +24,6 @@ namespace ElveTra
 		internal virtual TextBox txtGrossTotalIncome { get; set; }
 		internal virtual TextBox txtTotalIncome { get; set; }
 		internal virtual FarPoint.Win.Spread.FpSpread sprDeduction { get; set; }
-		internal virtual TextBox txtTotIntrstPayable { get; set; }
-		internal virtual TextBox txtBalanceTaxPayable { get; set; }
-		internal virtual TextBox txtTaxPayable { get; set; }
-		internal virtual TextBox txtTotalTaxPaid { get; set; }
-		internal virtual TextBox txtRefund { get; set; }
-		internal virtual MaskedTextBox mskFormDate { get; set; }
-		internal virtual TextBox txtVerificationPAN { get; set; }
-		internal virtual TextBox txtFullName { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprNatureOfBusiness { get; set; }
-		internal virtual MaskedTextBox txtPAN { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread spr44AE { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprSchBA { get; set; }
-		internal virtual TextBox txtHpInterest { get; set; }
-		internal virtual TextBox txtTotTxplsIntrst { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprExemptIncome { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprGST { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprOS { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprSalAllowance { get; set; }
-		internal virtual ComboBox cboElectric { get; set; }
-		internal virtual ComboBox cboTravelExpenses { get; set; }
-		internal virtual ComboBox cboDiposited1Crore { get; set; }
-		internal virtual TextBox txtElectric { get; set; }
-		internal virtual TextBox txtTravelExpenses { get; set; }
-		internal virtual TextBox txtDiposited1Crore { get; set; }
-		internal virtual ComboBox cboSevenProvo { get; set; }
-		internal virtual TextBox txtHlthInsPremParentsSrCtzn { get; set; }
-		internal virtual TextBox txtHlthInsPremParents { get; set; }
-		internal virtual TextBox txtHlthInsPremSlfFamSrCtzn { get; set; }
-		internal virtual TextBox txtHealthInsPremSlfFam { get; set; }
-		internal virtual CheckBox chkPDF { get; set; }
-		internal virtual TextBox txtLTCG112A { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns1b_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns2a_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread spr80DHealthIns2b { get; set; }
 		private void spr80DHealthIns2b_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
 		{
 			if (e.AdvanceNext)
@@ -71,12 +36,6 @@ namespace ElveTra
 		{
 			TPITRMod1.activeSpread = spr80DHealthIns2b;
 		}
-		internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns2b_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView spr80DHealthIns1a_Sheet1 { get; set; }
-		internal virtual TextBox txtTot80EEB { get; set; }
-		internal virtual TextBox txtTot80EE { get; set; }
-		internal virtual TextBox txtTot80E { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprInt80EEA { get; set; }
 		private void sprInt80EEB_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
 		{
 			if (e.AdvanceNext)
@@ -84,7 +43,6 @@ namespace ElveTra
 				sprInt80EEB_Sheet1.RowCount += 1;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.SheetView sprInt80EEA_Sheet1 { get; set; }
 		private void sprInt80EEA_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
 		{
 			if (e.AdvanceNext)
@@ -92,8 +50,6 @@ namespace ElveTra
 				sprInt80EEA_Sheet1.RowCount += 1;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprInt80EE { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprInt80EE_Sheet1 { get; set; }
 		private void sprInt80EE_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
 		{
 			if (e.AdvanceNext)
@@ -101,8 +57,6 @@ namespace ElveTra
 				sprInt80EE_Sheet1.RowCount += 1;
 			}
 		}
-		internal virtual FarPoint.Win.Spread.FpSpread sprInt80E { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprInt80E_Sheet1 { get; set; }
 		private void sprInt80E_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
 		{
 			if (e.AdvanceNext)
@@ -110,10 +64,6 @@ namespace ElveTra
 				sprInt80E_Sheet1.RowCount += 1;
 			}
 		}
-		internal virtual TextBox txtTot80EEA { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprInt80EEB { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprInt80EEB_Sheet1 { get; set; }
-		internal virtual TextBox txttotHPInt { get; set; }
 		private void sprInt80E_MouseDown(object sender, MouseEventArgs e)
 		{
 			TPITRMod1.activeSpread = sprInt80E;
@@ -191,12 +141,6 @@ namespace ElveTra
 		{
 			TPITRMod1.activeSpread = sprHPInterest;
 		}
-
-		internal virtual FarPoint.Win.Spread.FpSpread sprHPInterest { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprHPInterest_Sheet1 { get; set; }
-		internal virtual TextBox txtTot80C { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread spr80CDetails { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView spr80CDetails_Sheet1 { get; set; }
 		private void spr80CDetails_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
 		{
 			if (e.AdvanceNext)
@@ -218,7 +162,6 @@ namespace ElveTra
 		{
 			TPITRMod1.activeSpread = spr80CDetails;
 		}
-		internal virtual TextBox txtGrossTotIncomeIncLTCG112A { get; set; }
 
 		private void sprInt80E_EditChange(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
 		{

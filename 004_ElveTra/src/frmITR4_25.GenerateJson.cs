@@ -310,7 +310,7 @@ namespace ElveTra
             {
                 obj_ITR_Json_MAIN.ITR.ITR4.IncomeDeductions.IncomeNotified89AType = new List<ITR4_25MainJson.ITRJson.IncomedeductionsJson.IncomeNotified89ATypeJson>();
                 {
-                    ref var withBlock = ref sprSal89A_Sheet1;
+                    var withBlock = sprSal89A_Sheet1;
                     for (int Iter89A = 0; Iter89A <= (withBlock.NonEmptyRowCount - 1); Iter89A++)
                     {
                         ITR4_25MainJson.ITRJson.IncomedeductionsJson.IncomeNotified89ATypeJson NOT89A = new ITR4_25MainJson.ITRJson.IncomedeductionsJson.IncomeNotified89ATypeJson();
@@ -328,7 +328,7 @@ namespace ElveTra
                 obj_ITR_Json_MAIN.ITR.ITR4.IncomeDeductions.AllwncExemptUs10 = new ITR4_25MainJson.ITRJson.IncomedeductionsJson.Allwncexemptus10Json();
                 obj_ITR_Json_MAIN.ITR.ITR4.IncomeDeductions.AllwncExemptUs10.AllwncExemptUs10Dtls = new List<ITR4_25MainJson.ITRJson.IncomedeductionsJson.Allwncexemptus10Json.AllwncExemptUs10DtlsJson>();
                 {
-                    ref var withBlock1 = ref sprSalAllowance_Sheet1;
+                    var withBlock1 = sprSalAllowance_Sheet1;
                     for (int IterAllowance = 0; IterAllowance <= (withBlock1.NonEmptyRowCount - 1); IterAllowance++)
                     {
                         ITR4_25MainJson.ITRJson.IncomedeductionsJson.Allwncexemptus10Json.AllwncExemptUs10DtlsJson Allowance = new ITR4_25MainJson.ITRJson.IncomedeductionsJson.Allwncexemptus10Json.AllwncExemptUs10DtlsJson();
@@ -382,7 +382,7 @@ namespace ElveTra
                 obj_ITR_Json_MAIN.ITR.ITR4.IncomeDeductions.OthersInc = new ITR4_25MainJson.ITRJson.IncomedeductionsJson.OthersincJson();
                 obj_ITR_Json_MAIN.ITR.ITR4.IncomeDeductions.OthersInc.OthersIncDtlsOthSrc = new List<ITR4_25MainJson.ITRJson.IncomedeductionsJson.OthersincJson.OthersIncDtlsOthSrctype>();
                 {
-                    ref var withBlock2 = ref sprOS_Sheet1;
+                    var withBlock2 = sprOS_Sheet1;
                     for (int IterSO = 0; IterSO <= (withBlock2.NonEmptyRowCount - 1); IterSO++)
                     {
                         ITR4_25MainJson.ITRJson.IncomedeductionsJson.OthersincJson.OthersIncDtlsOthSrctype Others = new ITR4_25MainJson.ITRJson.IncomedeductionsJson.OthersincJson.OthersIncDtlsOthSrctype();
@@ -747,7 +747,7 @@ namespace ElveTra
             obj_ITR_Json_MAIN.ITR.ITR4.Refund.BankAccountDtls = new ITR4_25MainJson.ITRJson.RefundJson.BankaccountdtlsJson();
             obj_ITR_Json_MAIN.ITR.ITR4.Refund.BankAccountDtls.AddtnlBankDetails = new List<ITR4_25MainJson.ITRJson.RefundJson.BankaccountdtlsJson.BankDetailTypeJson>();
             {
-                ref var withBlock3 = ref sprSchBA_Sheet1;
+                var withBlock3 = sprSchBA_Sheet1;
                 for (int IterBNA = 0; IterBNA <= (withBlock3.NonEmptyRowCount - 1); IterBNA++)
                 {
                     ITR4_25MainJson.ITRJson.RefundJson.BankaccountdtlsJson.BankDetailTypeJson BankDetail = new ITR4_25MainJson.ITRJson.RefundJson.BankaccountdtlsJson.BankDetailTypeJson();
@@ -769,11 +769,11 @@ namespace ElveTra
                     obj_ITR_Json_MAIN.ITR.ITR4.Schedule80G.Don100Percent = new ITR4_25MainJson.ITRJson.Schedule80gJson.Don100percentJson();
                     obj_ITR_Json_MAIN.ITR.ITR4.Schedule80G.Don100Percent.DoneeWithPan = new List<ITR4_25MainJson.ITRJson.Schedule80gJson.DoneewithpanJson>();
                     {
-                        ref var withBlock4 = ref spr80GA_Sheet1;
+                        var withBlock4 = spr80GA_Sheet1;
                         for (int IterGA = 0; IterGA <= (spr80GA_Sheet1.NonEmptyRowCount - 1); IterGA++)
                         {
                             {
-                                ref var withBlock5 = ref withBlock4;
+                                var withBlock5 = withBlock4;
                                 ITR4_25MainJson.ITRJson.Schedule80gJson.DoneewithpanJson Don100Percent = new ITR4_25MainJson.ITRJson.Schedule80gJson.DoneewithpanJson();
                                 Don100Percent.DoneeWithPanName = withBlock5.Cells[(int)IterGA, 0].Text;
                                 Don100Percent.DoneePAN = withBlock5.Cells[(int)IterGA, 5].Text;
@@ -804,11 +804,11 @@ namespace ElveTra
                     obj_ITR_Json_MAIN.ITR.ITR4.Schedule80G.Don50PercentNoApprReqd = new ITR4_25MainJson.ITRJson.Schedule80gJson.Don50percentnoapprreqdJson();
                     obj_ITR_Json_MAIN.ITR.ITR4.Schedule80G.Don50PercentNoApprReqd.DoneeWithPan = new List<ITR4_25MainJson.ITRJson.Schedule80gJson.DoneewithpanJson>();
                     {
-                        ref var withBlock6 = ref spr80GB_Sheet1;
+                        var withBlock6 = spr80GB_Sheet1;
                         for (int IterGB = 0; IterGB <= (spr80GB_Sheet1.NonEmptyRowCount - 1); IterGB++)
                         {
                             {
-                                ref var withBlock7 = ref withBlock6;
+                                var withBlock7 = withBlock6;
                                 ITR4_25MainJson.ITRJson.Schedule80gJson.DoneewithpanJson Don50PercentNoApprReqd = new ITR4_25MainJson.ITRJson.Schedule80gJson.DoneewithpanJson();
                                 Don50PercentNoApprReqd.DoneeWithPanName = withBlock7.Cells[(int)IterGB, 0].Text;
                                 Don50PercentNoApprReqd.DoneePAN = withBlock7.Cells[(int)IterGB, 5].Text;
@@ -840,11 +840,11 @@ namespace ElveTra
                     if (spr80GC_Sheet1.NonEmptyRowCount > 0)
                     {
                         {
-                            ref var withBlock8 = ref spr80GC_Sheet1;
+                            var withBlock8 = spr80GC_Sheet1;
                             for (int IterGC = 0; IterGC <= (spr80GC_Sheet1.NonEmptyRowCount - 1); IterGC++)
                             {
                                 {
-                                    ref var withBlock9 = ref withBlock8;
+                                    var withBlock9 = withBlock8;
                                     ITR4_25MainJson.ITRJson.Schedule80gJson.DoneewithpanJson Don100PercentApprReqd = new ITR4_25MainJson.ITRJson.Schedule80gJson.DoneewithpanJson();
                                     Don100PercentApprReqd.DoneeWithPanName = withBlock9.Cells[(int)IterGC, 0].Text;
                                     Don100PercentApprReqd.DoneePAN = withBlock9.Cells[(int)IterGC, 5].Text;
@@ -877,11 +877,11 @@ namespace ElveTra
                     if (spr80GD_Sheet1.NonEmptyRowCount > 0)
                     {
                         {
-                            ref var withBlock10 = ref spr80GD_Sheet1;
+                            var withBlock10 = spr80GD_Sheet1;
                             for (int IterGD = 0; IterGD <= (spr80GD_Sheet1.NonEmptyRowCount - 1); IterGD++)
                             {
                                 {
-                                    ref var withBlock11 = ref withBlock10;
+                                    var withBlock11 = withBlock10;
                                     ITR4_25MainJson.ITRJson.Schedule80gJson.DoneewithpanJson Don50PercentApprReqd = new ITR4_25MainJson.ITRJson.Schedule80gJson.DoneewithpanJson();
                                     Don50PercentApprReqd.DoneeWithPanName = withBlock11.Cells[(int)IterGD, 0].Text;
                                     Don50PercentApprReqd.DoneePAN = withBlock11.Cells[(int)IterGD, 5].Text;
@@ -1069,7 +1069,7 @@ namespace ElveTra
             {
                 obj_ITR_Json_MAIN.ITR.ITR4.Schedule80GGC.Schedule80GGCDetails = new List<ITR4_25MainJson.ITRJson.Schedule80GGCJson.Schedule80GGCDetailsJson>();
                 {
-                    ref var withBlock14 = ref spr80GGC_Sheet1;
+                    var withBlock14 = spr80GGC_Sheet1;
                     for (int Iter80GG = 0; Iter80GG <= (spr80GGC_Sheet1.NonEmptyRowCount - 1); Iter80GG++)
                     {
                         ITR4_25MainJson.ITRJson.Schedule80GGCJson.Schedule80GGCDetailsJson Schedule80GGC80 = new ITR4_25MainJson.ITRJson.Schedule80GGCJson.Schedule80GGCDetailsJson();
@@ -1099,7 +1099,7 @@ namespace ElveTra
                 obj_ITR_Json_MAIN.ITR.ITR4.Schedule80E = new ITR4_25MainJson.ITRJson.Schedule80EJSon();
                 obj_ITR_Json_MAIN.ITR.ITR4.Schedule80E.Schedule80EDtls = new List<ITR4_25MainJson.ITRJson.Schedule80EJSon.Schedule80EDtlsJson>();
                 {
-                    ref var withBlock15 = ref sprInt80E_Sheet1;
+                    var withBlock15 = sprInt80E_Sheet1;
                     for (int Iter80E = 0; Iter80E <= (withBlock15.NonEmptyRowCount - 1); Iter80E++)
                     {
                         ITR4_25MainJson.ITRJson.Schedule80EJSon.Schedule80EDtlsJson Sch80E = new ITR4_25MainJson.ITRJson.Schedule80EJSon.Schedule80EDtlsJson();
@@ -1126,7 +1126,7 @@ namespace ElveTra
                 obj_ITR_Json_MAIN.ITR.ITR4.Schedule80EE = new ITR4_25MainJson.ITRJson.Schedule80EEJson();
                 obj_ITR_Json_MAIN.ITR.ITR4.Schedule80EE.Schedule80EEDtls = new List<ITR4_25MainJson.ITRJson.Schedule80EEJson.Schedule80EEDtlsJson>();
                 {
-                    ref var withBlock16 = ref sprInt80EE_Sheet1;
+                    var withBlock16 = sprInt80EE_Sheet1;
                     for (int Iter80EE = 0; Iter80EE <= (withBlock16.NonEmptyRowCount - 1); Iter80EE++)
                     {
                         ITR4_25MainJson.ITRJson.Schedule80EEJson.Schedule80EEDtlsJson Sch80EE = new ITR4_25MainJson.ITRJson.Schedule80EEJson.Schedule80EEDtlsJson();
@@ -1154,7 +1154,7 @@ namespace ElveTra
                 obj_ITR_Json_MAIN.ITR.ITR4.Schedule80EEA.PropStmpDtyVal = (long)Math.Round(Conversion.Val(txt80EEAStampValue.Text));
                 obj_ITR_Json_MAIN.ITR.ITR4.Schedule80EEA.Schedule80EEADtls = new List<ITR4_25MainJson.ITRJson.Schedule80EEAJSon.Schedule80EEADtlsJson>();
                 {
-                    ref var withBlock17 = ref sprInt80EEA_Sheet1;
+                    var withBlock17 = sprInt80EEA_Sheet1;
                     for (int Iter80EEA = 0; Iter80EEA <= (withBlock17.NonEmptyRowCount - 1); Iter80EEA++)
                     {
                         ITR4_25MainJson.ITRJson.Schedule80EEAJSon.Schedule80EEADtlsJson Sch80EEA = new ITR4_25MainJson.ITRJson.Schedule80EEAJSon.Schedule80EEADtlsJson();
@@ -1181,7 +1181,7 @@ namespace ElveTra
                 obj_ITR_Json_MAIN.ITR.ITR4.Schedule80EEB = new ITR4_25MainJson.ITRJson.Schedule80EEBJSon();
                 obj_ITR_Json_MAIN.ITR.ITR4.Schedule80EEB.Schedule80EEBDtls = new List<ITR4_25MainJson.ITRJson.Schedule80EEBJSon.Schedule80EEBDtlsJson>();
                 {
-                    ref var withBlock18 = ref sprInt80EEB_Sheet1;
+                    var withBlock18 = sprInt80EEB_Sheet1;
                     for (int Iter80EEB = 0; Iter80EEB <= (withBlock18.NonEmptyRowCount - 1); Iter80EEB++)
                     {
                         ITR4_25MainJson.ITRJson.Schedule80EEBJSon.Schedule80EEBDtlsJson Sch80EEB = new ITR4_25MainJson.ITRJson.Schedule80EEBJSon.Schedule80EEBDtlsJson();
@@ -1209,7 +1209,7 @@ namespace ElveTra
                 obj_ITR_Json_MAIN.ITR.ITR4.Schedule80C = new ITR4_25MainJson.ITRJson.Schedule80CJSon();
                 obj_ITR_Json_MAIN.ITR.ITR4.Schedule80C.Schedule80CDtls = new List<ITR4_25MainJson.ITRJson.Schedule80CJSon.Schedule80CDtlsJson>();
                 {
-                    ref var withBlock19 = ref spr80CDetails_Sheet1;
+                    var withBlock19 = spr80CDetails_Sheet1;
                     for (int Iter80C = 0; Iter80C <= (withBlock19.NonEmptyRowCount - 1); Iter80C++)
                     {
                         ITR4_25MainJson.ITRJson.Schedule80CJSon.Schedule80CDtlsJson Sch80C = new ITR4_25MainJson.ITRJson.Schedule80CJSon.Schedule80CDtlsJson();
@@ -1227,7 +1227,7 @@ namespace ElveTra
                 obj_ITR_Json_MAIN.ITR.ITR4.ScheduleUs24B = new ITR4_25MainJson.ITRJson.ScheduleUs24BJSon();
                 obj_ITR_Json_MAIN.ITR.ITR4.ScheduleUs24B.ScheduleUs24BDtls = new List<ITR4_25MainJson.ITRJson.ScheduleUs24BJSon.ScheduleUs24BDtlsJson>();
                 {
-                    ref var withBlock20 = ref sprHPInterest_Sheet1;
+                    var withBlock20 = sprHPInterest_Sheet1;
                     for (int Iter24B = 0; Iter24B <= (withBlock20.NonEmptyRowCount - 1); Iter24B++)
                     {
                         ITR4_25MainJson.ITRJson.ScheduleUs24BJSon.ScheduleUs24BDtlsJson Sch24B = new ITR4_25MainJson.ITRJson.ScheduleUs24BJSon.ScheduleUs24BDtlsJson();
@@ -1270,7 +1270,7 @@ namespace ElveTra
                 obj_ITR_Json_MAIN.ITR.ITR4.TaxExmpIntIncDtls.OthersInc = new ITR4_25MainJson.ITRJson.TaxexmpintincdtlsJson.OthersIncJson();
                 obj_ITR_Json_MAIN.ITR.ITR4.TaxExmpIntIncDtls.OthersInc.OthersIncDtls = new List<ITR4_25MainJson.ITRJson.TaxexmpintincdtlsJson.OthersIncJson.OthersIncDtlsJson>();
                 {
-                    ref var withBlock21 = ref sprExemptIncome_Sheet1;
+                    var withBlock21 = sprExemptIncome_Sheet1;
                     for (int IterExempt = 0; IterExempt <= (withBlock21.NonEmptyRowCount - 1); IterExempt++)
                     {
                         ITR4_25MainJson.ITRJson.TaxexmpintincdtlsJson.OthersIncJson.OthersIncDtlsJson IncExempt = new ITR4_25MainJson.ITRJson.TaxexmpintincdtlsJson.OthersIncJson.OthersIncDtlsJson();
@@ -1328,7 +1328,7 @@ namespace ElveTra
             obj_ITR_Json_MAIN.ITR.ITR4.ScheduleBP = new ITR4_25MainJson.ITRJson.SchedulebpJson();
             // Only for Nature of Business other than Speculation, Speculation and Speculation Loss
             {
-                ref var withBlock22 = ref sprNatureOfBusiness_Sheet1;
+                var withBlock22 = sprNatureOfBusiness_Sheet1;
                 string TempData = "";
                 // Nature of business u/s 44AD For Individual,HUF
                 if (withBlock22.NonEmptyRowCount > 0 & Conversion.Val(txtTotal44AD.Text) > 0d)
@@ -1403,14 +1403,14 @@ namespace ElveTra
             }
 
             {
-                ref var withBlock23 = ref spr44AE_Sheet1;
+                var withBlock23 = spr44AE_Sheet1;
                 if (withBlock23.NonEmptyRowCount > 0)
                 {
                     obj_ITR_Json_MAIN.ITR.ITR4.ScheduleBP.GoodsDtlsUs44AE = new List<ITR4_25MainJson.ITRJson.SchedulebpJson.Goodsdtlsus44aeJson>();
                     for (int Iter44AE2 = 0; Iter44AE2 <= (spr44AE_Sheet1.NonEmptyRowCount - 1); Iter44AE2++)
                     {
                         {
-                            ref var withBlock24 = ref withBlock23;
+                            var withBlock24 = withBlock23;
                             ITR4_25MainJson.ITRJson.SchedulebpJson.Goodsdtlsus44aeJson GoodsDetails = new ITR4_25MainJson.ITRJson.SchedulebpJson.Goodsdtlsus44aeJson();
                             GoodsDetails.RegNumberGoodsCarriage = withBlock24.Cells[(int)Iter44AE2, 0].Text;
                             GoodsDetails.OwnedLeasedHiredFlag = Conversions.ToString(withBlock24.Cells[(int)Iter44AE2, 1].Value);
@@ -1434,7 +1434,7 @@ namespace ElveTra
             obj_ITR_Json_MAIN.ITR.ITR4.ScheduleBP.PersumptiveInc44AE.TotalPersumptiveInc = (long)Math.Round(Conversion.Val(txtTotal44AE.Text));
             obj_ITR_Json_MAIN.ITR.ITR4.ScheduleBP.PersumptiveInc44AE.IncChargeableUnderBus = (long)Math.Round(Conversion.Val(txtTotalBP.Text));
             {
-                ref var withBlock25 = ref sprGST_Sheet1;
+                var withBlock25 = sprGST_Sheet1;
                 if (withBlock25.NonEmptyRowCount > 0)
                 {
                     obj_ITR_Json_MAIN.ITR.ITR4.ScheduleBP.TurnoverGrsRcptForGSTIN = new List<ITR4_25MainJson.ITRJson.SchedulebpJson.TurnoverGrsRcptForGSTINJson>();
@@ -1509,7 +1509,7 @@ namespace ElveTra
                 obj_ITR_Json_MAIN.ITR.ITR4.ScheduleIT = new ITR4_25MainJson.ITRJson.ScheduleitJson();
                 obj_ITR_Json_MAIN.ITR.ITR4.ScheduleIT.TaxPayment = new List<ITR4_25MainJson.ITRJson.ScheduleitJson.TaxpaymentsJSon>();
                 {
-                    ref var withBlock26 = ref sprTaxPayment_Sheet1;
+                    var withBlock26 = sprTaxPayment_Sheet1;
                     for (int ItTaxPayement = 0; ItTaxPayement <= (withBlock26.NonEmptyRowCount - 1); ItTaxPayement++)
                     {
                         ITR4_25MainJson.ITRJson.ScheduleitJson.TaxpaymentsJSon TaxPaymentG = new ITR4_25MainJson.ITRJson.ScheduleitJson.TaxpaymentsJSon();
@@ -1534,7 +1534,7 @@ namespace ElveTra
             }
 
             {
-                ref var withBlock27 = ref sprTCS_Sheet1;
+                var withBlock27 = sprTCS_Sheet1;
                 if (withBlock27.NonEmptyRowCount > 0)
                 {
                     obj_ITR_Json_MAIN.ITR.ITR4.ScheduleTCS = new ITR4_25MainJson.ITRJson.ScheduletcsJson();
@@ -1556,7 +1556,7 @@ namespace ElveTra
             }
 
             {
-                ref var withBlock28 = ref sprTDSOnSalary_Sheet1;
+                var withBlock28 = sprTDSOnSalary_Sheet1;
                 if (withBlock28.NonEmptyRowCount > 0)
                 {
                     obj_ITR_Json_MAIN.ITR.ITR4.TDSonSalaries = new ITR4_25MainJson.ITRJson.TdsonsalariesJson();
@@ -1577,7 +1577,7 @@ namespace ElveTra
             }
 
             {
-                ref var withBlock29 = ref sprTDSOnOthThanSal_Sheet1;
+                var withBlock29 = sprTDSOnOthThanSal_Sheet1;
                 if (withBlock29.NonEmptyRowCount > 0)
                 {
                     obj_ITR_Json_MAIN.ITR.ITR4.TDSonOthThanSals = new ITR4_25MainJson.ITRJson.TdsonoththansalsJson();
@@ -1606,7 +1606,7 @@ namespace ElveTra
             }
 
             {
-                ref var withBlock30 = ref sprTDS26QC_Sheet1;
+                var withBlock30 = sprTDS26QC_Sheet1;
                 if (withBlock30.NonEmptyRowCount > 0)
                 {
                     obj_ITR_Json_MAIN.ITR.ITR4.ScheduleTDS3Dtls = new ITR4_25MainJson.ITRJson.Scheduletds3dtlsJson();

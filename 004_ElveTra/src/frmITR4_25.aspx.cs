@@ -3,7 +3,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR4_25 : global::System.Windows.Forms.Form
 	{
 		#region Controls
@@ -399,62 +398,6 @@ namespace ElveTra
 		private Label _Label82;
 		private TextBox _txtParentsSeniorCitizen;
 		private TextBox _txtParents;
-		private TextBox _txtSelfAndFamilySeniorCitizen;
-		private TextBox _txtSelfAndFamily;
-		private ComboBox _cboParentsSeniorCitizenFlag;
-		private ComboBox _cboSeniorCitizenFlag;
-		private TextBox _txtEligibleAmountOfDedn;
-		private Label _Label7;
-		private TextBox _txtMedicalExpParentsSrCtzn;
-		private TextBox _txtPrevHlthChckUpParentsSrCtzn;
-		private TextBox _txtHlthInsPremParentsSrCtzn;
-		private TextBox _txtPrevHlthChckUpParents;
-		private TextBox _txtHlthInsPremParents;
-		private TextBox _txtMedicalExpSlfFamSrCtzn;
-		private TextBox _txtPrevHlthChckUpSlfFamSrCtzn;
-		private TextBox _txtHlthInsPremSlfFamSrCtzn;
-		private TextBox _txtPrevHlthChckUpSlfFam;
-		private TextBox _txtHealthInsPremSlfFam;
-		private Label _Label34;
-		private Label _Label86;
-		private Label _Label95;
-		private Label _Label119;
-		private Label _Label97;
-		private Label _Label107;
-		private Label _Label110;
-		private Label _Label124;
-		private Label _Label158;
-		private Label _Label159;
-		private Label _Label160;
-		private Label _Label167;
-		private Label _Label168;
-		private Label _Label169;
-		private Label _Label170;
-		private Label _Label171;
-		private Label _Label172;
-		private TabPage _TabPage4;
-		private TextBox _txtReprAadhar;
-		private Label _Label175;
-		private TextBox _txtDeductionUs16;
-		private Label _Label176;
-		private Label _Label177;
-		private Label _Label178;
-		private TextBox _txtEmailAddressSec;
-		private Label _Label315;
-		private FarPoint.Win.Spread.FpSpread _sprOSAccruDtls;
-		private FarPoint.Win.Spread.SheetView _sprOSAccruDtls_Sheet1;
-		private FarPoint.Win.Spread.FpSpread _sprclauseiv7provisio139iType;
-		private FarPoint.Win.Spread.SheetView _sprclauseiv7provisio139iType_Sheet1;
-		private ComboBox _cboclauseiv7provisio139i;
-		private Label _Label179;
-		private TextBox _txtSalOthNotified89A;
-		private Label _Label180;
-		private FarPoint.Win.Spread.FpSpread _sprSal89A;
-		private FarPoint.Win.Spread.SheetView _sprSal89A_Sheet1;
-		private TextBox _txtSalNotified89A;
-		private Label _Label181;
-		private TextBox _txtIncreliefus89A;
-		private Label _Label182;
 		private TextBox _txtIncreliefus89AOS;
 		private Label _Label183;
 		private ComboBox _cboNewTaxRegime;

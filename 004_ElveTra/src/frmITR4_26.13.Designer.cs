@@ -1,6 +1,5 @@
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.UndoRedo;
 using FarPoint.Win.Spread.Model;
 using Microsoft.VisualBasic;
 using System;
@@ -8,7 +7,6 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using MySql.Data.MySqlClient;
 using ElveTra;
-using static BriteRexR_TTD.Module1;
 
 namespace ElveTra
 {

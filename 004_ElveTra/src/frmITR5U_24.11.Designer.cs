@@ -9,10 +9,6 @@ namespace ElveTra
 		private FarPoint.Win.Spread.FpSpread _sprCG112A;
 		private System.Windows.Forms.ToolStripMenuItem _DeleteRowToolStripMenuItem;
 
-		internal virtual System.Windows.Forms.Label Label428 { get; set; }
-		internal virtual System.Windows.Forms.MaskedTextBox mskDateofBusCommencement { get; set; }
-		internal virtual System.Windows.Forms.Label Label431 { get; set; }
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprCGDeduction54EC
 		{
 			get { return _sprCGDeduction54EC; }
@@ -35,9 +31,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprCGDeduction54EC_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.Label Label430 { get; set; }
-
 		internal virtual System.Windows.Forms.TextBox txtTotalDeduction54EC
 		{
 			get { return _txtTotalDeduction54EC; }
@@ -56,8 +49,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual System.Windows.Forms.Label Label387 { get; set; }
-
 		internal virtual System.Windows.Forms.TextBox txtNetAgriIncRelateToRule7
 		{
 			get { return _txtNetAgriIncRelateToRule7; }
@@ -75,14 +66,6 @@ namespace ElveTra
 				}
 			}
 		}
-
-		internal virtual System.Windows.Forms.Label Label23 { get; set; }
-		internal virtual System.Windows.Forms.Label Label131 { get; set; }
-		internal virtual System.Windows.Forms.Label lbl44AESal { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtSalRemrtnToPartnerFirm { get; set; }
-		internal virtual System.Windows.Forms.ComboBox cboCapacity { get; set; }
-		internal virtual System.Windows.Forms.TabPage TabPage29 { get; set; }
-		internal virtual System.Windows.Forms.TabPage TabPage30 { get; set; }
 
 		internal virtual FarPoint.Win.Spread.FpSpread sprCG115AD
 		{
@@ -108,8 +91,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprCG115AD_Sheet1 { get; set; }
-
 		internal virtual FarPoint.Win.Spread.FpSpread sprCG112A
 		{
 			get { return _sprCG112A; }
@@ -134,11 +115,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprCG112A_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.Label Label195 { get; set; }
-		internal virtual System.Windows.Forms.Label Label434 { get; set; }
-		internal virtual System.Windows.Forms.ContextMenuStrip ContextMenuStrip2 { get; set; }
-
 		internal virtual System.Windows.Forms.ToolStripMenuItem DeleteRowToolStripMenuItem
 		{
 			get { return _DeleteRowToolStripMenuItem; }
@@ -156,46 +132,5 @@ namespace ElveTra
 				}
 			}
 		}
-
-		internal virtual System.Windows.Forms.Label Label115 { get; set; }
-		internal virtual System.Windows.Forms.Label Label435 { get; set; }
-		internal virtual System.Windows.Forms.ComboBox cboAgrOFAllPayMade { get; set; }
-		internal virtual System.Windows.Forms.ComboBox cboAgrOFAllAmtsRcvd { get; set; }
-		internal virtual System.Windows.Forms.ComboBox cboTotalSalesExcOneCr { get; set; }
-		internal virtual System.Windows.Forms.ComboBox cboIncDclrdUs { get; set; }
-		internal virtual System.Windows.Forms.Label Label436 { get; set; }
-		internal virtual System.Windows.Forms.Label Label437 { get; set; }
-		internal virtual System.Windows.Forms.Label Label438 { get; set; }
-		internal virtual System.Windows.Forms.Label Label439 { get; set; }
-		internal virtual System.Windows.Forms.CheckBox chkAccountAuditFlag { get; set; }
-		internal virtual System.Windows.Forms.Label Label394 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtFMV112A { get; set; }
-		internal virtual System.Windows.Forms.Label Label399 { get; set; }
-		internal virtual System.Windows.Forms.Label Label400 { get; set; }
-		internal virtual System.Windows.Forms.Label Label440 { get; set; }
-		internal virtual System.Windows.Forms.Label Label441 { get; set; }
-		internal virtual System.Windows.Forms.Label Label442 { get; set; }
-		internal virtual System.Windows.Forms.Label Label443 { get; set; }
-		internal virtual System.Windows.Forms.Label Label444 { get; set; }
-		internal virtual System.Windows.Forms.Label Label445 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtBalance112A { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtCostAcqWithoutIndx112A { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtAcquisitionCost112A { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtLTCGBeforelowerB1B2112A { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtFairMktValueCapAst112A { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtExpExclCnctTransfer112A { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtDeductions112A { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtSaleValue112A { get; set; }
-		internal virtual System.Windows.Forms.Label Label217 { get; set; }
-		internal virtual System.Windows.Forms.Label Label255 { get; set; }
-		internal virtual System.Windows.Forms.Label Label257 { get; set; }
-		internal virtual System.Windows.Forms.Label Label262 { get; set; }
-		internal virtual System.Windows.Forms.Label Label363 { get; set; }
-		internal virtual System.Windows.Forms.Label Label389 { get; set; }
-		internal virtual System.Windows.Forms.Label Label393 { get; set; }
-		internal virtual System.Windows.Forms.Label Label414 { get; set; }
-		internal virtual System.Windows.Forms.Label Label432 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtBalance115AD { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtCostAcqWithoutIndx115AD { get; set; }
 	}
 }

@@ -13,71 +13,7 @@ namespace ElveTra
     [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5U_24 : Form
     {
-        internal virtual ComboBox txtAuditorName { get; set; }
-
-        internal virtual ComboBox cboAccountant { get; set; }
-
-        internal virtual SheetView sprAuditSec_Sheet1 { get; set; }
-        internal virtual ComboBox cboSec44AAYesNo { get; set; }
-        internal virtual TextBox txtAuditorMembershipNo { get; set; }
-        internal virtual TextBox txtAuditorNameProprietorshipFirm { get; set; }
-
-        internal virtual ComboBox cboSec44ABabYesNo { get; set; }
-
-        internal virtual TextBox mskAuditorPAN { get; set; }
-
-        internal virtual MaskedTextBox mskDateofAuditReport1 { get; set; }
-
-        internal virtual MaskedTextBox mskFurnishingDate { get; set; }
-
-        internal virtual SheetView sprManagingCompany_Sheet1 { get; set; }
-
-        internal virtual ComboBox cboIncFrmMemberOfAop { get; set; }
-
-        internal virtual MaskedTextBox mskShareAOP { get; set; }
-
-        internal virtual ComboBox cboForeignCompany { get; set; }
-
-        internal virtual ComboBox cboMemberChange { get; set; }
-
-        internal virtual SheetView sprMemberInfo_Sheet1 { get; set; }
-        internal virtual SheetView sprBusinessActivity_Sheet1 { get; set; }
-        internal virtual TextBox txtAuditFirmRegNo { get; set; }
-        internal virtual SheetView sprSec160_Sheet1 { get; set; }
-        internal virtual SheetView sprAuditReport_Sheet1 { get; set; }
-        internal virtual MaskedTextBox msk92E { get; set; }
-        internal virtual CheckBox chk92E { get; set; }
-
-
-        internal virtual SheetView sprGST_Sheet1 { get; set; }
-
         #region 'comboboxvariable
-
-        internal virtual ComboBox cboAgrOFAllPayMade { get; set; }
-        internal virtual ComboBox cboAgrOFAllAmtsRcvd { get; set; }
-
-        internal virtual ComboBox cboTotalSalesExcOneCr { get; set; }
-
-        internal virtual ComboBox cboIncDclrdUs { get; set; }
-
-        internal virtual CheckBox chkAccountAuditFlag { get; set; }
-
-        internal virtual TextBox txtAudFrmAadhaar { get; set; }
-
-        internal virtual CheckBox chksec160 { get; set; }
-
-        internal virtual TextBox txtAuditReportUDIN { get; set; }
-
-        internal virtual TextBox txtAuditReportAckNo { get; set; }
-
-        internal virtual CheckBox chk44BB { get; set; }
-        internal virtual CheckBox chk44AE { get; set; }
-        internal virtual CheckBox chk44ADA { get; set; }
-        internal virtual CheckBox chk44AD { get; set; }
-        internal virtual CheckBox chk44ABOther { get; set; }
-        internal virtual CheckBox chk44ABsales { get; set; }
-
-        internal virtual TextBox txt92EAckNo { get; set; }
         #endregion
 
         #region 'Import functions

@@ -7,62 +7,8 @@ using System.Windows.Forms;
 
 namespace ElveTra;
 
-[DesignerGenerated]
 public partial class frmITR5U_24 : Form
 {
-    internal virtual TextBox txtTotalCG { get; set; }
-
-    internal virtual TextBox txtSTGCAppRate { get; set; }
-
-    internal virtual TextBox txtSTCG15Per { get; set; }
-
-    internal virtual TextBox txtSTCG30Per { get; set; }
-
-    internal virtual TextBox txtLTCG15Per { get; set; }
-
-    internal virtual TextBox txtLTCG20Per { get; set; }
-
-    internal virtual TextBox txtBfLossesSetOff { get; set; }
-
-    internal virtual TextBox txtLossesOfCurrentYear { get; set; }
-
-    internal virtual TextBox txtTotalLTCG { get; set; }
-
-    internal virtual FarPoint.Win.Spread.SheetView sprSetoffBfLosses_Sheet1 { get; set; }
-
-    internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
-
-    internal virtual FarPoint.Win.Spread.SheetView sprCGSetOffLOsses_Sheet1 { get; set; }
-
-    internal virtual TextBox txtLTCGDTAARate { get; set; }
-
-    internal virtual TextBox txtSTCGDTAARate { get; set; }
-
-    internal virtual FarPoint.Win.Spread.SheetView sprSTCG_Sheet1 { get; set; }
-
-    internal virtual TextBox txtTotalCGSTCG { get; set; }
-
-    internal virtual FarPoint.Win.Spread.SheetView sprSTCGLand_Sheet1 { get; set; }
-
-    internal virtual FarPoint.Win.Spread.SheetView sprLTCGLand_Sheet1 { get; set; }
-
-    internal virtual TextBox txtOSDed59RaceHor { get; set; }
-
-    internal virtual TextBox txtOSDed58RaceHor { get; set; }
-
-    internal virtual TextBox txtBalanceRaceHorseIncome { get; set; }
-
-    internal virtual TextBox txtDeductionSec57RaceHorse { get; set; }
-
-    internal virtual TextBox txtReceiptRaceHorse { get; set; }
-
-    internal virtual TextBox txtTotalSec57 { get; set; }
-
-    internal virtual TextBox txtDepreciationSec57 { get; set; }
-
-    internal virtual TextBox txtExpensesSec57 { get; set; }
-
-    internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1 { get; set; }
 
     private void CalculateTotalCG()
     {

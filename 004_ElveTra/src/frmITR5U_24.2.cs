@@ -1,4 +1,3 @@
-using DITServiceReferences;
 using FarPoint.Win;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
@@ -8,10 +7,6 @@ using OpenQA.Selenium.Support.UI;
 using System;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using GalreRen;
-using GalreRen.Common;
-using GalreRen.Common.XSD_Schema_Version_1_1__AY_2022_23___the_Schedule_28BA_excluded_;
-using GalreRenCore;
 
 namespace ElveTra
 {

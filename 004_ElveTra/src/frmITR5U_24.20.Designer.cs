@@ -1,4 +1,3 @@
-using GalreRen;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 namespace ElveTra

@@ -6,52 +6,15 @@ using global::System.Collections.Generic;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.ITR5U_24MainJson.ITRJson;
+using static BriteRex.API21.ITR5U_24MainJson.ITRJson;
 
 
 
 namespace ElveTra;
 
-[DesignerGenerated]
 public partial class frmITR5U_24 : Form
 {
     private int i;
-
-
-    internal virtual MaskedTextBox mskFormDate { get; set; }
-
-
-    internal virtual TextBox txtVerificationPAN { get; set; }
-
-
-    internal virtual TextBox txtFatherName { get; set; }
-
-
-    internal virtual TextBox txtFullName { get; set; }
-
-
-    internal virtual TextBox txtArrearRent25B { get; set; }
-
-
-    internal virtual TextBox txtHPTotal { get; set; }
-
-
-    internal virtual SheetView sprITR2CoOwnerProp_Sheet1 { get; set; }
-
-
-    internal virtual FpSpread sprHouseProperty { get; set; }
-
-
-    internal virtual SheetView sprHouseProperty_Sheet1 { get; set; }
-
-
-    internal virtual SheetView sprTenantDetails_Sheet1 { get; set; }
-
-
-    internal virtual ComboBox cboCapacity { get; set; }
-
-
-    internal virtual TextBox txtFormPlace { get; set; }
 
     private void ImportVerification_HP(ref ITR5Json ITR5)
     {

@@ -6,7 +6,6 @@ using static BriteRex.API21.ITR5U_24MainJson.ITRJson.ITR5Json.CorpScheduleBPJson
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5U_24 : System.Windows.Forms.Form
     {
         /// <summary>

@@ -16,8 +16,7 @@ using Newtonsoft.Json;
 using Word = Microsoft.Office.Interop.Word;
 
 
-using BriteRex.API21.ITR5U_24MainJson.ITRJson;
-using ElveTra.Properties;
+using static BriteRex.API21.ITR5U_24MainJson.ITRJson;
 using ElvaTec;
 using BriteRex.API21;
 using Newtonsoft.Json.Linq;

@@ -8,7 +8,7 @@ using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.VisualBasic.FileIO;
 using MySql.Data.MySqlClient;
 using Newtonsoft.Json;
-using BriteRex.API21.ITR5U_24MainJson.ITRJson;
+using static BriteRex.API21.ITR5U_24MainJson.ITRJson;
 
 namespace ElveTra
 {

@@ -1,7 +1,7 @@
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR5U_24MainJson;
+using static BriteRex.API21.ITR5U_24MainJson;
 using FarPoint.Win.Spread;
 using Newtonsoft.Json;
 using OpenQA.Selenium;

@@ -6,7 +6,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
 using BriteRex.API21;
-using BriteRex.API21.ITR5U_24MainJson;
+using static BriteRex.API21.ITR5U_24MainJson;
 
 namespace ElveTra
 {

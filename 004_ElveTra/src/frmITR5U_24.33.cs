@@ -6,7 +6,6 @@ using System.Windows.Forms.VisualStyles;
 using Microsoft.Office.Interop.Word;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using ElveTra.GalreRen_Ver2024;
 
 namespace ElveTra
 {

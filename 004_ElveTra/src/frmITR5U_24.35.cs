@@ -38,17 +38,8 @@ using VbOptionCompareMethod = Microsoft.VisualBasic.CompareMethod;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR5U_24 : System.Windows.Forms.Form
 	{
-		internal virtual FpSpread sprTCS { get; set; }
-		internal virtual SheetView sprTCS_Sheet1 { get; set; }
-		internal virtual FpSpread sprTDS16A { get; set; }
-		internal virtual SheetView sprTDS16A_Sheet1 { get; set; }
-		internal virtual FpSpread sprAdvanceTax { get; set; }
-		internal virtual SheetView sprAdvanceTax_Sheet1 { get; set; }
-		internal virtual FpSpread sprTDS26QB { get; set; }
-		internal virtual SheetView sprTDS26QB_Sheet1 { get; set; }
 
 		private void FillScheduleTDS()
 		{

@@ -9,52 +9,10 @@ using Syncfusion.DocIO.DLS;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR5U_24 : Form
     {
         private string ITRDetailsTag = "";
         private bool blnAutoCalculate = false;
-
-
-
-        [field: AccessedThroughProperty("TabPage25")]
-        internal virtual TabPage TabPage25 { get; set; }
-
-        [field: AccessedThroughProperty("TabPage8")]
-        internal virtual TabPage TabPage8 { get; set; }
-
-        [field: AccessedThroughProperty("TabPage15")]
-        internal virtual TabPage TabPage15 { get; set; }
-
-        [field: AccessedThroughProperty("sprPLAccount_Sheet1")]
-        internal virtual SheetView sprPLAccount_Sheet1 { get; set; }
-
-        [field: AccessedThroughProperty("sprSchBP_Sheet1")]
-        internal virtual SheetView sprSchBP_Sheet1 { get; set; }
-
-        [field: AccessedThroughProperty("TabPage6")]
-        internal virtual TabPage TabPage6 { get; set; }
-
-        [field: AccessedThroughProperty("sprSTCG_Sheet1")]
-        internal virtual SheetView sprSTCG_Sheet1 { get; set; }
-
-        [field: AccessedThroughProperty("pnlSTCG4")]
-        internal virtual Panel pnlSTCG4 { get; set; }
-
-        [field: AccessedThroughProperty("pnlLTCG9")]
-        internal virtual Panel pnlLTCG9 { get; set; }
-
-        [field: AccessedThroughProperty("TabPage28")]
-        internal virtual TabPage TabPage28 { get; set; }
-
-        [field: AccessedThroughProperty("sprTrading_Sheet1")]
-        internal virtual SheetView sprTrading_Sheet1 { get; set; }
-
-        [field: AccessedThroughProperty("sprLTCG_Sheet1")]
-        internal virtual SheetView sprLTCG_Sheet1 { get; set; }
-
-        [field: AccessedThroughProperty("grbITRDetails")]
-        internal virtual GroupBox grbITRDetails { get; set; }
 
         /// <summary>
         /// Recomputes every derived total on the profit-and-loss sheet, all in column 6, whenever a

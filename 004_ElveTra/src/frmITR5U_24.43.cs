@@ -9,7 +9,6 @@ using Microsoft.Win32;
 using BriteRex.API21;
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5U_24 : System.Windows.Forms.Form
     {
         /// <summary>

@@ -9,7 +9,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5U_24 : Form
     {
         private void cboNewTaxRegimeAY2122_SelectedIndexChanged(object sender, EventArgs e)

@@ -7,7 +7,6 @@ using FarPoint.Win.Spread.CellType;
 using FarPoint.CalcEngine;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using static BriteRex.API21.ValidationMessages;
 namespace ElveTra{
     public partial class frmITR5U_24 : Form
     {

@@ -11,7 +11,6 @@ using Newtonsoft.Json;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5U_24 : Form
     {
         /// <summary>

@@ -6,7 +6,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5U_24 : System.Windows.Forms.Form
     {
         private global::System.Windows.Forms.Label _Label280;

@@ -1,6 +1,5 @@
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5U_24 : System.Windows.Forms.Form
     {
         private System.Windows.Forms.TextBox _txtOS69;

@@ -1,3 +1,4 @@
+using CellType = FarPoint.Win.Spread.CellType;
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -6,7 +7,6 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
-using SIRImport;
 using FarPoint.Win;
 using FarPoint.Win.Spread;
 using Newtonsoft.Json;
@@ -25,7 +25,6 @@ using OpenQA.Selenium;
 using BriteRex.API21;
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR5U_24 : System.Windows.Forms.Form
 	{
 

@@ -3,7 +3,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5U_24 : System.Windows.Forms.Form
     {
         private System.Windows.Forms.Panel _Panel1;

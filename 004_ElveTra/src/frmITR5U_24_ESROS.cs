@@ -2,7 +2,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
-using BriteRex.API21.ITR5U_24MainJson;
+using static BriteRex.API21.ITR5U_24MainJson;
 
 namespace ElveTra
 {

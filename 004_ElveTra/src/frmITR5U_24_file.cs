@@ -5,8 +5,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
 using Newtonsoft.Json.Linq;
-using GalreRenUtility;
-using BriteRex.API21.ITR5U_24MainJson.ITRJson;
+using static BriteRex.API21.ITR5U_24MainJson.ITRJson;
 
 namespace ElveTra
 {

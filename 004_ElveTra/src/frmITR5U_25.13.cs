@@ -1,7 +1,7 @@
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using BriteRex.API21;
-using BriteRex.API21.ITR5U_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5U_25MainJson.ITRJson;
 
 namespace ElveTra
 {

@@ -2,7 +2,6 @@ namespace ElveTra
 {
 	public partial class frmITR5U_25 : global::System.Windows.Forms.Form
 	{
-        private global::System.Windows.Forms.Label _Label482;
 
         internal virtual global::System.Windows.Forms.Label Label482
         {
@@ -19,8 +18,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.TextBox _txtCGC3;
-
         internal virtual global::System.Windows.Forms.TextBox txtCGC3
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -36,8 +33,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label459;
-
         internal virtual global::System.Windows.Forms.Label Label459
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -52,8 +47,6 @@ namespace ElveTra
                 _Label459 = value;
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtTotalCGTI;
 
         internal virtual global::System.Windows.Forms.TextBox txtTotalCGTI
         {
@@ -82,8 +75,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label484;
-
         internal virtual global::System.Windows.Forms.Label Label484
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -98,8 +89,6 @@ namespace ElveTra
                 _Label484 = value;
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtVDACG;
 
         internal virtual global::System.Windows.Forms.TextBox txtVDACG
         {
@@ -131,8 +120,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label483;
-
         internal virtual global::System.Windows.Forms.Label Label483
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -147,8 +134,6 @@ namespace ElveTra
                 _Label483 = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _lblITR5;
 
         internal virtual global::System.Windows.Forms.Label lblITR5
         {
@@ -165,8 +150,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.CheckBox _CBBFLAEditFlag;
-
         internal virtual global::System.Windows.Forms.CheckBox CBBFLAEditFlag
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -181,8 +164,6 @@ namespace ElveTra
                 _CBBFLAEditFlag = value;
             }
         }
-
-        private global::System.Windows.Forms.CheckBox _CBCYLAEditFlag;
 
         internal virtual global::System.Windows.Forms.CheckBox CBCYLAEditFlag
         {
@@ -199,8 +180,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label155;
-
         internal virtual global::System.Windows.Forms.Label Label155
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -215,8 +194,6 @@ namespace ElveTra
                 _Label155 = value;
             }
         }
-
-        private global::FarPoint.Win.Spread.FpSpread _sprTPSAPaymentDetails;
 
         internal virtual global::FarPoint.Win.Spread.FpSpread sprTPSAPaymentDetails
         {
@@ -248,8 +225,6 @@ namespace ElveTra
             }
         }
 
-        private global::FarPoint.Win.Spread.SheetView _sprTPSAPaymentDetails_Sheet1;
-
         internal virtual global::FarPoint.Win.Spread.SheetView sprTPSAPaymentDetails_Sheet1
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -264,8 +239,6 @@ namespace ElveTra
                 _sprTPSAPaymentDetails_Sheet1 = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _lblDDTPayment;
 
         internal virtual global::System.Windows.Forms.Label lblDDTPayment
         {
@@ -282,8 +255,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.TextBox _txtNetTaxPayable;
-
         internal virtual global::System.Windows.Forms.TextBox txtNetTaxPayable
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -299,8 +270,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.TextBox _txtTaxesPaid;
-
         internal virtual global::System.Windows.Forms.TextBox txtTaxesPaid
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -315,8 +284,6 @@ namespace ElveTra
                 _txtTaxesPaid = value;
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtTotalAdditionalTax;
 
         internal virtual global::System.Windows.Forms.TextBox txtTotalAdditionalTax
         {
@@ -345,8 +312,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.TextBox _txtHealthEducationCess;
-
         internal virtual global::System.Windows.Forms.TextBox txtHealthEducationCess
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -373,8 +338,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtSurcharge12Perc;
 
         internal virtual global::System.Windows.Forms.TextBox txtSurcharge12Perc
         {
@@ -403,8 +366,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.TextBox _txtAdditionalIncTax18PercAbove;
-
         internal virtual global::System.Windows.Forms.TextBox txtAdditionalIncTax18PercAbove
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -432,8 +393,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label485;
-
         internal virtual global::System.Windows.Forms.Label Label485
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -448,8 +407,6 @@ namespace ElveTra
                 _Label485 = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _Label486;
 
         internal virtual global::System.Windows.Forms.Label Label486
         {
@@ -466,8 +423,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label487;
-
         internal virtual global::System.Windows.Forms.Label Label487
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -482,8 +437,6 @@ namespace ElveTra
                 _Label487 = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _Label488;
 
         internal virtual global::System.Windows.Forms.Label Label488
         {
@@ -500,8 +453,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label489;
-
         internal virtual global::System.Windows.Forms.Label Label489
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -517,8 +468,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label490;
-
         internal virtual global::System.Windows.Forms.Label Label490
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -533,8 +482,6 @@ namespace ElveTra
                 _Label490 = value;
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtAmtPrimaryAdjUs92CE_2A;
 
         internal virtual global::System.Windows.Forms.TextBox txtAmtPrimaryAdjUs92CE_2A
         {
@@ -563,8 +510,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label491;
-
         internal virtual global::System.Windows.Forms.Label Label491
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -579,8 +524,6 @@ namespace ElveTra
                 _Label491 = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _Label494;
 
         internal virtual global::System.Windows.Forms.Label Label494
         {
@@ -597,8 +540,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.ComboBox _cboSection115BADAY;
-
         internal virtual global::System.Windows.Forms.ComboBox cboSection115BADAY
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -613,8 +554,6 @@ namespace ElveTra
                 _cboSection115BADAY = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _Label493;
 
         internal virtual global::System.Windows.Forms.Label Label493
         {
@@ -631,8 +570,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label492;
-
         internal virtual global::System.Windows.Forms.Label Label492
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -647,8 +584,6 @@ namespace ElveTra
                 _Label492 = value;
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtForm10IEAckNo1;
 
         internal virtual global::System.Windows.Forms.TextBox txtForm10IEAckNo1
         {
@@ -665,8 +600,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.MaskedTextBox _mskForm10IEDate1;
-
         internal virtual global::System.Windows.Forms.MaskedTextBox mskForm10IEDate1
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -681,8 +614,6 @@ namespace ElveTra
                 _mskForm10IEDate1 = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _Label495;
 
         internal virtual global::System.Windows.Forms.Label Label495
         {
@@ -699,8 +630,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.TextBox _txtTotalRenumeration2;
-
         internal virtual global::System.Windows.Forms.TextBox txtTotalRenumeration2
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -715,8 +644,6 @@ namespace ElveTra
                 _txtTotalRenumeration2 = value;
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtIntermediaryCity;
 
         internal virtual global::System.Windows.Forms.TextBox txtIntermediaryCity
         {
@@ -733,8 +660,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.TextBox _txtIntemediaryName;
-
         internal virtual global::System.Windows.Forms.TextBox txtIntemediaryName
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -749,8 +674,6 @@ namespace ElveTra
                 _txtIntemediaryName = value;
             }
         }
-
-        private global::System.Windows.Forms.CheckBox _chkERI;
 
         internal virtual global::System.Windows.Forms.CheckBox chkERI
         {
@@ -767,8 +690,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.TextBox _txtFormPlace;
-
         internal virtual global::System.Windows.Forms.TextBox txtFormPlace
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -784,8 +705,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label496;
-
         internal virtual global::System.Windows.Forms.Label Label496
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -800,8 +719,6 @@ namespace ElveTra
                 _Label496 = value;
             }
         }
-
-        private global::System.Windows.Forms.CheckBox _chksec160;
 
         internal virtual global::System.Windows.Forms.CheckBox chksec160
         {
@@ -830,8 +747,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.TextBox _txtMSMERegNo;
-
         internal virtual global::System.Windows.Forms.TextBox txtMSMERegNo
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -846,8 +761,6 @@ namespace ElveTra
                 _txtMSMERegNo = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _Label504;
 
         internal virtual global::System.Windows.Forms.Label Label504
         {
@@ -864,8 +777,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.ComboBox _cboWhetherMSME;
-
         internal virtual global::System.Windows.Forms.ComboBox cboWhetherMSME
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -880,8 +791,6 @@ namespace ElveTra
                 _cboWhetherMSME = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _Label505;
 
         internal virtual global::System.Windows.Forms.Label Label505
         {
@@ -898,8 +807,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label500;
-
         internal virtual global::System.Windows.Forms.Label Label500
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -914,8 +821,6 @@ namespace ElveTra
                 _Label500 = value;
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtForm10IFAAckNo;
 
         internal virtual global::System.Windows.Forms.TextBox txtForm10IFAAckNo
         {
@@ -932,8 +837,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.MaskedTextBox _mskForm10IFADate;
-
         internal virtual global::System.Windows.Forms.MaskedTextBox mskForm10IFADate
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -948,8 +851,6 @@ namespace ElveTra
                 _mskForm10IFADate = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _Label502;
 
         internal virtual global::System.Windows.Forms.Label Label502
         {
@@ -966,8 +867,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.ComboBox _cboNewtax115BAE;
-
         internal virtual global::System.Windows.Forms.ComboBox cboNewtax115BAE
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -982,8 +881,6 @@ namespace ElveTra
                 _cboNewtax115BAE = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _Label503;
 
         internal virtual global::System.Windows.Forms.Label Label503
         {
@@ -1000,8 +897,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.ComboBox _cboPartnerinFirm;
-
         internal virtual global::System.Windows.Forms.ComboBox cboPartnerinFirm
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -1016,8 +911,6 @@ namespace ElveTra
                 _cboPartnerinFirm = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _Label509;
 
         internal virtual global::System.Windows.Forms.Label Label509
         {
@@ -1034,8 +927,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label506;
-
         internal virtual global::System.Windows.Forms.Label Label506
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -1050,8 +941,6 @@ namespace ElveTra
                 _Label506 = value;
             }
         }
-
-        private global::System.Windows.Forms.Label _Label507;
 
         internal virtual global::System.Windows.Forms.Label Label507
         {
@@ -1068,8 +957,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.MaskedTextBox _mskLEIDate;
-
         internal virtual global::System.Windows.Forms.MaskedTextBox mskLEIDate
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -1084,8 +971,6 @@ namespace ElveTra
                 _mskLEIDate = value;
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtLEINumber;
 
         internal virtual global::System.Windows.Forms.TextBox txtLEINumber
         {
@@ -1102,8 +987,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label508;
-
         internal virtual global::System.Windows.Forms.Label Label508
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -1118,8 +1001,6 @@ namespace ElveTra
                 _Label508 = value;
             }
         }
-
-        private global::FarPoint.Win.Spread.FpSpread _sprPartnerInFirm;
 
         internal virtual global::FarPoint.Win.Spread.FpSpread sprPartnerInFirm
         {
@@ -1151,8 +1032,6 @@ namespace ElveTra
             }
         }
 
-        private global::FarPoint.Win.Spread.SheetView _sprPartnerInFirm_Sheet1;
-
         internal virtual global::FarPoint.Win.Spread.SheetView sprPartnerInFirm_Sheet1
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -1167,8 +1046,6 @@ namespace ElveTra
                 _sprPartnerInFirm_Sheet1 = value;
             }
         }
-
-        private global::System.Windows.Forms.ComboBox _cboITRDueDate;
 
         internal virtual global::System.Windows.Forms.ComboBox cboITRDueDate
         {
@@ -1185,8 +1062,6 @@ namespace ElveTra
             }
         }
 
-        private global::System.Windows.Forms.Label _Label510;
-
         internal virtual global::System.Windows.Forms.Label Label510
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -1201,8 +1076,6 @@ namespace ElveTra
                 _Label510 = value;
             }
         }
-
-        private global::System.Windows.Forms.TextBox _txtAuditReportUDIN;
 
         internal virtual global::System.Windows.Forms.TextBox txtAuditReportUDIN
         {

@@ -1,7 +1,7 @@
 using System.Drawing;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
-using BriteRex.API21.ITR5U_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5U_25MainJson.ITRJson;
 using Microsoft.VisualBasic.CompilerServices;
 using Font = System.Drawing.Font;
 using Microsoft.VisualBasic;

@@ -7,7 +7,7 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR5U_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5U_25MainJson.ITRJson;
 
 namespace ElveTra
 {

@@ -10,7 +10,6 @@ using System.Security.Cryptography;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class frmITR5U_25 : System.Windows.Forms.Form
     {
         private void CGIntraSetoff()

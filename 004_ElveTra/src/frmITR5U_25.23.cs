@@ -1,4 +1,4 @@
-using BriteRex.API21.ITR5U_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5U_25MainJson.ITRJson;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.VisualBasic;
 

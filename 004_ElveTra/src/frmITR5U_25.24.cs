@@ -4,18 +4,14 @@ using MySql.Data.MySqlClient;
 using FarPoint.Win.Spread;
 using System.Resources;
 using Microsoft.Office.Interop.Word;
-using Styles = FarPoint.Win.Spread.Model.Style;
 using BriteRex.API21;
-using ElveTra.Classes;
-using ElveTra.Classes.ScheduleS;
 using System.IO.Compression;
 using Newtonsoft.Json;
 using FarPoint.Win.Spread.CellType;
 using System.Windows.Forms.VisualStyles;
 using FarPoint.Win;
 using System.Security.Policy;
-using ElveTra.Classes.Schedule10AExt;
-using BriteRex.API21.ITR5U_25MainJson;
+using static BriteRex.API21.ITR5U_25MainJson;
 using Microsoft.VisualBasic.Devices;
 
 namespace ElveTra

@@ -4,8 +4,6 @@ using System.Data.SqlClient;
 using System.Windows.Forms;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
-using static ElvaTec.ErrorHandling;
-using static ElvaTec.ValidateXml;
 using Microsoft.VisualBasic;
 using static Microsoft.VisualBasic.Interaction;
 using static BriteRex.API21.ITR5U_25MainJson.ITRJson;

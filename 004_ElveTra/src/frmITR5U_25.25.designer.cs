@@ -6,22 +6,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[DesignerGenerated]
 	public partial class frmITR5U_25 : Form
 	{
-		internal virtual SheetView sprSchBP_Sheet1 { get; set; }
-
-		internal virtual SheetView sprDOA_Sheet1 { get; set; }
-
-		internal virtual SheetView sprDPM_Sheet1 { get; set; }
-
-		internal virtual SheetView sprDCG_Sheet1 { get; set; }
-
-		internal virtual SheetView sprDEP_Sheet1 { get; set; }
-
-		internal virtual SheetView sprSTCG_Sheet1 { get; set; }
-
-		internal virtual SheetView sprLTCG_Sheet1 { get; set; }
 
 		private void DPMCalculation(int intCol)
 		{

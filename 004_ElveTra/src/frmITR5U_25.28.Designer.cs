@@ -4,7 +4,7 @@ using System.ComponentModel;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using ElvaTec;
-using BriteRex.API21.ITR5U_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5U_25MainJson.ITRJson;
 namespace ElveTra
 {
     public partial class frmITR5U_25 : System.Windows.Forms.Form

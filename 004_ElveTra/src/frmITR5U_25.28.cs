@@ -6,7 +6,6 @@ using System.Data;
 using System.Linq;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using BriteRex.API21.BLL;
 
 namespace ElveTra
 {

@@ -10,7 +10,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR5U_25 : Form
     {
         private void FillScheduleOS()

@@ -8,7 +8,6 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-	[DesignerGenerated]
 	public partial class frmITR5U_25 : Form
 	{
 		private TextBox _txtTotLTCGBF23July;

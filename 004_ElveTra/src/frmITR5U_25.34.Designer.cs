@@ -8,7 +8,6 @@ using Newtonsoft.Json;
 using Syncfusion.DocIO.DLS;
 
 namespace ElveTra {
-    [DesignerGenerated()]
     public partial class frmITR5U_25 : System.Windows.Forms.Form {
         private void ImportScheduleSI_EI_IT_TDS2_TDS3_TCS_PTI(ref BriteRex.API21.ITR5U_25MainJson.ITRJson.ITR5Json ITR5)
         {

@@ -23,46 +23,46 @@ namespace ElveTra
                         // Each query picks one schedule by its Description for the current
                         // assessee, year and ITR-5. Each one overwrites strsql, so the shared
                         // field holds only the last query once this method returns.
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_10dDed'";
-                        dtLTCG_9dDed = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_DeemedInc'";
-                        dtLTCG_DeemedInc = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_Land'";
-                        dtLTCG_Land = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_LandDed'";
-                        dtLTCG_LandDed = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='STCG_DeemedCG'";
-                        dtSTCG_DeemedCG = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='STCG_6FDed'";
-                        dtSTCG_6FDed = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='STCG_LandDed'";
-                        dtSTCG_LandDed = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='STCG_Land'";
-                        dtSTCG_Land = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_TR_OOR'";
-                        dtPL_TR_OOR = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_TR_ODE'";
-                        dtPL_TR_ODE = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_AOI'";
-                        dtPL_AOI = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_OthEx'";
-                        dtPL_OthEx = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_BadD'";
-                        dtPL_BadD = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_OthBadD'";
-                        dtPL_OthBadD = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_44AE'";
-                        dtPL_44AE = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='BP_Exempt'";
-                        dtBP_Exempt = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='BP_Exempt'";
-                        dtBP_IncCredited = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_2a'";
-                        dtLTCG_2a = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_Improve'";
-                        dtLTCG_Improve = Connect.GetTable(DORLETIAMod1.strsql);
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(DORLETIAMod1.intAssesseeNo) + " and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='STCG_2a'";
-                        dtSTCG_2a = Connect.GetTable(DORLETIAMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_10dDed'";
+                        dtLTCG_9dDed = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_DeemedInc'";
+                        dtLTCG_DeemedInc = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_Land'";
+                        dtLTCG_Land = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_LandDed'";
+                        dtLTCG_LandDed = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='STCG_DeemedCG'";
+                        dtSTCG_DeemedCG = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='STCG_6FDed'";
+                        dtSTCG_6FDed = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='STCG_LandDed'";
+                        dtSTCG_LandDed = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='STCG_Land'";
+                        dtSTCG_Land = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_TR_OOR'";
+                        dtPL_TR_OOR = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_TR_ODE'";
+                        dtPL_TR_ODE = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_AOI'";
+                        dtPL_AOI = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_OthEx'";
+                        dtPL_OthEx = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_BadD'";
+                        dtPL_BadD = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_OthBadD'";
+                        dtPL_OthBadD = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='PL_44AE'";
+                        dtPL_44AE = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='BP_Exempt'";
+                        dtBP_Exempt = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='BP_Exempt'";
+                        dtBP_IncCredited = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_2a'";
+                        dtLTCG_2a = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='LTCG_Improve'";
+                        dtLTCG_Improve = Connect.GetTable(TPITRMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo=" + Conversions.ToString(TPITRMod1.intAssesseeNo) + " and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5' and " + "Description='STCG_2a'";
+                        dtSTCG_2a = Connect.GetTable(TPITRMod1.strsql);
                         break;
                     }
 
@@ -71,8 +71,8 @@ namespace ElveTra
                         // AssesseeNo '-1' is used to fetch the table's columns for an empty form.
                         // Every other table is a DataTable.Copy of this one, so each grid gets its
                         // own table with the same schema rather than sharing a single instance.
-                        DORLETIAMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo='-1' and AY='" + DORLETIAMod1.strAY + "' " + "and ITRType='ITR-5'";
-                        dtLTCG_9dDed = Connect.GetTable(DORLETIAMod1.strsql);
+                        TPITRMod1.strsql = "Select * from IT_TablePrint where " + "AssesseeNo='-1' and AY='" + TPITRMod1.strAY + "' " + "and ITRType='ITR-5'";
+                        dtLTCG_9dDed = Connect.GetTable(TPITRMod1.strsql);
                         dtLTCG_DeemedInc = dtLTCG_9dDed.Copy();
                         dtLTCG_Land = dtLTCG_9dDed.Copy();
                         dtLTCG_LandDed = dtLTCG_9dDed.Copy();
@@ -234,7 +234,7 @@ namespace ElveTra
                 // Moving past the last cell appends one more column so entry can go on to another
                 // asset. SprLandWidth is then called on the sheet with its new column count.
                 sprLTCGLand_Sheet1.ColumnCount = sprLTCGLand_Sheet1.ColumnCount + 1;
-                DORLETIAMod1.SprLandWidth(sprLTCGLand_Sheet1);
+                TPITRMod1.SprLandWidth(sprLTCGLand_Sheet1);
             }
         }
 
@@ -351,7 +351,7 @@ namespace ElveTra
             {
                 // This appends a column the same way as the long-term sheet and refits the widths.
                 sprSTCGLand_Sheet1.ColumnCount = sprSTCGLand_Sheet1.ColumnCount + 1;
-                DORLETIAMod1.SprLandWidth(sprSTCGLand_Sheet1);
+                TPITRMod1.SprLandWidth(sprSTCGLand_Sheet1);
             }
         }
 

@@ -12,29 +12,7 @@ namespace ElveTra
     public partial class frmITR5U_25 : Form
     {
 
-        private DataTable dt1;
-
         private short intM;
-
-        internal virtual TextBox txtInterestExmptIncome { get; set; }
-
-        internal virtual SheetView sprOtherExemptDetails_Sheet1 { get; set; }
-
-        internal virtual SheetView sprSTCG_Sheet1 { get; set; }
-
-        internal virtual SheetView sprEIagri_Sheet1 { get; set; }
-
-        internal virtual SheetView sprEmtDTAA_Sheet1 { get; set; }
-
-        internal virtual TextBox txtExemptPass { get; set; }
-
-        internal virtual TextBox txtNumberOfFirms { get; set; }
-
-        internal virtual SheetView sprSchIFPartenerDetail_Sheet1 { get; set; }
-
-        internal virtual ComboBox cboPartnerinFirm { get; set; }
-
-        internal virtual SheetView sprPartnerInFirm_Sheet1 { get; set; }
 
         private double FillExemptIncome()
         {

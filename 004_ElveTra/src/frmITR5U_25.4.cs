@@ -11,9 +11,6 @@ using Microsoft.VisualBasic.CompilerServices;
 using MySql.Data.MySqlClient;
 using Newtonsoft.Json;
 using ElveTra.My;
-using ElveTra.Old_Forms.Json;
-using ElveTra.Old_Forms.XML_Models.ITR5;
-using ElveTra.Properties;
 using FileSystem = Microsoft.VisualBasic.FileIO.FileSystem;
 
 namespace ElveTra

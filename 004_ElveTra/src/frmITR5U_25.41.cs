@@ -8,7 +8,6 @@ using FarPoint.Win.Spread.CellType;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5U_25 : System.Windows.Forms.Form
     {
 

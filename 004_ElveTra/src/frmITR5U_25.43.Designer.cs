@@ -3,7 +3,6 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using ElveTra.Properties;
 
 namespace ElveTra
 {

@@ -2,7 +2,7 @@ using System;
 using System.Collections.Generic;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR5U_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5U_25MainJson.ITRJson;
 
 namespace ElveTra
 {

@@ -3,7 +3,6 @@ using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using JaltaLio;
 using BriteRex.API21;
 
 namespace ElveTra

@@ -1,5 +1,3 @@
-using DITApi;
-using DITAPI;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
@@ -15,7 +13,6 @@ using System.IO.Compression;
 using System.Linq;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using GalreRen2024Contants;
 using BriteRex.API21;
 using ElveTra;
 

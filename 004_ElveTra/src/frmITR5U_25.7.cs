@@ -12,7 +12,6 @@ using System.Data.SqlClient;
 
 namespace ElveTra
 {
-[DesignerGenerated()]
 public partial class frmITR5U_25 : System.Windows.Forms.Form
 {
         private void CGSetOff()

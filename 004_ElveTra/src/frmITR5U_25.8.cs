@@ -19,7 +19,6 @@ using Task = System.Threading.Tasks.Task;
 
 namespace ElveTra;
 
-[DesignerGenerated]
 public partial class frmITR5U_25 : Form
 {
 	/// <summary>

@@ -13,8 +13,6 @@ using OpenQA.Selenium.Edge;
 using OpenQA.Selenium.Interactions;
 using OpenQA.Selenium.Support.UI;
 using ElveTra;
-using ElveTra.xmlns.incometaxindiaefiling.gov.@in.ITR5_20;
-using TPTransactionE;
 
 namespace ElveTra
 {

@@ -8,13 +8,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR5U_25 : Form
     {
-        /// <summary>
-        /// The date mask box has no event wiring. Its value is only read or written by other code.
-        /// </summary>
-        private MaskedTextBox _mskFormDate;
         internal virtual MaskedTextBox mskFormDate
         {
             get
@@ -30,12 +25,6 @@ namespace ElveTra
                 _mskFormDate = value;
             }
         }
-
-        /// <summary>
-        /// The verification PAN box raises txtVerificationPAN_TextChanged on every text change,
-        /// including changes made from code.
-        /// </summary>
-        private TextBox _txtVerificationPAN;
         internal virtual TextBox txtVerificationPAN
         {
             get
@@ -64,12 +53,6 @@ namespace ElveTra
                 }
             }
         }
-
-        /// <summary>
-        /// These name boxes have no event handlers attached, so filling them from code has no side
-        /// effect here.
-        /// </summary>
-        private TextBox _txtFatherName;
         internal virtual TextBox txtFatherName
         {
             get
@@ -83,8 +66,6 @@ namespace ElveTra
                 _txtFatherName = value;
             }
         }
-
-        private TextBox _txtFullName;
         internal virtual TextBox txtFullName
         {
             get
@@ -98,11 +79,6 @@ namespace ElveTra
                 _txtFullName = value;
             }
         }
-
-        /// <summary>
-        /// The labels are plain fields behind properties with no event wiring.
-        /// </summary>
-        private Label _Label129;
         internal virtual Label Label129
         {
             get
@@ -116,8 +92,6 @@ namespace ElveTra
                 _Label129 = value;
             }
         }
-
-        private Label _Label136;
         internal virtual Label Label136
         {
             get
@@ -131,8 +105,6 @@ namespace ElveTra
                 _Label136 = value;
             }
         }
-
-        private Label _Label205;
         internal virtual Label Label205
         {
             get
@@ -146,8 +118,6 @@ namespace ElveTra
                 _Label205 = value;
             }
         }
-
-        private Label _Label137;
         internal virtual Label Label137
         {
             get
@@ -161,8 +131,6 @@ namespace ElveTra
                 _Label137 = value;
             }
         }
-
-        private Label _Label206;
         internal virtual Label Label206
         {
             get
@@ -176,12 +144,6 @@ namespace ElveTra
                 _Label206 = value;
             }
         }
-
-        /// <summary>
-        /// Arrear rent changes raise txtArrearRent25B_TextChanged. Replacing the box moves that
-        /// subscription to the new control.
-        /// </summary>
-        private TextBox _txtArrearRent25B;
         internal virtual TextBox txtArrearRent25B
         {
             get
@@ -207,12 +169,6 @@ namespace ElveTra
                 }
             }
         }
-
-        /// <summary>
-        /// The house property total has its own TextChanged handler. Code that writes this box also
-        /// triggers that handler.
-        /// </summary>
-        private TextBox _txtHPTotal;
         internal virtual TextBox txtHPTotal
         {
             get
@@ -238,8 +194,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label179;
         internal virtual Label Label179
         {
             get
@@ -253,8 +207,6 @@ namespace ElveTra
                 _Label179 = value;
             }
         }
-
-        private Label _Label167;
         internal virtual Label Label167
         {
             get
@@ -268,8 +220,6 @@ namespace ElveTra
                 _Label167 = value;
             }
         }
-
-        private Label _Label168;
         internal virtual Label Label168
         {
             get
@@ -283,12 +233,6 @@ namespace ElveTra
                 _Label168 = value;
             }
         }
-
-        /// <summary>
-        /// Writing the total long term gain box raises txtTotalLTCG_TextChanged as well, including
-        /// when other code sets it.
-        /// </summary>
-        private TextBox _txtTotalLTCG;
         internal virtual TextBox txtTotalLTCG
         {
             get
@@ -314,8 +258,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label77;
         internal virtual Label Label77
         {
             get
@@ -329,8 +271,6 @@ namespace ElveTra
                 _Label77 = value;
             }
         }
-
-        private Label _Label66;
         internal virtual Label Label66
         {
             get
@@ -344,12 +284,6 @@ namespace ElveTra
                 _Label66 = value;
             }
         }
-
-        /// <summary>
-        /// The exempt income total has no handler. Setting it does not cascade into other
-        /// recalculations through this property.
-        /// </summary>
-        private TextBox _txtISchEITotal;
         internal virtual TextBox txtISchEITotal
         {
             get
@@ -363,8 +297,6 @@ namespace ElveTra
                 _txtISchEITotal = value;
             }
         }
-
-        private TextBox _txtOtherExemptIncome;
         internal virtual TextBox txtOtherExemptIncome
         {
             get
@@ -393,8 +325,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtGrossAgri;
         internal virtual TextBox txtGrossAgri
         {
             get
@@ -434,8 +364,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtInterestExmptIncome;
         internal virtual TextBox txtInterestExmptIncome
         {
             get
@@ -463,8 +391,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label75;
         internal virtual Label Label75
         {
             get
@@ -478,8 +404,6 @@ namespace ElveTra
                 _Label75 = value;
             }
         }
-
-        private TextBox _txtTotalTDS2;
         internal virtual TextBox txtTotalTDS2
         {
             get
@@ -508,8 +432,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtTotalTDS3;
         internal virtual TextBox txtTotalTDS3
         {
             get
@@ -535,8 +457,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label163;
         internal virtual Label Label163
         {
             get
@@ -550,12 +470,6 @@ namespace ElveTra
                 _Label163 = value;
             }
         }
-
-        /// <summary>
-        /// Each loss box has its own handler, wired in the same unhook-then-hook order as the other
-        /// boxes.
-        /// </summary>
-        private TextBox _txtOSLoss;
         internal virtual TextBox txtOSLoss
         {
             get
@@ -581,8 +495,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtBPLoss;
         internal virtual TextBox txtBPLoss
         {
             get
@@ -608,8 +520,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtHPLoss;
         internal virtual TextBox txtHPLoss
         {
             get
@@ -635,8 +545,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private Label _Label171;
         internal virtual Label Label171
         {
             get
@@ -650,12 +558,6 @@ namespace ElveTra
                 _Label171 = value;
             }
         }
-
-        /// <summary>
-        /// Backing field for the grid. Always assign through the property so the events stay
-        /// attached to whichever grid is current.
-        /// </summary>
-        private FpSpread _sprPLAccount;
         internal virtual FpSpread sprPLAccount
         {
             get
@@ -687,12 +589,6 @@ namespace ElveTra
                 }
             }
         }
-
-        /// <summary>
-        /// The sheet properties hold no handlers. Swapping a sheet leaves the events on its
-        /// FpSpread unchanged.
-        /// </summary>
-        private SheetView _sprPLAccount_Sheet1;
         internal virtual SheetView sprPLAccount_Sheet1
         {
             get
@@ -706,11 +602,6 @@ namespace ElveTra
                 _sprPLAccount_Sheet1 = value;
             }
         }
-
-        /// <summary>
-        /// The other income grid reacts only to cell value changes through sprOI_Change.
-        /// </summary>
-        private FpSpread _sprOI;
         internal virtual FpSpread sprOI
         {
             get
@@ -734,8 +625,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprOI_Sheet1;
         internal virtual SheetView sprOI_Sheet1
         {
             get
@@ -749,8 +638,6 @@ namespace ElveTra
                 _sprOI_Sheet1 = value;
             }
         }
-
-        private FpSpread _sprFinishedProduct;
         internal virtual FpSpread sprFinishedProduct
         {
             get
@@ -780,8 +667,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprFinishedProduct_Sheet1;
         internal virtual SheetView sprFinishedProduct_Sheet1
         {
             get
@@ -795,8 +680,6 @@ namespace ElveTra
                 _sprFinishedProduct_Sheet1 = value;
             }
         }
-
-        private FpSpread _sprRawmaterial;
         internal virtual FpSpread sprRawmaterial
         {
             get
@@ -823,8 +706,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprRawmaterial_Sheet1;
         internal virtual SheetView sprRawmaterial_Sheet1
         {
             get
@@ -838,8 +719,6 @@ namespace ElveTra
                 _sprRawmaterial_Sheet1 = value;
             }
         }
-
-        private FpSpread _sprGoodsTraded;
         internal virtual FpSpread sprGoodsTraded
         {
             get
@@ -866,8 +745,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprGoodsTraded_Sheet1;
         internal virtual SheetView sprGoodsTraded_Sheet1
         {
             get
@@ -881,8 +758,6 @@ namespace ElveTra
                 _sprGoodsTraded_Sheet1 = value;
             }
         }
-
-        private GroupBox _grpITR2CoOwnProperty;
         internal virtual GroupBox grpITR2CoOwnProperty
         {
             get
@@ -896,8 +771,6 @@ namespace ElveTra
                 _grpITR2CoOwnProperty = value;
             }
         }
-
-        private FpSpread _sprITR2CoOwnerProp;
         internal virtual FpSpread sprITR2CoOwnerProp
         {
             get
@@ -926,8 +799,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprITR2CoOwnerProp_Sheet1;
         internal virtual SheetView sprITR2CoOwnerProp_Sheet1
         {
             get
@@ -941,8 +812,6 @@ namespace ElveTra
                 _sprITR2CoOwnerProp_Sheet1 = value;
             }
         }
-
-        private FpSpread _sprBPSetOff;
         internal virtual FpSpread sprBPSetOff
         {
             get
@@ -968,8 +837,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprBPSetOff_Sheet1;
         internal virtual SheetView sprBPSetOff_Sheet1
         {
             get
@@ -983,8 +850,6 @@ namespace ElveTra
                 _sprBPSetOff_Sheet1 = value;
             }
         }
-
-        private FpSpread _sprSchBP;
         internal virtual FpSpread sprSchBP
         {
             get
@@ -1013,8 +878,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprSchBP_Sheet1;
         internal virtual SheetView sprSchBP_Sheet1
         {
             get
@@ -1028,8 +891,6 @@ namespace ElveTra
                 _sprSchBP_Sheet1 = value;
             }
         }
-
-        private FpSpread _sprDOA;
         internal virtual FpSpread sprDOA
         {
             get
@@ -1055,8 +916,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprDOA_Sheet1;
         internal virtual SheetView sprDOA_Sheet1
         {
             get
@@ -1070,8 +929,6 @@ namespace ElveTra
                 _sprDOA_Sheet1 = value;
             }
         }
-
-        private FpSpread _sprDPM;
         internal virtual FpSpread sprDPM
         {
             get
@@ -1096,8 +953,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private SheetView _sprDPM_Sheet1;
         internal virtual SheetView sprDPM_Sheet1
         {
             get
@@ -1111,8 +966,6 @@ namespace ElveTra
                 _sprDPM_Sheet1 = value;
             }
         }
-
-        private FpSpread _sprDeduction35;
         internal virtual FpSpread sprDeduction35
         {
             get

@@ -3,7 +3,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Data;
 using System.Windows.Forms;
-using BriteRex.API21.ITR5U_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5U_25MainJson.ITRJson;
 
 namespace ElveTra
 {

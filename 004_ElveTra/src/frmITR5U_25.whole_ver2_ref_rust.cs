@@ -18,33 +18,8 @@ using Word = Microsoft.Office.Interop.Word;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5U_25 : System.Windows.Forms.Form
     {
-        private string ITRDetailsTag;
-        private DataTable dtLTCG_9dDed;
-        private DataTable dtLTCG_DeemedInc;
-        private DataTable dtLTCG_Land;
-        private DataTable dtLTCG_LandDed;
-        private DataTable dtLTCG_2a;
-        private DataTable dtLTCG_Improve;
-        private DataTable dtSTCG_DeemedCG;
-        private DataTable dtSTCG_6FDed;
-        private DataTable dtSTCG_LandDed;
-        private DataTable dtSTCG_Land;
-        private DataTable dtSTCG_2a;
-        private DataTable dtPL_TR_OOR;
-        private DataTable dtPL_TR_ODE;
-        private DataTable dtPL_AOI;
-        private DataTable dtPL_OthEx;
-        private DataTable dtPL_BadD;
-        private DataTable dtPL_OthBadD;
-        private DataTable dtPL_44AE;
-        private DataTable dtBP_Exempt;
-        private DataTable dtBP_IncCredited;
-
-        internal virtual System.Windows.Forms.TextBox txtITRDetails { get; set; }
-        internal virtual SheetView sprITRDetails_Sheet1 { get; set; }
 
         /// <summary>
         /// Rebuilds the detail grid for the schedule named by ITRDetailsTag from its cached

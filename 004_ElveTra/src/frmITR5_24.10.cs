@@ -6,8 +6,6 @@ using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.VisualBasic;
 
 using ElveTra;
-using ElveTra.Properties;
-using OpenQA.Selenium.DevTools;
 using FarPoint.Win.Spread;
 
 namespace ElveTra

@@ -1,15 +1,7 @@
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5_24 : System.Windows.Forms.Form
     {
-        //Form overrides dispose to clean up the component list.
-        [System.Diagnostics.DebuggerNonUserCode()]
-        protected override void Dispose(bool disposing)
-        {
-            try { if (disposing && components is not null) components.Dispose(); }
-            finally { base.Dispose(disposing); }
-        }
 
         //Required by the Windows Form Designer
         private System.ComponentModel.IContainer components;

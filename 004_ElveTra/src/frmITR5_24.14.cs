@@ -2,7 +2,7 @@ using System.Data;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR5_24MainJson.ITRJson;
+using static BriteRex.API21.ITR5_24MainJson.ITRJson;
 
 namespace ElveTra;
 

@@ -10,21 +10,14 @@ using Syncfusion.DocIO;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
 using BriteRex.API21;
-using BriteRex.API21.ApiIntracomm;
-using BriteRex.API21.ApiLocal;
-using BriteRex.API21.ApiModel;
-using BriteRex.API21.Helpers;
-using BriteRex.API21.ITR5_24MainJson;
-using BriteRex.API21.WebPortal;
-using BriteRex.API21.ITR5_24MainJson.ITRJson;
+using static BriteRex.API21.ITR5_24MainJson;
+using static BriteRex.API21.ITR5_24MainJson.ITRJson;
 using FarPoint.CalcEngine;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
-    public class frmITR5_24 : Form
+    public partial class frmITR5_24 : Form
     {
-        internal virtual SheetView sprOI_Sheet1 { get; set; }
         /// <summary>
         /// Fills column 4 of the sheet from the PARTA_OI part of the return. Each value goes to a
         /// fixed row, so the row numbers here must match the sheet's layout. Rows this method never

@@ -10,7 +10,6 @@ using System.Diagnostics.CodeAnalysis;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_24 : System.Windows.Forms.Form
     {
         [AccessedThroughProperty("txtFRIUTS_VEGTBLE")]

@@ -17,36 +17,6 @@ namespace ElveTra
 {
     public partial class frmITR5_24 : Form
     {
-        internal virtual System.Windows.Forms.ComboBox txtAuditorName { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboAccountant { get; set; }
-        internal virtual SheetView sprAuditSec_Sheet1 { get; set; }
-        internal virtual ComboBox cboSec44AAYesNo { get; set; }
-        internal virtual TextBox txtAuditorMembershipNo { get; set; }
-        internal virtual TextBox txtAuditorNameProprietorshipFirm { get; set; }
-        internal virtual ComboBox cboSec44ABabYesNo { get; set; }
-        internal virtual TextBox mskAuditorPAN { get; set; }
-        internal virtual MaskedTextBox mskDateofAuditReport1 { get; set; }
-        internal virtual MaskedTextBox mskFurnishingDate { get; set; }
-        internal virtual SheetView sprManagingCompany_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboIncFrmMemberOfAop { get; set; }
-        internal virtual MaskedTextBox mskShareAOP { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboForeignCompany { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboMemberChange { get; set; }
-        internal virtual SheetView sprMemberInfo_Sheet1 { get; set; }
-        internal virtual SheetView sprBusinessActivity_Sheet1 { get; set; }
-        internal virtual TextBox txtAuditFirmRegNo { get; set; }
-        internal virtual SheetView sprSec160_Sheet1 { get; set; }
-        internal virtual SheetView sprAuditReport_Sheet1 { get; set; }
-        internal virtual MaskedTextBox msk92E { get; set; }
-        internal virtual CheckBox chk92E { get; set; }
-        internal virtual SheetView sprGST_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboAgrOFAllPayMade { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboAgrOFAllAmtsRcvd { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboTotalSalesExcOneCr { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboIncDclrdUs { get; set; }
-        internal virtual System.Windows.Forms.CheckBox chkAccountAuditFlag { get; set; }
-        internal virtual TextBox txtAudFrmAadhaar { get; set; }
-        internal virtual CheckBox chksec160 { get; set; }
         private void ImportPartA_GEN2(ref ITR5Json ITR5)
         {
             if (ITR5.PartA_GEN2.LiableSec44AAflg == "Y")
@@ -400,15 +370,5 @@ namespace ElveTra
                 }
             }
         }
-
-        internal virtual CheckBox chk44BB { get; set; }
-        internal virtual CheckBox chk44AE { get; set; }
-        internal virtual CheckBox chk44ADA { get; set; }
-        internal virtual CheckBox chk44AD { get; set; }
-        internal virtual CheckBox chk44ABOther { get; set; }
-        internal virtual CheckBox chk44ABsales { get; set; }
-        internal virtual TextBox txtAuditReportAckNo { get; set; }
-        internal virtual TextBox txtAuditReportUDIN { get; set; }
-        internal virtual TextBox txt92EAckNo { get; set; }
     }
 }

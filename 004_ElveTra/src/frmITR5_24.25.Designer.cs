@@ -6,10 +6,8 @@ namespace ElveTra
     using System.Windows.Forms;
     using ITR5Json = BriteRex.API21.ITR5_24MainJson.ITRJson.ITR5Json;
 
-    [DesignerGenerated]
     public partial class frmITR5_24 : Form
     {
-        internal virtual SheetView sprDOA_Sheet1 { get; set; }
 
         private void ImportScheduleDOA(ref ITR5Json ITR5)
         {

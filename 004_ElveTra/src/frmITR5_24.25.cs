@@ -5,8 +5,8 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
-using BriteRex.API21.ITR5_24MainJson;
-using BriteRex.API21.ITR5_24MainJson.ITRJson;
+using static BriteRex.API21.ITR5_24MainJson;
+using static BriteRex.API21.ITR5_24MainJson.ITRJson;
 
 namespace ElveTra
 {

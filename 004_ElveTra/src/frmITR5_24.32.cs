@@ -12,37 +12,6 @@ public partial class frmITR5_24 : Form
 {
     private DataTable dtTaxDetails;
     private int i;
-    internal virtual TextBox txtINDSRTL_TRIPURA { get; set; }
-    internal virtual TextBox txtINDSRTL_MEGHALAYA { get; set; }
-    internal virtual TextBox txtINDSRTL_MIZORAM { get; set; }
-    internal virtual TextBox txtINDSRTL_MANIPUR { get; set; }
-    internal virtual TextBox txtINDSRTL_ARUNPRADESH { get; set; }
-    internal virtual TextBox txtINDSRTL_ASSAM { get; set; }
-    internal virtual TextBox txtINDSRTL_UTTARANCHAL { get; set; }
-    internal virtual TextBox txtINDSRTL_HP { get; set; }
-    internal virtual TextBox txtINDSTRL_SIKKIM { get; set; }
-    internal virtual TextBox txtINDSRTL_NAGALND { get; set; }
-    internal virtual TextBox txtFRIUTS_VEGTBLE { get; set; }
-    internal virtual TextBox txtSTOR_TRANS { get; set; }
-    internal virtual TextBox txtINDSRTL_JK { get; set; }
-    internal virtual TextBox txtCOMM_PROD { get; set; }
-    internal virtual TextBox txtHOUSING_PROJECT { get; set; }
-    internal virtual TextBox txtINFRAFAC { get; set; }
-    internal virtual TextBox txtPOWER { get; set; }
-    internal virtual SheetView spr80P_Sheet1 { get; set; }
-    internal virtual TextBox txtTotalDeductionAllowable { get; set; }
-    internal virtual SheetView sprDeduction_Sheet1 { get; set; }
-    internal virtual SheetView sprsch80LA_Sheet1 { get; set; }
-    internal virtual SheetView sprSch80IAC_Sheet1 { get; set; }
-    internal virtual SheetView spr80GGC_Sheet1 { get; set; }
-
-    /// <summary>
-    /// Doubles single quotes so a value can be placed inside a quoted SQL literal.
-    /// </summary>
-    private static string SqlText(string value)
-    {
-        return value == null ? null : value.Replace("'", "''");
-    }
 
     /// <summary>
     /// This method fills the deduction in 80P,80IA,80IB,80IC sections, corresponding textboxes and relevant sheets.

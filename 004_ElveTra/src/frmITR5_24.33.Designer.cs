@@ -6,10 +6,8 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_24 : System.Windows.Forms.Form
     {
-        private string ITRDetailsTag;
 
         private DataTable dtLTCG_9dDed;
 
@@ -50,14 +48,6 @@ namespace ElveTra
         private DataTable dtBP_Exempt;
 
         private DataTable dtBP_IncCredited;
-
-        internal virtual TextBox txtITRDetails { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprITRDetails_Sheet1
-        {
-            get;
-            set;
-        }
 
         private void ITRDetailsLoad()
         {

@@ -8,7 +8,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR5_24 : System.Windows.Forms.Form
 	{
 		/// <summary>
@@ -21,32 +20,6 @@ namespace ElveTra
 		/// When false, P&amp;L changes are not pushed into Schedule BP.
 		/// </summary>
 		private bool blnAutoCalculate;
-
-		internal virtual TabPage TabPage25 { get; set; }
-
-		internal virtual TabPage TabPage8 { get; set; }
-
-		internal virtual TabPage TabPage15 { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprPLAccount_Sheet1 { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1 { get; set; }
-
-		internal virtual TabPage TabPage6 { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprSTCG_Sheet1 { get; set; }
-
-		internal virtual Panel pnlSTCG4 { get; set; }
-
-		internal virtual Panel pnlLTCG9 { get; set; }
-
-		internal virtual TabPage TabPage28 { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprTrading_Sheet1 { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1 { get; set; }
-
-		internal virtual GroupBox grbITRDetails { get; set; }
 
 		private void sprPLAccount_Change(object sender, FarPoint.Win.Spread.ChangeEventArgs e)
 		{

@@ -5,11 +5,8 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
-using GalreRenBusinessLogic.Business;
 using Microsoft.Office.Interop.Word;
 using Microsoft.VisualBasic.CompilerServices;
-using ElveTra.BriteRexR;
-using ITR5_FromJSON_v1._0._8;
 
 namespace ElveTra
 {

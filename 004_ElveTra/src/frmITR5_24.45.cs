@@ -6,7 +6,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using MySql.Data.MySqlClient;
 using OpenQA.Selenium;
-using BriteRex.API21.ITR5_24MainJson.ITRJson;
+using static BriteRex.API21.ITR5_24MainJson.ITRJson;
 
 namespace ElveTra
 {

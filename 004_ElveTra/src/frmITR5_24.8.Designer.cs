@@ -5,7 +5,6 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_24 : System.Windows.Forms.Form
     {
         internal virtual System.Windows.Forms.Label Label130 { get { return _Label130; } [MethodImpl(MethodImplOptions.Synchronized)] set { _Label130 = value; } }

@@ -1,7 +1,7 @@
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
-using BriteRex.API21.ITR5_24MainJson;
+using static BriteRex.API21.ITR5_24MainJson;
 
 namespace ElveTra
 {

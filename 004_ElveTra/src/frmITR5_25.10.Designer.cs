@@ -8,62 +8,6 @@ namespace ElveTra
 {
     public partial class frmITR5_25 : System.Windows.Forms.Form
     {
-        private System.Windows.Forms.Label _Label280;
-        private System.Windows.Forms.Label _Label283;
-        private System.Windows.Forms.Label _Label284;
-        private System.Windows.Forms.Label _lblDITLogin;
-        private System.Windows.Forms.Label _Label354;
-        private System.Windows.Forms.TextBox _txtAuditFirmRegNo;
-        private FarPoint.Win.Spread.FpSpread _sprSec160;
-        private FarPoint.Win.Spread.SheetView _sprSec160_Sheet1;
-        private System.Windows.Forms.Label _Label355;
-        private System.Windows.Forms.Label _Label356;
-        private System.Windows.Forms.TextBox _txtBP115BBF;
-        private System.Windows.Forms.Label _Label357;
-        private System.Windows.Forms.TextBox _txtTotSurcharge;
-        private System.Windows.Forms.TextBox _txtSur25;
-        private System.Windows.Forms.Label _Label360;
-        private FarPoint.Win.Spread.FpSpread _sprAuditReport;
-        private FarPoint.Win.Spread.SheetView _sprAuditReport_Sheet1;
-        private System.Windows.Forms.Label _Label362;
-        private System.Windows.Forms.ComboBox _cboBankFlag;
-        private FarPoint.Win.Spread.FpSpread _sprBankForeign;
-        private FarPoint.Win.Spread.SheetView _sprBankForeign_Sheet1;
-        private System.Windows.Forms.MaskedTextBox _msk92E;
-        private System.Windows.Forms.CheckBox _chk92E;
-        private System.Windows.Forms.Label _Label364;
-        private System.Windows.Forms.ComboBox _cboSubStatus;
-        private System.Windows.Forms.TextBox _txtZipCode;
-        private System.Windows.Forms.Label _Label361;
-        private FarPoint.Win.Spread.FpSpread _sprOtherExemptDetails;
-        private FarPoint.Win.Spread.SheetView _sprOtherExemptDetails_Sheet1;
-        private System.Windows.Forms.PictureBox _picFin;
-        private System.Windows.Forms.TextBox _txtCountryCodeMobileNo1;
-        private System.Windows.Forms.TextBox _txtCountryCodeMobileNo2;
-        private System.Windows.Forms.Button _btnBussMaster;
-        private System.Windows.Forms.Label _Label366;
-        private System.Windows.Forms.Label _Label367;
-        private System.Windows.Forms.TextBox _txtLTCGDTAARate;
-        private System.Windows.Forms.TextBox _txtSTCGDTAARate;
-        private System.Windows.Forms.TabPage _TabPage6;
-        private FarPoint.Win.Spread.FpSpread _sprSTCG;
-        private FarPoint.Win.Spread.SheetView _sprSTCG_Sheet1;
-        private System.Windows.Forms.TextBox _txtTotalCGSTCG;
-        private System.Windows.Forms.Label _Label207;
-        private System.Windows.Forms.Panel _pnlSTCG4;
-        private System.Windows.Forms.TextBox _txtTotalSTCGDTAA;
-        private System.Windows.Forms.Label _Label368;
-        private System.Windows.Forms.TextBox _txtSTCGSpecialRateIndiaDTAA;
-        private System.Windows.Forms.TextBox _txtSTCGNotChargeableToTaxDTAA;
-        private System.Windows.Forms.Label _Label369;
-        private System.Windows.Forms.Label _Label370;
-        private FarPoint.Win.Spread.FpSpread _sprSTCG4;
-        private FarPoint.Win.Spread.SheetView _sprSTCG4_Sheet1;
-        private System.Windows.Forms.Button _btnSTCG4;
-        private System.Windows.Forms.TextBox _txtLTCGSpecialRateIndiaDTAA;
-        private System.Windows.Forms.Label _Label371;
-        private System.Windows.Forms.TextBox _txtLTCGNotChargeableTaxDTAA;
-        private System.Windows.Forms.Label _Label372;
         internal virtual System.Windows.Forms.Label Label280
         {
             get

@@ -10,10 +10,6 @@ namespace ElveTra
     [DesignerGenerated]
     public partial class frmITR5_25 : Form
     {
-        internal virtual TextBox txtNetTotalFromBP { [MethodImpl(MethodImplOptions.Synchronized)] get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-        internal virtual SheetView sprSchBP_Sheet1 { [MethodImpl(MethodImplOptions.Synchronized)] get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-        internal virtual FpSpread sprCurrYearSetoff { [MethodImpl(MethodImplOptions.Synchronized)] get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
-        internal virtual TextBox txtBP115BBF { [MethodImpl(MethodImplOptions.Synchronized)] get; [MethodImpl(MethodImplOptions.Synchronized)] set; }
 
         /// <summary>
         /// Runs after every edit of the business schedule and rebuilds all derived cells in column

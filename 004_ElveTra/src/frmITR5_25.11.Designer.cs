@@ -12,8 +12,6 @@ namespace ElveTra
 {
     public partial class frmITR5_25 : global::System.Windows.Forms.Form
     {
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("txtTotalLTCGDTAA")]
-        private TextBox _txtTotalLTCGDTAA;
 
         internal virtual TextBox txtTotalLTCGDTAA
         {
@@ -30,9 +28,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label373")]
-        private Label _Label373;
-
         internal virtual Label Label373
         {
             get
@@ -46,9 +41,6 @@ namespace ElveTra
                 _Label373 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Panel2")]
-        private Panel _Panel2;
 
         internal virtual Panel Panel2
         {
@@ -64,9 +56,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("pnlLTCG52")]
-        private Panel _pnlLTCG52;
-
         internal virtual Panel pnlLTCG52
         {
             get
@@ -81,9 +70,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("btnLTCG52")]
-        private Button _btnLTCG52;
-
         internal virtual Button btnLTCG52
         {
             get
@@ -97,9 +83,6 @@ namespace ElveTra
                 _btnLTCG52 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprDeduct52")]
-        private FpSpread _sprDeduct52;
 
         internal virtual FpSpread sprDeduct52
         {
@@ -116,9 +99,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprDeduct52_Sheet1")]
-        private SheetView _sprDeduct52_Sheet1;
-
         internal virtual SheetView sprDeduct52_Sheet1
         {
             get
@@ -132,9 +112,6 @@ namespace ElveTra
                 _sprDeduct52_Sheet1 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("pnlLTCG51")]
-        private Panel _pnlLTCG51;
 
         internal virtual Panel pnlLTCG51
         {
@@ -150,9 +127,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("btnLTCG51")]
-        private Button _btnLTCG51;
-
         internal virtual Button btnLTCG51
         {
             get
@@ -166,9 +140,6 @@ namespace ElveTra
                 _btnLTCG51 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("pnlLTCG32")]
-        private Panel _pnlLTCG32;
 
         internal virtual Panel pnlLTCG32
         {
@@ -184,9 +155,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("btnLTCG32")]
-        private Button _btnLTCG32;
-
         internal virtual Button btnLTCG32
         {
             get
@@ -200,9 +168,6 @@ namespace ElveTra
                 _btnLTCG32 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprDeduct32")]
-        private FpSpread _sprDeduct32;
 
         internal virtual FpSpread sprDeduct32
         {
@@ -219,9 +184,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprDeduct32_Sheet1")]
-        private SheetView _sprDeduct32_Sheet1;
-
         internal virtual SheetView sprDeduct32_Sheet1
         {
             get
@@ -235,9 +197,6 @@ namespace ElveTra
                 _sprDeduct32_Sheet1 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("pnlLTCG31")]
-        private Panel _pnlLTCG31;
 
         internal virtual Panel pnlLTCG31
         {
@@ -253,9 +212,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("btnLTCG31")]
-        private Button _btnLTCG31;
-
         internal virtual Button btnLTCG31
         {
             get
@@ -269,9 +225,6 @@ namespace ElveTra
                 _btnLTCG31 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprDeduct31")]
-        private FpSpread _sprDeduct31;
 
         internal virtual FpSpread sprDeduct31
         {
@@ -288,9 +241,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprDeduct31_Sheet1")]
-        private SheetView _sprDeduct31_Sheet1;
-
         internal virtual SheetView sprDeduct31_Sheet1
         {
             get
@@ -304,9 +254,6 @@ namespace ElveTra
                 _sprDeduct31_Sheet1 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label374")]
-        private Label _Label374;
 
         internal virtual Label Label374
         {
@@ -322,9 +269,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label375")]
-        private Label _Label375;
-
         internal virtual Label Label375
         {
             get
@@ -338,9 +282,6 @@ namespace ElveTra
                 _Label375 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("pnlLTCG9")]
-        private Panel _pnlLTCG9;
 
         internal virtual Panel pnlLTCG9
         {
@@ -356,9 +297,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label376")]
-        private Label _Label376;
-
         internal virtual Label Label376
         {
             get
@@ -372,9 +310,6 @@ namespace ElveTra
                 _Label376 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("TextBox30")]
-        private TextBox _TextBox30;
 
         internal virtual TextBox TextBox30
         {
@@ -390,9 +325,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label377")]
-        private Label _Label377;
-
         internal virtual Label Label377
         {
             get
@@ -407,9 +339,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("TextBox31")]
-        private TextBox _TextBox31;
-
         internal virtual TextBox TextBox31
         {
             get
@@ -423,9 +352,6 @@ namespace ElveTra
                 _TextBox31 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("btnLTCG9")]
-        private Button _btnLTCG9;
 
         internal virtual Button btnLTCG9
         {
@@ -451,9 +377,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label352")]
-        private Label _Label352;
-
         internal virtual Label Label352
         {
             get
@@ -467,9 +390,6 @@ namespace ElveTra
                 _Label352 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("txtSchICDSTotalNegative")]
-        private TextBox _txtSchICDSTotalNegative;
 
         internal virtual TextBox txtSchICDSTotalNegative
         {
@@ -485,9 +405,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label384")]
-        private Label _Label384;
-
         internal virtual Label Label384
         {
             get
@@ -501,9 +418,6 @@ namespace ElveTra
                 _Label384 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("txtSchICDSTotal")]
-        private TextBox _txtSchICDSTotal;
 
         internal virtual TextBox txtSchICDSTotal
         {
@@ -519,9 +433,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label385")]
-        private Label _Label385;
-
         internal virtual Label Label385
         {
             get
@@ -535,9 +446,6 @@ namespace ElveTra
                 _Label385 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("txtInt234F")]
-        private TextBox _txtInt234F;
 
         internal virtual TextBox txtInt234F
         {
@@ -563,9 +471,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label143")]
-        private Label _Label143;
-
         internal virtual Label Label143
         {
             get
@@ -579,9 +484,6 @@ namespace ElveTra
                 _Label143 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("txtTotalDeduction54GA")]
-        private TextBox _txtTotalDeduction54GA;
 
         internal virtual TextBox txtTotalDeduction54GA
         {
@@ -606,9 +508,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprCGDeduction54GA")]
-        private FpSpread _sprCGDeduction54GA;
 
         internal virtual FpSpread sprCGDeduction54GA
         {
@@ -640,9 +539,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprCGDeduction54GA_Sheet1")]
-        private SheetView _sprCGDeduction54GA_Sheet1;
-
         internal virtual SheetView sprCGDeduction54GA_Sheet1
         {
             get
@@ -657,9 +553,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label388")]
-        private Label _Label388;
-
         internal virtual Label Label388
         {
             get
@@ -673,9 +566,6 @@ namespace ElveTra
                 _Label388 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("txtTotalDeduction54G")]
-        private TextBox _txtTotalDeduction54G;
 
         internal virtual TextBox txtTotalDeduction54G
         {
@@ -700,9 +590,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprCGDeduction54G")]
-        private FpSpread _sprCGDeduction54G;
 
         internal virtual FpSpread sprCGDeduction54G
         {
@@ -734,9 +621,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprCGDeduction54G_Sheet1")]
-        private SheetView _sprCGDeduction54G_Sheet1;
-
         internal virtual SheetView sprCGDeduction54G_Sheet1
         {
             get
@@ -751,9 +635,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label390")]
-        private Label _Label390;
-
         internal virtual Label Label390
         {
             get
@@ -767,9 +648,6 @@ namespace ElveTra
                 _Label390 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("txtTotalDeduction54D")]
-        private TextBox _txtTotalDeduction54D;
 
         internal virtual TextBox txtTotalDeduction54D
         {
@@ -795,9 +673,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label397")]
-        private Label _Label397;
-
         internal virtual Label Label397
         {
             get
@@ -811,9 +686,6 @@ namespace ElveTra
                 _Label397 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprCGDeduction54D")]
-        private FpSpread _sprCGDeduction54D;
 
         internal virtual FpSpread sprCGDeduction54D
         {
@@ -845,9 +717,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprCGDeduction54D_Sheet1")]
-        private SheetView _sprCGDeduction54D_Sheet1;
-
         internal virtual SheetView sprCGDeduction54D_Sheet1
         {
             get
@@ -861,9 +730,6 @@ namespace ElveTra
                 _sprCGDeduction54D_Sheet1 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label398")]
-        private Label _Label398;
 
         internal virtual Label Label398
         {
@@ -879,9 +745,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("txtTotalDeductClaim")]
-        private TextBox _txtTotalDeductClaim;
-
         internal virtual TextBox txtTotalDeductClaim
         {
             get
@@ -895,9 +758,6 @@ namespace ElveTra
                 _txtTotalDeductClaim = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprDeduct9")]
-        private FpSpread _sprDeduct9;
 
         internal virtual FpSpread sprDeduct9
         {
@@ -935,9 +795,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprDeduct9_Sheet1")]
-        private SheetView _sprDeduct9_Sheet1;
-
         internal virtual SheetView sprDeduct9_Sheet1
         {
             get
@@ -951,9 +808,6 @@ namespace ElveTra
                 _sprDeduct9_Sheet1 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("btnSavePL")]
-        private Button _btnSavePL;
 
         internal virtual Button btnSavePL
         {
@@ -979,9 +833,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("chkAutoCalculatrDEM")]
-        private CheckBox _chkAutoCalculatrDEM;
-
         internal virtual CheckBox chkAutoCalculatrDEM
         {
             get
@@ -1005,9 +856,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("btnSaveToComputation")]
-        private Button _btnSaveToComputation;
 
         internal virtual Button btnSaveToComputation
         {
@@ -1033,9 +881,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("TabPage28")]
-        private TabPage _TabPage28;
-
         internal virtual TabPage TabPage28
         {
             get
@@ -1049,9 +894,6 @@ namespace ElveTra
                 _TabPage28 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprTrading")]
-        private FpSpread _sprTrading;
 
         internal virtual FpSpread sprTrading
         {
@@ -1080,9 +922,6 @@ namespace ElveTra
             }
         }
 
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprTrading_Sheet1")]
-        private SheetView _sprTrading_Sheet1;
-
         internal virtual SheetView sprTrading_Sheet1
         {
             get
@@ -1096,9 +935,6 @@ namespace ElveTra
                 _sprTrading_Sheet1 = value;
             }
         }
-
-        [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprManuAc")]
-        private FpSpread _sprManuAc;
 
         internal virtual FpSpread sprManuAc
         {

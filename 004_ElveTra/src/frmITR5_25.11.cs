@@ -4,30 +4,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_25 : Form
     {
-        internal virtual TextBox txtNetTotalFromBP { get; set; }
-
-        internal virtual TextBox txtPFFromSpecifiedBusiness { get; set; }
-
-        internal virtual TextBox txtPFFromSpeculativeBusiness { get; set; }
-
-        internal virtual TextBox txtPGFromBusiness { get; set; }
-
-        internal virtual TextBox txtBPLoss { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprBPSetOff_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprDOA_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprDPM_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
-
-        internal virtual CheckBox chkAutoCalculatrDEM { get; set; }
 
         /// <summary>
         /// Sets the year's business loss (NetProfitLoss &lt;= 0) off first against speculative

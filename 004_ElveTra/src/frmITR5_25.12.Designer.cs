@@ -10,7 +10,6 @@ namespace ElveTra
 {
 	public partial class frmITR5_25 : global::System.Windows.Forms.Form
 	{
-		private global::FarPoint.Win.Spread.SheetView _sprManuAc_Sheet1;
 		internal virtual global::FarPoint.Win.Spread.SheetView sprManuAc_Sheet1
 		{
 			get
@@ -23,7 +22,6 @@ namespace ElveTra
 				this._sprManuAc_Sheet1 = value;
 			}
 		}
-		private global::FarPoint.Win.Spread.FpSpread _sprUnlisted;
 		internal virtual global::FarPoint.Win.Spread.FpSpread sprUnlisted
 		{
 			get
@@ -56,7 +54,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::FarPoint.Win.Spread.SheetView _sprUnlisted_Sheet1;
 		internal virtual global::FarPoint.Win.Spread.SheetView sprUnlisted_Sheet1
 		{
 			get
@@ -69,7 +66,6 @@ namespace ElveTra
 				this._sprUnlisted_Sheet1 = value;
 			}
 		}
-		private global::System.Windows.Forms.Label _Label401;
 		internal virtual global::System.Windows.Forms.Label Label401
 		{
 			get
@@ -82,7 +78,6 @@ namespace ElveTra
 				this._Label401 = value;
 			}
 		}
-		private global::System.Windows.Forms.Label _Label139;
 		internal virtual global::System.Windows.Forms.Label Label139
 		{
 			get
@@ -95,7 +90,6 @@ namespace ElveTra
 				this._Label139 = value;
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtHPArrears;
 		internal virtual global::System.Windows.Forms.TextBox txtHPArrears
 		{
 			get
@@ -108,7 +102,6 @@ namespace ElveTra
 				this._txtHPArrears = value;
 			}
 		}
-		private global::FarPoint.Win.Spread.FpSpread _sprSTCGLand;
 		internal virtual global::FarPoint.Win.Spread.FpSpread sprSTCGLand
 		{
 			get
@@ -138,7 +131,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::FarPoint.Win.Spread.SheetView _sprSTCGLand_Sheet1;
 		internal virtual global::FarPoint.Win.Spread.SheetView sprSTCGLand_Sheet1
 		{
 			get
@@ -151,7 +143,6 @@ namespace ElveTra
 				this._sprSTCGLand_Sheet1 = value;
 			}
 		}
-		private global::FarPoint.Win.Spread.FpSpread _sprLTCGLand;
 		internal virtual global::FarPoint.Win.Spread.FpSpread sprLTCGLand
 		{
 			get
@@ -181,7 +172,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::FarPoint.Win.Spread.SheetView _sprLTCGLand_Sheet1;
 		internal virtual global::FarPoint.Win.Spread.SheetView sprLTCGLand_Sheet1
 		{
 			get
@@ -194,7 +184,6 @@ namespace ElveTra
 				this._sprLTCGLand_Sheet1 = value;
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOSOthers;
 		internal virtual global::System.Windows.Forms.TextBox txtOSOthers
 		{
 			get
@@ -218,7 +207,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.Label _Label150;
 		internal virtual global::System.Windows.Forms.Label Label150
 		{
 			get
@@ -231,7 +219,6 @@ namespace ElveTra
 				this._Label150 = value;
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOtherGrossIncome;
 		internal virtual global::System.Windows.Forms.TextBox txtOtherGrossIncome
 		{
 			get
@@ -255,7 +242,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.Label _Label175;
 		internal virtual global::System.Windows.Forms.Label Label175
 		{
 			get
@@ -268,7 +254,6 @@ namespace ElveTra
 				this._Label175 = value;
 			}
 		}
-		private global::FarPoint.Win.Spread.FpSpread _sprOSOther;
 		internal virtual global::FarPoint.Win.Spread.FpSpread sprOSOther
 		{
 			get
@@ -298,7 +283,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::FarPoint.Win.Spread.SheetView _sprOSOther_Sheet1;
 		internal virtual global::FarPoint.Win.Spread.SheetView sprOSOther_Sheet1
 		{
 			get
@@ -311,7 +295,6 @@ namespace ElveTra
 				this._sprOSOther_Sheet1 = value;
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtanyotherpropinadeqcons562x;
 		internal virtual global::System.Windows.Forms.TextBox txtanyotherpropinadeqcons562x
 		{
 			get
@@ -335,7 +318,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtanyotherpropwithoutcons562x;
 		internal virtual global::System.Windows.Forms.TextBox txtanyotherpropwithoutcons562x
 		{
 			get
@@ -359,7 +341,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtimmovpropinadeqcons562x;
 		internal virtual global::System.Windows.Forms.TextBox txtimmovpropinadeqcons562x
 		{
 			get
@@ -383,7 +364,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtimmovpropwithoutcons562x;
 		internal virtual global::System.Windows.Forms.TextBox txtimmovpropwithoutcons562x
 		{
 			get
@@ -410,7 +390,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOSaggrtvaluewithoutcons562x;
 		internal virtual global::System.Windows.Forms.TextBox txtOSaggrtvaluewithoutcons562x
 		{
 			get
@@ -434,7 +413,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.Label _Label67;
 		internal virtual global::System.Windows.Forms.Label Label67
 		{
 			get
@@ -447,7 +425,6 @@ namespace ElveTra
 				this._Label67 = value;
 			}
 		}
-		private global::System.Windows.Forms.Label _Label101;
 		internal virtual global::System.Windows.Forms.Label Label101
 		{
 			get
@@ -460,7 +437,6 @@ namespace ElveTra
 				this._Label101 = value;
 			}
 		}
-		private global::System.Windows.Forms.Label _Label138;
 		internal virtual global::System.Windows.Forms.Label Label138
 		{
 			get
@@ -473,7 +449,6 @@ namespace ElveTra
 				this._Label138 = value;
 			}
 		}
-		private global::System.Windows.Forms.Label _Label144;
 		internal virtual global::System.Windows.Forms.Label Label144
 		{
 			get
@@ -486,7 +461,6 @@ namespace ElveTra
 				this._Label144 = value;
 			}
 		}
-		private global::System.Windows.Forms.Label _Label145;
 		internal virtual global::System.Windows.Forms.Label Label145
 		{
 			get
@@ -499,7 +473,6 @@ namespace ElveTra
 				this._Label145 = value;
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtTot562x;
 		internal virtual global::System.Windows.Forms.TextBox txtTot562x
 		{
 			get
@@ -523,7 +496,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.Label _Label146;
 		internal virtual global::System.Windows.Forms.Label Label146
 		{
 			get
@@ -536,7 +508,6 @@ namespace ElveTra
 				this._Label146 = value;
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOSPassInc;
 		internal virtual global::System.Windows.Forms.TextBox txtOSPassInc
 		{
 			get
@@ -560,7 +531,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.Label _Label147;
 		internal virtual global::System.Windows.Forms.Label Label147
 		{
 			get
@@ -573,7 +543,6 @@ namespace ElveTra
 				this._Label147 = value;
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOSotherinterest;
 		internal virtual global::System.Windows.Forms.TextBox txtOSotherinterest
 		{
 			get
@@ -597,7 +566,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOSTaxRefund;
 		internal virtual global::System.Windows.Forms.TextBox txtOSTaxRefund
 		{
 			get
@@ -621,7 +589,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOSTermDeposit;
 		internal virtual global::System.Windows.Forms.TextBox txtOSTermDeposit
 		{
 			get
@@ -645,7 +612,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOSbnksaving;
 		internal virtual global::System.Windows.Forms.TextBox txtOSbnksaving
 		{
 			get
@@ -669,7 +635,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.Label _Label148;
 		internal virtual global::System.Windows.Forms.Label Label148
 		{
 			get
@@ -682,7 +647,6 @@ namespace ElveTra
 				this._Label148 = value;
 			}
 		}
-		private global::System.Windows.Forms.Label _Label149;
 		internal virtual global::System.Windows.Forms.Label Label149
 		{
 			get
@@ -695,7 +659,6 @@ namespace ElveTra
 				this._Label149 = value;
 			}
 		}
-		private global::System.Windows.Forms.Label _Label151;
 		internal virtual global::System.Windows.Forms.Label Label151
 		{
 			get
@@ -708,7 +671,6 @@ namespace ElveTra
 				this._Label151 = value;
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtDividendsIncome;
 		internal virtual global::System.Windows.Forms.TextBox txtDividendsIncome
 		{
 			get
@@ -732,7 +694,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.Label _Label152;
 		internal virtual global::System.Windows.Forms.Label Label152
 		{
 			get
@@ -745,7 +706,6 @@ namespace ElveTra
 				this._Label152 = value;
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtInterestIncome;
 		internal virtual global::System.Windows.Forms.TextBox txtInterestIncome
 		{
 			get
@@ -769,7 +729,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtRentalIncome;
 		internal virtual global::System.Windows.Forms.TextBox txtRentalIncome
 		{
 			get
@@ -793,7 +752,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.Label _Label153;
 		internal virtual global::System.Windows.Forms.Label Label153
 		{
 			get
@@ -806,7 +764,6 @@ namespace ElveTra
 				this._Label153 = value;
 			}
 		}
-		private global::System.Windows.Forms.Label _Label154;
 		internal virtual global::System.Windows.Forms.Label Label154
 		{
 			get
@@ -819,7 +776,6 @@ namespace ElveTra
 				this._Label154 = value;
 			}
 		}
-		private global::System.Windows.Forms.Label _Label156;
 		internal virtual global::System.Windows.Forms.Label Label156
 		{
 			get
@@ -832,7 +788,6 @@ namespace ElveTra
 				this._Label156 = value;
 			}
 		}
-		private global::System.Windows.Forms.Label _Label157;
 		internal virtual global::System.Windows.Forms.Label Label157
 		{
 			get
@@ -845,7 +800,6 @@ namespace ElveTra
 				this._Label157 = value;
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOS_SI_PassIncome;
 		internal virtual global::System.Windows.Forms.TextBox txtOS_SI_PassIncome
 		{
 			get
@@ -869,7 +823,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOS69D;
 		internal virtual global::System.Windows.Forms.TextBox txtOS69D
 		{
 			get
@@ -893,7 +846,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOSTotSI;
 		internal virtual global::System.Windows.Forms.TextBox txtOSTotSI
 		{
 			get
@@ -917,7 +869,6 @@ namespace ElveTra
 				}
 			}
 		}
-		private global::System.Windows.Forms.TextBox _txtOS68;
 		internal virtual global::System.Windows.Forms.TextBox txtOS68
 		{
 			get

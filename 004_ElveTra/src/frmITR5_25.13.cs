@@ -6,7 +6,6 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
 using ElveTra;
-using GalreRenRoha;
 
 namespace ElveTra
 {

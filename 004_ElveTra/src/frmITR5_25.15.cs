@@ -18,17 +18,13 @@ using SHDocVw;
 using Syncfusion.DocIO;
 using Syncfusion.DocIO.DLS;
 using BriteRex.API21;
-using BriteRex.API21.ITR5_25MainJson.ITRJson;
-using BriteRex.API21.ITR5Response;
+using static BriteRex.API21.ITR5_25MainJson.ITRJson;
 using Application = Microsoft.Office.Interop.Word.Application;
-using BriteRex.API21.ITR5_25MainJson.ITRXML;
 
 namespace ElveTra;
 
-[DesignerGenerated]
-public class frmITR5_25 : Form
+public partial class frmITR5_25 : Form
 {
-    internal virtual SheetView sprBalanceSheet_Sheet1 { get; set; }
 
     /// <summary>
     /// Copies the balance-sheet part of an imported return into column 7 of the balance-sheet grid,

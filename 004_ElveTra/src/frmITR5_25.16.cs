@@ -6,12 +6,8 @@ using System.Windows.Forms;
 using System.Windows.Forms.VisualStyles;
 using System.Xml.Serialization;
 using BriteRex.API21;
-using BriteRex.API21.ITR5_25MainJson;
-using BriteRex.API21.ITR5_25MainJson.ITRJson;
-using BriteRex.API21.ITR5_25MainJson.ITRJson.ClsSchemasSch25;
-using BriteRex.API21.ITR5_25MainJson.ITRJson.ClsSchemasSch3;
-using BriteRex.API21.ITR5_25MainJson.ITRJson.CommonStructures;
-using ElveTra.Classes;
+using static BriteRex.API21.ITR5_25MainJson;
+using static BriteRex.API21.ITR5_25MainJson.ITRJson;
 
 
 namespace ElveTra

@@ -38,8 +38,8 @@ namespace ElveTra
 			if (!(ITR5.CorpScheduleBP.BusinessIncOthThanSpec.IncRecCredPLOthHeadDtls.Dividend == null))
 			{
 				System.Data.DataRow dr = dtBP_IncCredited.NewRow();
-				dr["AssesseeNo"] = DORLETIAMod1.intAssesseeNo;
-				dr["AY"] = DORLETIAMod1.strAY;
+				dr["AssesseeNo"] = TPITRMod1.intAssesseeNo;
+				dr["AY"] = TPITRMod1.strAY;
 				// The Description for both detail rows is the Tag of grid cell (6, 4), which links
 				// the row to the other-sources line of the grid. Changing that Tag changes the key
 				// stored with these rows.
@@ -52,8 +52,8 @@ namespace ElveTra
 			if (!(ITR5.CorpScheduleBP.BusinessIncOthThanSpec.IncRecCredPLOthHeadDtls.OtherThanDividend == null))
 			{
 				var dr1 = dtBP_IncCredited.NewRow();
-				dr1["AssesseeNo"] = DORLETIAMod1.intAssesseeNo;
-				dr1["AY"] = DORLETIAMod1.strAY;
+				dr1["AssesseeNo"] = TPITRMod1.intAssesseeNo;
+				dr1["AY"] = TPITRMod1.strAY;
 				dr1["Description"] = RuntimeHelpers.GetObjectValue(sprSchBP_Sheet1.Cells[6, 4].Tag);
 				dr1["Col1"] = "Other than Dividend Income";
 				dr1["Col2"] = ITR5.CorpScheduleBP.BusinessIncOthThanSpec.IncRecCredPLOthHeadDtls.OtherThanDividend;
@@ -94,8 +94,8 @@ namespace ElveTra
 				if (!(ITR5.CorpScheduleBP.BusinessIncOthThanSpec.IncCredPL.OtherExmptIncDtl.OperatingDividendAmt == null) && Conversion.Val(ITR5.CorpScheduleBP.BusinessIncOthThanSpec.IncCredPL.OtherExmptIncDtl.OperatingDividendAmt) > 0d)
 				{
 					var dr5 = dtBP_Exempt.NewRow();
-					dr5["AssesseeNo"] = DORLETIAMod1.intAssesseeNo;
-					dr5["AY"] = DORLETIAMod1.strAY;
+					dr5["AssesseeNo"] = TPITRMod1.intAssesseeNo;
+					dr5["AY"] = TPITRMod1.strAY;
 					// Exempt detail rows are keyed to the Tag of cell (31, 3), which every row in
 					// the list loop below shares as well.
 					dr5["Description"] = RuntimeHelpers.GetObjectValue(sprSchBP_Sheet1.Cells[31, 3].Tag);
@@ -109,8 +109,8 @@ namespace ElveTra
 					foreach (var item in ITR5.CorpScheduleBP.BusinessIncOthThanSpec.IncCredPL.OtherExmptIncDtl.OtherExmptIncDtls)
 					{
 						var dr1 = dtBP_Exempt.NewRow();
-						dr1["AssesseeNo"] = DORLETIAMod1.intAssesseeNo;
-						dr1["AY"] = DORLETIAMod1.strAY;
+						dr1["AssesseeNo"] = TPITRMod1.intAssesseeNo;
+						dr1["AY"] = TPITRMod1.strAY;
 						dr1["Description"] = RuntimeHelpers.GetObjectValue(sprSchBP_Sheet1.Cells[31, 3].Tag);
 						dr1["Col1"] = item.OperatingRevenueName;
 						// Unlike the dividend rows, the amount is stored after Val parsing, so a

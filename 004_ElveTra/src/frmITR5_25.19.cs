@@ -9,14 +9,8 @@ using ElveTra;
 
 namespace ElveTra
 {
-	[DesignerGenerated]
-	public class frmITR5_25 : Form
+	public partial class frmITR5_25 : Form
 	{
-		internal virtual SheetView sprDOA_Sheet1
-		{
-			get;
-			set;
-		}
 
 		/// <summary>
 		/// Copies each asset block of the depreciation schedule into one column of sprDOA_Sheet1.

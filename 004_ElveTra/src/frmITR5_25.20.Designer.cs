@@ -6,38 +6,6 @@ namespace ElveTra
 {
     public partial class frmITR5_25
     {
-        internal virtual System.Windows.Forms.TextBox txtTotalCG { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSTCGAppRate { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSTCG15Per { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSTCG30Per { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLTCG10Per { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLTCG20Per { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtBfLossesSetOff { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLossesOfCurrentYear { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalLTCG { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSetoffBfLosses_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprCGSetOffLOsses_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLTCGDTAARate { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSTCGDTAARate { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCG_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalCGSTCG { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCGLand_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOSDed59RaceHor { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOSDed58RaceHor { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtBalanceRaceHorseIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtDeductionSec57RaceHorse { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtReceiptRaceHorse { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalSec57 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtDepreciationSec57 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtExpensesSec57 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.CheckBox chkEditGCSetoff { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLTCG125Per { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSTCG20Per { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotLTCGAF23July { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotLTCGBF23July { get; set; }
-        internal virtual System.Windows.Forms.CheckBox ChkManual { get; set; }
 
         private void CalculateTotalCG()
         {

@@ -5,11 +5,10 @@ using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR5_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5_25MainJson.ITRJson;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_25 : Form
     {
         /// <summary>

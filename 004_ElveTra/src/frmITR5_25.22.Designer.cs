@@ -6,14 +6,8 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5_25 : System.Windows.Forms.Form
     {
-        internal
-        virtual ComboBox txtAuditorName { get; set; }
-
-        internal
-        virtual ComboBox cboAccountant { get; set; }
 
         internal
         virtual SheetView sprAuditSec_Sheet1 { get; set; }
@@ -61,24 +55,6 @@ namespace ElveTra
         virtual SheetView sprBusinessActivity_Sheet1 { get; set; }
 
         internal
-        virtual TextBox txtAuditFirmRegNo { get; set; }
-
-        internal
-        virtual SheetView sprSec160_Sheet1 { get; set; }
-
-        internal
-        virtual SheetView sprAuditReport_Sheet1 { get; set; }
-
-        internal
-        virtual MaskedTextBox msk92E { get; set; }
-
-        internal
-        virtual CheckBox chk92E { get; set; }
-
-        internal
-        virtual SheetView sprGST_Sheet1 { get; set; }
-
-        internal
         virtual ComboBox cboAgrOFAllPayMade { get; set; }
 
         internal
@@ -92,39 +68,6 @@ namespace ElveTra
 
         internal
         virtual System.Windows.Forms.CheckBox chkAccountAuditFlag { get; set; }
-
-        internal
-        virtual TextBox txtAudFrmAadhaar { get; set; }
-
-        internal
-        virtual CheckBox chksec160 { get; set; }
-
-        internal
-        virtual TextBox txtAuditReportUDIN { get; set; }
-
-        internal
-        virtual TextBox txtAuditReportAckNo { get; set; }
-
-        internal
-        virtual CheckBox chk44BB { get; set; }
-
-        internal
-        virtual CheckBox chk44AE { get; set; }
-
-        internal
-        virtual CheckBox chk44ADA { get; set; }
-
-        internal
-        virtual CheckBox chk44AD { get; set; }
-
-        internal
-        virtual CheckBox chk44ABOther { get; set; }
-
-        internal
-        virtual CheckBox chk44ABsales { get; set; }
-
-        internal
-        virtual TextBox txt92EAckNo { get; set; }
 
         private void ImportPartA_GEN2(ref BriteRex.API21.ITR5_25MainJson.ITRJson.ITR5Json ITR5)
         {

@@ -9,7 +9,7 @@ namespace ElveTra
 	using Syncfusion.DocIO;
 	using BriteRex;
 	using System.Xml.Serialization;
-	using BriteRex.API21.ITR5_25MainJson.ITRJson;
+	using static BriteRex.API21.ITR5_25MainJson.ITRJson;
 
 	public partial class frmITR5_25
 	{

@@ -2,21 +2,12 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR5_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5_25MainJson.ITRJson;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_25 : System.Windows.Forms.Form
     {
-        internal virtual System.Windows.Forms.ComboBox cboTR { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalTaxRefund { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTaxReliefAY { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotTaxOnFSI { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotIncDTANotAppl { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotIncDTAAppl { get; set; }
-        internal virtual SheetView sprITR2SchdFSI_Sheet1 { get; set; }
-        internal virtual SheetView sprITR2SchdTR_Sheet1 { get; set; }
 
         private void ImportScheduleFSI_TR(ref ITR5Json ITR5)
         {

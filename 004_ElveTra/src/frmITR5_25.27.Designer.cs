@@ -4,7 +4,7 @@ using System.ComponentModel;
 using System.Data;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using BriteRex.API21.ITR5_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5_25MainJson.ITRJson;
 
 namespace ElveTra
 {

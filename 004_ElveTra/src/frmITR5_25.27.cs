@@ -1,17 +1,7 @@
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5_25 : System.Windows.Forms.Form
     {
-        private int i;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprDOA_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprDPM_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprDeduction35_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprHPInterest_Sheet1 { get; set; }
 
         /// <summary>
         /// Copies each saved house-property loan row for the current assessee and assessment year

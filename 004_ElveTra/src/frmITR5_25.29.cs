@@ -17,7 +17,6 @@ using System.Net.NetworkInformation;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread;
 using FarPoint.Win;
-using ElveTra.Properties;
 
 namespace ElveTra
 {

@@ -2,7 +2,6 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using HIMTAXUTIL;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.Office.Interop.Word;
@@ -13,7 +12,7 @@ using OpenQA.Selenium.Support.UI;
 using SHDocVw;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
-using BriteRex.API21.ITR5_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5_25MainJson.ITRJson;
 using ElveTra;
 using IWebDriver = OpenQA.Selenium.IWebDriver;
 using window = mshtml.window;
@@ -22,7 +21,6 @@ using ExpectedConditions = OpenQA.Selenium.Support.UI.ExpectedConditions;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_25 : Form
     {
         private void ImportScheduleSI_EI_IT_TDS2_TDS3_TCS_PTI(ref ITR5Json ITR5)
@@ -197,7 +195,7 @@ namespace ElveTra
                         sprTDS16A_Sheet1.Cells[i, 1].Text = TDSOthThanSalaryDtls.PANofOtherPerson;
                         sprTDS16A_Sheet1.Cells[i, 2].Text = TPITRMod1.TrimSpaces(TDSOthThanSalaryDtls.AadhaarOfOtherPerson);
                         sprTDS16A_Sheet1.Cells[i, 3].Text = TDSOthThanSalaryDtls.TANOfDeductor;
-                        if (TDSOthThanSalaryDtls.DeductedYr is not null && Conversion.Val(TDSOthThanSalaryDtls.DeductedYr) > 0d)
+                        if (TDSOthThanSalaryDtls.DeductedYr != null && Conversion.Val(TDSOthThanSalaryDtls.DeductedYr) > 0d)
                         {
                             sprTDS16A_Sheet1.Cells[i, 4].Text = Conversions.ToString(TDSOthThanSalaryDtls.DeductedYr);
                         }
@@ -247,7 +245,7 @@ namespace ElveTra
                         sprTDS26QB_Sheet1.Cells[i, 2].Text = TPITRMod1.TrimSpaces(TDS3onOthThanSalDtls.AadhaarOfOtherPerson);
                         sprTDS26QB_Sheet1.Cells[i, 3].Text = TDS3onOthThanSalDtls.PANOfBuyerTenant;
                         sprTDS26QB_Sheet1.Cells[i, 4].Text = TPITRMod1.TrimSpaces(TDS3onOthThanSalDtls.AadhaarOfBuyerTenant);
-                        if (TDS3onOthThanSalDtls.DeductedYr is not null && Conversion.Val(TDS3onOthThanSalDtls.DeductedYr) > 0d)
+                        if (TDS3onOthThanSalDtls.DeductedYr != null && Conversion.Val(TDS3onOthThanSalDtls.DeductedYr) > 0d)
                         {
                             sprTDS26QB_Sheet1.Cells[i, 5].Text = Conversions.ToString(TDS3onOthThanSalDtls.DeductedYr);
                         }
@@ -295,7 +293,7 @@ namespace ElveTra
 
                         sprTCS_Sheet1.Cells[i, 1].Text = TCSDetails.EmployerOrDeductorOrCollectDetl.TAN;
                         sprTCS_Sheet1.Cells[i, 2].Text = TCSDetails.EmployerOrDeductorOrCollectDetl.PANofOtherPerson;
-                        if (TCSDetails.DeductedYr is not null && Conversion.Val(TCSDetails.DeductedYr) > 0d)
+                        if (TCSDetails.DeductedYr != null && Conversion.Val(TCSDetails.DeductedYr) > 0d)
                         {
                             sprTCS_Sheet1.Cells[i, 3].Text = Conversions.ToString(TCSDetails.DeductedYr);
                         }

@@ -5,7 +5,6 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Syncfusion.DocIO.DLS;
-using GalreRen;
 using ElvaTec;
 using ElveTra.My;
 using Syncfusion.DocToPDFConverter;

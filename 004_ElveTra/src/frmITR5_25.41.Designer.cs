@@ -4,7 +4,6 @@ using System.Diagnostics;
 using System.Windows.Forms;
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5_25 : System.Windows.Forms.Form
     {
         //Form overrides dispose to clean up the component list.

@@ -9,7 +9,6 @@ using System.Drawing;
 using System.Windows.Forms;
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5_25 : System.Windows.Forms.Form
     {
         private void cboNewTaxRegimeAY2122_SelectedIndexChanged(object sender, EventArgs e)

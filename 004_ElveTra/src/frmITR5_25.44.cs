@@ -6,45 +6,11 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
-using BriteRex.API21.ITR5_25MainJson;
+using static BriteRex.API21.ITR5_25MainJson;
 namespace ElveTra
 {
 	public partial class frmITR5_25 : Form
 	{
-        internal virtual TextBox txtOthDonationA { get; set; }
-        internal virtual TextBox txtCashDonationA { get; set; }
-        internal virtual TextBox txtELgAmtDonationA { get; set; }
-        internal virtual TextBox txtAmtDonationA { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GC_Sheet1 { get; set; }
-        internal virtual TextBox txtCashDonationB { get; set; }
-        internal virtual TextBox txtOthDonationB { get; set; }
-        internal virtual TextBox txtELgAmtDonationB { get; set; }
-        internal virtual TextBox txtAmtDonationB { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GD_Sheet1 { get; set; }
-        internal virtual TextBox txtOthDonationC { get; set; }
-        internal virtual TextBox txtCashDonationC { get; set; }
-        internal virtual TextBox txtELgAmtDonationC { get; set; }
-        internal virtual TextBox txtAmtDonationC { get; set; }
-        internal virtual TextBox txtTotalOthDonat80G { get; set; }
-        internal virtual TextBox txtTotalCashDonat80G { get; set; }
-        internal virtual TextBox txtOthDonationD { get; set; }
-        internal virtual TextBox txtCashDonationd { get; set; }
-        internal virtual TextBox txtTotalElgDonation { get; set; }
-        internal virtual TextBox txtELgAmtDonationD { get; set; }
-        internal virtual TextBox txtTotalDonations { get; set; }
-        internal virtual TextBox txtAmtDonationD { get; set; }
-        internal virtual TextBox txt80GGAOthMode { get; set; }
-        internal virtual TextBox txt80GGACash { get; set; }
-        internal virtual TextBox txt80GGAEligibleDon { get; set; }
-        internal virtual TextBox txt80GGADonation { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80RA_Sheet1 { get; set; }
-        internal virtual TextBox txt80RAOthMode { get; set; }
-        internal virtual TextBox txt80RACash { get; set; }
-        internal virtual TextBox txt80RAEligibleDon { get; set; }
-        internal virtual TextBox txt80RADonation { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView spr80GB_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView spr80GA_Sheet1 { get; set; }
 	
 		/// <summary>
 		/// Fills Schedule80G, Schedule80GGA and Schedule80RA of the return from the donation grids

@@ -1,9 +1,7 @@
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5_25 : System.Windows.Forms.Form
     {
-        private FarPoint.Win.Spread.SheetView _sprDeduction35_Sheet1;
 
         internal virtual FarPoint.Win.Spread.SheetView sprDeduction35_Sheet1
         {
@@ -19,8 +17,6 @@ namespace ElveTra
                 _sprDeduction35_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprDCG;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprDCG
         {
@@ -47,8 +43,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprDCG_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprDCG_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -63,8 +57,6 @@ namespace ElveTra
                 _sprDCG_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprDEP;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprDEP
         {
@@ -91,8 +83,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprDEP_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprDEP_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -107,8 +97,6 @@ namespace ElveTra
                 _sprDEP_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtNetAgriIncome;
 
         internal virtual System.Windows.Forms.TextBox txtNetAgriIncome
         {
@@ -138,8 +126,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label103;
-
         internal virtual System.Windows.Forms.Label Label103
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -154,8 +140,6 @@ namespace ElveTra
                 _Label103 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtUnabsorbedAgriIncome;
 
         internal virtual System.Windows.Forms.TextBox txtUnabsorbedAgriIncome
         {
@@ -182,8 +166,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label105;
-
         internal virtual System.Windows.Forms.Label Label105
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -198,8 +180,6 @@ namespace ElveTra
                 _Label105 = value;
             }
         }
-
-        private System.Windows.Forms.TextBox _txtExpenditureIncome;
 
         internal virtual System.Windows.Forms.TextBox txtExpenditureIncome
         {
@@ -226,8 +206,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label122;
-
         internal virtual System.Windows.Forms.Label Label122
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -243,8 +221,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label290;
-
         internal virtual System.Windows.Forms.Label Label290
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -259,8 +235,6 @@ namespace ElveTra
                 _Label290 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAG;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAG
         {
@@ -305,8 +279,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAG_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAG_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -322,8 +294,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label116;
-
         internal virtual System.Windows.Forms.Label Label116
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -338,8 +308,6 @@ namespace ElveTra
                 _Label116 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAF;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAF
         {
@@ -384,8 +352,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAF_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAF_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -400,8 +366,6 @@ namespace ElveTra
                 _sprITR2SchFAF_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAE;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAE
         {
@@ -440,8 +404,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAE_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAE_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -456,8 +418,6 @@ namespace ElveTra
                 _sprITR2SchFAE_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAD;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAD
         {
@@ -502,8 +462,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAD_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAD_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -518,8 +476,6 @@ namespace ElveTra
                 _sprITR2SchFAD_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAC;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAC
         {
@@ -564,8 +520,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAC_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAC_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -580,8 +534,6 @@ namespace ElveTra
                 _sprITR2SchFAC_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprITR2SchFAB;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprITR2SchFAB
         {
@@ -626,8 +578,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprITR2SchFAB_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprITR2SchFAB_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -642,8 +592,6 @@ namespace ElveTra
                 _sprITR2SchFAB_Sheet1 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprSchITR2FAA;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprSchITR2FAA
         {
@@ -688,8 +636,6 @@ namespace ElveTra
             }
         }
 
-        private FarPoint.Win.Spread.SheetView _sprSchITR2FAA_Sheet1;
-
         internal virtual FarPoint.Win.Spread.SheetView sprSchITR2FAA_Sheet1
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -704,8 +650,6 @@ namespace ElveTra
                 _sprSchITR2FAA_Sheet1 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label121;
 
         internal virtual System.Windows.Forms.Label Label121
         {
@@ -722,8 +666,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label120;
-
         internal virtual System.Windows.Forms.Label Label120
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -738,8 +680,6 @@ namespace ElveTra
                 _Label120 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label119;
 
         internal virtual System.Windows.Forms.Label Label119
         {
@@ -756,8 +696,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label118;
-
         internal virtual System.Windows.Forms.Label Label118
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -772,8 +710,6 @@ namespace ElveTra
                 _Label118 = value;
             }
         }
-
-        private System.Windows.Forms.Label _Label117;
 
         internal virtual System.Windows.Forms.Label Label117
         {
@@ -790,8 +726,6 @@ namespace ElveTra
             }
         }
 
-        private System.Windows.Forms.Label _Label123;
-
         internal virtual System.Windows.Forms.Label Label123
         {
             [System.Diagnostics.DebuggerNonUserCode()]
@@ -806,8 +740,6 @@ namespace ElveTra
                 _Label123 = value;
             }
         }
-
-        private FarPoint.Win.Spread.FpSpread _sprSetOffCY;
 
         internal virtual FarPoint.Win.Spread.FpSpread sprSetOffCY
         {
@@ -833,8 +765,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private FarPoint.Win.Spread.SheetView _sprSetOffCY_Sheet1;
 
         internal virtual FarPoint.Win.Spread.SheetView sprSetOffCY_Sheet1
         {

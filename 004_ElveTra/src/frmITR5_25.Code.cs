@@ -1,7 +1,6 @@
 using System;
 using System.Linq;
 using static ElveTra.TPITRMod1;
-using static ElvaTec.InfoMenu;
 using Microsoft.VisualBasic;
 using System.Data;
 

@@ -2,7 +2,7 @@ using System.Runtime.CompilerServices;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR5_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5_25MainJson.ITRJson;
 
 namespace ElveTra {
     public partial class frmITR5_25 {

@@ -2,7 +2,7 @@
 #pragma warning disable 0219
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
-using BriteRex.API21.ITR5_25MainJson.ITRJson;
+using static BriteRex.API21.ITR5_25MainJson.ITRJson;
 using BriteRex.API21;
 using FarPoint.Win.Spread;
 using Microsoft.Win32;

@@ -9,7 +9,6 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR5_25 : Form
     {
         /// <summary>

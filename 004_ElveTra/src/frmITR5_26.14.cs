@@ -2,18 +2,14 @@ using System;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.InstructionBindings;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
 using BriteRex.API21;
-using BriteRex.API21.ITR5_26MainJson.ITRJson;
-using TP24_GalreRenAPI;
-using static TP24_GalreRenAPI.Module1;
+using static BriteRex.API21.ITR5_26MainJson.ITRJson;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_26 : Form
     {
         /// <summary>

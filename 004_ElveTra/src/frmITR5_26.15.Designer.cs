@@ -7,36 +7,6 @@ namespace ElveTra
 {
     public partial class frmITR5_26 : System.Windows.Forms.Form
     {
-        virtual internal System.Windows.Forms.TextBox txTownedPropertyValue { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtTotalInterestPayable { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtTotalAnnualLetableValue { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtTotal30Perct { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtRentUnrealised { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtTotalBalance { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtTaxesPaidToLA { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtTotalHousePropIncome { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtTotalBPlusC { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtTotalHPIncome { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtHPIncome { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtTCSPaid { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtTotalTaxesPaid { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtSATaxPaid { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtTDSPaid { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtAdvTaxPaid { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtArrearRent25B { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtHPTotal { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtHPLoss { get; set; }
-        virtual internal System.Windows.Forms.GroupBox grpITR2CoOwnProperty { get; set; }
-        virtual internal FarPoint.Win.Spread.FpSpread sprITR2CoOwnerProp { get; set; }
-        virtual internal FarPoint.Win.Spread.SheetView sprITR2CoOwnerProp_Sheet1 { get; set; }
-        virtual internal FarPoint.Win.Spread.FpSpread sprCurrYearSetoff { get; set; }
-        virtual internal FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
-        virtual internal FarPoint.Win.Spread.FpSpread sprHouseProperty { get; set; }
-        virtual internal FarPoint.Win.Spread.SheetView sprHouseProperty_Sheet1 { get; set; }
-        virtual internal System.Windows.Forms.GroupBox grbTenant { get; set; }
-        virtual internal FarPoint.Win.Spread.FpSpread sprTenantDetails { get; set; }
-        virtual internal FarPoint.Win.Spread.SheetView sprTenantDetails_Sheet1 { get; set; }
-        virtual internal System.Windows.Forms.TextBox txtHPArrears { get; set; }
         private void txtAdvTaxPaid_TextChanged(object sender, System.EventArgs e)
         {
             txtTotalTaxesPaid.Text = Conversion.Val(txtAdvTaxPaid.Text) + Conversion.Val(txtTDSPaid.Text) + Conversion.Val(txtTCSPaid.Text) + Conversion.Val(txtSATaxPaid.Text) + "";

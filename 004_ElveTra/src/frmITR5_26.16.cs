@@ -4,9 +4,7 @@ using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.Collections.Generic;
 using System.Windows.Forms;
-using BriteRex.API21.ITR5_26MainJson.ITRJson;
-using TPITR.ITRCommon;
-using WinApi;
+using static BriteRex.API21.ITR5_26MainJson.ITRJson;
 
 namespace ElveTra
 {

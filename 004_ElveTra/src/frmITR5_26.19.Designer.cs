@@ -423,12 +423,6 @@ namespace ElveTra
             TPITRMod1.activeSpread = sprTCS;
         }
 
-        // txtTotalTCS Control TextChanged Event
-        private void txtTotalTCS_TextChanged(object sender, System.EventArgs e)
-        {
-            txtTCSPaid.Text = Conversions.ToString(Conversion.Val(txtTotalTCS.Text));
-        }
-
         // sprITR2SchdFSI Control Advance Event
         private void sprITR2SchdFSI_Advance(System.Object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
         {

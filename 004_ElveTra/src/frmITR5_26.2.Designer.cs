@@ -5,11 +5,9 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using BriteRex;
 using BriteRex.API21;
-using WDITRForm.My;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR5_26 : Form
     {
         [AccessedThroughProperty("Label10")]

@@ -11,7 +11,6 @@ using System.Runtime.CompilerServices;
 
 
 
-using DIT;
 using FarPoint.Win.Spread;
 
 

@@ -5,7 +5,7 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
-using BriteRex.API21.ITR5_26MainJson.ITRJson;
+using static BriteRex.API21.ITR5_26MainJson.ITRJson;
 
 namespace ElveTra
 {

@@ -8,7 +8,7 @@ using Syncfusion.DocIO;
 using Newtonsoft.Json.Linq;
 using Application = System.Windows.Forms.Application;
 using System.Windows.Forms;
-using BriteRex.API21.ITR5_26MainJson.ITRJson;
+using static BriteRex.API21.ITR5_26MainJson.ITRJson;
 using System.Security;
 using System.ComponentModel;
 using FarPoint.Win.Spread.CellType;
@@ -151,7 +151,7 @@ namespace ElveTra
                     dtPL_AOI.Rows.Add(withBlock);
                 }
             }
-            if ((ITR5.PARTA_PL.CreditsToPL.OthIncome.LiabilityWrittenBack is null) == false && Conversion.Val(ITR5.PARTA_PL.CreditsToPL.OthIncome.LiabilityWrittenBack) != 0d)
+            if ((ITR5.PARTA_PL.CreditsToPL.OthIncome.LiabilityWrittenBack == null) == false && Conversion.Val(ITR5.PARTA_PL.CreditsToPL.OthIncome.LiabilityWrittenBack) != 0d)
             {
                 var withBlock = dtPL_AOI.NewRow();
                 withBlock["AssesseeNo"] = TPITRMod1.intAssesseeNo;
@@ -162,7 +162,7 @@ namespace ElveTra
                 withBlock["ITRType"] = "ITR-5";
                 dtPL_AOI.Rows.Add(withBlock);
             }
-            if ((ITR5.PARTA_PL.CreditsToPL.OthIncome.AmtofInterest is null) == false && Conversion.Val(ITR5.PARTA_PL.CreditsToPL.OthIncome.AmtofInterest) != 0d)
+            if ((ITR5.PARTA_PL.CreditsToPL.OthIncome.AmtofInterest == null) == false && Conversion.Val(ITR5.PARTA_PL.CreditsToPL.OthIncome.AmtofInterest) != 0d)
             {
                 var withBlock = dtPL_AOI.NewRow();
                 withBlock["AssesseeNo"] = TPITRMod1.intAssesseeNo;

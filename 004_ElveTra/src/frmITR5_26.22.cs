@@ -7,11 +7,10 @@ using System.ComponentModel;
 using System.Data;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using BriteRex.API21.ITR5_26MainJson.ITRJson;
+using static BriteRex.API21.ITR5_26MainJson.ITRJson;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR5_26 : System.Windows.Forms.Form
     {
         /// <summary>

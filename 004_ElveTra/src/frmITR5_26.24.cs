@@ -3,7 +3,7 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Windows.Forms;
-using BriteRex.API21.ITR5_26MainJson;
+using static BriteRex.API21.ITR5_26MainJson;
 
 namespace ElveTra
 {

@@ -2,7 +2,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using BriteRex.API21.ITR5_26MainJson.ITRJson;
+using static BriteRex.API21.ITR5_26MainJson.ITRJson;
 using ElvaTec;
 
 namespace ElveTra

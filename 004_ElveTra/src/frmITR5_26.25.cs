@@ -2,11 +2,10 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
-using BriteRex.API21.ITR5_26MainJson.ITRJson;
+using static BriteRex.API21.ITR5_26MainJson.ITRJson;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_26 : System.Windows.Forms.Form
     {
         /// <summary>

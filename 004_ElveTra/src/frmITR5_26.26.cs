@@ -1,32 +1,20 @@
 #pragma warning disable CS0108
 
 using FarPoint.Win;
-using FarPoint.Win.Interaction;
-using FarPoint.Win.Localization;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.Design;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.VisualBasic;
 using System.CodeDom.Compiler;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using BriteRex.API21.ITR5_26MainJson;
-using BriteRex.API21.ITR5_26MainJson.ITRJson;
+using static BriteRex.API21.ITR5_26MainJson;
+using static BriteRex.API21.ITR5_26MainJson.ITRJson;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_26 : Form
     {
-        internal virtual ComboBox cboTR { get; set; }
-        internal virtual TextBox txtTotalTaxRefund { get; set; }
-        internal virtual TextBox txtTaxReliefAY { get; set; }
-        internal virtual TextBox txtTotTaxOnFSI { get; set; }
-        internal virtual TextBox txtTotIncDTANotAppl { get; set; }
-        internal virtual TextBox txtTotIncDTAAppl { get; set; }
-        internal virtual SheetView sprITR2SchdFSI_Sheet1 { get; set; }
-        internal virtual SheetView sprITR2SchdTR_Sheet1 { get; set; }
 
         /// <summary>
         /// Loads a saved return's foreign-source income and tax relief schedules into the two

@@ -4,7 +4,6 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR5_26 : System.Windows.Forms.Form
 	{
 		private void ImportScheduleSI_EI_IT_TDS2_TDS3_TCS_PTI(ref BriteRex.API21.ITR5_26MainJson.ITRJson.ITR5Json ITR5)

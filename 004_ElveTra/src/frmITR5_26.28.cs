@@ -22,8 +22,8 @@ namespace ElveTra
 
         private void FillITRDueDate()
         {
-            DORLETIAMod1.strsql = "Select * FROM InterestDetails WHERE AssesseeNo = " + DORLETIAMod1.intAssesseeNo.ToString() + " AND AY = '" + SqlText(DORLETIAMod1.strAY) + "' ;";
-            DataTable rst = Connect.GetTable(DORLETIAMod1.strsql);
+            TPITRMod1.strsql = "Select * FROM InterestDetails WHERE AssesseeNo = " + TPITRMod1.intAssesseeNo.ToString() + " AND AY = '" + SqlText(TPITRMod1.strAY) + "' ;";
+            DataTable rst = Connect.GetTable(TPITRMod1.strsql);
             // Only the first matching row is read; with no row or a DueDate that is not a date,
             // the combo keeps whatever text it already had.
             if ((rst.Rows.Count >= 1) && Information.IsDate(rst.Rows[0]["DueDate"].ToString()))
@@ -122,8 +122,8 @@ namespace ElveTra
         private void FillInterestDetails()
         {
             DataTable rst = new DataTable();
-            DORLETIAMod1.strsql = "Select * FROM InterestDetails WHERE AssesseeNo = " + DORLETIAMod1.intAssesseeNo.ToString() + " AND AY = '" + SqlText(DORLETIAMod1.strAY) + "' ;";
-            rst = Connect.GetTable(DORLETIAMod1.strsql);
+            TPITRMod1.strsql = "Select * FROM InterestDetails WHERE AssesseeNo = " + TPITRMod1.intAssesseeNo.ToString() + " AND AY = '" + SqlText(TPITRMod1.strAY) + "' ;";
+            rst = Connect.GetTable(TPITRMod1.strsql);
             if ((rst.Rows.Count > 0))
             {
                 // A tick value of 1 or more selects the user-entered figure; zero, blank or

@@ -181,12 +181,5 @@ namespace ElveTra
 			// value.
 			return Information.IsDBNull(value) ? "" : Conversions.ToString(value);
 		}
-
-		private static string SqlText(string value)
-		{
-			// Single quotes are doubled so the assessment year can sit inside a quoted SQL
-			// literal. A null value becomes empty.
-			return (value ?? "").Replace("'", "''");
-		}
 	}
 }

@@ -7,24 +7,8 @@ using FarPoint.Win.Spread;
 
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR5_26 : System.Windows.Forms.Form
 	{
-		internal virtual FarPoint.Win.Spread.FpSpread sprTCS { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprTCS_Sheet1 { get; set; }
-
-		internal virtual FarPoint.Win.Spread.FpSpread sprTDS16A { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprTDS16A_Sheet1 { get; set; }
-
-		internal virtual FarPoint.Win.Spread.FpSpread sprAdvanceTax { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprAdvanceTax_Sheet1 { get; set; }
-
-		internal virtual FarPoint.Win.Spread.FpSpread sprTDS26QB { get; set; }
-
-		internal virtual FarPoint.Win.Spread.SheetView sprTDS26QB_Sheet1 { get; set; }
 
 		/// <summary>
 		/// Fills the payment grids for the current assessee and assessment year from four tables.

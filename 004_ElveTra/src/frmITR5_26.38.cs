@@ -14,74 +14,8 @@ using FarPoint.Win.Spread.CellType;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_26 : System.Windows.Forms.Form
     {
-        internal virtual System.Windows.Forms.TabControl TabControl1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtUD1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotal10AA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalTCS { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalAdvanceTax { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotTaxOnFSI { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtFullName { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtHPTotal { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalTDS2 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalTDS3 { get; set; }
-        internal virtual FpSpread sprFinishedProduct { get; set; }
-        internal virtual SheetView sprFinishedProduct_Sheet1 { get; set; }
-        internal virtual FpSpread sprRawmaterial { get; set; }
-        internal virtual SheetView sprRawmaterial_Sheet1 { get; set; }
-        internal virtual FpSpread sprGoodsTraded { get; set; }
-        internal virtual SheetView sprGoodsTraded_Sheet1 { get; set; }
-        internal virtual FpSpread sprITR2CoOwnerProp { get; set; }
-        internal virtual SheetView sprITR2CoOwnerProp_Sheet1 { get; set; }
-        internal virtual FpSpread sprITR2SchFAG { get; set; }
-        internal virtual SheetView sprITR2SchFAG_Sheet1 { get; set; }
-        internal virtual FpSpread sprITR2SchFAF { get; set; }
-        internal virtual SheetView sprITR2SchFAF_Sheet1 { get; set; }
-        internal virtual FpSpread sprITR2SchFAE { get; set; }
-        internal virtual SheetView sprITR2SchFAE_Sheet1 { get; set; }
-        internal virtual FpSpread sprITR2SchFAD { get; set; }
-        internal virtual SheetView sprITR2SchFAD_Sheet1 { get; set; }
-        internal virtual FpSpread sprITR2SchFAC { get; set; }
-        internal virtual SheetView sprITR2SchFAC_Sheet1 { get; set; }
-        internal virtual FpSpread sprITR2SchFAB { get; set; }
-        internal virtual SheetView sprITR2SchFAB_Sheet1 { get; set; }
-        internal virtual FpSpread sprSchITR2FAA { get; set; }
-        internal virtual SheetView sprSchITR2FAA_Sheet1 { get; set; }
-        internal virtual FpSpread sprSch10AA { get; set; }
-        internal virtual FpSpread sprSchUD { get; set; }
-        internal virtual FpSpread sprTCS { get; set; }
-        internal virtual FpSpread sprTDS16A { get; set; }
-        internal virtual FpSpread sprAdvanceTax { get; set; }
-        internal virtual FpSpread sprITR2SchdFSI { get; set; }
-        internal virtual SheetView sprITR2SchdFSI_Sheet1 { get; set; }
-        internal virtual FpSpread sprITR2SchdTR { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSITAXTotal { get; set; }
-        internal virtual FpSpread sprIncChargebleIT3 { get; set; }
-        internal virtual FpSpread sprSchBA { get; set; }
-        internal virtual SheetView sprSchBA_Sheet1 { get; set; }
-        internal virtual FpSpread sprHouseProperty { get; set; }
-        internal virtual FpSpread sprTenantDetails { get; set; }
-        internal virtual SheetView sprTenantDetails_Sheet1 { get; set; }
-        internal virtual FpSpread sprTDS26QB { get; set; }
-        internal virtual SheetView sprValidation_Sheet1 { get; set; }
-        internal virtual FpSpread sprAuditSec { get; set; }
-        internal virtual SheetView sprAuditSec_Sheet1 { get; set; }
-        internal virtual FpSpread sprManagingCompany { get; set; }
-        internal virtual SheetView sprManagingCompany_Sheet1 { get; set; }
-        internal virtual FpSpread sprMemberInfo { get; set; }
-        internal virtual SheetView sprMemberInfo_Sheet1 { get; set; }
-        internal virtual FpSpread sprBusinessActivity { get; set; }
-        internal virtual SheetView sprBusinessActivity_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalDeduction54GA { get; set; }
-        internal virtual SheetView sprCGDeduction54GA_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalDeduction54G { get; set; }
-        internal virtual SheetView sprCGDeduction54G_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalDeduction54D { get; set; }
-        internal virtual SheetView sprCGDeduction54D_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalDeduction { get; set; }
-        internal virtual FpSpread sprDeduction { get; set; }
 
         /// <summary>
         /// Grows the validation sheet by one row only once it already holds 50 or more rows, so

@@ -8,7 +8,6 @@ using FarPoint.Win.Spread.Model;
 using ElveTra;
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR5_26 : System.Windows.Forms.Form
 	{
 	   private System.Windows.Forms.TextBox _txtArrearRent25B;

@@ -6,7 +6,6 @@ using Microsoft.VisualBasic;
 
 namespace ElveTra
 {
-	[Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR5_26 : System.Windows.Forms.Form
 	{
 		/// <summary>
@@ -45,9 +44,6 @@ namespace ElveTra
 		/// Read by position against two fixed labelled rows rather than as a list.
 		/// </summary>
 		private DataTable dtBP_IncCredited;
-
-		internal virtual TextBox txtITRDetails { get; set; }
-		internal virtual SheetView sprITRDetails_Sheet1 { get; set; }
 
 
 		/// <summary>

@@ -85,10 +85,5 @@ namespace ElveTra
                     txtSTCGSpecialRateIndiaDTAA.Text = Conversions.ToString(Conversion.Val(txtSTCGSpecialRateIndiaDTAA.Text) + Conversion.Val(sprSTCG4_Sheet1.Cells[(int)i, 0].Value));
             }
         }
-        private void txtTotal10AA_TextChanged(object sender, EventArgs e)
-        {
-            // The text is copied as it is, with no parsing or validation.
-            txtDeduction10A.Text = txtTotal10AA.Text;
-        }
     }
 }

@@ -6,7 +6,7 @@ using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR5_26MainJson;
+using static BriteRex.API21.ITR5_26MainJson;
 
 namespace ElveTra
 {

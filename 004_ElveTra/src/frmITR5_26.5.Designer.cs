@@ -6,7 +6,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR5_26 : Form
     {
 

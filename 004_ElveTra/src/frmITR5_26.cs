@@ -330,14 +330,6 @@ namespace ElveTra
         bool Perstatus, PerWebstatus, ADDstatus, ADDWebstatus, BPstatus, BPWebstatus, CGstatus, CGWebstatus, OSstatus, OSWebstatus, DEDUCTstatus, DEDUCTWebstatus, TDSstatus, TDSWebstatus, SASAlreadyFile;
 
         /// <summary>
-        /// Changing the status always recomputes every flag through SetSTATUS.
-        /// </summary>
-        private void cboStatus_SelectedIndexChanged(object sender, EventArgs e)
-        {
-            SetSTATUS();
-        }
-
-        /// <summary>
         /// Sets SASAlreadyFile from TaxBrowser.string_9. "NotFile" means false and any other
         /// non-blank text means true. A blank value asks the user whether to go on.
         /// </summary>

@@ -4,7 +4,6 @@ using OpenQA.Selenium;
 using OpenQA.Selenium.Interactions;
 using OpenQA.Selenium.Chrome;
 using OpenQA.Selenium.Support.UI;
-using Utility;
 using ElvaTec;
 using MySql.Data.MySqlClient;
 using Syncfusion.DocIO.DLS;
@@ -15,7 +14,6 @@ using Syncfusion.DocIO;
 using Application = System.Windows.Forms.Application;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
-using TIN_NSDL;
 
 
 using Newtonsoft.Json;

@@ -3,11 +3,11 @@ using Microsoft.VisualBasic.CompilerServices;
 using System.Windows.Forms;
 using BriteRex.API21;
 using System.Runtime.CompilerServices;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleITJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleTDS2JSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleTCSJson;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.SchedulePTIJson;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleITJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleTDS2JSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleTCSJson;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon.SchedulePTIJson;
 
 namespace ElveTra
 {

@@ -1,6 +1,6 @@
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR6U_24MainJson;
+using static BriteRex.API21.ITR6U_24MainJson;
 
 namespace ElveTra
 {

@@ -3,8 +3,8 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
-using BriteRex.API21.ITR6U_24MainJson;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_24MainJson;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon;
 
 namespace ElveTra
 {

@@ -1,28 +1,11 @@
 using System.Windows.Forms;
-using DataValidation;
 using FarPoint.Win;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleCGJSon.DeducClaimInfoJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleCGJSon.TransOnLandOrBldgStcgJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleCGJSon.TransOnLandOrBldgLtcgJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleCGJSon.TransOnLandOrBldgJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleCGJSon.TransOnOtherAssetsJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleCGJSon.TransOnListedEquitiesJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleCGJSon.TransOnUnlistedEquitiesJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleCGJSon.TransOnBondsDebentreJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleCGJSon.OthrTransOnUnListedOthrAssetsJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleCGJSon.BroughtFwdLossSummary;
-using ElveTra.ModCommon_Code_;
-using ElveTra.Output_File.Commond_CS_Files.CommonLibrary.Classes;
-using ElveTra.Output_File.Commond_CS_Files.CommonLibrary.Homepage;
-using ElveTra.Output_File.Commond_CS_Files.CommonLibrary.Login.Classes;
-using UtilityDIT;
-using static BriteRex.API21.ModAPI21;
-using static ElveTra.Common_Code_.modCommon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleCGJSon.DeducClaimInfoJSon;
 
 namespace ElveTra
 {

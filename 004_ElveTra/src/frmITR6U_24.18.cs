@@ -4,7 +4,7 @@ using Microsoft.Office.Interop.Word;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using System.Windows.Forms;
-using BriteRex.API21.ITR6U_24MainJson;
+using static BriteRex.API21.ITR6U_24MainJson;
 
 namespace ElveTra
 {

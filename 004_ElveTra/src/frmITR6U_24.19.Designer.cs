@@ -1,6 +1,5 @@
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR6U_24 : System.Windows.Forms.Form
 	{
 		internal virtual System.Windows.Forms.Label Label479 { get { return _Label479; } set { _Label479 = value; } }

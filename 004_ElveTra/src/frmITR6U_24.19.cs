@@ -9,17 +9,14 @@ using System.Data.OleDb;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using MainITR;
 using FarPoint.Win;
 
 using static ElveTra.TPITRMod1;
 using static ElveTra.frmITR6U_24;
 
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon;
-using static ElveTra.ConvertSchedulesToPCITR2024;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.IncCredPLJSon.OtherExmptIncDtlJson;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon.IncCredPLJSon.OtherExmptIncDtlJson;
 using FarPoint.Win.Spread.Model;
-using FarPoint.CalcEngine.Functions;
 
 namespace ElveTra
 {

@@ -7,7 +7,6 @@ using ElvaTec;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {
         internal virtual TextBox txtITRU140B

@@ -5,7 +5,7 @@ using System.Collections.Generic;
 using System.Data;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon;
 
 namespace ElveTra
 {

@@ -4,7 +4,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread.CellType;
 using BriteRex.API21;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon;
 using FarPoint.Win.Spread;
 using System.Windows.Forms;
 using System.Drawing.Drawing2D;
@@ -12,28 +12,8 @@ using Image = System.Drawing.Image;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6U_24 : Form
     {
-        private int i;
-
-        internal virtual TextBox txtUD5 { get; set; }
-        internal virtual TextBox txtUD6 { get; set; }
-        internal virtual TextBox txtUD4 { get; set; }
-        internal virtual TextBox txtUD3 { get; set; }
-        internal virtual TextBox txtUD2 { get; set; }
-        internal virtual TextBox txtUD1 { get; set; }
-        internal virtual SheetView sprSchUD_Sheet1 { get; set; }
-        internal virtual SheetView sprMATC_Sheet1 { get; set; }
-        internal virtual TextBox txtAmtOfTaxWithCred { get; set; }
-        internal virtual TextBox txtTaxOthProvCurrAssYr { get; set; }
-        internal virtual TextBox txtTaxUs115JBCurrAssYr { get; set; }
-        internal virtual TextBox txtAmtMATLiabAllAssYrAvailSubseqYr { get; set; }
-        internal virtual TextBox txtAmtTaxCredUs115JAA { get; set; }
-        internal virtual SheetView sprSchICDS_Sheet1 { get; set; }
-        internal virtual TextBox txtSchICDSTotalNegative { get; set; }
-        internal virtual TextBox txtSchICDSTotal { get; set; }
-        internal virtual TextBox txtUD7 { get; set; }
 
         private void ImportScheduleMATC(ref BriteRex.API21.ITR6U_24MainJson.ITRJSon.ITR6JSon ITR6)
         {

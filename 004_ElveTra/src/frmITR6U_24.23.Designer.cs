@@ -7,17 +7,6 @@ namespace ElveTra
 {
     public partial class frmITR6U_24 : Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprSetoffBfLosses_Sheet1
-        {
-            get;
-            set;
-        }
-
-        internal virtual CheckBox CBBFLAEditFlag
-        {
-            get;
-            set;
-        }
 
         private void ImportScheduleBFLA(ref BriteRex.API21.ITR6U_24MainJson.ITRJSon.ITR6JSon ITR6)
         {

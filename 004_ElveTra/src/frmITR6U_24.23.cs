@@ -9,7 +9,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {
         /// <summary>

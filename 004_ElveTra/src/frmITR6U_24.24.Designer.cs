@@ -6,60 +6,8 @@ using static Microsoft.VisualBasic.Strings;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR6U_24 : System.Windows.Forms.Form
 	{
-
-		internal virtual System.Windows.Forms.TextBox txtOSOthers { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprOSOther_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtanyotherpropinadeqcons562x { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtanyotherpropwithoutcons562x { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtimmovpropinadeqcons562x { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtimmovpropwithoutcons562x { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSaggrtvaluewithoutcons562x { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtTot562x { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSPassInc { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSotherinterest { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSTaxRefund { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSTermDeposit { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSbnksaving { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtDividendsIncome { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtInterestIncome { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtRentalIncome { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOS69D { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOS68 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOS69 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOS69A { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOS69B { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOS69C { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSTot115BBE { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprOSSI_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtIncChrgAtSpecialRate { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtWinningFromLotteries { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOtherGrossIncome { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOS_SI_PassIncome { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSTotSI { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSDed59 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSDed58 { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprOS2_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtDTAA { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOtherIncomeOthSource { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtIncomeFrmOthSrc { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtTotalSec57 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtDepreciationSec57 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtExpensesSec57 { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprOSAccruDtls_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSDed59RaceHor { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOSDed58RaceHor { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtBalanceRaceHorseIncome { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtDeductionSec57RaceHorse { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtReceiptRaceHorse { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprOSPTI_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtDividend22e { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtDividendOthThan22e { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtOS562xii { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtWinningfromgame115BBJ { get; set; }
-		int i;
 
 		private void ImportScheduleOS(ref BriteRex.API21.ITR6U_24MainJson.ITRJSon.ITR6JSon ITR6)
 		{

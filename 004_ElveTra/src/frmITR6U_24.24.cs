@@ -6,7 +6,7 @@ namespace ElveTra
     using FarPoint.Win.Spread.CellType;
     using System.Data;
     using System.Runtime.CompilerServices;
-    using BriteRex.API21.ITR6U_24MainJson.ITRJSon;
+    using static BriteRex.API21.ITR6U_24MainJson.ITRJSon;
 
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {

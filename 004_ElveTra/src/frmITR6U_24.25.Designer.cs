@@ -2,19 +2,15 @@ using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.DedUs10DetailJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.DedUs10DetailJSon.UndertakingJSon;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ThirdSchDeductionJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon.DedUs10DetailJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon.DedUs10DetailJSon.UndertakingJSon;
 
 namespace ElveTra;
 
-[DesignerGenerated()]
 public partial class frmITR6U_24 : System.Windows.Forms.Form
 {
     int i;
-
-    internal virtual SheetView sprSch10AA_Sheet1 { get; set; }
 
     private void ImportSchedule10AA(ref ITR6JSon ITR6)
     {

@@ -9,88 +9,12 @@ using FarPoint.Win.Spread.Model;
 using Newtonsoft.Json;
 using BriteRex.API21;
 using Newtonsoft.Json.Linq;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {
-        internal virtual System.Windows.Forms.ComboBox cboCountry { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtEmail2 { get; set; }
-        internal virtual System.Windows.Forms.TextBox mskReprPAN { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtReprAddress { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtReprName { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboReturnCode { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAssesseeName { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtMobileNo2 { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox mskDOB { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboStatus { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboResStatus { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtPAN { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox mskRetDate { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAddress1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtReceiptNo { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAddress2 { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboReturnType { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAddress3 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAddress4 { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboState { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCity { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtPIN { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtEmail1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSTDCode { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtMobileNo1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtPhoneNo { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOldCompanyName { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboCompanyType { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCIN { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSEBIRegNo { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboFPI { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboUnderLiquidation { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboIsIfsc { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboRegistratedLaw { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cbo90A1 { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboTurnOver { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cbo115BA { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtZipCode { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboIAS { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCountryCodeMobileNo2 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCountryCodeMobileNo1 { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox mskNoticeDateUnderSec { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboPEIndiaNo { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboSec581AFlag { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboStartUpDPIITFlag { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRecgnNumAllottedByDPIIT { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboInterMinisterialCertFlag { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCertificationNumber { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboForm2AccordPara5DPIITFlag { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox mskDateOfFilingForm2 { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboAsseseeRepFlg { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox mskDateofBusCommencement { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtReprAadhar { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtAggrPaymentTrans { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtNumberOfUsers { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboSEP { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboSection115BAnoAY { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox msk115BAFormFiledDate { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtReceiptNo115BA { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboSection115CurrAY { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboSectionCurrAY { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox mskSection115CurrAYDate { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtSection115CurrAYRecNo { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtNoticeNo { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboITRDueDate { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox mskLEIDate { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtLEINumber { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtMSMERegNo { get; set; }
-        internal virtual System.Windows.Forms.ComboBox cboWhetherMSME { get; set; }
-        internal virtual System.Windows.Forms.CheckBox chk44BB { get; set; }
-        internal virtual System.Windows.Forms.CheckBox chk44ABOther { get; set; }
-        internal virtual System.Windows.Forms.CheckBox chk44ABsales { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtActRegsRequired { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRegNo { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox mskDateOfReg { get; set; }
 
         /// <summary>
         /// Copies the saved PartA_GEN1 section of an ITR6 return into the entry controls. Only

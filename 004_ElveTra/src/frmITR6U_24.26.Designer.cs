@@ -1,48 +1,12 @@
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR6U_24MainJson;
+using static BriteRex.API21.ITR6U_24MainJson;
 using FarPoint.Win.Spread;
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR6U_24 : System.Windows.Forms.Form
 	{
-		internal virtual System.Windows.Forms.TextBox txtRentEarlierYear { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtHousePropIncome { get; set; }
-		internal virtual SheetView sprSch80IA_Sheet1 { get; set; }
-		internal virtual SheetView sprBBS_Sheet1 { get; set; }
-		internal virtual SheetView sprBBSDetail_Sheet1 { get; set; }
-		internal virtual FpSpread sprHouseProperty { get; set; }
-		internal virtual SheetView sprHouseProperty_Sheet1 { get; set; }
-		internal virtual SheetView sprTenantDetails_Sheet1 { get; set; }
-		internal virtual SheetView sprITR2CoOwnerProp_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtNetTaxPayable { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtTaxesPaid { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtTotalAdditionalTax { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtHealthEducationCess { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtSurcharge12Perc { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtAdditionalIncTax18PercAbove { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtAmtPrimaryAdjUs92CE_2A { get; set; }
-		internal virtual SheetView sprTPSAPaymentDetails_Sheet1 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txtTotalAmountDeposited { get; set; }
-		internal virtual System.Windows.Forms.MaskedTextBox txt115TD_9 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_12 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_11 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_10 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_8 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_7 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_6 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_5 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_4iv { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_4iii { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_4ii { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_4i { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_3 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_2 { get; set; }
-		internal virtual System.Windows.Forms.TextBox txt115TD_1 { get; set; }
-		internal virtual SheetView spr115TDPaymentDetails_Sheet1 { get; set; }
-		private int i;
 		private void ImportScheduleHP(ref BriteRex.API21.ITR6U_24MainJson.ITRJSon.ITR6JSon ITR6)
 		{
 			int j = 0;

@@ -3,7 +3,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
 using ElveTra;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon;
 using Newtonsoft.Json;
 namespace ElveTra
 {

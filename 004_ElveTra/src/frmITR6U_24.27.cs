@@ -11,9 +11,7 @@ namespace ElveTra {
     using FarPoint.Win;
     using FarPoint.Win.Spread;
     using FarPoint.Win.Spread.CellType;
-    using FarPoint.Win.Spread.Design;
     using FarPoint.Win.Spread.Model;
-    using Hotkeys;
     using Microsoft.VisualBasic;
     using Microsoft.VisualBasic.CompilerServices;
     using MySql.Data.MySqlClient;
@@ -23,7 +21,7 @@ namespace ElveTra {
     using Syncfusion.DocToPDFConverter;
     using Syncfusion.Pdf;
     using Syncfusion.Pdf.Parsing;
-    using BriteRex.API21.ITR6U_24MainJson.ITRJSon;
+    using static BriteRex.API21.ITR6U_24MainJson.ITRJSon;
     
     
     public partial class frmITR6U_24 : System.Windows.Forms.Form {

@@ -2,7 +2,6 @@ using System.Runtime.CompilerServices;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {
         internal virtual System.Windows.Forms.Label Label216

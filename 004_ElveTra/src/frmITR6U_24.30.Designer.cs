@@ -67,7 +67,7 @@ namespace ElveTra
                     this.txtTotalVDACG.Text = Conversions.ToString(ITR6.ScheduleVDA.TotIncCapGain);
                 }
             }
-            this.sprVDA_Change((object)null, (EventArgs)null);
+            this.sprVDA_Change((object)null, null);
         }
     }
 }

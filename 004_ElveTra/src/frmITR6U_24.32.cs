@@ -14,7 +14,6 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR6U_24 : Form
     {
         /// <summary>

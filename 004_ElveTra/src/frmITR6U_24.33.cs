@@ -3,7 +3,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR6U_24MainJson;
+using static BriteRex.API21.ITR6U_24MainJson;
 
 namespace ElveTra
 {

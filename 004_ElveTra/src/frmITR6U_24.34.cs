@@ -12,31 +12,8 @@ using Syncfusion.DocIO.Rendering;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {
-        internal virtual System.Windows.Forms.TabPage TabPage24 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprBalanceSheet_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TabPage TabPage25 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprPLAccount_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprFinishedProduct_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprRawmaterial_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprGoodsTraded_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtPFFromSpecifiedBusiness { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtPFFromSpeculativeBusiness { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtPGFromBusiness { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRentEarlierYear { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtHousePropIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalHousePropIncome { get; set; }
-        internal virtual System.Windows.Forms.TabPage TabPage8 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtNetTotalFromBP { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprBPSetOff_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.GroupBox grpITR2CoOwnProperty { get; set; }
-        internal virtual System.Windows.Forms.GroupBox grbITRDetails { get; set; }
-
-        string ITRDetailsTag;
         /// <summary>
         /// The shared details group is moved onto this tab before it is shown, because a control
         /// can have only one parent at a time. The tag stored on the clicked cell tells

@@ -5,16 +5,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCG_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.CheckBox chkAutoCalculatrDEM { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprDPM_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprDOA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprDCG_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprDEP_Sheet1 { get; set; }
         /// <summary>
         /// Recalculates every rate block, columns 1 to 4, after any edit, then pushes the totals on
         /// to the summary sheets. Conversion.Val reads an empty or non-numeric cell as 0, so blank

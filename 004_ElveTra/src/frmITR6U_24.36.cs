@@ -21,7 +21,7 @@ namespace ElveTra
             string lstrError = "";
 
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH'", "");
             lbln = false;
             if (dr.Length > 0)
             {
@@ -44,7 +44,7 @@ namespace ElveTra
                 lnLineNumber++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL'", "");
             lbln = false;
             foreach (var dr1 in dr)
             {
@@ -92,7 +92,7 @@ namespace ElveTra
                 lnLineNumber++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsSHEndPreviousYearUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsSHEndPreviousYearUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -179,7 +179,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsEquityShareEndPrvYr'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsEquityShareEndPrvYr'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -266,7 +266,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='SHDtlsAnyTimePrevYearUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='SHDtlsAnyTimePrevYearUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -371,7 +371,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsSHEndPreviousYearSU'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsSHEndPreviousYearSU'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -467,7 +467,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsShareAppMoneyAlltEndPrvYr'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsShareAppMoneyAlltEndPrvYr'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -563,7 +563,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='SHDtlsAnyTimePrevYearSU'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='SHDtlsAnyTimePrevYearSU'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -677,7 +677,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandResHouseUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandResHouseUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -728,7 +728,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandNotResHouseUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandNotResHouseUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -779,7 +779,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsListedEquitySharesUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsListedEquitySharesUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -812,7 +812,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsUnListedEquitySharesUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsUnListedEquitySharesUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -872,7 +872,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsOtherSecuritiesUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsOtherSecuritiesUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -932,7 +932,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsCapitalContributionOthEntityUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsCapitalContributionOthEntityUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1001,7 +1001,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLoansAdvancesUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLoansAdvancesUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1079,7 +1079,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsVehiclestransportUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsVehiclestransportUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1130,7 +1130,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsJewelleryArchCollectionsUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsJewelleryArchCollectionsUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1181,7 +1181,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLiabilitiesUC'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLiabilitiesUC'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1259,7 +1259,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandResHouseSU'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandResHouseSU'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1319,7 +1319,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandNotResHouseSU'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandNotResHouseSU'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1379,7 +1379,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLoansAdvancesSU'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLoansAdvancesSU'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1457,7 +1457,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsCapitalContributionSU'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsCapitalContributionSU'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1526,7 +1526,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsAcqustSharesSecuritiesSU'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsAcqustSharesSecuritiesSU'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1604,7 +1604,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsVehiclestransportSU'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsVehiclestransportSU'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1664,7 +1664,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsJewelleryAcquiredSU'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsJewelleryAcquiredSU'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1733,7 +1733,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsArchaeologicalCollctSU'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsArchaeologicalCollctSU'", "");
             i = 0;
             foreach (var dr1 in dr)
             {
@@ -1802,7 +1802,7 @@ namespace ElveTra
                 i++;
             }
 
-            dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLiabilitiesSU'", "");
+            dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLiabilitiesSU'", "");
             i = 0;
             foreach (var dr1 in dr)
             {

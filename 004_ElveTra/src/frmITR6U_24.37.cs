@@ -2,7 +2,6 @@ using FarPoint.Win.Spread;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {
         private void WriteErrorFile(int IntRowNum, string strText)

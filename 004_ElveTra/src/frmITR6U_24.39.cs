@@ -4,32 +4,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {
-        internal virtual System.Windows.Forms.TextBox txtTotalCGSTCG { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCG_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalLTCG { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprCGSetOffLOsses_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.Panel pnlstcg4 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalDTA { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalAmtTaxUsDTAAStcg { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalAmtNotTaxUsDTAAStcg { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCG4_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCGLand_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprLTCGLand_Sheet1 { get; set; }
 
         private void btnSTCG4_Click(object sender, System.EventArgs e)
         {

@@ -8,68 +8,6 @@ namespace ElveTra
 {
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {
-        internal virtual SheetView sprBusinessActivity_Sheet1 { get; set; }
-        internal virtual TextBox txtAgriIncome { get; set; }
-        internal virtual TextBox txtTaxPayable115JD { get; set; }
-        internal virtual TextBox txtGrossTaxPayable { get; set; }
-        internal virtual TextBox txtdeemedTax { get; set; }
-        internal virtual TextBox txtTCSPaid { get; set; }
-        internal virtual TextBox txtNormalRateTax { get; set; }
-        internal virtual TextBox txtSurcharge { get; set; }
-        internal virtual TextBox txtTotalTaxesPaid { get; set; }
-        internal virtual TextBox txtSATaxPaid { get; set; }
-        internal virtual TextBox txtTDSPaid { get; set; }
-        internal virtual TextBox txtAdvTaxPaid { get; set; }
-        internal virtual TextBox txtAggregateLiability { get; set; }
-        internal virtual TextBox txtTotalInterest { get; set; }
-        internal virtual TextBox txtRelief90 { get; set; }
-        internal virtual TextBox txtRelief91 { get; set; }
-        internal virtual TextBox txtSplRateTax { get; set; }
-        internal virtual TextBox txtTaxPayableOnTotalIncome { get; set; }
-        internal virtual TextBox txtEduCess { get; set; }
-        internal virtual TextBox txtGrossTaxLiability { get; set; }
-        internal virtual TextBox txtTotalRelief { get; set; }
-        internal virtual TextBox txtNetTaxLiability { get; set; }
-        internal virtual SheetView spr80GA_Sheet1 { get; set; }
-        internal virtual SheetView spr80GD_Sheet1 { get; set; }
-        internal virtual SheetView spr80GC_Sheet1 { get; set; }
-        internal virtual SheetView spr80GB_Sheet1 { get; set; }
-        internal virtual TextBox txtTotalTCS { get; set; }
-        internal virtual TextBox txtTaxOthProvCurrAssYr { get; set; }
-        internal virtual TextBox txtTaxUs115JBCurrAssYr { get; set; }
-        internal virtual SheetView sprBBS_Sheet1 { get; set; }
-        internal virtual TextBox txtSur25 { get; set; }
-        internal virtual TextBox txtTotalSur { get; set; }
-        internal virtual TextBox txtInt234F { get; set; }
-        internal virtual TextBox txtInt234C { get; set; }
-        internal virtual TextBox txtInt234B { get; set; }
-        internal virtual TextBox txtInt234A { get; set; }
-        internal virtual TextBox txtOthDonationC { get; set; }
-        internal virtual TextBox txtCashDonationC { get; set; }
-        internal virtual TextBox txtELgAmtDonationC { get; set; }
-        internal virtual TextBox txtAmtDonationC { get; set; }
-        internal virtual TextBox txtCashDonationB { get; set; }
-        internal virtual TextBox txtOthDonationB { get; set; }
-        internal virtual TextBox txtELgAmtDonationB { get; set; }
-        internal virtual TextBox txtAmtDonationB { get; set; }
-        internal virtual TextBox txtOthDonationA { get; set; }
-        internal virtual TextBox txtCashDonationA { get; set; }
-        internal virtual TextBox txtELgAmtDonationA { get; set; }
-        internal virtual TextBox txtAmtDonationA { get; set; }
-        internal virtual TextBox txtTotalOthDonat80G { get; set; }
-        internal virtual TextBox txtTotalCashDonat80G { get; set; }
-        internal virtual TextBox txtOthDonationD { get; set; }
-        internal virtual TextBox txtCashDonationd { get; set; }
-        internal virtual TextBox txtTotalElgDonation { get; set; }
-        internal virtual TextBox txtELgAmtDonationD { get; set; }
-        internal virtual TextBox txtTotalDonations { get; set; }
-        internal virtual TextBox txtAmtDonationD { get; set; }
-        internal virtual TextBox txtExemptPass { get; set; }
-        internal virtual TextBox txtExemptDTAA { get; set; }
-        internal virtual TextBox txtNetAgriIncome { get; set; }
-        internal virtual TextBox txtISchEITotal { get; set; }
-        internal virtual TextBox txtOtherExemptIncome { get; set; }
-        internal virtual TextBox txtInterestExmptIncome { get; set; }
         private void txtNormalRateTax_TextChanged(object sender, EventArgs e)
         {
             // Conversion.Val treats empty or non-numeric text as 0 and stops at the first

@@ -9,27 +9,10 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    using static TPITRMod1;
+    using static ElveTra.TPITRMod1;
 
-    [DesignerGenerated]
-    public class frmITR6U_24 : Form
+    public partial class frmITR6U_24 : Form
     {
-        private string strAccountType;
-        private DataTable dtBS_OthReserve;
-        private DataTable dtPL_TR_OOR;
-        private DataTable dtPL_TR_ODE;
-        private DataTable dtPL_AOI;
-        private DataTable dtPL_OthEx;
-        private DataTable dtPL_BadD;
-        private DataTable dtPLIAS_TR_OOR;
-        private DataTable dtPLIAS_TR_ODE;
-        private DataTable dtPLIAS_AOI;
-        private DataTable dtPLIAS_OthEx;
-        private DataTable dtPLIAS_BadD;
-        private DataTable dtPLIAS_ItemsNotRecls;
-        private DataTable dtPLIAS_ItemsRecls;
-        internal virtual SheetView sprSetOffCY_Sheet1 { get; set; }
-        internal virtual SheetView sprSetoffBfLosses_Sheet1 { get; set; }
 
         /// <summary>
         /// Copies the stored detail lines for one header into the form's table chosen by strTag.

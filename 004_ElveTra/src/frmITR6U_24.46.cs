@@ -7,8 +7,6 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using FarPoint.Win.Spread;
 using mshtml;
-using DITWindowsApp;
-using GalreRenApp;
 using Newtonsoft.Json;
 
 namespace ElveTra

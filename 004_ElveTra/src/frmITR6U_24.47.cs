@@ -10,8 +10,6 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
-using OpenSqlConn;
-using GalreRenGstAPI;
 
 namespace ElveTra;
 

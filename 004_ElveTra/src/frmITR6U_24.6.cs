@@ -5,14 +5,6 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using static ElveTra.LibGlobals;
-using static ElveTra.ProcPrefill;
-using static ElveTra.ProcValidate;
-using static ElveTra.ProcXmlFAIncomeGen_ITR62024;
-using static ElveTra.ProcXMLTPITR62024;
-using static ElveTra.ProcXMLTPSchITRSEPFA2024;
-using static ElveTra.ProcXMLTPSchITRSP2024;
-using static ElveTra.ProcXMLTPSchITRSPFADetails2024;
 
 namespace ElveTra
 {

@@ -1076,32 +1076,5 @@ namespace ElveTra
         }
 
         private System.Windows.Forms.PictureBox _PicFillFrmComputation;
-
-        internal virtual System.Windows.Forms.PictureBox PicFillFrmComputation
-        {
-            get
-            {
-                return _PicFillFrmComputation;
-            }
-
-            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-            set
-            {
-                System.EventHandler handler = PicFillFrmComputation_Click;
-                System.EventHandler handler2 = PicFillFrmComputation_MouseEnter;
-                if (_PicFillFrmComputation != null)
-                {
-                    _PicFillFrmComputation.Click -= handler;
-                    _PicFillFrmComputation.MouseEnter -= handler2;
-                }
-
-                _PicFillFrmComputation = value;
-                if (_PicFillFrmComputation != null)
-                {
-                    _PicFillFrmComputation.Click += handler;
-                    _PicFillFrmComputation.MouseEnter += handler2;
-                }
-            }
-        }
     }
 }

@@ -4,16 +4,14 @@ using System;
 using System.Data;
 using System.Linq;
 using System.Windows.Forms;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleALJSon;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleALJSon;
 
 
 
 using ElvaTec;
-using DITUtility.GSTAPI;
 using FarPoint.CalcEngine;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.KeyboardHandler;
 using FarPoint.Win.Spread.Model;
 using Microsoft.Office.Interop.Word;
 using MySql.Data.MySqlClient;
@@ -27,8 +25,8 @@ using Syncfusion.DocIO.DLS;
 
 using DataTable = System.Data.DataTable;
 using OpenQA.Selenium.Support.Extensions;
-using BriteRex.API21.ITR6U_24MainJson;
-using BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleSHJSon.ShrhldngUnlistedCompanyJSon;
+using static BriteRex.API21.ITR6U_24MainJson;
+using static BriteRex.API21.ITR6U_24MainJson.ITRJSon.ScheduleSHJSon.ShrhldngUnlistedCompanyJSon;
 
 namespace ElveTra
 {

@@ -6,39 +6,6 @@ namespace ElveTra
 {
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {
-        /// <summary>
-        /// Row cursor shared by the GST, EI and IF imports. Each loop resets it to 0 before use, so
-        /// none of them depends on where another one stopped.
-        /// </summary>
-        private int i;
-
-        internal virtual System.Windows.Forms.ComboBox cboTR { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalTaxRefund { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotTaxOnFSI { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotIncDTANotAppl { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotIncDTAAppl { get; set; }
-        internal virtual SheetView sprITR2SchdTR_Sheet1 { get; set; }
-        internal virtual SheetView sprITR2SchdFSI_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox txtTaxReliefAY { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRevenueReceipts { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCapitalReceipts { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRevenuePayments { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCapitalPayments { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtExemptPass { get; set; }
-        internal virtual SheetView sprEmtDTAA_Sheet1 { get; set; }
-        internal virtual SheetView sprEIagri_Sheet1 { get; set; }
-        internal virtual SheetView sprOtherExemptDetails_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtNetAgriIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtUnabsorbedAgriIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtExpenditureIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtISchEITotal { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOtherExemptIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtGrossAgri { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtInterestExmptIncome { get; set; }
-        internal virtual SheetView sprGST_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCapitalBalance { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalAmtOfShare { get; set; }
-        internal virtual SheetView sprSchIFPartenerDetail_Sheet1 { get; set; }
 
         /// <summary>
         /// Fills the foreign source income grid and the tax relief grid and totals from saved

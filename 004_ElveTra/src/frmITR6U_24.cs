@@ -2,20 +2,18 @@ using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
 using MySql.Data.MySqlClient;
 using System.Windows.Forms;
-using GalreRen;
 using ElveTra;
 using System.Data;
 using Control = System.Windows.Forms.Control;
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_24 : System.Windows.Forms.Form
     {
         /// <summary>
         /// Puts every state field into a known empty state before the form loads, so no caller
         /// meets a null string or a leftover flag.
         /// </summary>
-        public frmITR6U_24(): base()
+        private void InitializeState()
         {
             // Stays false until loading has finished, so handlers that check it can skip work
             // raised while controls are being filled.
@@ -72,12 +70,6 @@ namespace ElveTra
         private bool blnAutoCalculate;
         private bool blnNonAck;
         private Microsoft.Office.Interop.Word.Document ITRDoc;
-
-        /// <summary>
-        /// These indexes are shared fields, not locals, so nested or overlapping loops that use
-        /// them overwrite each other's position.
-        /// </summary>
-        private int i;
         private int j;
         private const int ROMAN_CAPITAL = 1;
 

@@ -1,4 +1,4 @@
-using BriteRex.API21.ITR6U_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_25MainJson.ITRJSon;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;

@@ -2,7 +2,6 @@ using global::Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_25 : global::System.Windows.Forms.Form
     {
         internal virtual global::System.Windows.Forms.TextBox txtTotalAmtOfShare

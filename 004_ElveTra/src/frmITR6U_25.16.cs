@@ -2,7 +2,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR6U_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_25MainJson.ITRJSon;
 
 namespace ElveTra
 {

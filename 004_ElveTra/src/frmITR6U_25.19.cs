@@ -1,9 +1,8 @@
 using FarPoint.Win.Spread;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
-using BriteRex.API21.ITR6U_25MainJson.ITRJSon;
-using BriteRex.API21.ITR6U_25MainJson.FilingStatusJSon;
-using BriteRex.API21.ITR6U_25MainJson.ITRJSon.DedUs10DetailJSon.UndertakingJSon;
+using static BriteRex.API21.ITR6U_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_25MainJson.ITRJSon.DedUs10DetailJSon.UndertakingJSon;
 
 namespace ElveTra
 {

@@ -7,7 +7,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_25 : Form
     {
         private void ImportScheduleCFL(ref BriteRex.API21.ITR6U_25MainJson.ITRJSon.ITR6JSon ITR6)

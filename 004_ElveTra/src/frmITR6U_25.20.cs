@@ -1,10 +1,10 @@
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.ITR6U_25MainJson;
-using BriteRex.API21.ITR6U_25MainJson.ITRJSon;
-using BriteRex.API21.ITR6U_25MainJson.ITRJSon.ScheduleCGJSon;
-using BriteRex.API21.ITR6U_25MainJson.ITRJSon.ScheduleCGJSon.DeducClaimInfoJSon;
+using static BriteRex.API21.ITR6U_25MainJson;
+using static BriteRex.API21.ITR6U_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_25MainJson.ITRJSon.ScheduleCGJSon;
+using static BriteRex.API21.ITR6U_25MainJson.ITRJSon.ScheduleCGJSon.DeducClaimInfoJSon;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 

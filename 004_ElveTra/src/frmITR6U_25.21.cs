@@ -13,7 +13,7 @@ using static System.Windows.Forms.VisualStyles.VisualStyleElement;
 using static System.Windows.Forms.VisualStyles.VisualStyleElement.Button;
 using Syncfusion.DocIO.DLS;
 using BriteRex.API21;
-using BriteRex.API21.ITR6U_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_25MainJson.ITRJSon;
 using static System.Windows.Forms.VisualStyles.VisualStyleElement.TrackBar;
 using Microsoft.VisualBasic.ApplicationServices;
 

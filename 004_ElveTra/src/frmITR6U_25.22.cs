@@ -284,7 +284,7 @@ namespace ElveTra
       // Raised once, after every cell is filled, so the change handler sees the complete imported
       // schedule. The handler is given a null sender and null event arguments, so it must not rely
       // on either.
-      this.sprSchBP_Change((object) null, (EventArgs) null);
+      this.sprSchBP_Change((object) null, null);
     }
 
 

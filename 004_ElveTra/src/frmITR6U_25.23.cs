@@ -7,7 +7,6 @@ using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6U_25 : Form
 {
         private DataTable dtOL_Sale;
@@ -15,26 +14,6 @@ namespace ElveTra
         private DataTable dtOL_RecOth;
 
         private DataTable dtOL_Payment;
-
-        internal virtual SheetView sprFinishedProduct_Sheet1 { get; set; }
-
-        internal virtual SheetView sprRawmaterial_Sheet1 { get; set; }
-
-        internal virtual SheetView sprGoodsTraded_Sheet1 { get; set; }
-
-        internal virtual MaskedTextBox mskFormDate { get; set; }
-
-        internal virtual TextBox txtVerificationPAN { get; set; }
-
-        internal virtual TextBox txtFatherName { get; set; }
-
-        internal virtual TextBox txtFullName { get; set; }
-
-        internal virtual SheetView sprOL_Sheet1 { get; set; }
-
-        internal virtual ComboBox cboCapacity { get; set; }
-
-        internal virtual TextBox txtVeriPlace { get; set; }
         /// <summary>
         /// Fills the verification fields from the imported declaration. Text fields take the
         /// imported values as they are, and the date is only set when present.

@@ -2,22 +2,10 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_25 : System.Windows.Forms.Form
     {
         private int i;
         private int j;
-        internal virtual FarPoint.Win.Spread.SheetView sprSch80IA_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSch80IB_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView spr80ICIE_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprDeduction_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprIncChargebleIT3_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView spr80M_Sheet1 { get; set; }
 
         private void ImportSchedule80_IA(ref BriteRex.API21.ITR6U_25MainJson.ITRJSon.ITR6JSon ITR6)
         {

@@ -2,11 +2,10 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.CalcEngine;
 using System.ComponentModel;
-using BriteRex.API21.ITR6U_25MainJson;
+using static BriteRex.API21.ITR6U_25MainJson;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR6U_25 : System.Windows.Forms.Form
 	{
 		void ImportPartA_IndPL(ref BriteRex.API21.ITR6U_25MainJson.ITRJSon.ITR6JSon ITR6)

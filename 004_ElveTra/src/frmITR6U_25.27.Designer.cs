@@ -126,7 +126,7 @@ namespace ElveTra
                 cboSection115BAnoAY.Text = ITR6.PartA_GEN1.FilingStatus.Section115BAAY;
             }
 
-            if (ITR6.PartA_GEN1.FilingStatus.ReceiptNo115BA is not null)
+            if (ITR6.PartA_GEN1.FilingStatus.ReceiptNo115BA != null)
             {
                 txtReceiptNo115BA.Text = Conversions.ToString(ITR6.PartA_GEN1.FilingStatus.ReceiptNo115BA);
             }

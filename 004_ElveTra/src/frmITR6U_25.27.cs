@@ -14,7 +14,6 @@ using Syncfusion.DocIO.DLS;
 using Syncfusion.DocIO;
 using Syncfusion.DocToPDFConverter;
 using ElveTra;
-using ManagedClient;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.Office.Interop;
 using Microsoft.Office.Interop.Word;

@@ -3,18 +3,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_25 : System.Windows.Forms.Form
 	{
-        private int i;
-        internal virtual System.Windows.Forms.TextBox txtsch80LATotal { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprsch80LA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSch80IAC_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGCOther { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGCCash { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGCeligibleamt { get; set; }
-        internal virtual System.Windows.Forms.TextBox txt80GGCTotal { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGC_Sheet1 { get; set; }
 
         private void ImportSchedule80GGC_80IAC_80LA(ref BriteRex.API21.ITR6U_25MainJson.ITRJSon.ITR6JSon ITR6)
         {

@@ -9,16 +9,13 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
 using FarPoint.Win;
-using BriteRex.API21.ITR6U_25MainJson.ITRJSon;
-using static ElveTra.NewCASHFLOW;
+using static BriteRex.API21.ITR6U_25MainJson.ITRJSon;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
-using BriteRex.API21.ITR6U_25MainJson;
+using static BriteRex.API21.ITR6U_25MainJson;
 using System.Collections.Generic;
 using Newtonsoft.Json;
-using static ElveTra.Math1;
 using static System.Math;
-using static ElveTra.Form15H;
 
 namespace ElveTra
 {

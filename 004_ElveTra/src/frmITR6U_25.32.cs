@@ -1,19 +1,13 @@
-using ElveTra.Properties;
 using System.Windows.Forms;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using GalreRenImportExport;
-using NullAsyncExportNS;
 using FarPoint.Win.Spread;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocIO;
-using ITRValidationApi;
 using ElvaTec;
-using ElveTra.APIHelper;
 using Syncfusion.DocToPDFConverter;
 using MySql.Data.MySqlClient;
-using IconV;
 
 namespace ElveTra
 {

@@ -6,10 +6,6 @@ using System.Windows.Forms;
 using ElvaTec;
 using MySql.Data.MySqlClient;
 using BriteRex.API21;
-using GalreRenSync;
-using GalreRenSync.API21;
-using GalreRenSync.V264;
-using GalreRenSync.V271;
 using Microsoft.Office.Interop.Word;
 using OpenQA.Selenium;
 

@@ -9,28 +9,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR6U_25 : Form
 	{
-		internal virtual TextBox txtTCSPaid { get; set; }
-
-		internal virtual TextBox txtTotalTaxesPaid { get; set; }
-
-		internal virtual TextBox txtSATaxPaid { get; set; }
-
-		internal virtual TextBox txtTDSPaid { get; set; }
-
-		internal virtual TextBox txtAdvTaxPaid { get; set; }
-
-		internal virtual TextBox txtTaxPayableOnTotalIncome { get; set; }
-
-		internal virtual TextBox txtEduCess { get; set; }
-
-		internal virtual TextBox txtGrossTaxLiability { get; set; }
-
-		internal virtual TextBox txtTotalSur { get; set; }
-
-		internal virtual SheetView sprHPInterest_Sheet1 { get; set; }
 
 		private void txtAdvTaxPaid_TextChanged(object sender, EventArgs e)
 		{

@@ -3,7 +3,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-[DesignerGenerated()]
 public partial class frmITR6U_25 : System.Windows.Forms.Form
 {
 private void PopulateWord_112A(ref Syncfusion.DocIO.DLS.BookmarksNavigator bookmarkNavigator, ref Syncfusion.DocIO.DLS.WCharacterFormat characterformat, ref Syncfusion.DocIO.DLS.WordDocument document)

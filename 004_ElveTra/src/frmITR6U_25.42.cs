@@ -1,6 +1,5 @@
 namespace ElveTra;
 
-using DITGalreRen;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;

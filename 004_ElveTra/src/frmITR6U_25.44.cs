@@ -20,7 +20,6 @@ using System.Timers;
 using System.Windows.Forms;
 using ElveTra.My;
 using ElveTra.My.Resources;
-using static ElvaTec.Utilities;
 using Task = System.Threading.Tasks.Task;
 
 namespace ElveTra

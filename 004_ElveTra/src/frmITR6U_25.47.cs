@@ -10,9 +10,6 @@ using System.Data.OleDb;
 using FarPoint.Win.Spread;
 
 using Microsoft.Office.Interop.Word;
-using static ElveTra.clsSPR;
-using static GalreRen.core.PTax.varsdeStructDefs;
-using static GalreRen.core.PTax.varsdeEnums;
 
 namespace ElveTra
 {

@@ -12,13 +12,6 @@ namespace ElveTra
 {
     public partial class frmITR6U_25 : System.Windows.Forms.Form
     {
-        internal virtual global::System.Windows.Forms.TabControl TabControl1 { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtPAN { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtDeductionChapVIA { get; set; }
-        internal virtual global::System.Windows.Forms.TextBox txtTotalDedcuctionAllowable { get; set; }
-        internal virtual global::FarPoint.Win.Spread.SheetView sprDOA_Sheet1 { get; set; }
-        internal virtual global::System.Windows.Forms.CheckBox chkprintdate { get; set; }
-        internal virtual global::System.Windows.Forms.CheckBox chkPDF { get; set; }
 
         /// <summary>
         /// Fills rows 7 and 8 of one asset-block column from rows 3 and 6; columns outside 2 to 7

@@ -1,6 +1,5 @@
 using System;
 using System.Drawing;
-using ElveTra.Properties;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using CellType = FarPoint.Win.Spread.CellType;
@@ -13,7 +12,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6U_25 : Form
     {
         /// <summary>

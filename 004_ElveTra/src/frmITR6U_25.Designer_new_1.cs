@@ -8,11 +8,10 @@ using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread.Model;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.VisualBasic;
-using BriteRex.API21.ITR6U_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6U_25MainJson.ITRJSon;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6U_25 : Form
     {
         /// <summary>

@@ -10,27 +10,6 @@ namespace ElveTra
 {
     public partial class frmITR6U_25 : Form
     {
-        private Label _Label368;
-
-        private Label _Label367;
-
-        private Label _Label370;
-
-        private Label _Label371;
-
-        private Label _Label372;
-
-        private ComboBox _cboUnderLiquidation;
-
-        private ComboBox _cboIsIfsc;
-
-        private ComboBox _cboRegistratedLaw;
-
-        private ComboBox _cbo90A1;
-
-        private ComboBox _cboTurnOver;
-
-        private ComboBox _cbo115BA;
 
         internal virtual Label Label368
         {
@@ -226,8 +205,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label373;
-
         internal virtual Label Label373
         {
             get
@@ -242,8 +219,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtAuditFirmRegNo;
-
         internal virtual TextBox txtAuditFirmRegNo
         {
             get
@@ -257,10 +232,6 @@ namespace ElveTra
                 _txtAuditFirmRegNo = value;
             }
         }
-
-        private FpSpread _sprOL;
-
-        private SheetView _sprOL_Sheet1;
 
         internal virtual FpSpread sprOL
         {
@@ -314,8 +285,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label374;
-
         internal virtual Label Label374
         {
             get
@@ -360,10 +329,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtSur25;
-
-        private Label _Label376;
-
         internal virtual Label Label376
         {
             get
@@ -377,8 +342,6 @@ namespace ElveTra
                 _Label376 = value;
             }
         }
-
-        private TextBox _txtTotalSur;
 
         internal virtual TextBox txtTotalSur
         {
@@ -397,8 +360,6 @@ namespace ElveTra
             }
         }
 
-        private MaskedTextBox _msk92E;
-
         internal virtual MaskedTextBox msk92E
         {
             get
@@ -413,12 +374,6 @@ namespace ElveTra
             }
         }
 
-        /// <summary>
-        /// The check box and the masked date box are separate controls with no wiring between them.
-        /// Nothing in this part enables or clears msk92E when chk92E changes.
-        /// </summary>
-        private CheckBox _chk92E;
-
         internal virtual CheckBox chk92E
         {
             get
@@ -432,10 +387,7 @@ namespace ElveTra
                 _chk92E = value;
             }
         }
-
         #region Control Declaration
-
-        private Label _Label381;
 
         internal virtual Label Label381
         {
@@ -450,10 +402,6 @@ namespace ElveTra
                 _Label381 = value;
             }
         }
-
-        private FpSpread _sprBankForeign;
-
-        private SheetView _sprBankForeign_Sheet1;
 
         internal virtual FpSpread sprBankForeign
         {
@@ -497,8 +445,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtZipCode;
-
         internal virtual TextBox txtZipCode
         {
             get
@@ -513,8 +459,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label382;
-
         internal virtual Label Label382
         {
             get
@@ -528,8 +472,6 @@ namespace ElveTra
                 _Label382 = value;
             }
         }
-
-        private PictureBox _picFin;
 
         internal virtual PictureBox picFin
         {
@@ -560,8 +502,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label383;
-
         internal virtual Label Label383
         {
             get
@@ -575,8 +515,6 @@ namespace ElveTra
                 _Label383 = value;
             }
         }
-
-        private ComboBox _cboIAS;
 
         internal virtual ComboBox cboIAS
         {
@@ -592,8 +530,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtCountryCodeMobileNo2;
-
         internal virtual TextBox txtCountryCodeMobileNo2
         {
             get
@@ -608,8 +544,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtCountryCodeMobileNo1;
-
         internal virtual TextBox txtCountryCodeMobileNo1
         {
             get
@@ -623,10 +557,6 @@ namespace ElveTra
                 _txtCountryCodeMobileNo1 = value;
             }
         }
-
-        private FpSpread _sprOwnership;
-
-        private SheetView _sprOwnership_Sheet1;
 
         internal virtual FpSpread sprOwnership
         {
@@ -688,8 +618,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label384;
-
         internal virtual Label Label384
         {
             get
@@ -703,8 +631,6 @@ namespace ElveTra
                 _Label384 = value;
             }
         }
-
-        private Label _Label418;
 
         internal virtual Label Label418
         {
@@ -751,8 +677,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtInt234F;
-
         internal virtual TextBox txtInt234C
         {
             get
@@ -780,8 +704,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtInt234C;
-
         internal virtual TextBox txtInt234B
         {
             get
@@ -808,8 +730,6 @@ namespace ElveTra
                 }
             }
         }
-
-        private TextBox _txtInt234B;
 
         internal virtual TextBox txtInt234A
         {
@@ -839,10 +759,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtInt234A;
-
-        private Label _Label424;
-
         internal virtual Label Label424
         {
             get
@@ -856,8 +772,6 @@ namespace ElveTra
                 _Label424 = value;
             }
         }
-
-        private Label _Label425;
 
         internal virtual Label Label425
         {
@@ -873,8 +787,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label691;
-
         internal virtual Label Label691
         {
             get
@@ -888,10 +800,6 @@ namespace ElveTra
                 _Label691 = value;
             }
         }
-
-        private FpSpread _sprDPM;
-
-        private SheetView _sprDPM_Sheet1;
 
         internal virtual FpSpread sprDPM
         {
@@ -935,10 +843,6 @@ namespace ElveTra
             }
         }
 
-        private FpSpread _sprDOA;
-
-        private SheetView _sprDOA_Sheet1;
-
         internal virtual FpSpread sprDOA
         {
             get
@@ -980,10 +884,6 @@ namespace ElveTra
                 _sprDOA_Sheet1 = value;
             }
         }
-
-        private FpSpread _sprDCG;
-
-        private SheetView _sprDCG_Sheet1;
 
         internal virtual FpSpread sprDCG
         {
@@ -1027,10 +927,6 @@ namespace ElveTra
             }
         }
 
-        private FpSpread _sprDEP;
-
-        private SheetView _sprDEP_Sheet1;
-
         internal virtual FpSpread sprDEP
         {
             get
@@ -1073,8 +969,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtTotalSTCGDTAA;
-
         internal virtual TextBox txtTotalSTCGDTAA
         {
             get
@@ -1088,8 +982,6 @@ namespace ElveTra
                 _txtTotalSTCGDTAA = value;
             }
         }
-
-        private Label _Label101;
 
         internal virtual Label Label101
         {
@@ -1105,8 +997,6 @@ namespace ElveTra
             }
         }
 
-        private TextBox _txtSTCGSpecialRateIndiaDTAA;
-
         internal virtual TextBox txtSTCGSpecialRateIndiaDTAA
         {
             get
@@ -1120,8 +1010,6 @@ namespace ElveTra
                 _txtSTCGSpecialRateIndiaDTAA = value;
             }
         }
-
-        private TextBox _txtSTCGNotChargeableToTaxDTAA;
 
         internal virtual TextBox txtSTCGNotChargeableToTaxDTAA
         {
@@ -1137,8 +1025,6 @@ namespace ElveTra
             }
         }
 
-        private Label _Label272;
-
         internal virtual Label Label272
         {
             get
@@ -1152,8 +1038,6 @@ namespace ElveTra
                 _Label272 = value;
             }
         }
-
-        private Label _Label273;
 
         internal virtual Label Label273
         {
@@ -1169,8 +1053,6 @@ namespace ElveTra
             }
         }
 
-        private Panel _Panel5;
-
         internal virtual Panel Panel5
         {
             get
@@ -1184,8 +1066,6 @@ namespace ElveTra
                 _Panel5 = value;
             }
         }
-
-        private Button _Button2;
 
         internal virtual Button Button2
         {
@@ -1201,12 +1081,6 @@ namespace ElveTra
             }
         }
 
-        /// <summary>
-        /// This grid, its sheet and Button2 have no events wired in this part. Assigning them only
-        /// stores the reference.
-        /// </summary>
-        private FpSpread _FpSpread6;
-
         internal virtual FpSpread FpSpread6
         {
             get
@@ -1220,8 +1094,6 @@ namespace ElveTra
                 _FpSpread6 = value;
             }
         }
-
-        private SheetView _SheetView7;
 
         internal virtual SheetView SheetView7
         {

@@ -6,7 +6,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[DesignerGenerated]
 	public partial class frmITR6U_25 : Form
 	{
 		/// <summary>
@@ -400,124 +399,6 @@ namespace ElveTra
 		private Label _Label82;
 
 		private TextBox _txtdeemedTax;
-
-		private Label _Label83;
-
-		private TextBox _txtdeemedEducation;
-
-		private Label _Label84;
-
-		private TextBox _txtDeemedSurcharge;
-
-		private TextBox _txtdeemedIncome;
-
-		private Label _Label254;
-
-		private Label _Label85;
-
-		private TextBox _txtTCSPaid;
-
-		private Label _Label162;
-
-		private TextBox _txtNormalRateTax;
-
-		private Label _Label86;
-
-		private TextBox _txtSurcharge;
-
-		private Label _Label87;
-
-		private Label _Label227;
-
-		private Label _Label88;
-
-		private Label _Label89;
-
-		private Label _Label90;
-
-		private TextBox _txtRefund;
-
-		private TextBox _txtTaxPayable;
-
-		private TextBox _txtTotalTaxesPaid;
-
-		private TextBox _txtSATaxPaid;
-
-		private Label _Label92;
-
-		private TextBox _txtTDSPaid;
-
-		private Label _Label93;
-
-		private TextBox _txtAdvTaxPaid;
-
-		private Label _Label94;
-
-		private TextBox _txtAggregateLiability;
-
-		private TextBox _txtTotalInterest;
-
-		private Label _Label95;
-
-		private TextBox _txtRelief90;
-
-		private TextBox _txtRelief91;
-
-		private TextBox _txtSplRateTax;
-
-		private Label _Label107;
-
-		private Label _Label106;
-
-		private TextBox _txtTaxPayableOnTotalIncome;
-
-		private Label _Label105;
-
-		private TextBox _txtEduCess;
-
-		private Label _Label104;
-
-		private TextBox _txtGrossTaxLiability;
-
-		private Label _Label103;
-
-		private TextBox _txtTotalRelief;
-
-		private Label _Label99;
-
-		private TextBox _txtNetTaxLiability;
-
-		private Label _Label98;
-
-		private Label _Label97;
-
-		private Label _Label141;
-
-		private Label _Label275;
-
-		private Label _Label276;
-
-		private Label _Label21;
-
-		private MaskedTextBox _mskFormDate;
-
-		private Label _Label62;
-
-		private TextBox _txtVerificationPAN;
-
-		private TextBox _txtFatherName;
-
-		private TextBox _txtFullName;
-
-		private Label _Label131;
-
-		private Label _Label122;
-
-		private Label _Label123;
-
-		private Label _Label129;
-
-		private TabPage _TabPage5;
 
 		private TextBox _txTownedPropertyValue;
 
@@ -3034,15 +2915,6 @@ namespace ElveTra
 		private Microsoft.Office.Interop.Word.Document ITRDoc;
 
 		/// <summary>
-		/// These are fields, not locals, so their values persist between method calls. Any method
-		/// that loops with them and calls another method that also uses them will have its counter
-		/// overwritten.
-		/// </summary>
-		private int i;
-
-		private int j;
-
-		/// <summary>
 		/// The two constants differ only in value, 1 versus 2. Code compares against them, so
 		/// changing either value changes which branch a caller reaches.
 		/// </summary>
@@ -3118,12 +2990,6 @@ namespace ElveTra
 		private DataTable dtPLIAS_ItemsNotRecls;
 
 		private DataTable dtPLIAS_ItemsRecls;
-
-		private DataTable dtOL_Sale;
-
-		private DataTable dtOL_RecOth;
-
-		private DataTable dtOL_Payment;
 
 		/// <summary>
 		/// Null until assigned.

@@ -1,12 +1,9 @@
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.CellType.Printer;
 using FarPoint.Win.Spread.Model;
 using FarPoint.CalcEngine;
-using FarPoint.Win.Spread.DrawingSpace;
 using System.Xml.Schema;
-using static ElveTra.clsCommon;
 using BriteRex.API21;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;

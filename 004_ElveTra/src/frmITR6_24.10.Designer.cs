@@ -254,12 +254,6 @@ namespace ElveTra
 			}
 		}
 
-		internal virtual FarPoint.Win.Spread.SheetView sprCGSetOffLOsses_Sheet1 {
-			get => _sprCGSetOffLOsses_Sheet1;
-			[System.Diagnostics.DebuggerNonUserCode, System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-			set => _sprCGSetOffLOsses_Sheet1 = value;
-		}
-
 		internal virtual System.Windows.Forms.TextBox txtTotalDedcuctionAllowable {
 			get => _txtTotalDedcuctionAllowable;
 

@@ -4,61 +4,8 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic.CompilerServices;
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_24 : System.Windows.Forms.Form
     {
-        private System.Windows.Forms.Panel _Panel22;
-        private System.Windows.Forms.Button _Button3;
-        private FarPoint.Win.Spread.FpSpread _FpSpread7;
-        private FarPoint.Win.Spread.SheetView _SheetView8;
-        private FarPoint.Win.Spread.SheetView _sprSTCG3_Sheet1;
-        private System.Windows.Forms.TextBox _TextBox48;
-        private System.Windows.Forms.Label _Label354;
-        private FarPoint.Win.Spread.FpSpread _FpSpread9;
-        private FarPoint.Win.Spread.SheetView _SheetView9;
-        private FarPoint.Win.Spread.FpSpread _sprSTCG4;
-        private System.Windows.Forms.Panel _pnlstcg4;
-        private System.Windows.Forms.TextBox _txtTotalDTA;
-        private System.Windows.Forms.Label _Label379;
-        private System.Windows.Forms.TextBox _txtTotalAmtTaxUsDTAAStcg;
-        private System.Windows.Forms.TextBox _txtTotalAmtNotTaxUsDTAAStcg;
-        private System.Windows.Forms.Label _Label385;
-        private System.Windows.Forms.Label _Label386;
-        private FarPoint.Win.Spread.SheetView _sprSTCG4_Sheet1;
-        private System.Windows.Forms.Button _btnSTCG4;
-        private System.Windows.Forms.Panel _pnlLTCG9;
-        private FarPoint.Win.Spread.FpSpread _sprDeduct9;
-        private FarPoint.Win.Spread.SheetView _sprDeduct9_Sheet1;
-        private System.Windows.Forms.TextBox _txtTotalAmtTaxUsDTAALtcg;
-        private System.Windows.Forms.Label _Label387;
-        private System.Windows.Forms.TextBox _txtTotalAmtNotTaxUsDTAALtcg;
-        private System.Windows.Forms.Label _Label388;
-        private System.Windows.Forms.TextBox _TextBox54;
-        private System.Windows.Forms.Button _btnLTCG9;
-        private FarPoint.Win.Spread.FpSpread _sprLTCG;
-        private FarPoint.Win.Spread.SheetView _sprLTCG_Sheet1;
-        private System.Windows.Forms.Label _Label143;
-        private System.Windows.Forms.TextBox _txtTotalDeduction54GA;
-        private System.Windows.Forms.Label _Label78;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54GA;
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction54GA_Sheet1;
-        private System.Windows.Forms.TextBox _txtTotalDeduction54G;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54G;
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction54G_Sheet1;
-        private System.Windows.Forms.Label _Label390;
-        private System.Windows.Forms.TextBox _txtTotalDeduction54EC;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54EC;
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction54EC_Sheet1;
-        private System.Windows.Forms.Label _Label396;
-        private System.Windows.Forms.TextBox _txtTotalDeduction54D;
-        private FarPoint.Win.Spread.FpSpread _sprCGDeduction54D;
-        private FarPoint.Win.Spread.SheetView _sprCGDeduction54D_Sheet1;
-        private System.Windows.Forms.Label _Label398;
-        private System.Windows.Forms.TextBox _txtTotalDeductClaim;
-        private System.Windows.Forms.Label _Label391;
-        private System.Windows.Forms.TextBox _txtSchICDSTotalNegative;
-        private System.Windows.Forms.Label _Label266;
-        private System.Windows.Forms.TextBox _txtSchICDSTotal;
 
         internal virtual System.Windows.Forms.Panel Panel22
         {

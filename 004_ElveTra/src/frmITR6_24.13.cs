@@ -4,21 +4,13 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
-using BriteRex.API21.ITR6_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_24MainJson.ITRJSon;
 
 namespace ElveTra;
 
-[DesignerGenerated]
 public partial class frmITR6_24 : Form
 {
-    private int i;
     private int j;
-
-    internal virtual SheetView sprSch80IB_Sheet1 { get; set; }
-    internal virtual SheetView spr80ICIE_Sheet1 { get; set; }
-    internal virtual SheetView sprDeduction_Sheet1 { get; set; }
-    internal virtual SheetView sprIncChargebleIT3_Sheet1 { get; set; }
-    internal virtual SheetView spr80M_Sheet1 { get; set; }
 
     private void ImportSchedule80_IB(ref ITR6JSon ITR6)
     {

@@ -11,7 +11,6 @@ using System.Runtime.CompilerServices;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR6_24 : System.Windows.Forms.Form
 	{
 

@@ -6,7 +6,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_24 : Form
     {
         /// <summary>

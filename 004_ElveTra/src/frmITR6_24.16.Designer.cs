@@ -5,7 +5,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR6_24 : System.Windows.Forms.Form
 	{
 		FarPoint.Win.Spread.SheetView _sprOtherExemptDetails_Sheet1;

@@ -8,9 +8,7 @@ using Newtonsoft.Json;
 using System.Collections.Generic;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.DataBase;
-using BriteRex.API21.ITR6_24MainJson.ITRJSon;
-using ErrorHandling = BriteRex.API21.DataBase.ErrorHandling;
+using static BriteRex.API21.ITR6_24MainJson.ITRJSon;
 
 namespace ElveTra
 {

@@ -1,9 +1,7 @@
 using Newtonsoft.Json;
 using System;
 using ElveTra;
-using BriteRex.API21.WBJSonOperation;
-using BriteRex.API21.ITR;
-using BriteRex.API21.ITR6_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_24MainJson.ITRJSon;
 using FarPoint.Win.Spread.CellType;
 using System.ComponentModel;
 using System.Windows.Forms;

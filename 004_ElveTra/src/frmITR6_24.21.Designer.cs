@@ -4,50 +4,12 @@ using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR6_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_24MainJson.ITRJSon;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_24 : System.Windows.Forms.Form
     {
-        private int i;
-        private int j;
-        
-        internal virtual SheetView spr80GA_Sheet1 { get; set; }
-        internal virtual SheetView spr80GD_Sheet1 { get; set; }
-        internal virtual SheetView spr80GC_Sheet1 { get; set; }
-        internal virtual SheetView spr80GB_Sheet1 { get; set; }
-        internal virtual SheetView sprMAT_Sheet1 { get; set; }
-        internal virtual ComboBox cboPLAcntPrepAsperAGM { get; set; }
-        internal virtual ComboBox cboPLAcctFlg { get; set; }
-        internal virtual ComboBox cboPLAcntPrepSchedVICompAct { get; set; }
-        internal virtual TextBox txtOthDonationC { get; set; }
-        internal virtual TextBox txtCashDonationC { get; set; }
-        internal virtual TextBox txtELgAmtDonationC { get; set; }
-        internal virtual TextBox txtAmtDonationC { get; set; }
-        internal virtual TextBox txtCashDonationB { get; set; }
-        internal virtual TextBox txtOthDonationB { get; set; }
-        internal virtual TextBox txtELgAmtDonationB { get; set; }
-        internal virtual TextBox txtAmtDonationB { get; set; }
-        internal virtual TextBox txtOthDonationA { get; set; }
-        internal virtual TextBox txtCashDonationA { get; set; }
-        internal virtual TextBox txtELgAmtDonationA { get; set; }
-        internal virtual TextBox txtAmtDonationA { get; set; }
-        internal virtual TextBox txtTotalOthDonat80G { get; set; }
-        internal virtual TextBox txtTotalCashDonat80G { get; set; }
-        internal virtual TextBox txtOthDonationD { get; set; }
-        internal virtual TextBox txtCashDonationd { get; set; }
-        internal virtual TextBox txtTotalElgDonation { get; set; }
-        internal virtual TextBox txtELgAmtDonationD { get; set; }
-        internal virtual TextBox txtTotalDonations { get; set; }
-        internal virtual TextBox txtAmtDonationD { get; set; }
-        internal virtual SheetView spr80RA_Sheet1 { get; set; }
-        internal virtual TextBox txt80RAOthMode { get; set; }
-        internal virtual TextBox txt80RACash { get; set; }
-        internal virtual TextBox txt80RAEligibleDon { get; set; }
-        internal virtual TextBox txt80RADonation { get; set; }
-        internal virtual SheetView spr80GGA_Sheet1 { get; set; }
         private void ImportSchedule80G_80RA_80GGA(ref ITR6JSon ITR6)
         {
             // ' ''For Schedule 80G

@@ -3,10 +3,8 @@ using System.Data;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
-using BriteRexReturnsAPI21;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread.Model;
-using GalreRenConnect2;
 using System.Drawing.Printing;
 using System.Drawing;
 
@@ -16,14 +14,6 @@ namespace ElveTra
 {
     public partial class frmITR6_24 : System.Windows.Forms.Form
     {
-        public frmITR6_24()
-        {
-            // Event handlers are attached before InitializeComponent runs.
-            FormClosing += new System.Windows.Forms.FormClosingEventHandler(frmITR6_FormClosing);
-            this.KeyDown += new System.Windows.Forms.KeyEventHandler(frmITR6_KeyDown);
-            Load += new System.EventHandler(frmITR6_Load);
-            InitializeComponent();
-        }
 
         private void FillITRDueDate()
         {

@@ -4,30 +4,9 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_24 : Form
     {
-        private int i;
-
         #region Properties
-
-        internal virtual TextBox txtUD5 { get; set; }
-        internal virtual TextBox txtUD6 { get; set; }
-        internal virtual TextBox txtUD4 { get; set; }
-        internal virtual TextBox txtUD3 { get; set; }
-        internal virtual TextBox txtUD2 { get; set; }
-        internal virtual TextBox txtUD1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSchUD_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprMATC_Sheet1 { get; set; }
-        internal virtual TextBox txtAmtOfTaxWithCred { get; set; }
-        internal virtual TextBox txtTaxOthProvCurrAssYr { get; set; }
-        internal virtual TextBox txtTaxUs115JBCurrAssYr { get; set; }
-        internal virtual TextBox txtAmtMATLiabAllAssYrAvailSubseqYr { get; set; }
-        internal virtual TextBox txtAmtTaxCredUs115JAA { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSchICDS_Sheet1 { get; set; }
-        internal virtual TextBox txtSchICDSTotalNegative { get; set; }
-        internal virtual TextBox txtSchICDSTotal { get; set; }
-        internal virtual TextBox txtUD7 { get; set; }
 
         #endregion
 

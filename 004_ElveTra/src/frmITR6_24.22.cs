@@ -6,7 +6,7 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Syncfusion.DocIO.DLS;
-using BriteRex.API21.ITR6_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_24MainJson.ITRJSon;
 
 namespace ElveTra
 {

@@ -7,7 +7,6 @@ using FarPoint.Win.Spread.Model;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using MySql.Data.MySqlClient;
-using HPIT = BriteRex.API21.ITR6_24MainJson.ITRJSon.HPIncomeScheduleJSon;
 namespace ElveTra
 {
     public partial class frmITR6_24

@@ -5,7 +5,7 @@ namespace ElveTra
     using global::Microsoft.VisualBasic;
     using global::Microsoft.VisualBasic.CompilerServices;
 
-    using BriteRex.API21.ITR6_24MainJson.ITRJSon;
+    using static BriteRex.API21.ITR6_24MainJson.ITRJSon;
 
     public partial class frmITR6_24 : System.Windows.Forms.Form
     {

@@ -3,7 +3,7 @@ using Microsoft.VisualBasic;
 using System.Runtime.CompilerServices;
 using System.Runtime;
 using System.Windows.Forms;
-using BriteRex.API21.ITR6_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_24MainJson.ITRJSon;
 
 namespace ElveTra
 {

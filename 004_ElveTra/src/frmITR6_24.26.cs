@@ -3,7 +3,7 @@ using System.Collections.Generic;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR6_24MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_24MainJson.ITRJSon;
 
 namespace ElveTra
 {

@@ -1,10 +1,7 @@
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_24 : System.Windows.Forms.Form
     {
-        int i;
-        internal virtual FarPoint.Win.Spread.SheetView sprSch10AA_Sheet1 { get; set; }
 
         private void ImportSchedule10AA(ref BriteRex.API21.ITR6_24MainJson.ITRJSon.ITR6JSon ITR6)
         {

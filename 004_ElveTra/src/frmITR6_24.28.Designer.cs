@@ -5,7 +5,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR6_24 : Form
     {
         private void ImportPartA_OI(ref BriteRex.API21.ITR6_24MainJson.ITRJSon.ITR6JSon ITR6)

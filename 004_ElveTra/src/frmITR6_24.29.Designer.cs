@@ -6,7 +6,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_24 : Form
     {
         internal virtual ComboBox cboCountry { get; set; }
@@ -61,16 +60,6 @@ namespace ElveTra
 
         internal virtual TextBox txtPhoneNo { get; set; }
 
-        internal virtual TextBox txtOldCompanyName { get; set; }
-
-        internal virtual ComboBox cboCompanyType { get; set; }
-
-        internal virtual TextBox txtCIN { get; set; }
-
-        internal virtual TextBox txtSEBIRegNo { get; set; }
-
-        internal virtual ComboBox cboFPI { get; set; }
-
         internal virtual ComboBox cboUnderLiquidation { get; set; }
 
         internal virtual ComboBox cboIsIfsc { get; set; }
@@ -90,74 +79,6 @@ namespace ElveTra
         internal virtual TextBox txtCountryCodeMobileNo2 { get; set; }
 
         internal virtual TextBox txtCountryCodeMobileNo1 { get; set; }
-
-        internal virtual MaskedTextBox mskNoticeDateUnderSec { get; set; }
-
-        internal virtual ComboBox cboPEIndiaNo { get; set; }
-
-        internal virtual ComboBox cboSec581AFlag { get; set; }
-
-        internal virtual ComboBox cboStartUpDPIITFlag { get; set; }
-
-        internal virtual TextBox txtRecgnNumAllottedByDPIIT { get; set; }
-
-        internal virtual ComboBox cboInterMinisterialCertFlag { get; set; }
-
-        internal virtual TextBox txtCertificationNumber { get; set; }
-
-        internal virtual ComboBox cboForm2AccordPara5DPIITFlag { get; set; }
-
-        internal virtual MaskedTextBox mskDateOfFilingForm2 { get; set; }
-
-        internal virtual ComboBox cboAsseseeRepFlg { get; set; }
-
-        internal virtual MaskedTextBox mskDateofBusCommencement { get; set; }
-
-        internal virtual TextBox txtReprAadhar { get; set; }
-
-        internal virtual TextBox txtAggrPaymentTrans { get; set; }
-
-        internal virtual TextBox txtNumberOfUsers { get; set; }
-
-        internal virtual ComboBox cboSEP { get; set; }
-
-        internal virtual ComboBox cboSection115BAnoAY { get; set; }
-
-        internal virtual MaskedTextBox msk115BAFormFiledDate { get; set; }
-
-        internal virtual TextBox txtReceiptNo115BA { get; set; }
-
-        internal virtual ComboBox cboSection115CurrAY { get; set; }
-
-        internal virtual ComboBox cboSectionCurrAY { get; set; }
-
-        internal virtual MaskedTextBox mskSection115CurrAYDate { get; set; }
-
-        internal virtual TextBox txtSection115CurrAYRecNo { get; set; }
-
-        internal virtual TextBox txtNoticeNo { get; set; }
-
-        internal virtual ComboBox cboITRDueDate { get; set; }
-
-        internal virtual MaskedTextBox mskLEIDate { get; set; }
-
-        internal virtual TextBox txtLEINumber { get; set; }
-
-        internal virtual TextBox txtMSMERegNo { get; set; }
-
-        internal virtual ComboBox cboWhetherMSME { get; set; }
-
-        internal virtual CheckBox chk44BB { get; set; }
-
-        internal virtual CheckBox chk44ABOther { get; set; }
-
-        internal virtual CheckBox chk44ABsales { get; set; }
-
-        internal virtual TextBox txtActRegsRequired { get; set; }
-
-        internal virtual TextBox txtRegNo { get; set; }
-
-        internal virtual MaskedTextBox mskDateOfReg { get; set; }
 
         private void ImportPartA_GEN1(ref BriteRex.API21.ITR6_24MainJson.ITRJSon.ITR6JSon ITR6)
         {
@@ -266,7 +187,7 @@ namespace ElveTra
                 {
                     cboSection115BAnoAY.Text = withBlock.Section115BAAY;
                 }
-                if (!(withBlock.ReceiptNo115BA is null))
+                if (!(withBlock.ReceiptNo115BA == null))
                 {
                     txtReceiptNo115BA.Text = Conversions.ToString(withBlock.ReceiptNo115BA);
                 }

@@ -13,12 +13,6 @@ namespace ElveTra
     public partial class frmITR6_24 : System.Windows.Forms.Form
     {
         /// <summary>
-        /// The backing field keeps this attribute so the property setter below can still be found
-        /// by name when the designer assigns the control through the property.
-        /// </summary>
-        [AccessedThroughProperty("txtWinningfromgame115BBJ")]
-        private System.Windows.Forms.TextBox _txtWinningfromgame115BBJ;
-        /// <summary>
         /// The setter detaches the handler from the old control before attaching it to the new one,
         /// so replacing the text box never leaves two controls feeding the same handler.
         /// </summary>
@@ -48,8 +42,6 @@ namespace ElveTra
                 }
             }
         }
-        [AccessedThroughProperty("Label517")]
-        private Label _Label517;
         internal virtual Label Label517
         {
             get{ return _Label517; }
@@ -61,8 +53,6 @@ namespace ElveTra
                 _Label517 = value;
             }
         }
-        [AccessedThroughProperty("Label521")]
-        private Label _Label521;
         internal virtual Label Label521
         {
             get{ return _Label521; }
@@ -72,8 +62,6 @@ namespace ElveTra
                 _Label521 = value;
             }
         }
-        [AccessedThroughProperty("txtsch80LATotal")]
-        private System.Windows.Forms.TextBox _txtsch80LATotal;
         internal virtual System.Windows.Forms.TextBox txtsch80LATotal
         {
             get{ return _txtsch80LATotal; }
@@ -85,8 +73,6 @@ namespace ElveTra
                 _txtsch80LATotal = value;
             }
         }
-        [AccessedThroughProperty("Label520")]
-        private Label _Label520;
         internal virtual Label Label520
         {
             get{ return _Label520; }
@@ -96,8 +82,6 @@ namespace ElveTra
                 _Label520 = value;
             }
         }
-        [AccessedThroughProperty("sprsch80LA")]
-        private FarPoint.Win.Spread.FpSpread _sprsch80LA;
         internal virtual FarPoint.Win.Spread.FpSpread sprsch80LA
         {
             get{ return _sprsch80LA; }
@@ -130,9 +114,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [AccessedThroughProperty("sprsch80LA_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _sprsch80LA_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprsch80LA_Sheet1
         {
             get{ return _sprsch80LA_Sheet1; }
@@ -144,9 +125,6 @@ namespace ElveTra
                 _sprsch80LA_Sheet1 = value;
             }
         }
-
-        [AccessedThroughProperty("Label519")]
-        private Label _Label519;
         internal virtual Label Label519
         {
             get{ return _Label519; }
@@ -156,8 +134,6 @@ namespace ElveTra
                 _Label519 = value;
             }
         }
-        [AccessedThroughProperty("sprSch80IAC")]
-        private FarPoint.Win.Spread.FpSpread _sprSch80IAC;
         internal virtual FarPoint.Win.Spread.FpSpread sprSch80IAC
         {
             get{ return _sprSch80IAC; }
@@ -192,9 +168,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [AccessedThroughProperty("sprSch80IAC_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _sprSch80IAC_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView sprSch80IAC_Sheet1
         {
             get{ return _sprSch80IAC_Sheet1; }
@@ -204,9 +177,6 @@ namespace ElveTra
                 _sprSch80IAC_Sheet1 = value;
             }
         }
-
-        [AccessedThroughProperty("txt80GGCOther")]
-        private System.Windows.Forms.TextBox _txt80GGCOther;
         internal virtual System.Windows.Forms.TextBox txt80GGCOther
         {
             get{ return _txt80GGCOther; }
@@ -218,8 +188,6 @@ namespace ElveTra
                 _txt80GGCOther = value;
             }
         }
-        [AccessedThroughProperty("txt80GGCCash")]
-        private System.Windows.Forms.TextBox _txt80GGCCash;
         internal virtual System.Windows.Forms.TextBox txt80GGCCash
         {
             get{ return _txt80GGCCash; }
@@ -229,8 +197,6 @@ namespace ElveTra
                 _txt80GGCCash = value;
             }
         }
-        [AccessedThroughProperty("txt80GGCeligibleamt")]
-        private System.Windows.Forms.TextBox _txt80GGCeligibleamt;
         internal virtual System.Windows.Forms.TextBox txt80GGCeligibleamt
         {
             get{ return _txt80GGCeligibleamt; }
@@ -242,8 +208,6 @@ namespace ElveTra
                 _txt80GGCeligibleamt = value;
             }
         }
-        [AccessedThroughProperty("txt80GGCTotal")]
-        private System.Windows.Forms.TextBox _txt80GGCTotal;
         internal virtual System.Windows.Forms.TextBox txt80GGCTotal
         {
             get{ return _txt80GGCTotal; }
@@ -253,8 +217,6 @@ namespace ElveTra
                 _txt80GGCTotal = value;
             }
         }
-        [AccessedThroughProperty("Label518")]
-        private Label _Label518;
         internal virtual Label Label518
         {
             get{ return _Label518; }
@@ -264,8 +226,6 @@ namespace ElveTra
                 _Label518 = value;
             }
         }
-        [AccessedThroughProperty("spr80GGC")]
-        private FarPoint.Win.Spread.FpSpread _spr80GGC;
         internal virtual FarPoint.Win.Spread.FpSpread spr80GGC
         {
             get{ return _spr80GGC; }
@@ -296,9 +256,6 @@ namespace ElveTra
                 }
             }
         }
-
-        [AccessedThroughProperty("spr80GGC_Sheet1")]
-        private FarPoint.Win.Spread.SheetView _spr80GGC_Sheet1;
         internal virtual FarPoint.Win.Spread.SheetView spr80GGC_Sheet1
         {
             get{ return _spr80GGC_Sheet1; }
@@ -308,9 +265,6 @@ namespace ElveTra
                 _spr80GGC_Sheet1 = value;
             }
         }
-
-        [AccessedThroughProperty("Label478")]
-        private Label _Label478;
         internal virtual Label Label478
         {
             get{ return _Label478; }
@@ -320,8 +274,6 @@ namespace ElveTra
                 _Label478 = value;
             }
         }
-        [AccessedThroughProperty("txt115TD_9")]
-        private System.Windows.Forms.MaskedTextBox _txt115TD_9;
         internal virtual System.Windows.Forms.MaskedTextBox txt115TD_9
         {
             get{ return _txt115TD_9; }
@@ -333,8 +285,6 @@ namespace ElveTra
                 _txt115TD_9 = value;
             }
         }
-        [AccessedThroughProperty("txt115TD_12")]
-        private System.Windows.Forms.TextBox _txt115TD_12;
         internal virtual System.Windows.Forms.TextBox txt115TD_12
         {
             get{ return _txt115TD_12; }
@@ -345,8 +295,6 @@ namespace ElveTra
                 _txt115TD_12 = value;
             }
         }
-        [AccessedThroughProperty("txt115TD_11")]
-        private System.Windows.Forms.TextBox _txt115TD_11;
         internal virtual System.Windows.Forms.TextBox txt115TD_11
         {
             get{ return _txt115TD_11; }
@@ -360,8 +308,6 @@ namespace ElveTra
                 if (_txt115TD_11 != null) { _txt115TD_11.TextChanged += txt115TD_1_TextChanged; }
             }
         }
-        [AccessedThroughProperty("txt115TD_10")]
-        private System.Windows.Forms.TextBox _txt115TD_10;
         internal virtual System.Windows.Forms.TextBox txt115TD_10
         {
             get{ return _txt115TD_10; }
@@ -375,8 +321,6 @@ namespace ElveTra
                 if (_txt115TD_10 != null) { _txt115TD_10.TextChanged += txt115TD_1_TextChanged; }
             }
         }
-        [AccessedThroughProperty("Label535")]
-        private Label _Label535;
         internal virtual Label Label535
         {
             get{ return _Label535; }
@@ -386,8 +330,6 @@ namespace ElveTra
                 _Label535 = value;
             }
         }
-        [AccessedThroughProperty("Label536")]
-        private Label _Label536;
         internal virtual Label Label536
         {
             get{ return _Label536; }
@@ -397,8 +339,6 @@ namespace ElveTra
                 _Label536 = value;
             }
         }
-        [AccessedThroughProperty("Label537")]
-        private Label _Label537;
         internal virtual Label Label537
         {
             get{ return _Label537; }
@@ -408,8 +348,6 @@ namespace ElveTra
                 _Label537 = value;
             }
         }
-        [AccessedThroughProperty("Label538")]
-        private Label _Label538;
         internal virtual Label Label538
         {
             get{ return _Label538; }
@@ -419,8 +357,6 @@ namespace ElveTra
                 _Label538 = value;
             }
         }
-        [AccessedThroughProperty("txt115TD_8")]
-        private System.Windows.Forms.TextBox _txt115TD_8;
         internal virtual System.Windows.Forms.TextBox txt115TD_8
         {
             get{ return _txt115TD_8; }
@@ -434,8 +370,6 @@ namespace ElveTra
                 if (_txt115TD_8 != null) { _txt115TD_8.TextChanged += txt115TD_1_TextChanged; }
             }
         }
-        [AccessedThroughProperty("txt115TD_7")]
-        private System.Windows.Forms.TextBox _txt115TD_7;
         internal virtual System.Windows.Forms.TextBox txt115TD_7
         {
             get{ return _txt115TD_7; }
@@ -447,8 +381,6 @@ namespace ElveTra
                 if (_txt115TD_7 != null) { _txt115TD_7.TextChanged += txt115TD_1_TextChanged; }
             }
         }
-        [AccessedThroughProperty("txt115TD_6")]
-        private System.Windows.Forms.TextBox _txt115TD_6;
         internal virtual System.Windows.Forms.TextBox txt115TD_6
         {
             get{ return _txt115TD_6; }
@@ -460,8 +392,6 @@ namespace ElveTra
                 _txt115TD_6 = value;
             }
         }
-        [AccessedThroughProperty("txt115TD_5")]
-        private System.Windows.Forms.TextBox _txt115TD_5;
         internal virtual System.Windows.Forms.TextBox txt115TD_5
         {
             get{ return _txt115TD_5; }
@@ -473,8 +403,6 @@ namespace ElveTra
                 if (_txt115TD_5 != null) { _txt115TD_5.TextChanged += txt115TD_1_TextChanged; }
             }
         }
-        [AccessedThroughProperty("Label531")]
-        private Label _Label531;
         internal virtual Label Label531
         {
             get{ return _Label531; }
@@ -484,8 +412,6 @@ namespace ElveTra
                 _Label531 = value;
             }
         }
-        [AccessedThroughProperty("Label532")]
-        private Label _Label532;
         internal virtual Label Label532
         {
             get{ return _Label532; }
@@ -495,8 +421,6 @@ namespace ElveTra
                 _Label532 = value;
             }
         }
-        [AccessedThroughProperty("Label533")]
-        private Label _Label533;
         internal virtual Label Label533
         {
             get{ return _Label533; }
@@ -506,8 +430,6 @@ namespace ElveTra
                 _Label533 = value;
             }
         }
-        [AccessedThroughProperty("Label534")]
-        private Label _Label534;
         internal virtual Label Label534
         {
             get{ return _Label534; }
@@ -517,8 +439,6 @@ namespace ElveTra
                 _Label534 = value;
             }
         }
-        [AccessedThroughProperty("Label522")]
-        private Label _Label522;
         internal virtual Label Label522
         {
             get{ return _Label522; }
@@ -528,8 +448,6 @@ namespace ElveTra
                 _Label522 = value;
             }
         }
-        [AccessedThroughProperty("Label523")]
-        private Label _Label523;
         internal virtual Label Label523
         {
             get{ return _Label523; }
@@ -539,8 +457,6 @@ namespace ElveTra
                 _Label523 = value;
             }
         }
-        [AccessedThroughProperty("txt115TD_4iv")]
-        private System.Windows.Forms.TextBox _txt115TD_4iv;
         internal virtual System.Windows.Forms.TextBox txt115TD_4iv
         {
             get{ return _txt115TD_4iv; }
@@ -554,8 +470,6 @@ namespace ElveTra
                 if (_txt115TD_4iv != null) { _txt115TD_4iv.TextChanged += txt115TD_1_TextChanged; }
             }
         }
-        [AccessedThroughProperty("txt115TD_4iii")]
-        private System.Windows.Forms.TextBox _txt115TD_4iii;
         internal virtual System.Windows.Forms.TextBox txt115TD_4iii
         {
             get{ return _txt115TD_4iii; }
@@ -567,8 +481,6 @@ namespace ElveTra
                 if (_txt115TD_4iii != null) { _txt115TD_4iii.TextChanged += txt115TD_1_TextChanged; }
             }
         }
-        [AccessedThroughProperty("txt115TD_4ii")]
-        private System.Windows.Forms.TextBox _txt115TD_4ii;
         internal virtual System.Windows.Forms.TextBox txt115TD_4ii
         {
             get{ return _txt115TD_4ii; }
@@ -580,8 +492,6 @@ namespace ElveTra
                 if (_txt115TD_4ii != null) { _txt115TD_4ii.TextChanged += txt115TD_1_TextChanged; }
             }
         }
-        [AccessedThroughProperty("txt115TD_4i")]
-        private System.Windows.Forms.TextBox _txt115TD_4i;
         internal virtual System.Windows.Forms.TextBox txt115TD_4i
         {
             get{ return _txt115TD_4i; }
@@ -593,8 +503,6 @@ namespace ElveTra
                 if (_txt115TD_4i != null) { _txt115TD_4i.TextChanged += txt115TD_1_TextChanged; }
             }
         }
-        [AccessedThroughProperty("txt115TD_3")]
-        private System.Windows.Forms.TextBox _txt115TD_3;
         internal virtual System.Windows.Forms.TextBox txt115TD_3
         {
             get{ return _txt115TD_3; }
@@ -606,8 +514,6 @@ namespace ElveTra
                 _txt115TD_3 = value;
             }
         }
-        [AccessedThroughProperty("txt115TD_2")]
-        private System.Windows.Forms.TextBox _txt115TD_2;
         internal virtual System.Windows.Forms.TextBox txt115TD_2
         {
             get{ return _txt115TD_2; }
@@ -621,8 +527,6 @@ namespace ElveTra
                 if (_txt115TD_2 != null) { _txt115TD_2.TextChanged += txt115TD_1_TextChanged; }
             }
         }
-        [AccessedThroughProperty("Label524")]
-        private Label _Label524;
         internal virtual Label Label524
         {
             get{ return _Label524; }
@@ -632,8 +536,6 @@ namespace ElveTra
                 _Label524 = value;
             }
         }
-        [AccessedThroughProperty("Label525")]
-        private Label _Label525;
         internal virtual Label Label525
         {
             get{ return _Label525; }
@@ -643,8 +545,6 @@ namespace ElveTra
                 _Label525 = value;
             }
         }
-        [AccessedThroughProperty("Label526")]
-        private Label _Label526;
         internal virtual Label Label526
         {
             get{ return _Label526; }
@@ -654,8 +554,6 @@ namespace ElveTra
                 _Label526 = value;
             }
         }
-        [AccessedThroughProperty("Label527")]
-        private Label _Label527;
         internal virtual Label Label527
         {
             get{ return _Label527; }
@@ -665,8 +563,6 @@ namespace ElveTra
                 _Label527 = value;
             }
         }
-        [AccessedThroughProperty("Label528")]
-        private Label _Label528;
         internal virtual Label Label528
         {
             get{ return _Label528; }
@@ -676,8 +572,6 @@ namespace ElveTra
                 _Label528 = value;
             }
         }
-        [AccessedThroughProperty("Label529")]
-        private Label _Label529;
         internal virtual Label Label529
         {
             get{ return _Label529; }
@@ -687,8 +581,6 @@ namespace ElveTra
                 _Label529 = value;
             }
         }
-        [AccessedThroughProperty("txt115TD_1")]
-        private System.Windows.Forms.TextBox _txt115TD_1;
         internal virtual System.Windows.Forms.TextBox txt115TD_1
         {
             get{ return _txt115TD_1; }
@@ -702,8 +594,6 @@ namespace ElveTra
                 if (_txt115TD_1 != null) { _txt115TD_1.TextChanged += txt115TD_1_TextChanged; }
             }
         }
-        [AccessedThroughProperty("Label530")]
-        private Label _Label530;
         internal virtual Label Label530
         {
             get{ return _Label530; }
@@ -713,8 +603,6 @@ namespace ElveTra
                 _Label530 = value;
             }
         }
-        [AccessedThroughProperty("txtTaxPay115TD")]
-        private System.Windows.Forms.TextBox _txtTaxPay115TD;
         internal virtual System.Windows.Forms.TextBox txtTaxPay115TD
         {
             get{ return _txtTaxPay115TD; }
@@ -726,8 +614,6 @@ namespace ElveTra
                 _txtTaxPay115TD = value;
             }
         }
-        [AccessedThroughProperty("Label548")]
-        private Label _Label548;
         internal virtual Label Label548
         {
             get{ return _Label548; }
@@ -737,8 +623,6 @@ namespace ElveTra
                 _Label548 = value;
             }
         }
-        [AccessedThroughProperty("txtNetTaxpay115TD")]
-        private System.Windows.Forms.TextBox _txtNetTaxpay115TD;
         internal virtual System.Windows.Forms.TextBox txtNetTaxpay115TD
         {
             get{ return _txtNetTaxpay115TD; }
@@ -752,8 +636,6 @@ namespace ElveTra
                 if (_txtNetTaxpay115TD != null) _txtNetTaxpay115TD.TextChanged += txtNetTaxpay115TD_TextChanged;
             }
         }
-        [AccessedThroughProperty("txtNetRefund115TD")]
-        private System.Windows.Forms.TextBox _txtNetRefund115TD;
         internal virtual System.Windows.Forms.TextBox txtNetRefund115TD
         {
             get{ return _txtNetRefund115TD; }
@@ -765,8 +647,6 @@ namespace ElveTra
                 _txtNetRefund115TD = value;
             }
         }
-        [AccessedThroughProperty("Label546")]
-        private Label _Label546;
         internal virtual Label Label546
         {
             get{ return _Label546; }
@@ -776,8 +656,6 @@ namespace ElveTra
                 _Label546 = value;
             }
         }
-        [AccessedThroughProperty("Label545")]
-        private Label _Label545;
         internal virtual Label Label545
         {
             get{ return _Label545; }
@@ -787,8 +665,6 @@ namespace ElveTra
                 _Label545 = value;
             }
         }
-        [AccessedThroughProperty("chk44BBB")]
-        private System.Windows.Forms.CheckBox _chk44BBB;
         internal virtual System.Windows.Forms.CheckBox chk44BBB
         {
             get{ return _chk44BBB; }

@@ -9,129 +9,10 @@ namespace ElveTra
     public partial class frmITR6_24
         : Form
     {
-        /// <summary>
-        /// Every control accessor below is marked Synchronized, so each get and set locks on the
-        /// form instance. This serialises access to the field only, not to the control it refers
-        /// to.
-        /// </summary>
-        private TextBox _txtSTGCAppRate;
-
-        internal virtual TextBox txtSTGCAppRate
-        {
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            get
-            {
-                return _txtSTGCAppRate;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtSTGCAppRate = value;
-            }
-        }
-
-        private TextBox _txtSTCG15Per;
-
-        internal virtual TextBox txtSTCG15Per
-        {
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            get
-            {
-                return _txtSTCG15Per;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtSTCG15Per = value;
-            }
-        }
-
-        private TextBox _txtSTCG30Per;
-
-        internal virtual TextBox txtSTCG30Per
-        {
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            get
-            {
-                return _txtSTCG30Per;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtSTCG30Per = value;
-            }
-        }
-
-        private TextBox _txtLTCG15Per;
-
-        internal virtual TextBox txtLTCG15Per
-        {
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            get
-            {
-                return _txtLTCG15Per;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtLTCG15Per = value;
-            }
-        }
-
-        private TextBox _txtLTCG20Per;
-
-        internal virtual TextBox txtLTCG20Per
-        {
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            get
-            {
-                return _txtLTCG20Per;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtLTCG20Per = value;
-            }
-        }
 
         private SheetView _sprSch10AA_Sheet1;
 
-        internal virtual SheetView sprSch10AA_Sheet1
-        {
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            get
-            {
-                return _sprSch10AA_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprSch10AA_Sheet1 = value;
-            }
-        }
-
         private SheetView _sprSchUD_Sheet1;
-
-        internal virtual SheetView sprSchUD_Sheet1
-        {
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            get
-            {
-                return _sprSchUD_Sheet1;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _sprSchUD_Sheet1 = value;
-            }
-        }
 
         private SheetView _sprCurrYearSetoff_Sheet1;
 
@@ -169,37 +50,7 @@ namespace ElveTra
 
         private TextBox _txtSTCGDTAARate;
 
-        internal virtual TextBox txtSTCGDTAARate
-        {
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            get
-            {
-                return _txtSTCGDTAARate;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtSTCGDTAARate = value;
-            }
-        }
-
         private TextBox _txtLTCGDTAARate;
-
-        internal virtual TextBox txtLTCGDTAARate
-        {
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            get
-            {
-                return _txtLTCGDTAARate;
-            }
-
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set
-            {
-                _txtLTCGDTAARate = value;
-            }
-        }
 
         /// <summary>
         /// Offsets the current-year losses held in row 0 of the set-off grid against the gains held

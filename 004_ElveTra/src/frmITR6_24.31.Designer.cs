@@ -7,25 +7,9 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_24 : Form
     {
         private int i;
-
-        internal virtual TextBox txtsch80LATotal { get; set; }
-        internal virtual SheetView sprsch80LA_Sheet1 { get; set; }
-
-        internal virtual SheetView sprSch80IAC_Sheet1 { get; set; }
-
-        internal virtual TextBox txt80GGCOther { get; set; }
-
-        internal virtual TextBox txt80GGCCash { get; set; }
-
-        internal virtual TextBox txt80GGCeligibleamt { get; set; }
-
-        internal virtual TextBox txt80GGCTotal { get; set; }
-
-        internal virtual SheetView spr80GGC_Sheet1 { get; set; }
 
         private void ImportSchedule80GGC_80IAC_80LA(ref BriteRex.API21.ITR6_24MainJson.ITRJSon.ITR6JSon ITR6)
         {

@@ -5,8 +5,6 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRexR.API21;
-using GalreRen_Utility_New;
 
 namespace ElveTra
 {

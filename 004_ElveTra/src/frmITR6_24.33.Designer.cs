@@ -4,7 +4,6 @@ using FarPoint.Win.Spread.CellType;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_24 : System.Windows.Forms.Form
     {
         private int CheckScheduleSH(int lnLineNumber)

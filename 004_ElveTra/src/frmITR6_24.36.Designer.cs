@@ -1,5 +1,4 @@
 using System;
-using FarPoint.Core;
 using FarPoint.Win;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
@@ -8,29 +7,14 @@ using Microsoft.VisualBasic.CompilerServices;
 using Syncfusion.DocIO.DLS;
 using ElvaTec;
 using System.Windows.Forms;
-using ITR2018.My;
-using ITR2018.My.Resources;
 using MySql.Data.MySqlClient;
 using ElveTra;
 using Word = Microsoft.Office.Interop.Word;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_24 : System.Windows.Forms.Form
     {
-        internal virtual TextBox txtTotalCGSTCG { get; set; }
-        internal virtual SheetView sprSTCG_Sheet1 { get; set; }
-        internal virtual TextBox txtTotalLTCG { get; set; }
-        internal virtual SheetView sprCGSetOffLOsses_Sheet1 { get; set; }
-        internal virtual Panel pnlstcg4 { get; set; }
-        internal virtual TextBox txtTotalDTA { get; set; }
-        internal virtual TextBox txtTotalAmtTaxUsDTAAStcg { get; set; }
-        internal virtual TextBox txtTotalAmtNotTaxUsDTAAStcg { get; set; }
-        internal virtual SheetView sprSTCG4_Sheet1 { get; set; }
-        internal virtual SheetView sprLTCG_Sheet1 { get; set; }
-        internal virtual SheetView sprSTCGLand_Sheet1 { get; set; }
-        internal virtual SheetView sprLTCGLand_Sheet1 { get; set; }
 
         private void btnSTCG4_Click(object sender, EventArgs e)
         {

@@ -10,7 +10,6 @@ using MySql.Data.MySqlClient;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_24 : System.Windows.Forms.Form
     {
         private void mnuPrint_Click(object sender, EventArgs e)

@@ -9,64 +9,6 @@ namespace ElveTra
     {
         internal virtual FarPoint.Win.Spread.SheetView sprBusinessActivity_Sheet1 { get; set; }
 
-        internal virtual System.Windows.Forms.TextBox txtAgriIncome { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTaxPayable115JD { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtGrossTaxPayable { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtdeemedTax { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTCSPaid { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtNormalRateTax { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtSurcharge { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalTaxesPaid { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtSATaxPaid { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTDSPaid { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtAdvTaxPaid { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtAggregateLiability { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalInterest { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtRelief90 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtRelief91 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtSplRateTax { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTaxPayableOnTotalIncome { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtEduCess { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtGrossTaxLiability { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalRelief { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtNetTaxLiability { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView spr80GA_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView spr80GD_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView spr80GC_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView spr80GB_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalTCS { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTaxOthProvCurrAssYr { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTaxUs115JBCurrAssYr { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprBBS_Sheet1 { get; set; }
-
         internal virtual System.Windows.Forms.TextBox txtSur25 { get; set; }
 
         internal virtual System.Windows.Forms.TextBox txtTotalSur { get; set; }
@@ -78,58 +20,6 @@ namespace ElveTra
         internal virtual System.Windows.Forms.TextBox txtInt234B { get; set; }
 
         internal virtual System.Windows.Forms.TextBox txtInt234A { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtOthDonationC { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtCashDonationC { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationC { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtAmtDonationC { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtCashDonationB { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtOthDonationB { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationB { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtAmtDonationB { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtOthDonationA { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtCashDonationA { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationA { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtAmtDonationA { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalOthDonat80G { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalCashDonat80G { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtOthDonationD { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtCashDonationd { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalElgDonation { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtELgAmtDonationD { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalDonations { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtAmtDonationD { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtExemptPass { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtExemptDTAA { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtNetAgriIncome { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtISchEITotal { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtOtherExemptIncome { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtInterestExmptIncome { get; set; }
 
         private void txtNormalRateTax_TextChanged(object sender, EventArgs e)
         {

@@ -2,7 +2,6 @@ using System;
 using System.Runtime.CompilerServices;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Windows.Forms;
-using RemoteThickClientPOC;
 using ElveTra.My;
 
 namespace ElveTra

@@ -1,6 +1,5 @@
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_24 : System.Windows.Forms.Form
     {
         internal virtual System.Windows.Forms.Label Label479

@@ -13,29 +13,12 @@ using Syncfusion.DocIO;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
-using TaxPro;
-using TaxProS2_15;
-using TaxProS5_15;
-using TaxProS6_15;
-using TaxProS62_16;
-using TaxProS63_16;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_24 : Form
     {
-        private DataTable dtPLIAS_OthBadD;
-        private DataTable dt1;
-        private short intM;
-
-        internal virtual SheetView sprShareHolder_Sheet1 { get; set; }
         internal virtual SheetView sprOwnership_Sheet1 { get; set; }
-        internal virtual SheetView sprBSAsset_Sheet1 { get; set; }
-        internal virtual SheetView sprBSLiability_Sheet1 { get; set; }
-        internal virtual SheetView sprIndPL_Sheet1 { get; set; }
-        internal virtual SheetView sprManu_Ac_Ind_Sheet1 { get; set; }
-        internal virtual SheetView spr_Trading_Ind_Sheet1 { get; set; }
 
         private void sprShareHolder_ComboCloseUp(object sender, EditorNotifyEventArgs e)
         {

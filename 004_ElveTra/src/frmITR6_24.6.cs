@@ -8,7 +8,7 @@ using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.Win32;
-using BriteRex.API21.ITR6_24MainJson;
+using static BriteRex.API21.ITR6_24MainJson;
 using static System.Windows.Forms.VisualStyles.VisualStyleElement;
 using Control = System.Windows.Forms.Control;
 using PictureBox = System.Windows.Forms.PictureBox;

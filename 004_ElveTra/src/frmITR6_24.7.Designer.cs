@@ -809,19 +809,6 @@ namespace ElveTra
             }
         }
 
-        internal virtual SheetView sprCurrYearSetoff_Sheet1
-        {
-            get
-            {
-                return _sprCurrYearSetoff_Sheet1;
-            }
-
-            set
-            {
-                _sprCurrYearSetoff_Sheet1 = value;
-            }
-        }
-
         internal virtual Label Label69
         {
             get

@@ -10,8 +10,7 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
-    public class frmITR6_24 : Form
+    public partial class frmITR6_24 : Form
     {
         internal virtual SheetView sprDPM_Sheet1 { get; set; }
 

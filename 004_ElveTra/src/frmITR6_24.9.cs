@@ -13,27 +13,8 @@ using ElveTra;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR6_24 : Form
     {
-        private int i;
-        private DataTable dtSTCG_2a;
-        private DataTable dtSTCG_DeemedCG;
-        private DataTable dtSTCG_6FDed;
-        private DataTable dtSTCG_LandDed;
-        private DataTable dtSTCG_Land;
-
-        internal virtual TextBox txtTotalCGSTCG { get; set; }
-
-        internal virtual SheetView sprSTCG_Sheet1 { get; set; }
-
-        internal virtual TextBox txtTotalAmtTaxUsDTAAStcg { get; set; }
-
-        internal virtual TextBox txtTotalAmtNotTaxUsDTAAStcg { get; set; }
-
-        internal virtual SheetView sprSTCG4_Sheet1 { get; set; }
-
-        internal virtual SheetView sprSTCGLand_Sheet1 { get; set; }
 
         /// <summary>
         /// Fills the short-term capital gains screen from a parsed ITR-6 return. Detail lists are

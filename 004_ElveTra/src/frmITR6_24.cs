@@ -9,7 +9,6 @@ using System.Data;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
 	public partial class frmITR6_24 : System.Windows.Forms.Form
 	{
 		/// <summary>
@@ -146,123 +145,6 @@ namespace ElveTra
 		private System.Windows.Forms.Label _Label142;
 		private System.Windows.Forms.TextBox _txtTotal;
 		private System.Windows.Forms.TextBox _txtDeemedncome115JB;
-		private System.Windows.Forms.TextBox _txtLossesOfCrYear;
-		private System.Windows.Forms.Label _Label61;
-		private System.Windows.Forms.Label _Label59;
-		private System.Windows.Forms.Label _Label34;
-		private System.Windows.Forms.TextBox _txtSTGCAppRate;
-		private System.Windows.Forms.Label _Label222;
-		private System.Windows.Forms.Label _Label36;
-		private System.Windows.Forms.Label _Label44;
-		private System.Windows.Forms.Label _Label45;
-		private System.Windows.Forms.Label _Label46;
-		private System.Windows.Forms.Label _Label47;
-		private System.Windows.Forms.Label _Label48;
-		private System.Windows.Forms.Label _Label49;
-		private System.Windows.Forms.TextBox _txtAgriIncome;
-		private System.Windows.Forms.Label _Label50;
-		private System.Windows.Forms.TextBox _txtSchSITotalIncome;
-		private System.Windows.Forms.TextBox _txtHPIncome;
-		private System.Windows.Forms.TextBox _txtBalanceTotalIncome;
-		private System.Windows.Forms.TextBox _txtSTCG15Per;
-		private System.Windows.Forms.TextBox _txtSTCG30Per;
-		private System.Windows.Forms.TextBox _txtSplIncome;
-		private System.Windows.Forms.TextBox _txtTotalSTCG;
-		private System.Windows.Forms.TextBox _txtGrossTotalIncome;
-		private System.Windows.Forms.TextBox _txtLTCG15Per;
-		private System.Windows.Forms.TextBox _txtBfLossesSetOff;
-		private System.Windows.Forms.TextBox _txtLTCG20Per;
-		private System.Windows.Forms.TextBox _txtBalanceAftSetOff;
-		private System.Windows.Forms.TextBox _txtLTCG;
-		private System.Windows.Forms.TextBox _txtLossesOfCurrentYear;
-		private System.Windows.Forms.TextBox _txtTotalOtherSourceIncome;
-		private System.Windows.Forms.TextBox _txtRaceHorseIncome;
-		private System.Windows.Forms.TextBox _txtCGIncome;
-		private System.Windows.Forms.TextBox _txtIncSplRate;
-		private System.Windows.Forms.Label _Label37;
-		private System.Windows.Forms.TextBox _txtOtherIncome;
-		private System.Windows.Forms.Label _Label38;
-		private System.Windows.Forms.Label _Label39;
-		private System.Windows.Forms.Label _Label40;
-		private System.Windows.Forms.Label _Label60;
-		private System.Windows.Forms.Label _Label41;
-		private System.Windows.Forms.Label _Label42;
-		private System.Windows.Forms.Label _Label58;
-		private System.Windows.Forms.Label _Label43;
-		private System.Windows.Forms.Label _Label57;
-		private System.Windows.Forms.Label _Label51;
-		private System.Windows.Forms.Label _Label56;
-		private System.Windows.Forms.Label _Label52;
-		private System.Windows.Forms.Label _Label55;
-		private System.Windows.Forms.Label _Label53;
-		private System.Windows.Forms.Label _Label54;
-		private System.Windows.Forms.TabPage _TabPage3;
-		private System.Windows.Forms.TextBox _txtTaxPayable115JD;
-		private System.Windows.Forms.Label _Label80;
-		private System.Windows.Forms.TextBox _txtTaxPaid115JD;
-		private System.Windows.Forms.Label _Label81;
-		private System.Windows.Forms.TextBox _txtGrossTaxPayable;
-		private System.Windows.Forms.Label _Label82;
-		private System.Windows.Forms.TextBox _txtdeemedTax;
-		private System.Windows.Forms.Label _Label83;
-		private System.Windows.Forms.TextBox _txtdeemedEducation;
-		private System.Windows.Forms.Label _Label84;
-		private System.Windows.Forms.TextBox _txtDeemedSurcharge;
-		private System.Windows.Forms.TextBox _txtdeemedIncome;
-		private System.Windows.Forms.Label _Label254;
-		private System.Windows.Forms.Label _Label85;
-		private System.Windows.Forms.TextBox _txtTCSPaid;
-		private System.Windows.Forms.Label _Label162;
-		private System.Windows.Forms.TextBox _txtNormalRateTax;
-		private System.Windows.Forms.Label _Label86;
-		private System.Windows.Forms.TextBox _txtSurcharge;
-		private System.Windows.Forms.Label _Label87;
-		private System.Windows.Forms.Label _Label227;
-		private System.Windows.Forms.Label _Label88;
-		private System.Windows.Forms.Label _Label89;
-		private System.Windows.Forms.Label _Label90;
-		private System.Windows.Forms.TextBox _txtRefund;
-		private System.Windows.Forms.TextBox _txtTaxPayable;
-		private System.Windows.Forms.TextBox _txtTotalTaxesPaid;
-		private System.Windows.Forms.TextBox _txtSATaxPaid;
-		private System.Windows.Forms.Label _Label92;
-		private System.Windows.Forms.TextBox _txtTDSPaid;
-		private System.Windows.Forms.Label _Label93;
-		private System.Windows.Forms.TextBox _txtAdvTaxPaid;
-		private System.Windows.Forms.Label _Label94;
-		private System.Windows.Forms.TextBox _txtAggregateLiability;
-		private System.Windows.Forms.TextBox _txtTotalInterest;
-		private System.Windows.Forms.Label _Label95;
-		private System.Windows.Forms.TextBox _txtRelief90;
-		private System.Windows.Forms.TextBox _txtRelief91;
-		private System.Windows.Forms.TextBox _txtSplRateTax;
-		private System.Windows.Forms.Label _Label107;
-		private System.Windows.Forms.Label _Label106;
-		private System.Windows.Forms.TextBox _txtTaxPayableOnTotalIncome;
-		private System.Windows.Forms.Label _Label105;
-		private System.Windows.Forms.TextBox _txtEduCess;
-		private System.Windows.Forms.Label _Label104;
-		private System.Windows.Forms.TextBox _txtGrossTaxLiability;
-		private System.Windows.Forms.Label _Label103;
-		private System.Windows.Forms.TextBox _txtTotalRelief;
-		private System.Windows.Forms.Label _Label99;
-		private System.Windows.Forms.TextBox _txtNetTaxLiability;
-		private System.Windows.Forms.Label _Label98;
-		private System.Windows.Forms.Label _Label97;
-		private System.Windows.Forms.Label _Label141;
-		private System.Windows.Forms.Label _Label275;
-		private System.Windows.Forms.Label _Label276;
-		private System.Windows.Forms.Label _Label21;
-		private System.Windows.Forms.MaskedTextBox _mskFormDate;
-		private System.Windows.Forms.Label _Label62;
-		private System.Windows.Forms.TextBox _txtVerificationPAN;
-		private System.Windows.Forms.TextBox _txtFatherName;
-		private System.Windows.Forms.TextBox _txtFullName;
-		private System.Windows.Forms.Label _Label131;
-		private System.Windows.Forms.Label _Label122;
-		private System.Windows.Forms.Label _Label123;
-		private System.Windows.Forms.Label _Label129;
-		private System.Windows.Forms.TabPage _TabPage5;
 		private System.Windows.Forms.TextBox _txTownedPropertyValue;
 		private System.Windows.Forms.Label _Label65;
 		private System.Windows.Forms.Button _cmdDetailsOfCoOwner;
@@ -326,14 +208,12 @@ namespace ElveTra
 		private System.Windows.Forms.TextBox _txtUD1;
 		private System.Windows.Forms.TextBox _txtTotalSch10AA;
 		private FarPoint.Win.Spread.FpSpread _sprSch10AA;
-		private FarPoint.Win.Spread.SheetView _sprSch10AA_Sheet1;
 		private FarPoint.Win.Spread.FpSpread _sprBfCfLosses;
 		private FarPoint.Win.Spread.SheetView _sprBfCfLosses_Sheet1;
 		private System.Windows.Forms.Label _Label267;
 		private System.Windows.Forms.Label _Label173;
 		private System.Windows.Forms.Label _Label265;
 		private FarPoint.Win.Spread.FpSpread _sprSchUD;
-		private FarPoint.Win.Spread.SheetView _sprSchUD_Sheet1;
 		private System.Windows.Forms.TabPage _TabPage10;
 		private System.Windows.Forms.Label _Label70;
 		private FarPoint.Win.Spread.FpSpread _spr80GA;
@@ -487,7 +367,6 @@ namespace ElveTra
 		private FarPoint.Win.Spread.FpSpread _sprSetoffBfLosses;
 		private FarPoint.Win.Spread.SheetView _sprSetoffBfLosses_Sheet1;
 		private FarPoint.Win.Spread.FpSpread _sprCurrYearSetoff;
-		private FarPoint.Win.Spread.SheetView _sprCurrYearSetoff_Sheet1;
 		private System.Windows.Forms.Label _Label69;
 		private System.Windows.Forms.Label _lblFillFrom;
 		private System.Windows.Forms.PictureBox _PicPrint;
@@ -658,7 +537,6 @@ namespace ElveTra
 		private FarPoint.Win.Spread.SheetView _sprITR2CoOwnerProp_Sheet1;
 		private System.Windows.Forms.Button _btnTenantDetails;
 		private FarPoint.Win.Spread.FpSpread _sprCGSetOffLOsses;
-		private FarPoint.Win.Spread.SheetView _sprCGSetOffLOsses_Sheet1;
 		private System.Windows.Forms.TextBox _txtTotalDedcuctionAllowable;
 		private System.Windows.Forms.Label _Label112;
 		private FarPoint.Win.Spread.FpSpread _sprITR2SchdFSI;
@@ -854,9 +732,7 @@ namespace ElveTra
 		private System.Windows.Forms.TextBox _txt115BBG;
 		private System.Windows.Forms.Label _Label410;
 		private System.Windows.Forms.Label _Label411;
-		private System.Windows.Forms.TextBox _txtSTCGDTAARate;
 		private System.Windows.Forms.Label _Label412;
-		private System.Windows.Forms.TextBox _txtLTCGDTAARate;
 		private System.Windows.Forms.TabPage _TabPage28;
 		private System.Windows.Forms.TabPage _TabPage30;
 		private System.Windows.Forms.Panel _pnlBS;
@@ -1041,51 +917,6 @@ namespace ElveTra
 		private FarPoint.Win.Spread.SheetView _sprEIagri_Sheet1;
 		private System.Windows.Forms.Label _Label193;
 		private FarPoint.Win.Spread.FpSpread _sprOtherExemptDetails;
-		private FarPoint.Win.Spread.SheetView _sprOtherExemptDetails_Sheet1;
-		private System.Windows.Forms.TextBox _txtNetAgriIncome;
-		private System.Windows.Forms.Label _Label194;
-		private System.Windows.Forms.TextBox _txtUnabsorbedAgriIncome;
-		private System.Windows.Forms.Label _Label359;
-		private System.Windows.Forms.TextBox _txtExpenditureIncome;
-		private System.Windows.Forms.Label _Label360;
-		private System.Windows.Forms.Label _Label361;
-		private System.Windows.Forms.Label _Label438;
-		private System.Windows.Forms.TextBox _txtISchEITotal;
-		private System.Windows.Forms.TextBox _txtOtherExemptIncome;
-		private System.Windows.Forms.TextBox _txtGrossAgri;
-		private System.Windows.Forms.TextBox _txtInterestExmptIncome;
-		private System.Windows.Forms.Label _Label439;
-		private System.Windows.Forms.GroupBox _grbITRDetails;
-		private System.Windows.Forms.TextBox _txtSalRemrtnToPartnerFirm;
-		private System.Windows.Forms.Label _lbl44AESal;
-		private System.Windows.Forms.Button _btnITRDetails;
-		private System.Windows.Forms.TextBox _txtITRDetails;
-		private FarPoint.Win.Spread.FpSpread _sprITRDetails;
-		private FarPoint.Win.Spread.SheetView _sprITRDetails_Sheet1;
-		private FarPoint.Win.Spread.FpSpread _sprSchITR2FA4;
-		private FarPoint.Win.Spread.SheetView _sprSchITR2FA4_Sheet1;
-		private FarPoint.Win.Spread.FpSpread _sprSchITR2FA3;
-		private FarPoint.Win.Spread.SheetView _sprSchITR2FA3_Sheet1;
-		private FarPoint.Win.Spread.FpSpread _sprSchITR2FA2;
-		private FarPoint.Win.Spread.SheetView _sprSchITR2FA2_Sheet1;
-		private System.Windows.Forms.Label _Label440;
-		private System.Windows.Forms.Label _Label441;
-		private System.Windows.Forms.Label _Label442;
-		private System.Windows.Forms.TabPage _TabPage32;
-		private FarPoint.Win.Spread.FpSpread _sprIndPL;
-		private FarPoint.Win.Spread.SheetView _sprIndPL_Sheet1;
-		private FarPoint.Win.Spread.FpSpread _sprManu_Ac_Ind;
-		private FarPoint.Win.Spread.SheetView _sprManu_Ac_Ind_Sheet1;
-		private FarPoint.Win.Spread.FpSpread _spr_Trading_Ind;
-		private FarPoint.Win.Spread.SheetView _spr_Trading_Ind_Sheet1;
-		private System.Windows.Forms.Label _Label443;
-		private FarPoint.Win.Spread.FpSpread _sprFrnCompImmediatePrntCompDtls;
-		private FarPoint.Win.Spread.SheetView _sprFrnCompImmediatePrntCompDtls_Sheet1;
-		private FarPoint.Win.Spread.FpSpread _sprFrnCompUltimatePrntCompDtls;
-		private FarPoint.Win.Spread.SheetView _sprFrnCompUltimatePrntCompDtls_Sheet1;
-		private System.Windows.Forms.Label _Label444;
-		private System.Windows.Forms.GroupBox _grbBSDetail;
-		private System.Windows.Forms.Button _btnSave;
 		private System.Windows.Forms.TextBox _txtBSTotal;
 		private System.Windows.Forms.Button _btnClose;
 		private FarPoint.Win.Spread.FpSpread _sprIASDetails;
@@ -1400,13 +1231,6 @@ namespace ElveTra
 		/// Word process can stay alive until the document is closed and the reference released.
 		/// </summary>
 		private Microsoft.Office.Interop.Word.Document ITRDoc;
-		/// <summary>
-		/// Class-level loop counters are shared by every method on the form. A method that calls
-		/// another method while looping with i or j will see the counter changed on return if the
-		/// callee also uses it.
-		/// </summary>
-		private int i;
-		private int j;
 		/// <summary>
 		/// 1 selects capital numerals (I, II, III) and 2 selects small numerals (i, ii, iii). Keep
 		/// the two values distinct.

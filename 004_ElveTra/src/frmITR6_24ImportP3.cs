@@ -6,7 +6,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR6_24MainJson;
+using static BriteRex.API21.ITR6_24MainJson;
 
 namespace ElveTra
 {

@@ -2,7 +2,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_25 : Form
     {
         [global::System.Runtime.CompilerServices.AccessedThroughProperty("sprOtherExemptDetails_Sheet1")]

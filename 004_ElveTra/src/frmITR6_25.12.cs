@@ -6,75 +6,18 @@ using MySql.Data.MySqlClient;
 using Newtonsoft.Json;
 using Syncfusion.Pdf;
 using Syncfusion.Pdf.Parsing;
-using BriteRex.API21.ITR6_25MainJson;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon.ScheduleEIJSon.ExcNetAgriIncJSon;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon.ScheduleFSIJson;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon.ScheduleIFJSon;
+using static BriteRex.API21.ITR6_25MainJson;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon.ScheduleEIJSon.ExcNetAgriIncJSon;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon.ScheduleFSIJson;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon.ScheduleIFJSon;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_25 : System.Windows.Forms.Form
     {
-        int i;
-
-
-        internal virtual System.Windows.Forms.ComboBox cboTR { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalTaxRefund { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotTaxOnFSI { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotIncDTANotAppl { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotIncDTAAppl { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2SchdTR_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2SchdFSI_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.MaskedTextBox txtTaxReliefAY { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtRevenueReceipts { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtCapitalReceipts { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtRevenuePayments { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtCapitalPayments { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtExemptPass { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprEmtDTAA_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprEIagri_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprOtherExemptDetails_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtNetAgriIncome { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtUnabsorbedAgriIncome { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtExpenditureIncome { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtISchEITotal { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtOtherExemptIncome { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtGrossAgri { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtInterestExmptIncome { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprGST_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtCapitalBalance { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalAmtOfShare { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchIFPartenerDetail_Sheet1 { get; set; }
 
 
 

@@ -13,7 +13,7 @@ using Syncfusion.Pdf;
 using Syncfusion.Pdf.Graphics;
 using Microsoft.VisualBasic;
 using ElveTra;
-using BriteRex.API21.ITR6_25MainJson;
+using static BriteRex.API21.ITR6_25MainJson;
 using System.Security.Cryptography;
 using Newtonsoft.Json.Linq;
 

@@ -1,6 +1,5 @@
 using System.Windows.Forms;
 using ElvaTec;
-using FarPoint.Win.Formulas;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
@@ -9,7 +8,7 @@ using MySql.Data.MySqlClient;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
 using BriteRex.API21;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon;
 
 namespace ElveTra
 {

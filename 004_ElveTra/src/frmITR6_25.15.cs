@@ -6,28 +6,9 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class frmITR6_25 : Form
     {
         private int i = default;
-
-        internal virtual TextBox txtUD5 { get; set; }
-        internal virtual TextBox txtUD6 { get; set; }
-        internal virtual TextBox txtUD4 { get; set; }
-        internal virtual TextBox txtUD3 { get; set; }
-        internal virtual TextBox txtUD2 { get; set; }
-        internal virtual TextBox txtUD1 { get; set; }
-        internal virtual SheetView sprSchUD_Sheet1 { get; set; }
-        internal virtual SheetView sprMATC_Sheet1 { get; set; }
-        internal virtual TextBox txtAmtOfTaxWithCred { get; set; }
-        internal virtual TextBox txtTaxOthProvCurrAssYr { get; set; }
-        internal virtual TextBox txtTaxUs115JBCurrAssYr { get; set; }
-        internal virtual TextBox txtAmtMATLiabAllAssYrAvailSubseqYr { get; set; }
-        internal virtual TextBox txtAmtTaxCredUs115JAA { get; set; }
-        internal virtual SheetView sprSchICDS_Sheet1 { get; set; }
-        internal virtual TextBox txtSchICDSTotalNegative { get; set; }
-        internal virtual TextBox txtSchICDSTotal { get; set; }
-        internal virtual TextBox txtUD7 { get; set; }
 
         private void ImportScheduleMATC(ref BriteRex.API21.ITR6_25MainJson.ITRJSon.ITR6JSon ITR6)
         {

@@ -7,25 +7,6 @@ namespace ElveTra
 {
     public partial class frmITR6_25 : System.Windows.Forms.Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprFinishedProduct_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprRawmaterial_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprGoodsTraded_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.MaskedTextBox mskFormDate { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtVerificationPAN { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtFatherName { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtFullName { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprOL_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.ComboBox cboCapacity { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtVeriPlace { get; set; }
 
         private void ImportVerification(ref BriteRex.API21.ITR6_25MainJson.ITRJSon.ITR6JSon ITR6)
         {

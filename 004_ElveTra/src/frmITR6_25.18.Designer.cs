@@ -7,7 +7,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-	[DesignerGenerated]
 	public partial class frmITR6_25 : Form
 	{
 		private void ImportPartA_GEN2(ref BriteRex.API21.ITR6_25MainJson.ITRJSon.ITR6JSon ITR6)

@@ -11,7 +11,6 @@ using System.Runtime.ExceptionServices;
 using Microsoft.VisualBasic;
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR6_25 : System.Windows.Forms.Form
 	{
 		/// <summary>

@@ -3,13 +3,12 @@ using Microsoft.VisualBasic.CompilerServices;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon.IncOthThanOwnRaceHorseJSon;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon.IncOthThanOwnRaceHorseJSon.OthersIncJson;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon.IncOthThanOwnRaceHorseJSon;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon.IncOthThanOwnRaceHorseJSon.OthersIncJson;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR6_25 : Form
     {
         private void ImportScheduleOS(ref ITR6JSon ITR6)

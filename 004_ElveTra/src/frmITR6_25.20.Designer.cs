@@ -4,7 +4,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_25 : System.Windows.Forms.Form
     {
         private void GenerateSchedule80G_80RA(ref BriteRex.API21.ITR6_25MainJson.ITRJSon.ITR6JSon ITR6)

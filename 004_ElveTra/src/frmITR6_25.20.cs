@@ -2,11 +2,8 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using static ElveTra.basPathConfig;
 using ElvaTec;
 
-using static ElveTra.basGlobal;
-using static ElveTra.BrowserForm;
 using System.Resources;
 using Syncfusion.DocIO.DLS;
 using System.Data.SqlClient;

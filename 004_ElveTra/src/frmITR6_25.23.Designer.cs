@@ -7,20 +7,11 @@ using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread.Model;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using ElveTra.Properties;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_25 : System.Windows.Forms.Form
     {
-        internal virtual SheetView sprSchBP_Sheet1 { get; set; }
-        internal virtual SheetView sprSTCG_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.CheckBox chkAutoCalculatrDEM { get; set; }
-        internal virtual SheetView sprDPM_Sheet1 { get; set; }
-        internal virtual SheetView sprDOA_Sheet1 { get; set; }
-        internal virtual SheetView sprDCG_Sheet1 { get; set; }
-        internal virtual SheetView sprDEP_Sheet1 { get; set; }
         private void sprDPM_Change(System.Object sender, FarPoint.Win.Spread.ChangeEventArgs e)
         {
             double DPMLoss, DPM5LossCF;

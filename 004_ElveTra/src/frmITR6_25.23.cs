@@ -5,7 +5,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
 using BriteRex.API21;
-using BriteRex.API21.ITR6_25MainJson;
+using static BriteRex.API21.ITR6_25MainJson;
 
 namespace ElveTra;
 

@@ -4,8 +4,8 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
 using ElveTra.My;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon.ScheduleVIAJSon.UsrDeductUndChapVIAJSon;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon.ScheduleVIAJSon.UsrDeductUndChapVIAJSon;
 
 namespace ElveTra
 {

@@ -6,11 +6,9 @@ using System.Linq;
 using BriteRex.API21;
 using ElvaTec;
 using MySql.Data.MySqlClient;
-using BriteRex.ExcelUtility;
 using System.Xml.Serialization;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread;
-using BriteRex.ErrorHandling;
 
 namespace ElveTra
 {

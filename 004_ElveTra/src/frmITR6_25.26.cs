@@ -8,7 +8,6 @@ using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
 using BriteRex.API21;
 using static BriteRex.API21.ITR6_25MainJson.ITRJSon;
-using BriteRex.API21.GeneralFuntion;
 
 namespace ElveTra
 {

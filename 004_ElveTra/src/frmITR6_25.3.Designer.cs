@@ -5,7 +5,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_25 : System.Windows.Forms.Form
     {
         private FarPoint.Win.Spread.FpSpread _sprSch10AA;

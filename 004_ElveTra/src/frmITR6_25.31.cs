@@ -4,7 +4,7 @@ using System.Data;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon;
 
 namespace ElveTra
 {
@@ -63,8 +63,8 @@ namespace ElveTra
                         // not from the JSON. They must already identify the return being imported
                         // before this method runs, or the rows are filed under another assessee or
                         // year.
-                        Row["AssesseeNo"] = DORLETIAMod1.intAssesseeNo;
-                        Row["AY"] = DORLETIAMod1.strAY;
+                        Row["AssesseeNo"] = TPITRMod1.intAssesseeNo;
+                        Row["AY"] = TPITRMod1.strAY;
                         // Each detail row takes its Description from the Tag of row 14, column 3.
                         // Row 14 is the grid line that receives OtherResrvTotal below, so the
                         // detail rows are linked to that line by this tag value. If row 14 is

@@ -6,7 +6,6 @@ using System.Runtime.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_25 : System.Windows.Forms.Form
     {
         /// <summary>

@@ -8,16 +8,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
 using BriteRex.API21;
-using BriteRex.API21.ITR3_PARTAJson;
-using BriteRex.API21.ITR3_PARTBJson;
-using BriteRex.API21.ITR3_PARTCJson;
-using BriteRex.API21.ITR3_PARTE_5Json;
-using BriteRex.API21.ITR3_PARTE_B;
-using BriteRex.API21.ITR3_PARTE_TTIJson;
-using BriteRex.API21.ITR3_PARTJJson;
-using BriteRex.API21.ITR3_SCHANXCGJson;
-using BriteRex.API21.ITR3_SOLVENCYJson;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon;
 using ElvaTec;
 
 namespace ElveTra

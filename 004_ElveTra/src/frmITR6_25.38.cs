@@ -5,9 +5,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using MySql.Data.MySqlClient;
-using GalreRen;
 using BriteRex.API21;
-using BriteRexR2526;
 using Newtonsoft.Json.Linq;
 using Newtonsoft.Json;
 using System.Security.Cryptography;
@@ -15,7 +13,6 @@ using Microsoft.VisualBasic;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_25 : System.Windows.Forms.Form
     {
 

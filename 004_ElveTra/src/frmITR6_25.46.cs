@@ -10,18 +10,8 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR6_25 : Form
     {
-        private int i;
-
-        internal virtual SheetView sprDeduction35_Sheet1 { get; set; }
-
-        internal virtual SheetView sprCGSetOffLOsses_Sheet1 { get; set; }
-
-        internal virtual SheetView sprDPM_Sheet1 { get; set; }
-
-        internal virtual SheetView sprDOA_Sheet1 { get; set; }
 
         /// <summary>
         /// Escapes a value for use inside a single-quoted MySQL literal. Backslashes are doubled

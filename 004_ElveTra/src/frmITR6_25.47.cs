@@ -8,10 +8,8 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-	[DesignerGenerated]
 	public partial class frmITR6_25 : Form
 	{
-		private int i;
 
 		/// <summary>
 		/// Doubles backslashes and single quotes so the assessment year stays inside its quoted SQL
@@ -118,9 +116,5 @@ namespace ElveTra
 			this.sprsch80LA_Change(null, null);
             dataTable.Dispose();
         }
-        internal virtual FarPoint.Win.Spread.SheetView sprsch80LA_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSch80IAC_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView spr80GGC_Sheet1 { get; set; }
     }
 }

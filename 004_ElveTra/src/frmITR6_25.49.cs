@@ -6,12 +6,9 @@ using System.Linq;
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 using System.Windows.Forms;
-using BarcodeResourceAssembly;
-using DITServices;
 using FarPoint.CalcEngine;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.UndoRedo;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 

@@ -14,7 +14,6 @@ using MySql.Data.MySqlClient;
 using System.Net.Mail;
 using System.Net.Mime;
 using ElveTra;
-using FarPoint.Win.Spread.UserInteraction;
 using System.Data.OleDb;
 
 namespace ElveTra

@@ -15,7 +15,6 @@ using Syncfusion.Pdf;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_25 : Form
     {
         /// <summary>
@@ -166,19 +165,19 @@ namespace ElveTra
             // The output is named ITR6-25-<PAN> AY <first four characters of strAY>.docx. Saving
             // overwrites any earlier print for the same PAN and year. For example, a PAN of
             // ABCDE1234F with strAY "2025-26" gives "ITR6-25-ABCDE1234F AY 2025.docx".
-            wordDoc.Save(Application.StartupPath + @"\ITRWord\" + "ITR6-25-" + txtPAN.Text + " AY " + Strings.Left(DORLETIAMod1.strAY, 4).ToString() + ".docx");
+            wordDoc.Save(Application.StartupPath + @"\ITRWord\" + "ITR6-25-" + txtPAN.Text + " AY " + Strings.Left(TPITRMod1.strAY, 4).ToString() + ".docx");
 
             if (chkPDF.Checked == true)
             {
                 // ConvertPDF receives the path without the .docx extension, while the branch below
                 // adds it.
-                DORLETIAMod1.ConvertPDF(Application.StartupPath + @"\ITRWord\" + "ITR6-25-" + txtPAN.Text + " AY " + Strings.Left(DORLETIAMod1.strAY, 4).ToString());
+                TPITRMod1.ConvertPDF(Application.StartupPath + @"\ITRWord\" + "ITR6-25-" + txtPAN.Text + " AY " + Strings.Left(TPITRMod1.strAY, 4).ToString());
             }
             else
             {
                 // Opens the saved .docx through the shell, using the program associated with that
                 // file type.
-                Process.Start(Application.StartupPath + @"\ITRWord\" + "ITR6-25-" + txtPAN.Text + " AY " + Strings.Left(DORLETIAMod1.strAY, 4).ToString() + ".docx");
+                Process.Start(Application.StartupPath + @"\ITRWord\" + "ITR6-25-" + txtPAN.Text + " AY " + Strings.Left(TPITRMod1.strAY, 4).ToString() + ".docx");
             }
         }
     }

@@ -9,7 +9,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-[DesignerGenerated()]
 public partial class frmITR6_25 : System.Windows.Forms.Form
 {
         private void sprITR2SchFAG_MouseDown(object sender, System.Windows.Forms.MouseEventArgs e)

@@ -5,7 +5,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR6_25 : Form
     {
         internal virtual Label Label312

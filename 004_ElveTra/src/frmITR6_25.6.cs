@@ -16,7 +16,6 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_25 : System.Windows.Forms.Form
     {
 

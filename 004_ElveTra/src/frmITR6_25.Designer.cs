@@ -6,7 +6,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra;
 
-[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
 public partial class frmITR6_25 : Form
 {
 	[AccessedThroughProperty("Label216")]

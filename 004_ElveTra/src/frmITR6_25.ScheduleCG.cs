@@ -4,7 +4,7 @@ using System;
 using System.Collections.Generic;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using BriteRex.API21.ITR6_25MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_25MainJson.ITRJSon;
 
 namespace ElveTra
 {

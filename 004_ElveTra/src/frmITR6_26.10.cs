@@ -9,7 +9,7 @@ using OpenQA.Selenium;
 using OpenQA.Selenium.Interactions;
 using OpenQA.Selenium.Support.UI;
 using SHDocVw;
-using BriteRex.API21.ITR6_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_26MainJson.ITRJSon;
 
 namespace ElveTra
 {

@@ -3,7 +3,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR6_26MainJson;
+using static BriteRex.API21.ITR6_26MainJson;
 using System.Drawing.Printing;
 using System.Drawing.Text;
 

@@ -7,7 +7,6 @@ namespace ElveTra
     using Word = Microsoft.Office.Interop.Word;
     using GalreRenAPI = BriteRex.API21;
     using Newtonsoft.Json;
-    using ITR6VB = BriteRex.API21.ITR6_26;
     using ITR6JSON = BriteRex.API21.ITR6_26MainJson.ITRJSon;
     using ITJSON = BriteRex.API21.ITR6_26MainJson;
 

@@ -11,7 +11,7 @@ namespace ElveTra
     [DesignerGenerated]
     public partial class frmITR6_26 : Form
     {
-        private void ImportLTCGFor23(ref API21.ITR6_26MainJson.ITRJSon.ITR6JSon ITR6)
+        private void ImportLTCGFor23(ref BriteRex.API21.ITR6_26MainJson.ITRJSon.ITR6JSon ITR6)
         {
          int iCol = 4;
          double LTCG_DeemedInc = 0;
@@ -28,7 +28,7 @@ namespace ElveTra
                      i = 4;
                      checked
                      {
-                        foreach (API21.ITR6_26MainJson.ITRJSon.LongTermCapGainJSon.SaleofLandBuildJson.SaleofLandBuildDtlsJson dtl in ITR6.ScheduleCG.LongTermCapGain.SaleofLandBuild.SaleofLandBuildDtls)
+                        foreach (BriteRex.API21.ITR6_26MainJson.ITRJSon.LongTermCapGainJSon.SaleofLandBuildJson.SaleofLandBuildDtlsJson dtl in ITR6.ScheduleCG.LongTermCapGain.SaleofLandBuild.SaleofLandBuildDtls)
                         {
                            if (i >= sprLTCGLand_Sheet1.ColumnCount)
                            {
@@ -57,7 +57,7 @@ namespace ElveTra
                            {
                                if (!Information.IsNothing(dtl.ExemptionOrDednUs54.ExemptionOrDednUs54Dtls))
                               {
-                                  foreach (API21.ITR6_26MainJson.ITRJSon.ExemptionOrDednUs54JSon.ExemptionOrDednUs54DtlsJson eODD in dtl.ExemptionOrDednUs54.ExemptionOrDednUs54Dtls)
+                                  foreach (BriteRex.API21.ITR6_26MainJson.ITRJSon.ExemptionOrDednUs54JSon.ExemptionOrDednUs54DtlsJson eODD in dtl.ExemptionOrDednUs54.ExemptionOrDednUs54Dtls)
                                   {
                                      dr = dtLTCG_LandDed.NewRow();
                                      dr["AssesseeNo"] = TPITRMod1.intAssesseeNo;
@@ -87,7 +87,7 @@ namespace ElveTra
                            {
                                if (!Information.IsNothing(dtl.TrnsfImmblPrprty.TrnsfImmblPrprtyDtls))
                               {
-                                  foreach (API21.ITR6_26MainJson.ITRJSon.TrnsfImmblPrprtyJson.TrnsfImmblPrprtyDtlsJson trnsfr in dtl.TrnsfImmblPrprty.TrnsfImmblPrprtyDtls)
+                                  foreach (BriteRex.API21.ITR6_26MainJson.ITRJSon.TrnsfImmblPrprtyJson.TrnsfImmblPrprtyDtlsJson trnsfr in dtl.TrnsfImmblPrprty.TrnsfImmblPrprtyDtls)
                                   {
                                      dr = dtLTCG_Land.NewRow();
                                      dr["AssesseeNo"] = TPITRMod1.intAssesseeNo;
@@ -163,7 +163,7 @@ namespace ElveTra
                {
                   if (!Information.IsNothing(ITR6.ScheduleCG.LongTermCapGain.NRIOnSec112and115.NRIOnSec112and115Dtls))
                   {
-                     foreach (API21.ITR6_26MainJson.ITRJSon.NRIOnSec112and115JSon.NRIOnSec112and115DtlsJson nRIonSec in ITR6.ScheduleCG.LongTermCapGain.NRIOnSec112and115.NRIOnSec112and115Dtls)
+                     foreach (BriteRex.API21.ITR6_26MainJson.ITRJSon.NRIOnSec112and115JSon.NRIOnSec112and115DtlsJson nRIonSec in ITR6.ScheduleCG.LongTermCapGain.NRIOnSec112and115.NRIOnSec112and115Dtls)
                      {
                         sprLTCG_Sheet1.Cells[57, iCol].Value = nRIonSec.SectionCode;
                         sprLTCG_Sheet1.Cells[59, iCol].Text = Conversions.ToString(nRIonSec.FullValueConsdRecvUnqshr);
@@ -207,7 +207,7 @@ namespace ElveTra
                      {
                          if (!Information.IsNothing(ITR6.ScheduleCG.LongTermCapGain.SaleofAssetNADtls.SaleofAssetNA.ExemptionOrDednUs54.ExemptionOrDednUs54Dtls))
                         {
-                           foreach (API21.ITR6_26MainJson.ITRJSon.ExemptionOrDednUs54JSon.ExemptionOrDednUs54DtlsJson eODD2 in ITR6.ScheduleCG.LongTermCapGain.SaleofAssetNADtls.SaleofAssetNA.ExemptionOrDednUs54.ExemptionOrDednUs54Dtls)
+                           foreach (BriteRex.API21.ITR6_26MainJson.ITRJSon.ExemptionOrDednUs54JSon.ExemptionOrDednUs54DtlsJson eODD2 in ITR6.ScheduleCG.LongTermCapGain.SaleofAssetNADtls.SaleofAssetNA.ExemptionOrDednUs54.ExemptionOrDednUs54Dtls)
                            {
                               dr = dtLTCG_9dDed.NewRow();
                               dr["AssesseeNo"] = TPITRMod1.intAssesseeNo;
@@ -246,7 +246,7 @@ namespace ElveTra
                   {
                      if (!Information.IsNothing(ITR6.ScheduleCG.LongTermCapGain.UnutilizedCg.UnutilizedCgPrvYrDtls))
                      {
-                        foreach (API21.ITR6_26MainJson.ITRJSon.UnutilizedCgJson.UnutilizedCgPrvYrDtlsJson unuti2 in ITR6.ScheduleCG.LongTermCapGain.UnutilizedCg.UnutilizedCgPrvYrDtls)
+                        foreach (BriteRex.API21.ITR6_26MainJson.ITRJSon.UnutilizedCgJson.UnutilizedCgPrvYrDtlsJson unuti2 in ITR6.ScheduleCG.LongTermCapGain.UnutilizedCg.UnutilizedCgPrvYrDtls)
                         {
                            dr = dtLTCG_DeemedInc.NewRow();
                            dr["AssesseeNo"] = TPITRMod1.intAssesseeNo;
@@ -274,7 +274,7 @@ namespace ElveTra
                       if (!Information.IsNothing(ITR6.ScheduleCG.LongTermCapGain.NRICgDTAA.NRIDTAADtls))
                      {
                         j = 0;
-                        foreach (API21.ITR6_26MainJson.ITRJSon.NRICgDTAAJson.NRIDTAADtlsJson nRIDTAADtls in ITR6.ScheduleCG.LongTermCapGain.NRICgDTAA.NRIDTAADtls)
+                        foreach (BriteRex.API21.ITR6_26MainJson.ITRJSon.NRICgDTAAJson.NRIDTAADtlsJson nRIDTAADtls in ITR6.ScheduleCG.LongTermCapGain.NRICgDTAA.NRIDTAADtls)
                         {
                            if (ITR6.ScheduleCG.LongTermCapGain.NRICgDTAA.NRIDTAADtls.Count >= sprDeduct9_Sheet1.RowCount - 1)
                            {

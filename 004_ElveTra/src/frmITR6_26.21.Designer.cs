@@ -3,7 +3,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Newtonsoft.Json;
 using MySql.Data.MySqlClient;
-using BriteRex.API21.ITR6_26MainJson;
+using static BriteRex.API21.ITR6_26MainJson;
 using ElveTra;
 using ElvaTec;
 using System.IO.Compression;

@@ -4,7 +4,7 @@ using System.Data;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR6_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_26MainJson.ITRJSon;
 
 namespace ElveTra;
 

@@ -7,7 +7,7 @@ using OpenQA.Selenium.Support.UI;
 using System.Data;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.ITR6_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_26MainJson.ITRJSon;
 using Application = Microsoft.Office.Interop.Word.Application;
 using Constants = Microsoft.VisualBasic.Constants;
 using ControlChars = Microsoft.VisualBasic.ControlChars;

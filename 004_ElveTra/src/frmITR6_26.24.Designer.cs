@@ -8,76 +8,14 @@ namespace ElveTra
     /// <summary>
     /// Represents the frmITR6_26 form for ITR (Income Tax Return) filing.
     /// </summary>
-    [DesignerGenerated()]
     public partial class frmITR6_26 : Form
     {
         private string ITRDetailsTag;
-
         #region Properties
-
-        internal virtual TabPage TabPage24 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprBalanceSheet_Sheet1 { get; set; }
-
-        internal virtual TabPage TabPage25 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprPLAccount_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprFinishedProduct_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprRawmaterial_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprGoodsTraded_Sheet1 { get; set; }
-
-        /// <summary>
-        /// Gets or sets the text for the PF from specified business.
-        /// </summary>
-        internal virtual TextBox txtPFFromSpecifiedBusiness { get; set; }
-
-        internal virtual TextBox txtPFFromSpeculativeBusiness { get; set; }
-
-        /// <summary>
-        /// Gets or sets the TextBox used for PG from business.
-        /// </summary>
-        internal virtual TextBox txtPGFromBusiness { get; set; }
-
-        /// <summary>
-        /// Gets or sets the text for the rent earlier year in the frmITR6_26 form.
-        /// </summary>
-        internal virtual TextBox txtRentEarlierYear { get; set; }
-
-        /// <summary>
-        /// Gets or sets the text for the house property income.
-        /// </summary>
-        internal virtual TextBox txtHousePropIncome { get; set; }
-
-        internal virtual TextBox txtTotalHousePropIncome { get; set; }
-
-        /// <summary>
-        /// Gets or sets the TabPage8 property.
-        /// </summary>
-        internal virtual TabPage TabPage8 { get; set; }
-
-        internal virtual TextBox txtNetTotalFromBP { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprBPSetOff_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchBP_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprKeyPersons_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprShareHolder_Sheet1 { get; set; }
 
         internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
 
         internal virtual GroupBox grpITR2CoOwnProperty { get; set; }
-
-        internal virtual GroupBox grbITRDetails { get; set; }
-
-        /// <summary>
-        /// Gets or sets the value of the "Raw Diam Business" text box.
-        /// </summary>
-        internal virtual TextBox txtRawdiambusiness { get; set; }
         #endregion
 
         #region Key Person Share Holder Advance

@@ -7,7 +7,7 @@ using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
-using BriteRex.API21.ITR6_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_26MainJson.ITRJSon;
 
 namespace ElveTra
 {

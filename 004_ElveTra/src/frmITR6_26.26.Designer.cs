@@ -4,7 +4,6 @@ namespace ElveTra
     using Microsoft.VisualBasic.CompilerServices;
     using FarPoint.Win.Spread;
 
-    [DesignerGenerated()]
     public partial class frmITR6_26 : System.Windows.Forms.Form
     {
         /// <summary>

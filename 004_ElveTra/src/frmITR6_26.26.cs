@@ -1,7 +1,7 @@
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Windows.Forms;
-using BriteRex.API21.ITR6_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_26MainJson.ITRJSon;
 using FarPoint.Win.Spread;
 using System;
 using System.Collections.Generic;

@@ -9,11 +9,10 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_26 : System.Windows.Forms.Form
     {
         /// <summary>
-        /// Fills ITR6.ScheduleSH and ITR6.ScheduleAL from the rows of DORLETIAMod1.dtScheduleSH_AL.
+        /// Fills ITR6.ScheduleSH and ITR6.ScheduleAL from the rows of TPITRMod1.dtScheduleSH_AL.
         /// Rows are told apart by SchType ('SH' or 'AL') and SchName, and their fields sit in
         /// SchCol1, SchCol2 and so on. The order of those fields changes from one SchName to
         /// another. Both schedule objects are always replaced, so whatever ITR6 held in them before
@@ -27,7 +26,7 @@ namespace ElveTra
             bool isSHAL = false;
             // DataTable.Select returns an empty array when nothing matches and never null. Length
             // is therefore the only check this method needs on each result.
-            drAll = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH'", "");
+            drAll = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH'", "");
             if (drAll.Length > 0)
             {
                 ITR6.ScheduleSH = new BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleSHJSon();
@@ -61,7 +60,7 @@ namespace ElveTra
                     // is of this SchName. The two lists below it are created only when they have
                     // rows, so here an empty list can reach the output, while there the property
                     // stays unset.
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsSHEndPreviousYearUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsSHEndPreviousYearUC'", "");
                     ITR6.ScheduleSH.ShrhldngUnlistedCompany.DtlsSHEndPreviousYearUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleSHJSon.ShrhldngUnlistedCompanyJSon.DtlsSHEndPreviousYearUCJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -97,7 +96,7 @@ namespace ElveTra
                         ITR6.ScheduleSH.ShrhldngUnlistedCompany.DtlsSHEndPreviousYearUC.Add(DtlsSHEndPreviousYearUC);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsEquityShareEndPrvYr'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsEquityShareEndPrvYr'", "");
                     // dr can never be null here, so this test amounts to dr.Length > 0. When it
                     // fails, the loop below has no rows and never touches the unset list.
                     if ((!Information.IsNothing(dr) & (dr.Length > 0)))
@@ -134,7 +133,7 @@ namespace ElveTra
                     // In this layout the PAN comes in SchCol4 and there is no ShareTypeOthers
                     // column. Every field after it therefore sits one column earlier than in the
                     // two layouts above.
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='SHDtlsAnyTimePrevYearUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='SHDtlsAnyTimePrevYearUC'", "");
                     if ((!Information.IsNothing(dr) & (dr.Length > 0)))
                     {
                         ITR6.ScheduleSH.ShrhldngUnlistedCompany.SHDtlsAnyTimePrevYearUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleSHJSon.ShrhldngUnlistedCompanyJSon.SHDtlsAnyTimePrevYearUCJson>();
@@ -186,7 +185,7 @@ namespace ElveTra
                     // ShrhldngStartUps is created only when at least one start-up SH row exists.
                     // With none, it stays unset on the fresh ScheduleSH.
                     ITR6.ScheduleSH.ShrhldngStartUps = new BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleSHJSon.ShrhldngStartUpsJson();
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsSHEndPreviousYearSU'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsSHEndPreviousYearSU'", "");
                     // Each start-up list is created only when it has rows, so an empty category
                     // leaves its property unset rather than an empty list.
                     if (dr.Length > 0)
@@ -223,7 +222,7 @@ namespace ElveTra
                         }
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsShareAppMoneyAlltEndPrvYr'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='DtlsShareAppMoneyAlltEndPrvYr'", "");
                     if (dr.Length > 0)
                     {
                         ITR6.ScheduleSH.ShrhldngStartUps.DtlsShareAppMoneyAlltEndPrvYr = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleSHJSon.ShrhldngStartUpsJson.DtlsShareAppMoneyAlltEndPrvYrJson>();
@@ -255,7 +254,7 @@ namespace ElveTra
                         }
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='SHDtlsAnyTimePrevYearSU'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'SH' and SchName='SHDtlsAnyTimePrevYearSU'", "");
                     if (dr.Length > 0)
                     {
                         ITR6.ScheduleSH.ShrhldngStartUps.SHDtlsAnyTimePrevYearSU = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleSHJSon.ShrhldngStartUpsJson.SHDtlsAnyTimePrevYearSUJson>();
@@ -307,7 +306,7 @@ namespace ElveTra
 
             // The same DataTable is filtered again for AL rows. drAll is reused, so after this
             // line it no longer holds the SH rows.
-            drAll = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL'", "");
+            drAll = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL'", "");
             isSHAL = false;
             if (drAll.Length > 0)
             {
@@ -341,7 +340,7 @@ namespace ElveTra
                     // Once any unlisted AL row exists, every unlisted AL list below is created,
                     // including the empty ones. This differs from the start-up SH lists, which are
                     // left unset when empty.
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandResHouseUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandResHouseUC'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsBldLandResHouseUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesUnlistedCompanyJSon.DtlsBldLandResHouseUCJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -360,7 +359,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsBldLandResHouseUC.Add(DtlsBldLandResHouse);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandNotResHouseUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandNotResHouseUC'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsBldLandNotResHouseUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesUnlistedCompanyJSon.DtlsBldLandNotResHouseUCJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -380,7 +379,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsBldLandNotResHouseUC.Add(DtlsBldLandNotResHouse);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsListedEquitySharesUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsListedEquitySharesUC'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsListedEquitySharesUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesUnlistedCompanyJSon.DtlsListedEquitySharesUCJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -440,7 +439,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsListedEquitySharesUC.Add(DtlsListedEquityShares);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsUnListedEquitySharesUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsUnListedEquitySharesUC'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsUnListedEquitySharesUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesUnlistedCompanyJSon.DtlsUnListedEquitySharesUCJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -496,7 +495,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsUnListedEquitySharesUC.Add(DtlsListedEquityShares);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsOtherSecuritiesUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsOtherSecuritiesUC'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsOtherSecuritiesUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesUnlistedCompanyJSon.DtlsOtherSecuritiesUCJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -555,7 +554,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsOtherSecuritiesUC.Add(DtlsOtherSecurities);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsCapitalContributionOthEntityUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsCapitalContributionOthEntityUC'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsCapitalContributionOthEntityUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesUnlistedCompanyJSon.DtlsCapitalContributionOthEntityUCJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -572,7 +571,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsCapitalContributionOthEntityUC.Add(DtlsCapitalContributionOthEntity);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLoansAdvancesUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLoansAdvancesUC'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsLoansAdvancesUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesUnlistedCompanyJSon.DtlsLoansAdvancesUCJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -591,7 +590,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsLoansAdvancesUC.Add(DtlsLoansAdvances);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsVehiclestransportUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsVehiclestransportUC'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsVehiclestransportUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesUnlistedCompanyJSon.DtlsVehiclestransportUCJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -615,7 +614,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsVehiclestransportUC.Add(DtlsVehiclestransport);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsJewelleryArchCollectionsUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsJewelleryArchCollectionsUC'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsJewelleryArchCollectionsUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesUnlistedCompanyJSon.DtlsJewelleryArchCollectionsUCJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -638,7 +637,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsJewelleryArchCollectionsUC.Add(DtlsJewelleryArchCollections);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLiabilitiesUC'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLiabilitiesUC'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesUnlistedCompany.DtlsLiabilitiesUC = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesUnlistedCompanyJSon.DtlsLiabilitiesUCJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -693,7 +692,7 @@ namespace ElveTra
                     // The object is attached before any list is filled, so the lists below are
                     // reached through ITR6.
                     ITR6.ScheduleAL.AsstLiabilitiesStartUps = ITRStartup;
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandResHouseSU'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandResHouseSU'", "");
                     // Only this start-up AL list is guarded by a row count, so it stays unset when
                     // empty. Every other start-up AL list below is always created, even when it is
                     // empty.
@@ -723,7 +722,7 @@ namespace ElveTra
                         }
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandNotResHouseSU'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsBldLandNotResHouseSU'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsBldLandNotResHouseSU = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesStartUpsJSon.DtlsBldLandNotResHouseSUJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -748,7 +747,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsBldLandNotResHouseSU.Add(DtlsBldLandNotResHouseSU);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLoansAdvancesSU'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLoansAdvancesSU'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsLoansAdvancesSU = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesStartUpsJSon.DtlsLoansAdvancesSUJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -776,7 +775,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsLoansAdvancesSU.Add(DtlsLoansAdvancesSU);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsCapitalContributionSU'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsCapitalContributionSU'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsCapitalContributionSU = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesStartUpsJSon.DtlsCapitalContributionSUJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -798,7 +797,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsCapitalContributionSU.Add(DtlsCapitalContributionSU);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsAcqustSharesSecuritiesSU'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsAcqustSharesSecuritiesSU'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsAcqustSharesSecuritiesSU = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesStartUpsJSon.DtlsAcqustSharesSecuritiesSUJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -830,7 +829,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsAcqustSharesSecuritiesSU.Add(DtlsAcqustSharesSecuritiesSU);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsVehiclestransportSU'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsVehiclestransportSU'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsVehiclestransportSU = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesStartUpsJSon.DtlsVehiclestransportSUJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -861,7 +860,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsVehiclestransportSU.Add(DtlsVehiclestransportSU);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsJewelleryAcquiredSU'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsJewelleryAcquiredSU'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsJewelleryAcquiredSU = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesStartUpsJSon.DtlsJewelleryAcquiredSUJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -887,7 +886,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsJewelleryAcquiredSU.Add(DtlsJewelleryAcquiredSU);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsArchaeologicalCollctSU'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsArchaeologicalCollctSU'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsArchaeologicalCollctSU = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesStartUpsJSon.DtlsArchaeologicalCollctSUJson>();
                     foreach (DataRow dr2 in dr)
                     {
@@ -919,7 +918,7 @@ namespace ElveTra
                         ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsArchaeologicalCollctSU.Add(DtlsArchaeologicalCollctSU);
                     }
 
-                    dr = DORLETIAMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLiabilitiesSU'", "");
+                    dr = TPITRMod1.dtScheduleSH_AL.Select("SchType = 'AL' and SchName='DtlsLiabilitiesSU'", "");
                     ITR6.ScheduleAL.AsstLiabilitiesStartUps.DtlsLiabilitiesSU = new List<BriteRex.API21.ITR6_26MainJson.ITRJSon.ScheduleALJSon.AsstLiabilitiesStartUpsJSon.DtlsLiabilitiesSUJson>();
                     foreach (DataRow dr2 in dr)
                     {

@@ -5,7 +5,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR6_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_26MainJson.ITRJSon;
 using Schedule80GGBJSon = BriteRex.API21.ITR6_26MainJson.ITRJSon.Schedule80GGBJSon;
 using Schedule80GGCJSon = BriteRex.API21.ITR6_26MainJson.ITRJSon.Schedule80GGCJSon;
 using Schedule80LAJson = BriteRex.API21.ITR6_26MainJson.ITRJSon.Schedule80LAJson;

@@ -2,18 +2,12 @@ using System;
 using System.Drawing;
 using System.Linq;
 using System.Windows.Forms;
-using BriteRex.API21.BasicInfo;
-using BriteRex.API21.Income;
-using BriteRex.API21.ItApplication;
-using BriteRex.API21.Pasco_Mapping;
-using General_ITR.ITRTwentyFour.SechudleClass;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_26 : Form
     {
         #region Controls
@@ -1290,11 +1284,6 @@ namespace ElveTra
                 ex.ErrorLogSection(this.Name, "sprOtherExemptDetails_Advance", "sprOtherExemptDetails_Advance");
             }
         }
-        private void sprEmtDTAA_Change(object sender, ChangeEventArgs e)
-        {
-            Calculate_Totals();
-            this.txtExemptDTAA.Text = Convert.ToString(V_ValueAssing.iif_string_empty_double_type(this.sprEmtDTAA_Sheet1.Cells[2, 1].Text));
-        }
 
         private void sprEmtDTAA_Leave(object sender, EventArgs e)
         {
@@ -1367,30 +1356,11 @@ namespace ElveTra
             lblQAll.Text = Convert.ToString(totAmt != 200 ? "Qualify" : "Not Qualify");
         }
 
-        private void spr80GGA_Advance(object sender, AdvanceEventArgs e)
-        {
-            Calculate_Totals();
-        }
-
-        private void spr80GGA_Change(object sender, ChangeEventArgs e)
-        {
-            Calculate_Totals();
-            // Conversion.Val reads blank or non-numeric text as 0, so these sums never throw,
-            // unlike Calculate_Totals.
-            this.txtAmtDonationD.Text = Microsoft.VisualBasic.CompilerServices.Conversions.ToString(Conversion.Val(this.txt80RADonation.Text) + Conversion.Val(this.txt80GGADonation.Text));
-            this.txtTotalDonations.Text = Convert.ToString(Conversion.Val(this.txt80RAEligibleDon.Text) + Conversion.Val(this.txt80GGAEligibleDon.Text));
-        }
-
         private void spr80GGA_EditChange(object sender, EditorNotifyEventArgs e)
         {
             Calculate_Totals();
             this.txtAmtDonationD.Text = Convert.ToString(Conversion.Val(this.txt80RADonation.Text) + Conversion.Val(this.txt80GGADonation.Text));
             this.txtTotalDonations.Text = Convert.ToString(Conversion.Val(this.txt80RAEligibleDon.Text) + Conversion.Val(this.txt80GGAEligibleDon.Text));
-        }
-
-        private void spr80GGA_MouseDown(object sender, MouseEventArgs e)
-        {
-            spr80RAMouseEvent();
         }
 
         private void spr80GGA_Enter(object sender, EventArgs e)
@@ -1450,11 +1420,6 @@ namespace ElveTra
             this.txtInterestExmptIncome.Text = Convert.ToString(Convert.ToDouble(if_empty_val_chane_blank_to_zero(this.txtNetAgriIncome.Text)) + Convert.ToDouble(if_empty_val_chane_blank_to_zero(this.txtOtherExemptIncome.Text)));
         }
 
-        private void txtInterestExmptIncome_TextChanged(object sender, EventArgs e)
-        {
-            this.txtInterestExmptIncome.Text = Convert.ToString(Convert.ToDouble(if_empty_val_chane_blank_to_zero(this.txtNetAgriIncome.Text)) + Convert.ToDouble(if_empty_val_chane_blank_to_zero(this.txtOtherExemptIncome.Text)));
-        }
-
         private double AnyNO_Exempted_Income()
         {
             try
@@ -1501,18 +1466,6 @@ namespace ElveTra
             return if_empty_val_chane_blank_to_zero_Return;
         }
 
-        private void spr80RA_Advance(object sender, AdvanceEventArgs e)
-        {
-            Calculate_Totals();
-        }
-
-        private void spr80RA_Change(object sender, ChangeEventArgs e)
-        {
-            Calculate_Totals();
-            this.txtAmtDonationD.Text = Convert.ToString(Conversion.Val(this.txt80RADonation.Text) + Conversion.Val(this.txt80GGADonation.Text));
-            this.txtTotalDonations.Text =Convert.ToString( Conversion.Val(this.txt80RAEligibleDon.Text) + Conversion.Val(this.txt80GGAEligibleDon.Text));
-        }
-
         private void spr80RA_EditChange(object sender, EditorNotifyEventArgs e)
         {
             Calculate_Totals();
@@ -1531,18 +1484,6 @@ namespace ElveTra
         {
             LoadandSaveFuntion savedLate = new LoadandSaveFuntion();
             savedLate.SaveLoadGrid(this.spr80RA.ActiveSheet.Parent, this.Name, this.Name + "Spread");
-        }
-
-        private void spr80RA_MouseDown(object sender, MouseEventArgs e)
-        {
-            spr80RAMouseEvent();
-        }
-
-        private void btnITRDetails_Click(object sender, EventArgs e)
-        {
-            btnITRDetails.Visible = false;
-            copyAlltoClipboard();
-            btnITRDetails.Visible = true;
         }
         #endregion
     }

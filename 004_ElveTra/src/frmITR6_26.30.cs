@@ -1,8 +1,6 @@
-using ClsGalreRen;
 using FarPoint.Win;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using JSONResponse;
 using Microsoft.Office.Interop.Word;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
@@ -17,7 +15,6 @@ using System.Security.Cryptography;
 using System.Security.Cryptography.X509Certificates;
 using System.Windows.Forms;
 using ElveTra.My;
-using GalreRenPVT;
 
 namespace ElveTra
 {

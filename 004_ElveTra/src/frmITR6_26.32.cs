@@ -11,7 +11,6 @@ using OpenQA.Selenium;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
-using GalreRen;
 
 namespace ElveTra
 {

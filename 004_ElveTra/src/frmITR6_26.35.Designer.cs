@@ -128,33 +128,6 @@ namespace ElveTra
             txtOtherSourceIncome.Text = Conversions.ToString(Operators.AddObject(Conversion.Val(txtOtherIncomeOthSource.Text), RuntimeHelpers.GetObjectValue(Interaction.IIf(Conversion.Val(txtBalanceRaceHorseIncome.Text) > 0, Conversion.Val(txtBalanceRaceHorseIncome.Text), 0))));
         }
 
-        private void txtGrossAgri_TextChanged(object sender, EventArgs e)
-        {
-            txtNetAgriIncome.Text = Conversions.ToString(Conversion.Val(txtGrossAgri.Text) - Conversion.Val(txtExpenditureIncome.Text) - Conversion.Val(txtUnabsorbedAgriIncome.Text) + Conversion.Val(txtNetAgriIncRelateToRule7.Text));
-        }
-
-        private void sprOtherExemptDetails_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
-        {
-            if (e.AdvanceNext)
-            {
-                sprOtherExemptDetails_Sheet1.RowCount += 1;
-            }
-        }
-
-        private void sprOtherExemptDetails_Change(object sender, FarPoint.Win.Spread.ChangeEventArgs e)
-        {
-            txtOtherExemptIncome.Text = "";
-
-            short i;
-            {
-                short stopValue = (short)(sprOtherExemptDetails_Sheet1.NonEmptyRowCount - 1);
-                for (i = 0; i <= stopValue; i += 1)
-                {
-                    txtOtherExemptIncome.Text = Conversions.ToString(Conversion.Val(txtOtherExemptIncome.Text) + Conversion.Val(sprOtherExemptDetails_Sheet1.Cells[i, 2].Value));
-                }
-            }
-        }
-
         private void sprManuAc_Change(object sender, FarPoint.Win.Spread.ChangeEventArgs e)
         {
             sprManuAc_Sheet1.Cells[3, 6].Text = Conversions.ToString(Conversion.Val(sprManuAc_Sheet1.Cells[1, 6].Value) + Conversion.Val(sprManuAc_Sheet1.Cells[2, 6].Value));
@@ -181,11 +154,6 @@ namespace ElveTra
             {
                 sprFrnCompUltimatePrntCompDtls_Sheet1.RowCount += 1;
             }
-        }
-
-        private void spr80RA_EditChange(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
-        {
-            spr80RA_Sheet1.Cells[e.Row, 8].Value = Conversion.Val(spr80RA_Sheet1.Cells[e.Row, 6].Value) + Conversion.Val(spr80RA_Sheet1.Cells[e.Row, 7].Value);
         }
 
         private void sprCG112A_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
@@ -256,21 +224,6 @@ namespace ElveTra
                     txt80GGAEligibleDon.Text = Conversions.ToString(Conversion.Val(txt80GGAEligibleDon.Text) + Conversion.Val(spr80GGA_Sheet1.Cells[i, 10].Value));
                 }
             }
-        }
-
-        private void spr80GGA_EditChange(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
-        {
-            spr80GGA_Sheet1.Cells[e.Row, 9].Value = Conversion.Val(spr80GGA_Sheet1.Cells[e.Row, 7].Value) + Conversion.Val(spr80GGA_Sheet1.Cells[e.Row, 8].Value);
-        }
-
-        private void spr80RA_Leave(object sender, EventArgs e)
-        {
-            MinimisedSprad(spr80RA);
-        }
-
-        private void spr80RA_Enter(object sender, EventArgs e)
-        {
-            MaximiseSpread(spr80RA);
         }
 
         private void spr80GGA_MouseDown(object sender, System.Windows.Forms.MouseEventArgs e)
@@ -388,16 +341,6 @@ namespace ElveTra
             MaximiseSpread(sprIncChargebleIT3);
         }
 
-        private void sprEIagri_Leave(object sender, EventArgs e)
-        {
-            MinimisedSprad(sprEIagri);
-        }
-
-        private void sprEIagri_Enter(object sender, EventArgs e)
-        {
-            MaximiseSpread(sprEIagri);
-        }
-
         private void sprEIagri_MouseDown(object sender, System.Windows.Forms.MouseEventArgs e)
         {
             TPITRMod1.activeSpread = sprEIagri;
@@ -416,16 +359,6 @@ namespace ElveTra
         private void sprOtherExemptDetails_MouseDown(object sender, System.Windows.Forms.MouseEventArgs e)
         {
             TPITRMod1.activeSpread = sprOtherExemptDetails;
-        }
-
-        private void sprEmtDTAA_Leave(object sender, EventArgs e)
-        {
-            MinimisedSprad(sprEmtDTAA);
-        }
-
-        private void sprEmtDTAA_Enter(object sender, EventArgs e)
-        {
-            MaximiseSpread(sprEmtDTAA);
         }
 
         private void sprEmtDTAA_MouseDown(object sender, System.Windows.Forms.MouseEventArgs e)

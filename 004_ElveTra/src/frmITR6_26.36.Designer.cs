@@ -331,11 +331,6 @@ namespace ElveTra
             }
         }
 
-        private void spr80GGA_Enter(object sender, EventArgs e)
-        {
-            MaximiseSpread(spr80GGA);
-        }
-
         private void spr80GGB_Enter(object sender, EventArgs e)
         {
             MaximiseSpread(spr80GGB);
@@ -344,11 +339,6 @@ namespace ElveTra
         private void spr80GGB_Leave(object sender, EventArgs e)
         {
             MinimisedSprad(spr80GGB);
-        }
-
-        private void spr80GGA_Leave(object sender, EventArgs e)
-        {
-            MinimisedSprad(spr80GGA);
         }
 
         private void sprsch80LA_Enter(object sender, EventArgs e)

@@ -9,17 +9,11 @@ using ElveTra;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_26 : Form
     {
         private int i;
-        internal virtual SheetView sprDeduction35_Sheet1 { get; set; }
 
         internal virtual SheetView sprCGSetOffLOsses_Sheet1 { get; set; }
-
-        internal virtual SheetView sprDPM_Sheet1 { get; set; }
-
-        internal virtual SheetView sprDOA_Sheet1 { get; set; }
 
         private void FillDepreciation()
         {

@@ -7,7 +7,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR6_26 : System.Windows.Forms.Form
 	{
 		[System.Runtime.CompilerServices.AccessedThroughProperty("sprSchUD_Sheet1")]

@@ -7,9 +7,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using TaxPro;
 using BriteRex.API21;
-using Utility;
 
 namespace ElveTra
 {

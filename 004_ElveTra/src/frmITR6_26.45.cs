@@ -1,3 +1,4 @@
+using Interaction = Microsoft.VisualBasic.Interaction;
 using System;
 using System.ComponentModel;
 using System.Diagnostics;
@@ -15,7 +16,6 @@ using FarPoint.Win.Spread;
 using System.Data;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using MySqlX.XDevAPI.Common;
 
 namespace ElveTra
 {

@@ -273,11 +273,11 @@ namespace ElveTra
                 // differ only in caption. A change to one usually belongs in both.
                 case "LTCG_Land":
                     {
-                        // The state list is read from DORLETIAMod1.arrStateList each time the grid
+                        // The state list is read from TPITRMod1.arrStateList each time the grid
                         // is built. Editable lets the user type a value that is not in the list,
                         // and MaxDrop caps the open list at 10 visible rows.
                         var strStateList139 = new ComboBoxCellType();
-                        strStateList139.Items = DORLETIAMod1.arrStateList;
+                        strStateList139.Items = TPITRMod1.arrStateList;
                         strStateList139.MaxDrop = 10;
                         strStateList139.ListOffset = 0;
                         // ListOffset and ListWidth are set to 0, the same values every state,
@@ -440,7 +440,7 @@ namespace ElveTra
                 case "STCG_Land":
                     {
                         var strStateList148 = new ComboBoxCellType();
-                        strStateList148.Items = DORLETIAMod1.arrStateList;
+                        strStateList148.Items = TPITRMod1.arrStateList;
                         strStateList148.MaxDrop = 10;
                         strStateList148.ListOffset = 0;
                         strStateList148.ListWidth = 0;
@@ -615,7 +615,7 @@ namespace ElveTra
                     }
 
                 // This layout takes a full postal address for each debtor without a PAN. Country
-                // is a separate drop-down fed from DORLETIAMod1.arrCountryList.
+                // is a separate drop-down fed from TPITRMod1.arrCountryList.
                 case "PL_OthBadD":
                 case "PLIAS_OthBadD":
                     {
@@ -647,7 +647,7 @@ namespace ElveTra
 
                         sprITRDetails.Sheets[0].Columns[6].Label = "State";
                         var strStateList151 = new ComboBoxCellType();
-                        strStateList151.Items = DORLETIAMod1.arrStateList;
+                        strStateList151.Items = TPITRMod1.arrStateList;
                         strStateList151.MaxDrop = 10;
                         strStateList151.ListOffset = 0;
                         strStateList151.ListWidth = 0;
@@ -657,7 +657,7 @@ namespace ElveTra
 
                         sprITRDetails.Sheets[0].Columns[7].Label = "Country";
                         var strStateList152 = new ComboBoxCellType();
-                        strStateList152.Items = DORLETIAMod1.arrCountryList;
+                        strStateList152.Items = TPITRMod1.arrCountryList;
                         strStateList152.MaxDrop = 10;
                         strStateList152.ListOffset = 0;
                         strStateList152.ListWidth = 0;

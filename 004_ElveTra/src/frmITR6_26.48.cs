@@ -7,7 +7,6 @@ using Newtonsoft.Json;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_26 : Form
     {
         private void FillITRDetails()

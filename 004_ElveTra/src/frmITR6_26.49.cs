@@ -7,7 +7,6 @@ using FarPoint.Win.Spread.CellType;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_26 : System.Windows.Forms.Form
     {
         private void sprITR2SchFAG_MouseDown(object sender, MouseEventArgs e)

@@ -1,4 +1,3 @@
-using DITIncomeTax;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System;

@@ -1,41 +1,8 @@
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_26 : System.Windows.Forms.Form
     {
-        /// <summary>
-        /// Shared row index used by several import routines. Each loop resets it to 0 before use,
-        /// because it keeps the last count from the previous routine.
-        /// </summary>
-        private int i;
-    
-        internal virtual System.Windows.Forms.ComboBox cboTR { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalTaxRefund { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotTaxOnFSI { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotIncDTANotAppl { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotIncDTAAppl { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2SchdTR_Sheet1 { get; set; }
         internal virtual FarPoint.Win.Spread.SheetView sprITR2SchdFSI_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.MaskedTextBox txtTaxReliefAY { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRevenueReceipts { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCapitalReceipts { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtRevenuePayments { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCapitalPayments { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtExemptPass { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprEmtDTAA_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprEIagri_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprOtherExemptDetails_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtNetAgriIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtUnabsorbedAgriIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtExpenditureIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtISchEITotal { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtOtherExemptIncome { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtGrossAgri { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtInterestExmptIncome { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprGST_Sheet1 { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtCapitalBalance { get; set; }
-        internal virtual System.Windows.Forms.TextBox txtTotalAmtOfShare { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSchIFPartenerDetail_Sheet1 { get; set; }
 
         /// <summary>
         /// Fills the foreign source income table and the tax relief table and totals from the

@@ -2,11 +2,10 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
-using BriteRex.API21.ITR6_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_26MainJson.ITRJSon;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_26 : System.Windows.Forms.Form
     {
 

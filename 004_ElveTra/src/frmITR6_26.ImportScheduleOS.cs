@@ -1,8 +1,8 @@
 using Microsoft.VisualBasic;
 using System;
-using BriteRex.API21.ITR6_26MainJson.ITRJSon;
-using BriteRex.API21.ITR6_26MainJson.ITRJSon.IncOthThanOwnRaceHorseJSon;
-using BriteRex.API21.ITR6_26MainJson.ITRJSon.IncOthThanOwnRaceHorseJSon.OthersIncJson;
+using static BriteRex.API21.ITR6_26MainJson.ITRJSon;
+using static BriteRex.API21.ITR6_26MainJson.ITRJSon.IncOthThanOwnRaceHorseJSon;
+using static BriteRex.API21.ITR6_26MainJson.ITRJSon.IncOthThanOwnRaceHorseJSon.OthersIncJson;
 
 namespace ElveTra
 {

@@ -3,7 +3,6 @@ using System.Data;
 using System.Runtime.CompilerServices;
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR6_26 : System.Windows.Forms.Form
     {
         /// <summary>
@@ -327,60 +326,6 @@ namespace ElveTra
         [AccessedThroughProperty("Label173")] private System.Windows.Forms.Label _Label173;
         [AccessedThroughProperty("Label265")] private System.Windows.Forms.Label _Label265;
         [AccessedThroughProperty("sprSchUD")] private FarPoint.Win.Spread.FpSpread _sprSchUD;
-        [AccessedThroughProperty("sprSchUD_Sheet1")] private FarPoint.Win.Spread.SheetView _sprSchUD_Sheet1;
-        [AccessedThroughProperty("TabPage10")] private System.Windows.Forms.TabPage _TabPage10;
-        [AccessedThroughProperty("Label70")] private System.Windows.Forms.Label _Label70;
-        [AccessedThroughProperty("spr80GA")] private FarPoint.Win.Spread.FpSpread _spr80GA;
-        [AccessedThroughProperty("spr80GA_Sheet1")] private FarPoint.Win.Spread.SheetView _spr80GA_Sheet1;
-        [AccessedThroughProperty("Label181")] private System.Windows.Forms.Label _Label181;
-        [AccessedThroughProperty("spr80GD")] private FarPoint.Win.Spread.FpSpread _spr80GD;
-        [AccessedThroughProperty("spr80GD_Sheet1")] private FarPoint.Win.Spread.SheetView _spr80GD_Sheet1;
-        [AccessedThroughProperty("spr80GC")] private FarPoint.Win.Spread.FpSpread _spr80GC;
-        [AccessedThroughProperty("spr80GC_Sheet1")] private FarPoint.Win.Spread.SheetView _spr80GC_Sheet1;
-        [AccessedThroughProperty("Label185")] private System.Windows.Forms.Label _Label185;
-        [AccessedThroughProperty("spr80GB")] private FarPoint.Win.Spread.FpSpread _spr80GB;
-        [AccessedThroughProperty("spr80GB_Sheet1")] private FarPoint.Win.Spread.SheetView _spr80GB_Sheet1;
-        [AccessedThroughProperty("Label184")] private System.Windows.Forms.Label _Label184;
-        [AccessedThroughProperty("Label183")] private System.Windows.Forms.Label _Label183;
-        [AccessedThroughProperty("Label182")] private System.Windows.Forms.Label _Label182;
-        [AccessedThroughProperty("TabPage22")] private System.Windows.Forms.TabPage _TabPage22;
-        [AccessedThroughProperty("Label264")] private System.Windows.Forms.Label _Label264;
-        [AccessedThroughProperty("sprSch80IA")] private FarPoint.Win.Spread.FpSpread _sprSch80IA;
-        [AccessedThroughProperty("sprSch80IA_Sheet1")] private FarPoint.Win.Spread.SheetView _sprSch80IA_Sheet1;
-        [AccessedThroughProperty("Label263")] private System.Windows.Forms.Label _Label263;
-        [AccessedThroughProperty("sprSch80IB")] private FarPoint.Win.Spread.FpSpread _sprSch80IB;
-        [AccessedThroughProperty("sprSch80IB_Sheet1")] private FarPoint.Win.Spread.SheetView _sprSch80IB_Sheet1;
-        [AccessedThroughProperty("spr80ICIE")] private FarPoint.Win.Spread.FpSpread _spr80ICIE;
-        [AccessedThroughProperty("spr80ICIE_Sheet1")] private FarPoint.Win.Spread.SheetView _spr80ICIE_Sheet1;
-        [AccessedThroughProperty("Label202")] private System.Windows.Forms.Label _Label202;
-        [AccessedThroughProperty("Label176")] private System.Windows.Forms.Label _Label176;
-        [AccessedThroughProperty("TabPage21")] private System.Windows.Forms.TabPage _TabPage21;
-        [AccessedThroughProperty("TabPage11")] private System.Windows.Forms.TabPage _TabPage11;
-        [AccessedThroughProperty("Label73")] private System.Windows.Forms.Label _Label73;
-        [AccessedThroughProperty("Label72")] private System.Windows.Forms.Label _Label72;
-        [AccessedThroughProperty("TabPage12")] private System.Windows.Forms.TabPage _TabPage12;
-        [AccessedThroughProperty("txtSellerTDS")] private System.Windows.Forms.TextBox _txtSellerTDS;
-        [AccessedThroughProperty("Label277")] private System.Windows.Forms.Label _Label277;
-        [AccessedThroughProperty("sprTCS")] private FarPoint.Win.Spread.FpSpread _sprTCS;
-        [AccessedThroughProperty("sprTCS_Sheet1")] private FarPoint.Win.Spread.SheetView _sprTCS_Sheet1;
-        [AccessedThroughProperty("txtTotalTCS")] private System.Windows.Forms.TextBox _txtTotalTCS;
-        [AccessedThroughProperty("Label172")] private System.Windows.Forms.Label _Label172;
-        [AccessedThroughProperty("Label171")] private System.Windows.Forms.Label _Label171;
-        [AccessedThroughProperty("txtTotalAdvanceTax")] private System.Windows.Forms.TextBox _txtTotalAdvanceTax;
-        [AccessedThroughProperty("txtTDS16A")] private System.Windows.Forms.TextBox _txtTDS16A;
-        [AccessedThroughProperty("Label196")] private System.Windows.Forms.Label _Label196;
-        [AccessedThroughProperty("Label76")] private System.Windows.Forms.Label _Label76;
-        [AccessedThroughProperty("Label74")] private System.Windows.Forms.Label _Label74;
-        [AccessedThroughProperty("sprAdvanceTax")] private FarPoint.Win.Spread.FpSpread _sprAdvanceTax;
-        [AccessedThroughProperty("sprAdvanceTax_Sheet1")] private FarPoint.Win.Spread.SheetView _sprAdvanceTax_Sheet1;
-        [AccessedThroughProperty("Label278")] private System.Windows.Forms.Label _Label278;
-        [AccessedThroughProperty("TabPage13")] private System.Windows.Forms.TabPage _TabPage13;
-        [AccessedThroughProperty("cboTR")] private System.Windows.Forms.ComboBox _cboTR;
-        [AccessedThroughProperty("Label115")] private System.Windows.Forms.Label _Label115;
-        [AccessedThroughProperty("Label219")] private System.Windows.Forms.Label _Label219;
-        [AccessedThroughProperty("txtTotalTaxRefund")] private System.Windows.Forms.TextBox _txtTotalTaxRefund;
-        [AccessedThroughProperty("Label221")] private System.Windows.Forms.Label _Label221;
-        [AccessedThroughProperty("Label218")] private System.Windows.Forms.Label _Label218;
         [AccessedThroughProperty("txtTxReliefUS90A")] private System.Windows.Forms.TextBox _txtTxReliefUS90A;
         [AccessedThroughProperty("txtTotTaxOnFSI")] private System.Windows.Forms.TextBox _txtTotTaxOnFSI;
         [AccessedThroughProperty("Label114")] private System.Windows.Forms.Label _Label114;
@@ -561,82 +506,6 @@ namespace ElveTra
         [AccessedThroughProperty("sprSchBA_Sheet1")] private FarPoint.Win.Spread.SheetView _sprSchBA_Sheet1;
         [AccessedThroughProperty("Label91")] private System.Windows.Forms.Label _Label91;
         [AccessedThroughProperty("Label100")] private System.Windows.Forms.Label _Label100;
-        [AccessedThroughProperty("Label102")] private System.Windows.Forms.Label _Label102;
-        [AccessedThroughProperty("Label110")] private System.Windows.Forms.Label _Label110;
-        [AccessedThroughProperty("Label111")] private System.Windows.Forms.Label _Label111;
-        [AccessedThroughProperty("Label201")] private System.Windows.Forms.Label _Label201;
-        [AccessedThroughProperty("Label315")] private System.Windows.Forms.Label _Label315;
-        [AccessedThroughProperty("Label316")] private System.Windows.Forms.Label _Label316;
-        [AccessedThroughProperty("TextBox22")] private System.Windows.Forms.TextBox _TextBox22;
-        [AccessedThroughProperty("Label317")] private System.Windows.Forms.Label _Label317;
-        [AccessedThroughProperty("TextBox23")] private System.Windows.Forms.TextBox _TextBox23;
-        [AccessedThroughProperty("Label318")] private System.Windows.Forms.Label _Label318;
-        [AccessedThroughProperty("Label319")] private System.Windows.Forms.Label _Label319;
-        [AccessedThroughProperty("Label320")] private System.Windows.Forms.Label _Label320;
-        [AccessedThroughProperty("txtTaxPybleOnRebate")] private System.Windows.Forms.TextBox _txtTaxPybleOnRebate;
-        [AccessedThroughProperty("Label321")] private System.Windows.Forms.Label _Label321;
-        [AccessedThroughProperty("txtRebate87A")] private System.Windows.Forms.TextBox _txtRebate87A;
-        [AccessedThroughProperty("Label322")] private System.Windows.Forms.Label _Label322;
-        [AccessedThroughProperty("TextBox24")] private System.Windows.Forms.TextBox _TextBox24;
-        [AccessedThroughProperty("Label323")] private System.Windows.Forms.Label _Label323;
-        [AccessedThroughProperty("TextBox25")] private System.Windows.Forms.TextBox _TextBox25;
-        [AccessedThroughProperty("Label324")] private System.Windows.Forms.Label _Label324;
-        [AccessedThroughProperty("TextBox26")] private System.Windows.Forms.TextBox _TextBox26;
-        [AccessedThroughProperty("Label325")] private System.Windows.Forms.Label _Label325;
-        [AccessedThroughProperty("TextBox27")] private System.Windows.Forms.TextBox _TextBox27;
-        [AccessedThroughProperty("Label326")] private System.Windows.Forms.Label _Label326;
-        [AccessedThroughProperty("TextBox28")] private System.Windows.Forms.TextBox _TextBox28;
-        [AccessedThroughProperty("Label327")] private System.Windows.Forms.Label _Label327;
-        [AccessedThroughProperty("TextBox29")] private System.Windows.Forms.TextBox _TextBox29;
-        [AccessedThroughProperty("Label328")] private System.Windows.Forms.Label _Label328;
-        [AccessedThroughProperty("TextBox30")] private System.Windows.Forms.TextBox _TextBox30;
-        [AccessedThroughProperty("TextBox31")] private System.Windows.Forms.TextBox _TextBox31;
-        [AccessedThroughProperty("Label329")] private System.Windows.Forms.Label _Label329;
-        [AccessedThroughProperty("Label330")] private System.Windows.Forms.Label _Label330;
-        [AccessedThroughProperty("Label331")] private System.Windows.Forms.Label _Label331;
-        [AccessedThroughProperty("txtRelief89")] private System.Windows.Forms.TextBox _txtRelief89;
-        [AccessedThroughProperty("TextBox32")] private System.Windows.Forms.TextBox _TextBox32;
-        [AccessedThroughProperty("TextBox33")] private System.Windows.Forms.TextBox _TextBox33;
-        [AccessedThroughProperty("TextBox34")] private System.Windows.Forms.TextBox _TextBox34;
-        [AccessedThroughProperty("TextBox35")] private System.Windows.Forms.TextBox _TextBox35;
-        [AccessedThroughProperty("TextBox36")] private System.Windows.Forms.TextBox _TextBox36;
-        [AccessedThroughProperty("TextBox37")] private System.Windows.Forms.TextBox _TextBox37;
-        [AccessedThroughProperty("Label332")] private System.Windows.Forms.Label _Label332;
-        [AccessedThroughProperty("txtRebate")] private System.Windows.Forms.TextBox _txtRebate;
-        [AccessedThroughProperty("Label333")] private System.Windows.Forms.Label _Label333;
-        [AccessedThroughProperty("TextBox38")] private System.Windows.Forms.TextBox _TextBox38;
-        [AccessedThroughProperty("Label334")] private System.Windows.Forms.Label _Label334;
-        [AccessedThroughProperty("TextBox39")] private System.Windows.Forms.TextBox _TextBox39;
-        [AccessedThroughProperty("Label335")] private System.Windows.Forms.Label _Label335;
-        [AccessedThroughProperty("TextBox40")] private System.Windows.Forms.TextBox _TextBox40;
-        [AccessedThroughProperty("Label336")] private System.Windows.Forms.Label _Label336;
-        [AccessedThroughProperty("Label337")] private System.Windows.Forms.Label _Label337;
-        [AccessedThroughProperty("TextBox41")] private System.Windows.Forms.TextBox _TextBox41;
-        [AccessedThroughProperty("Label338")] private System.Windows.Forms.Label _Label338;
-        [AccessedThroughProperty("Label339")] private System.Windows.Forms.Label _Label339;
-        [AccessedThroughProperty("TextBox42")] private System.Windows.Forms.TextBox _TextBox42;
-        [AccessedThroughProperty("Label340")] private System.Windows.Forms.Label _Label340;
-        [AccessedThroughProperty("Label341")] private System.Windows.Forms.Label _Label341;
-        [AccessedThroughProperty("Label342")] private System.Windows.Forms.Label _Label342;
-        [AccessedThroughProperty("Label343")] private System.Windows.Forms.Label _Label343;
-        [AccessedThroughProperty("Label344")] private System.Windows.Forms.Label _Label344;
-        [AccessedThroughProperty("Label345")] private System.Windows.Forms.Label _Label345;
-        [AccessedThroughProperty("Label346")] private System.Windows.Forms.Label _Label346;
-        [AccessedThroughProperty("Label347")] private System.Windows.Forms.Label _Label347;
-        [AccessedThroughProperty("ComboBox1")] private System.Windows.Forms.ComboBox _ComboBox1;
-        [AccessedThroughProperty("FpSpread5")] private FarPoint.Win.Spread.FpSpread _FpSpread5;
-        [AccessedThroughProperty("SheetView6")] private FarPoint.Win.Spread.SheetView _SheetView6;
-        [AccessedThroughProperty("Label348")] private System.Windows.Forms.Label _Label348;
-        [AccessedThroughProperty("TextBox43")] private System.Windows.Forms.TextBox _TextBox43;
-        [AccessedThroughProperty("TextBox44")] private System.Windows.Forms.TextBox _TextBox44;
-        [AccessedThroughProperty("Label351")] private System.Windows.Forms.Label _Label351;
-        [AccessedThroughProperty("Label352")] private System.Windows.Forms.Label _Label352;
-        [AccessedThroughProperty("Label353")] private System.Windows.Forms.Label _Label353;
-        [AccessedThroughProperty("TextBox45")] private System.Windows.Forms.TextBox _TextBox45;
-        [AccessedThroughProperty("TextBox46")] private System.Windows.Forms.TextBox _TextBox46;
-        [AccessedThroughProperty("cboYNOutsideIndia")] private System.Windows.Forms.ComboBox _cboYNOutsideIndia;
-        [AccessedThroughProperty("ComboBox2")] private System.Windows.Forms.ComboBox _ComboBox2;
-        [AccessedThroughProperty("Label356")] private System.Windows.Forms.Label _Label356;
         [AccessedThroughProperty("sprHouseProperty")] private FarPoint.Win.Spread.FpSpread _sprHouseProperty;
         [AccessedThroughProperty("sprHouseProperty_Sheet1")] private FarPoint.Win.Spread.SheetView _sprHouseProperty_Sheet1;
         [AccessedThroughProperty("grbTenant")] private System.Windows.Forms.GroupBox _grbTenant;
@@ -852,57 +721,6 @@ namespace ElveTra
         [AccessedThroughProperty("txtCapitalPayments")] private System.Windows.Forms.TextBox _txtCapitalPayments;
         [AccessedThroughProperty("txt115BBG")] private System.Windows.Forms.TextBox _txt115BBG;
         [AccessedThroughProperty("Label410")] private System.Windows.Forms.Label _Label410;
-        [AccessedThroughProperty("Label411")] private System.Windows.Forms.Label _Label411;
-        [AccessedThroughProperty("txtSTCGDTAARate")] private System.Windows.Forms.TextBox _txtSTCGDTAARate;
-        [AccessedThroughProperty("Label412")] private System.Windows.Forms.Label _Label412;
-        [AccessedThroughProperty("txtLTCGDTAARate")] private System.Windows.Forms.TextBox _txtLTCGDTAARate;
-        [AccessedThroughProperty("TabPage28")] private System.Windows.Forms.TabPage _TabPage28;
-        [AccessedThroughProperty("TabPage30")] private System.Windows.Forms.TabPage _TabPage30;
-        [AccessedThroughProperty("pnlBS")] private System.Windows.Forms.Panel _pnlBS;
-        [AccessedThroughProperty("Label420")] private System.Windows.Forms.Label _Label420;
-        [AccessedThroughProperty("txtTotalAssets")] private System.Windows.Forms.TextBox _txtTotalAssets;
-        [AccessedThroughProperty("sprBSAsset")] private FarPoint.Win.Spread.FpSpread _sprBSAsset;
-        [AccessedThroughProperty("sprBSAsset_Sheet1")] private FarPoint.Win.Spread.SheetView _sprBSAsset_Sheet1;
-        [AccessedThroughProperty("sprBSLiability")] private FarPoint.Win.Spread.FpSpread _sprBSLiability;
-        [AccessedThroughProperty("sprBSLiability_Sheet1")] private FarPoint.Win.Spread.SheetView _sprBSLiability_Sheet1;
-        [AccessedThroughProperty("btnBussMaster")] private System.Windows.Forms.Button _btnBussMaster;
-        [AccessedThroughProperty("btnSavePL")] private System.Windows.Forms.Button _btnSavePL;
-        [AccessedThroughProperty("btnSaveToComputation")] private System.Windows.Forms.Button _btnSaveToComputation;
-        [AccessedThroughProperty("mskNoticeDateUnderSec")] private System.Windows.Forms.MaskedTextBox _mskNoticeDateUnderSec;
-        [AccessedThroughProperty("cboPEIndiaNo")] private System.Windows.Forms.ComboBox _cboPEIndiaNo;
-        [AccessedThroughProperty("cboSec581AFlag")] private System.Windows.Forms.ComboBox _cboSec581AFlag;
-        [AccessedThroughProperty("Label203")] private System.Windows.Forms.Label _Label203;
-        [AccessedThroughProperty("Label256")] private System.Windows.Forms.Label _Label256;
-        [AccessedThroughProperty("cboStartUpDPIITFlag")] private System.Windows.Forms.ComboBox _cboStartUpDPIITFlag;
-        [AccessedThroughProperty("Label255")] private System.Windows.Forms.Label _Label255;
-        [AccessedThroughProperty("txtRecgnNumAllottedByDPIIT")] private System.Windows.Forms.TextBox _txtRecgnNumAllottedByDPIIT;
-        [AccessedThroughProperty("cboInterMinisterialCertFlag")] private System.Windows.Forms.ComboBox _cboInterMinisterialCertFlag;
-        [AccessedThroughProperty("Label261")] private System.Windows.Forms.Label _Label261;
-        [AccessedThroughProperty("Label260")] private System.Windows.Forms.Label _Label260;
-        [AccessedThroughProperty("Label259")] private System.Windows.Forms.Label _Label259;
-        [AccessedThroughProperty("Label258")] private System.Windows.Forms.Label _Label258;
-        [AccessedThroughProperty("txtCertificationNumber")] private System.Windows.Forms.TextBox _txtCertificationNumber;
-        [AccessedThroughProperty("cboForm2AccordPara5DPIITFlag")] private System.Windows.Forms.ComboBox _cboForm2AccordPara5DPIITFlag;
-        [AccessedThroughProperty("mskDateOfFilingForm2")] private System.Windows.Forms.MaskedTextBox _mskDateOfFilingForm2;
-        [AccessedThroughProperty("cboAsseseeRepFlg")] private System.Windows.Forms.ComboBox _cboAsseseeRepFlg;
-        [AccessedThroughProperty("TabPage31")] private System.Windows.Forms.TabPage _TabPage31;
-        [AccessedThroughProperty("sprTrading")] private FarPoint.Win.Spread.FpSpread _sprTrading;
-        [AccessedThroughProperty("sprTrading_Sheet1")] private FarPoint.Win.Spread.SheetView _sprTrading_Sheet1;
-        [AccessedThroughProperty("sprManuAc")] private FarPoint.Win.Spread.FpSpread _sprManuAc;
-        [AccessedThroughProperty("sprManuAc_Sheet1")] private FarPoint.Win.Spread.SheetView _sprManuAc_Sheet1;
-        [AccessedThroughProperty("txtHPArrears")] private System.Windows.Forms.TextBox _txtHPArrears;
-        [AccessedThroughProperty("sprSTCGLand")] private FarPoint.Win.Spread.FpSpread _sprSTCGLand;
-        [AccessedThroughProperty("sprSTCGLand_Sheet1")] private FarPoint.Win.Spread.SheetView _sprSTCGLand_Sheet1;
-        [AccessedThroughProperty("sprLTCGLand")] private FarPoint.Win.Spread.FpSpread _sprLTCGLand;
-        [AccessedThroughProperty("sprLTCGLand_Sheet1")] private FarPoint.Win.Spread.SheetView _sprLTCGLand_Sheet1;
-        [AccessedThroughProperty("txtOSOthers")] private System.Windows.Forms.TextBox _txtOSOthers;
-        [AccessedThroughProperty("Label175")] private System.Windows.Forms.Label _Label175;
-        [AccessedThroughProperty("sprOSOther")] private FarPoint.Win.Spread.FpSpread _sprOSOther;
-        [AccessedThroughProperty("sprOSOther_Sheet1")] private FarPoint.Win.Spread.SheetView _sprOSOther_Sheet1;
-        [AccessedThroughProperty("txtanyotherpropinadeqcons562x")] private System.Windows.Forms.TextBox _txtanyotherpropinadeqcons562x;
-        [AccessedThroughProperty("txtanyotherpropwithoutcons562x")] private System.Windows.Forms.TextBox _txtanyotherpropwithoutcons562x;
-        [AccessedThroughProperty("txtimmovpropinadeqcons562x")] private System.Windows.Forms.TextBox _txtimmovpropinadeqcons562x;
-        [AccessedThroughProperty("txtimmovpropwithoutcons562x")] private System.Windows.Forms.TextBox _txtimmovpropwithoutcons562x;
         [AccessedThroughProperty("txtOSaggrtvaluewithoutcons562x")] private System.Windows.Forms.TextBox _txtOSaggrtvaluewithoutcons562x;
         [AccessedThroughProperty("Label144")] private System.Windows.Forms.Label _Label144;
         [AccessedThroughProperty("Label145")] private System.Windows.Forms.Label _Label145;
@@ -1424,7 +1242,6 @@ namespace ElveTra
         /// </summary>
         string strAckNo, strAckDate;
         string strAccountType;
-        string ITRDetailsTag;
         /// <summary>
         /// Null until an array is assigned. Indexing it before then throws, and indexing past its
         /// length throws as well.
@@ -1446,12 +1263,6 @@ namespace ElveTra
         /// closes.
         /// </summary>
         Microsoft.Office.Interop.Word.Document ITRDoc;
-        /// <summary>
-        /// These loop counters are fields, not locals, so every method shares them. A method that
-        /// calls another method using the same counter inside its own loop has its index
-        /// overwritten.
-        /// </summary>
-        int i;
         int j;
         /// <summary>
         /// These two constants select between capital and small Roman numbering. Their values must

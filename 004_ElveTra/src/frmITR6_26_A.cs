@@ -6,10 +6,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR6_26 : Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprHPInterest_Sheet1 { get; set;}
         private void FillHPInterestonBorrowedcapital()
         {
             // Filling the screen from the database

@@ -3,7 +3,6 @@ using System.Windows.Forms;
 using BriteRex;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using BriteRexR;
 using MySql.Data.MySqlClient;
 using Newtonsoft.Json;
 using Microsoft.VisualBasic.CompilerServices;

@@ -6,7 +6,6 @@ using ElvaTec;
 using FarPoint.Win;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.KeyboardSoul;
 using FarPoint.Win.Spread.Model;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;

@@ -8,7 +8,6 @@ namespace ElveTra
 {
 	public partial class frmITR7U_24 : System.Windows.Forms.Form
 	{
-		int i;
 
 		/// <summary>
 		/// Copies the GEN1 part of a loaded return onto the form. Controls whose source value is

@@ -14,7 +14,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
-        private int i;
 
         /// <summary>
         /// Copies the PartA_GEN2 section of the loaded return into this form's combo boxes, masked

@@ -266,8 +266,6 @@ namespace ElveTra
 		private TextBox _txtDINNo;
 
 		private Label _Label920;
-
-		private DataTable dtAssesseeInfo;
 		#endregion
     }
 }

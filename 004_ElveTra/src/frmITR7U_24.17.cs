@@ -5,7 +5,7 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using MySql.Data.MySqlClient;
 using BriteRex.API21;
-using BriteRex.API21.ITR7U_24MainJson;
+using static BriteRex.API21.ITR7U_24MainJson;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.Win32;
@@ -27,7 +27,6 @@ namespace ElveTra
 {
 public partial class frmITR7U_24 : Form
 {
-    private DataTable dtER_OthInc;
 
 
     /// <summary>

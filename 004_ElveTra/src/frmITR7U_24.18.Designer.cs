@@ -10,27 +10,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
-        private DataTable dtER_Expenses;
-        private DataTable dtER_OthInc;
-        private DataTable dtEC_CapitalExp;
-        private DataTable dtEC_OthInc;
-        private DataTable dtAI_OthInc;
-        private DataTable dtBS_OthRes;
-        private DataTable dtSTCG_LandDed;
-        private DataTable dtSTCG_Land;
-        private DataTable dtSTCG_2a;
-        private DataTable dtLTCG_2a;
-        private DataTable dtLTCG_10dDed;
-        private DataTable dtLTCG_2dDed;
-        private DataTable dtLTCG_DeemedInc;
-        private DataTable dtLTCG_Improve;
-        private DataTable dtLTCG_Land;
-        private DataTable dtLTCG_LandDed;
-        private DataTable dtSTCG_6FDed;
-        private DataTable dtSTCG_DeemedCG;
-        private DataTable dtBP_IncCredited;
-        private DataTable dtBP_Exempt;
-        private DataTable dtBP_Expendebited;
 
         private void FillITRDetails(string strMode)
         {
@@ -39,60 +18,60 @@ namespace ElveTra
                 case "Saved":
                     {
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='ER_Expenses'";
-                        dtER_Expenses = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtER_Expenses = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='ER_OthInc'";
-                        dtER_OthInc = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtER_OthInc = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='EC_CapitalExp'";
-                        dtEC_CapitalExp = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtEC_CapitalExp = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='EC_OthInc'";
-                        dtEC_OthInc = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtEC_OthInc = Connect.GetTable(TPITRMod1.strsql);
 
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='AI_OthInc'";
-                        dtAI_OthInc = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtAI_OthInc = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='BS_OthRes'";
-                        dtBS_OthRes = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtBS_OthRes = Connect.GetTable(TPITRMod1.strsql);
 
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-3' and Description='STCG_DeemedCG'";
-                        dtSTCG_DeemedCG = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtSTCG_DeemedCG = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='STCG_6FDed'";
-                        dtSTCG_6FDed = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtSTCG_6FDed = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='STCG_2a'";
-                        dtSTCG_2a = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtSTCG_2a = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='STCG_LandDed'";
-                        dtSTCG_LandDed = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtSTCG_LandDed = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='STCG_Land'";
-                        dtSTCG_Land = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtSTCG_Land = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='STCG_2a'";
-                        dtSTCG_2a = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtSTCG_2a = Connect.GetTable(TPITRMod1.strsql);
 
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='LTCG_2dDed'";
-                        dtLTCG_2dDed = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtLTCG_2dDed = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='LTCG_2a'";
-                        dtLTCG_2a = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtLTCG_2a = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='LTCG_Improve'";
-                        dtLTCG_Improve = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtLTCG_Improve = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='LTCG_10dDed'";
-                        dtLTCG_10dDed = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtLTCG_10dDed = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='LTCG_DeemedInc'";
-                        dtLTCG_DeemedInc = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtLTCG_DeemedInc = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='LTCG_Land'";
-                        dtLTCG_Land = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtLTCG_Land = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='LTCG_LandDed'";
-                        dtLTCG_LandDed = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtLTCG_LandDed = Connect.GetTable(TPITRMod1.strsql);
 
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='BP_Exempt'";
-                        dtBP_Exempt = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtBP_Exempt = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='BP_Exempt'";
-                        dtBP_Expendebited = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtBP_Expendebited = Connect.GetTable(TPITRMod1.strsql);
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo=" + TPITRMod1.intAssesseeNo.ToString() + " and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7' and Description='BP_Exempt'";
-                        dtBP_IncCredited = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtBP_IncCredited = Connect.GetTable(TPITRMod1.strsql);
                         break;
                     }
 
                 default:
                     {
                         TPITRMod1.strsql = "Select * from IT_TablePrint where AssesseeNo='-1' and AY='" + TPITRMod1.strAY + "' and ITRType='ITR-7'";
-                        dtER_Expenses = ElvaTec.Connect.GetTable(TPITRMod1.strsql);
+                        dtER_Expenses = Connect.GetTable(TPITRMod1.strsql);
                         dtER_OthInc = dtER_Expenses.Copy();
                         dtEC_CapitalExp = dtER_Expenses.Copy();
                         dtEC_OthInc = dtER_Expenses.Copy();

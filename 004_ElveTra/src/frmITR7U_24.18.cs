@@ -12,18 +12,13 @@ using System.Data;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.ITR7U_24MainJson;
+using static BriteRex.API21.ITR7U_24MainJson;
 
 #nullable disable
 namespace ElveTra
 {
   public partial class frmITR7U_24 : Form
   {
-    private DataTable dtSTCG_LandDed;
-    private DataTable dtSTCG_Land;
-    private DataTable dtSTCG_2a;
-    private DataTable dtSTCG_6FDed;
-    private DataTable dtSTCG_DeemedCG;
 
     /// <summary>
     /// Copies the short-term capital gains schedule of a filed return into the land grid

@@ -9,85 +9,8 @@ namespace ElveTra
     [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated]
     public partial class frmITR7U_24 : Form
     {
-        internal virtual System.Windows.Forms.TextBox txtRefund { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTaxPayable { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalTaxesPaid { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTCSPaid { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtSATaxPaid { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTDSPaid { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtAdvTaxPaid { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtAggregateLiability { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalInterest { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtRelief90 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtRelief91 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalRelief { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtNetTaxLiability { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtGrossTaxLiability { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtEduCess { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtSurcharge { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtNormalRateTax { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTaxOnMaxMarginalRate { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtSplRateTax { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTaxOnAnonymousDonations { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtRebate { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTaxPayableOnTotalIncome { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtHousePropIncome { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchKPartB_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtCurrentYearLoss { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtExmptIncomeUS1023C { get; set; }
-
-        internal virtual TextBox txtExmpIncomeUS1021 { get; set; }
-
-        internal virtual TextBox txtNetAgriculturalIncome { get; set; }
-
-        internal virtual TextBox txtTotalCapGain { get; set; }
-
-        internal virtual TextBox txtLongTerm { get; set; }
-
-        internal virtual TextBox txtShortTerm { get; set; }
 
         internal virtual TextBox txtHPIncome { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
-
-        internal virtual TextBox txtTotIncDTANotAppl { get; set; }
-
-        internal virtual TextBox txtTotIncDTAAppl { get; set; }
-
-        internal virtual TextBox txtInt234F { get; set; }
-
-        internal virtual TextBox txtInt234C { get; set; }
-
-        internal virtual TextBox txtInt234B { get; set; }
-
-        internal virtual TextBox txtInt234A { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprTDS16A_Sheet1 { get; set; }
 
         private void sprTDS16A_EditChange(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
         {
@@ -100,12 +23,6 @@ namespace ElveTra
                 this.sprTDS16A_Sheet1.Cells[e.Row, 15].Value = Conversion.Val(this.sprTDS16A_Sheet1.Cells[e.Row, 5].Value) + Conversion.Val(this.sprTDS16A_Sheet1.Cells[e.Row, 6].Value) - Conversion.Val(this.sprTDS16A_Sheet1.Cells[e.Row, 9].Value);
             }
         }
-
-        internal virtual TextBox txtBt2IncomeFromHP { get; set; }
-
-        internal virtual ComboBox cbo22provisionFlag { get; set; }
-
-        internal virtual TextBox txtPartB37i { get; set; }
 
         private void txtHousePropIncome_TextChanged(object sender, EventArgs e)
         {
@@ -133,8 +50,6 @@ namespace ElveTra
             }
             this.Applicability_PartBTIB1();
         }
-
-        internal virtual TextBox txtTaxIncChargUs115BBI { get; set; }
 
         private void txtShortTerm_TextChanged(object sender, EventArgs e)
         {

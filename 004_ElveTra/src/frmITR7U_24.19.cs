@@ -8,10 +8,7 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-public partial class frmITR7U_24 { int i = 0; 
-DataTable dtAI_OthInc;
-DataTable dtLTCG_10dDed;
-DataTable dtLTCG_2dDed;
+public partial class frmITR7U_24 { int i = 0;
 /// <summary>
 /// ITR3 is read by late binding. Each element must expose ExemptionSecCode and ExemptionAmount,
 /// read at run time. strTag selects the target table and must be "LTCG_2dDed" or "LTCG_10dDed".

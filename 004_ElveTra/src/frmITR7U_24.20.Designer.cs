@@ -11,8 +11,6 @@ namespace ElveTra
     public partial class frmITR7U_24 : Form
     {
         bool blnPartBTIB2;
-        int i;
-        ArrayList ArrPartBT1AppItem;
 
         #region Form Events
 

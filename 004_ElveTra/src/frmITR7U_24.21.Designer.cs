@@ -5,7 +5,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR7U_24 : Form
 	{
 		private void ImportScheduleBTI_BTII(ref BriteRex.API21.ITR7U_24MainJson.ITR7Json ITR7)

@@ -9,10 +9,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
-        private int i;
-        private System.Data.DataTable dtBP_IncCredited;
-        private System.Data.DataTable dtBP_Exempt;
-        private System.Data.DataTable dtBP_Expendebited;
 
         /// <summary>
         /// Copies the business-income schedule of an imported return onto the BP worksheet and the

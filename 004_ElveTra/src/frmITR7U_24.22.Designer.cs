@@ -7,18 +7,9 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
-        private string ITRDetailsTag;
-        private int i;
         private int j;
-        internal virtual TextBox txtHousePropIncome { get; set; }
-        internal virtual TextBox txtCorpusFundDonationOther80G2b { get; set; }
-        internal virtual TabPage TabPage19 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprHouseProperty_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprTenantDetails_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2CoOwnerProp_Sheet1 { get; set; }
         internal virtual FarPoint.Win.Spread.SheetView sprSchduleIE3_Sheet1 { get; set; }
         internal virtual TextBox txtArrearRent25B { get; set; }
         internal virtual TextBox txtIE2TotRcptVoluntaryContr { get; set; }
@@ -30,21 +21,7 @@ namespace ElveTra
         internal virtual TextBox txtTotRcptVoluntaryContr { get; set; }
         internal virtual TextBox txtAppIncTwrdsObjInstn { get; set; }
         internal virtual TextBox txtAccmltnOfInc { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSchduleIE4_Sheet1 { get; set; }
         internal virtual TextBox txtIE2IncomeFromOS { get; set; }
-        internal virtual ComboBox cboIE2AnyIncomeTaxable { get; set; }
-        internal virtual GroupBox grbITRDetails { get; set; }
-        internal virtual TextBox txtCorpusFundDonationUS80G2b { get; set; }
-        internal virtual TextBox txtCorpusFundDonation { get; set; }
-        internal virtual Panel pnlSTCG4 { get; set; }
-        internal virtual TextBox txtSTCGNotChargeableToTaxDTAA { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCG_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1 { get; set; }
-        internal virtual Panel pnlLTCG9 { get; set; }
-        internal virtual TextBox txtLTCGNotChargeableTaxDTAA { get; set; }
-        internal virtual TextBox txtIE4GrossAnnualReceipt { get; set; }
-        internal virtual TextBox txtIntExp57 { get; set; }
-        internal virtual TextBox txtUsrIntExp57 { get; set; }
         #region Generate JSON
         private void GenerteScheduleIE_1_2_3_4(ref BriteRex.API21.ITR7U_24MainJson.ITR7Json ITR7)
         {

@@ -16,17 +16,12 @@ using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
 using Syncfusion.Pdf.Parsing;
 using BriteRex.API21;
-using BriteRex.API21.ITR7U_24MainJson;
+using static BriteRex.API21.ITR7U_24MainJson;
 
 namespace ElveTra
 {
 	public partial class frmITR7U_24 : Form
 	{
-		private string ITRDetailsTag;
-
-		private int i;
-
-		private DataTable dtBS_OthRes;
 
 		/// <summary>
 		/// Fills the special-rate income grid from the file, one row per SplCodeRateTax entry

@@ -6,8 +6,6 @@ namespace ElveTra
 {
 	public partial class frmITR7U_24 : Form
 	{
-		int i;
-		string ITRDetailsTag;
 		private void sprLTCGLand_Change(object sender, FarPoint.Win.Spread.ChangeEventArgs e)
 		{
 			for (i = 4; i <= sprLTCGLand_Sheet1.NonEmptyColumnCount - 1; i++)

@@ -7,12 +7,11 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
-using BriteRex.API21.ITR7U_24MainJson;
+using static BriteRex.API21.ITR7U_24MainJson;
 namespace ElveTra
 {
 	public partial class frmITR7U_24 : System.Windows.Forms.Form
 	{
-		private int i;
 		/// <summary>
 		/// Copies each investment-fund entry of SchedulePTI into the PTI grid. One entry can yield
 		/// several grid rows, one per income head with a non-zero amount, so the grid row counter

@@ -1,10 +1,6 @@
 using System.Windows.Forms;
-using DotNetDublinCore;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using ITR1_2012_Ver_1._0;
-using global::NORLAZA;
-using NORLAZA.My;
 using global::ElveTra;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;

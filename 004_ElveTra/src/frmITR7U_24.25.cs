@@ -14,9 +14,7 @@ using ElvaTec;
 using OpenQA.Selenium;
 using FarPoint.CalcEngine;
 #if DEBUG
-using DebugValidlayer;
 #else
-using Validlayer;
 #endif
 
 #endregion
@@ -26,7 +24,6 @@ namespace ElveTra
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
         #region Variables are private to this file
-        int i;
         #endregion
 
         private void ImportScheduleSH(ref BriteRex.API21.ITR7U_24MainJson.ITR7Json ITR7)

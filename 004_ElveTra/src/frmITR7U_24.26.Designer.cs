@@ -9,7 +9,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
-        int i;
 
         private void GenerateSchedule_IT_TDS2_TDS3_TCS(ref BriteRex.API21.ITR7U_24MainJson.ITR7Json ITR7)
         {

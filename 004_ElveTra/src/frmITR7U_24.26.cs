@@ -2,14 +2,12 @@ using System;
 using System.Drawing;
 using System.Windows.Forms;
 using FarPoint.Win;
-using DITUtility.BLL;
 using FarPoint.Win.Spread;
 using FarPoint.CalcEngine;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Runtime.CompilerServices;
 
-using ElveTra.Properties;
 
 namespace ElveTra
 {

@@ -23,7 +23,6 @@ namespace ElveTra
         private string streReturnFileIntimation;
         private string strAckDate;
         private string strefilingPwd;
-        private string ITRDetailsTag;
         [MethodImpl(MethodImplOptions.NoOptimization | MethodImplOptions.NoInlining)]
         private void cboReturnType_SelectedIndexChanged(object sender, EventArgs e)
         {

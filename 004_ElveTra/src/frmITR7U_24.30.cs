@@ -4,7 +4,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
         private void sprExmpIncomeUS1021_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)

@@ -8,49 +8,8 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprITRUTxPayment2_Sheet1 { get; set; }
-        internal virtual TextBox txtITRU140B2 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprITRUTxPayment_Sheet1 { get; set; }
-        internal virtual TextBox txtITRU140B { get; set; }
-        internal virtual TextBox txtITRUTax140B { get; set; }
-        internal virtual TextBox txtITRURegularSA { get; set; }
-        internal virtual TextBox txtITRU234F { get; set; }
-        internal virtual TextBox txtITRURefundIssue { get; set; }
-        internal virtual TextBox txtITRURefundClaimed { get; set; }
-        internal virtual TextBox txtITRUAmtPayableonLastValidRet { get; set; }
-        internal virtual TextBox txtITRUAmtPayable { get; set; }
-        internal virtual TextBox txtITRUTaxDue { get; set; }
-        internal virtual TextBox txtITRUNetAmtPayable { get; set; }
-        internal virtual TextBox txtITRUAddiTaxLia { get; set; }
-        internal virtual TextBox txtITRUAggTaxLiaRefundNotIssue { get; set; }
-        internal virtual TextBox txtITRUAggTaxLiaRefundIssue { get; set; }
-        internal virtual TextBox txtITRUtotInconLastValidRet { get; set; }
-        internal virtual TextBox txtITRUTotHead { get; set; }
-        internal virtual TextBox txtITRUCG { get; set; }
-        internal virtual TextBox txtITRUHP { get; set; }
-        internal virtual TextBox txtITRUOS { get; set; }
-        internal virtual TextBox txtITRUTotIncPartBTI { get; set; }
-        internal virtual TextBox txtITRUBP { get; set; }
-        internal virtual TextBox txtITRUAmtRefundable { get; set; }
-        internal virtual MaskedTextBox mskITRUpan { get; set; }
-        internal virtual ComboBox cboITRUITRType { get; set; }
-        internal virtual ComboBox cboITRUTaxReturn { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprITRUReasons_Sheet1 { get; set; }
-        internal virtual ComboBox cboITRUAssyr { get; set; }
-        internal virtual ComboBox cboITRUField139 { get; set; }
-        internal virtual TextBox txtITRUAssesseeName { get; set; }
-        internal virtual ComboBox cboITRUpdatingInc { get; set; }
-        internal virtual ComboBox cboITRUfill139 { get; set; }
-        internal virtual TextBox txtITRUAdhaarId { get; set; }
-        internal virtual TextBox txtITRUAdhaarNo { get; set; }
-        internal virtual MaskedTextBox mskITRUDate { get; set; }
-        internal virtual TextBox txtITRUAck { get; set; }
-        internal virtual MaskedTextBox mskDate148 { get; set; }
-        internal virtual TextBox txtDINNo { get; set; }
-        private int i;
         /// <summary>
         /// Copies the updated-return controls into ITR7 and replaces any PartA_139_8A and PartB_ATI
         /// it already held. Date fields are written as yyyy-MM-dd, and amounts are written as whole

@@ -11,11 +11,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
-        /// <summary>
-        /// Shared row counter for every grid loop in this method. Its value after the method
-        /// reflects only the last loop that ran.
-        /// </summary>
-        private int i;
 
         /// <summary>
         /// Rebuilds the general-information section from the form, replacing any PartA_GEN2 already

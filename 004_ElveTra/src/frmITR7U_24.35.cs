@@ -12,8 +12,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
-        private int i;
-        private DataTable dtBS_OthRes;
 
         /// <summary>
         /// Fills PARTA_BS from column 6 of the balance sheet grid. Each call replaces the whole

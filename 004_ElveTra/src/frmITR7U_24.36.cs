@@ -7,7 +7,6 @@ using static Microsoft.VisualBasic.Conversion;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
         /// <summary>

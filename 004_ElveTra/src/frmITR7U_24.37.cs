@@ -8,79 +8,8 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using BriteRex.API21;
 
-[DesignerGenerated]
-public class frmITR7U_24 : Form
+public partial class frmITR7U_24 : Form
 {
-    private int i;
-    private DataTable dtAI_OthInc;
-
-    internal virtual FarPoint.Win.Spread.SheetView sprSchLA_Sheet1 { get; set; }
-
-    internal virtual FarPoint.Win.Spread.SheetView sprSchET_Sheet1 { get; set; }
-
-    internal virtual TextBox txtCorpusFundDonationOther80G2b { get; set; }
-
-    internal virtual TextBox txtVoluntaryContriFund { get; set; }
-
-    internal virtual TextBox txtAnonymousAggregateInc { get; set; }
-
-    internal virtual TextBox txtDonationRcvd { get; set; }
-
-    internal virtual TextBox txtFCorpusFundDonationOther80G2b { get; set; }
-
-    internal virtual TextBox txtFOtherThanCorpusFund { get; set; }
-
-    internal virtual TextBox txtDonationChargable { get; set; }
-
-    internal virtual TextBox txtTotalContriFund { get; set; }
-
-    internal virtual TextBox txtForeignContriFund { get; set; }
-
-    internal virtual TextBox txtSchAITotal { get; set; }
-
-    internal virtual TextBox txtSchAIAgri { get; set; }
-
-    internal virtual TextBox txtSchAIInterest { get; set; }
-
-    internal virtual TextBox txtSchAIDivident { get; set; }
-
-    internal virtual TextBox txtSchAICommission { get; set; }
-
-    internal virtual TextBox txtSchAIRent { get; set; }
-
-    internal virtual TextBox txtSchAIIncidental { get; set; }
-
-    internal virtual TextBox txtSchAIMainObject { get; set; }
-
-    internal virtual TextBox txtSchAIOthers { get; set; }
-
-    internal virtual TextBox txtOtherDonation { get; set; }
-
-    internal virtual TextBox txtGrantsReceivedFormGovt { get; set; }
-
-    internal virtual TextBox txtGrantsReceivedFromCompanie { get; set; }
-
-    internal virtual TextBox txtOthCurpusTotal { get; set; }
-
-    internal virtual TextBox txtSpecificGrants { get; set; }
-
-    internal virtual ComboBox cboSecExemptionClaimed { get; set; }
-
-    internal virtual TextBox txtSchAINetConsdrnTrnsfrCapAsst { get; set; }
-
-    internal virtual TextBox txtPassThroughIncome { get; set; }
-
-    internal virtual TextBox txtCorpusFundDonationUS80G2b { get; set; }
-
-    internal virtual TextBox txtCorpusFundDonation { get; set; }
-
-    internal virtual TextBox txtFCorpusFundDonation { get; set; }
-
-    internal virtual TextBox txtFCorpusFundDonationUS80G2b { get; set; }
-
-    public virtual TextBox txtPurposeOfContribution { get; set; }
-
-    internal virtual TextBox txtDonationOther { get; set; }
 
     private void GenerateSchedule_LA_ET_VC(ref ITR7U_24MainJson.ITR7Json ITR7)
     {

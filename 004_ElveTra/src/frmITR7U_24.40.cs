@@ -10,7 +10,6 @@ using Syncfusion.DocIO;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.Pdf.Graphics;
 using BriteRex.API21;
-using GalreRenLib;
 
 
 namespace ElveTra

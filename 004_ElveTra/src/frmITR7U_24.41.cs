@@ -1,7 +1,7 @@
 using System;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
-using BriteRex.API21.ITR7U_24MainJson;
+using static BriteRex.API21.ITR7U_24MainJson;
 
 namespace ElveTra
 {

@@ -17,7 +17,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
-        private int i;
 
         /// <summary>
         /// Always replaces any earlier Schedule115BBI on ITR7 with a new object built only from the

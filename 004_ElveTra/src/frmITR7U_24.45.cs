@@ -9,24 +9,17 @@ using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Strings = Microsoft.VisualBasic.Strings;
 using VB = Microsoft.VisualBasic;
-using BriteRex.API21.ITR7U_24MainJson;
+using static BriteRex.API21.ITR7U_24MainJson;
 using Newtonsoft.Json;
 
 
 namespace ElveTra
 {
-	[Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
-	public class frmITR7U_24 : System.Windows.Forms.Form
+	public partial class frmITR7U_24 : System.Windows.Forms.Form
 	{
-		internal virtual TextBox txtExmptIncomeUS1023C { get; set; }
-		internal virtual TextBox txtExmpIncomeUS1021 { get; set; }
-		internal virtual TextBox txtTotalCapGain { get; set; }
-		internal virtual SheetView sprTCS_Sheet1 { get; set; }
 		internal virtual SheetView sprDtlsSHEndPreviousYearUC_Sheet1 { get; set; }
 		internal virtual SheetView sprDtlsEquityShareEndPrvYr_Sheet1 { get; set; }
 		internal virtual SheetView sprSHDtlsAnyTimePrevYearUC_Sheet1 { get; set; }
-		internal virtual TextBox txtTotalCG { get; set; }
-		internal virtual TextBox txtT2CG { get; set; }
 		internal virtual ComboBox cbo22provisionFlag { get; set; }
 		internal virtual SheetView sprSchDA_Sheet1 { get; set; }
 		internal virtual SheetView sprSchIA_Sheet1 { get; set; }
@@ -35,27 +28,6 @@ namespace ElveTra
 		internal virtual SheetView sprVDA_Sheet1 { get; set; }
 		internal virtual TextBox txtpartB1CGd { get; set; }
 		internal virtual TextBox txtPartB1CGe { get; set; }
-		internal virtual TextBox txtIncomeChargeable11B { get; set; }
-		internal virtual TextBox txtCorpusNotExemption { get; set; }
-		internal virtual TextBox txtVolContribution { get; set; }
-		internal virtual TextBox txtPreYrAggrIncome { get; set; }
-		internal virtual TextBox txtAmtExemption11C { get; set; }
-		internal virtual TextBox txtPartB2CGd { get; set; }
-		internal virtual TextBox txtPartB2CGe { get; set; }
-		internal virtual TextBox txtPartB312 { get; set; }
-		internal virtual TextBox txtPartB37iiid { get; set; }
-		internal virtual TextBox txtPartB37iiie { get; set; }
-		internal virtual TextBox txtPartB37iiic { get; set; }
-		internal virtual TextBox txtPartB34i { get; set; }
-		internal virtual TextBox txtCGC3 { get; set; }
-		internal virtual TextBox txtCGC2 { get; set; }
-		internal virtual SheetView spr115BBI_Sheet1 { get; set; }
-		internal virtual SheetView SprScheduleR_Sheet1 { get; set; }
-		internal virtual TextBox txtTotDA { get; set; }
-		internal virtual TextBox txtTotIA { get; set; }
-		internal virtual TextBox txtschA_A1AaDifference { get; set; }
-
-		int i;
 
 		/// <summary>
 		/// Pressing forward past the last cell adds a blank row, so the grid grows while the user

@@ -8,20 +8,9 @@ namespace ElveTra
 {
     public partial class frmITR7U_24 : Form
     {
-        int i;
-
-        internal virtual TextBox txtIncCharge115BBI { get; set; }
-        internal virtual TextBox txtFCorpusFundDonationOther80G2b { get; set; }
         internal virtual FpSpread sprFirm { get; set; }
         internal virtual FpSpread sprUnlisted { get; set; }
         internal virtual SheetView sprSchduleIE4_Sheet1 { get; set; }
-        internal virtual SheetView sprschJB_Sheet1 { get; set; }
-        internal virtual SheetView sprSchjA2_Sheet1 { get; set; }
-        internal virtual TextBox txtFCorpusFundDonation { get; set; }
-        internal virtual TextBox txtFCorpusFundDonationUS80G2b { get; set; }
-        internal virtual SheetView sprSTCG4_Sheet1 { get; set; }
-        internal virtual SheetView sprDeduct9_Sheet1 { get; set; }
-        internal virtual TextBox txtTotAmountNotAppliedCurrAY { get; set; }
         internal virtual TextBox txtAccumulate15 { get; set; }
         internal virtual FpSpread sprSchDA { get; set; }
         internal virtual FpSpread sprSchIA { get; set; }
@@ -35,65 +24,7 @@ namespace ElveTra
         internal virtual TextBox txtBusinessTrustIncome { get; set; }
         internal virtual CheckBox chkAuto6 { get; set; }
         internal virtual TextBox txtTotalDed { get; set; }
-        internal virtual TextBox txtIncomeChargeableUs12 { get; set; }
-        internal virtual TextBox txtIncomeExemptionUs11 { get; set; }
-        internal virtual TextBox txtAmtAccumulated112 { get; set; }
-        internal virtual TextBox txtIncomeChargeable11B { get; set; }
-        internal virtual TextBox txtIncomeHeldUnderTrust { get; set; }
-        internal virtual TextBox txtAmtAccumulatedAmtTotal { get; set; }
-        internal virtual TextBox txtAmtAppliedSpecifiedMode { get; set; }
-        internal virtual TextBox txtRepaymentOfLoan { get; set; }
-        internal virtual TextBox txtCorpusNotExemption { get; set; }
-        internal virtual TextBox txtCorpusDonationUS80G { get; set; }
-        internal virtual TextBox txtCorpusOtherThan80G { get; set; }
-        internal virtual TextBox txtVoluntryCorpus { get; set; }
-        internal virtual TextBox txtAmtDeemedToBeApplied { get; set; }
-        internal virtual TextBox txtAmtApplied { get; set; }
-        internal virtual TextBox txtPartB312 { get; set; }
-        internal virtual TextBox txtPartB313 { get; set; }
-        internal virtual TextBox txtPartB310 { get; set; }
-        internal virtual TextBox txtPartB311 { get; set; }
-        internal virtual TextBox txtPartB37iiie { get; set; }
-        internal virtual TextBox txtT3LTCGDTAA { get; set; }
-        internal virtual TextBox txtT3LTCG20Per { get; set; }
-        internal virtual TextBox txtT3LTCG10Per { get; set; }
-        internal virtual TextBox txtT3STCGDTAA { get; set; }
-        internal virtual TextBox txtT3STCGApp { get; set; }
-        internal virtual TextBox txtT3STCG30Per { get; set; }
-        internal virtual TextBox txtT3STCG15Per { get; set; }
-        internal virtual TextBox txtPartB39 { get; set; }
-        internal virtual TextBox txtPartB37v { get; set; }
-        internal virtual TextBox txtPartB38 { get; set; }
-        internal virtual TextBox txtPartB37iv { get; set; }
-        internal virtual TextBox txtPartB37iiia { get; set; }
-        internal virtual TextBox txtPartB37i { get; set; }
-        internal virtual TextBox txtPartB37iiib { get; set; }
-        internal virtual TextBox txtPartB37iiic { get; set; }
-        internal virtual TextBox txtPartB37ii { get; set; }
-        internal virtual TextBox txtPartB34v { get; set; }
-        internal virtual TextBox txtPartB34iv { get; set; }
-        internal virtual TextBox txtSumPartB36 { get; set; }
-        internal virtual TextBox txttotalPartB34vi { get; set; }
-        internal virtual TextBox txtPartB34iii { get; set; }
-        internal virtual TextBox txtPartB35 { get; set; }
-        internal virtual TextBox txtPartB33vii { get; set; }
-        internal virtual TextBox txtPartB34ii { get; set; }
-        internal virtual TextBox txtPartB34i { get; set; }
-        internal virtual TextBox txttotalPartB33x { get; set; }
-        internal virtual TextBox txtPartB33ix { get; set; }
-        internal virtual TextBox txtPartB33viii { get; set; }
-        internal virtual TextBox txtPartB33ii { get; set; }
-        internal virtual TextBox txtPartB33v { get; set; }
-        internal virtual TextBox txtPartB33vi { get; set; }
-        internal virtual TextBox txtPartB33iii { get; set; }
-        internal virtual TextBox txtPartB33iv { get; set; }
-        internal virtual TextBox txtPartB33i { get; set; }
-        internal virtual TextBox txtPartB32 { get; set; }
-        internal virtual TextBox txtPartB31 { get; set; }
-        internal virtual SheetView spr115BBI_Sheet1 { get; set; }
         internal virtual TextBox txtIE4GrossAnnualReceipt { get; set; }
-        internal virtual TextBox txtExmpnotallowIT { get; set; }
-        internal virtual TextBox txtIncTaxAct { get; set; }
 
         private void txtIncomeChargeable11B_TextChanged(object sender, EventArgs e)
         {
@@ -303,17 +234,17 @@ namespace ElveTra
         {
             // Whichever grid was clicked last becomes the shared active spread that code elsewhere
             // in the module works on.
-            DORLETIAMod1.activeSpread = sprVDA;
+            TPITRMod1.activeSpread = sprVDA;
         }
 
         private void sprSchIA_MouseDown(System.Object eventSender, System.Windows.Forms.MouseEventArgs eventArgs)
         {
-            DORLETIAMod1.activeSpread = sprSchIA;
+            TPITRMod1.activeSpread = sprSchIA;
         }
 
         private void sprSchDA_MouseDown(System.Object eventSender, System.Windows.Forms.MouseEventArgs eventArgs)
         {
-            DORLETIAMod1.activeSpread = sprSchDA;
+            TPITRMod1.activeSpread = sprSchDA;
         }
 
         private void txtCorpusDonationUS80G_TextChanged_1(object sender, EventArgs e)

@@ -15,11 +15,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
-        /// <summary>
-        /// This field is the loop counter in sprScheduleD_Change. The payment loops declare their
-        /// own short i and leave this field untouched.
-        /// </summary>
-        int i;
         private void txtAggTaxLiaRefundNotIssue_TextChanged(object sender, EventArgs e)
         {
             // Both outputs are cleared first, so a zero or negative base never leaves a figure

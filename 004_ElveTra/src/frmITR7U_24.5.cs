@@ -12,7 +12,6 @@ using BriteRex;
 using BriteRex.API21;
 
 namespace ElveTra {
-    [DesignerGenerated()]
     public partial class frmITR7U_24 : System.Windows.Forms.Form {
         #region "Control Properties"
         internal virtual Label Label669 { get; set; }
@@ -93,7 +92,6 @@ namespace ElveTra {
         internal virtual MaskedTextBox mskLEIDate { get; set; }
         internal virtual Label Label862 { get; set; }
         internal virtual Label Label863 { get; set; }
-        internal virtual TextBox txtIE4GrossAnnualReceipt { get; set; }
         internal virtual Label Label864 { get; set; }
         internal virtual TabPage TabPage12 { get; set; }
         internal virtual TextBox txtbussTrustPY56 { get; set; }

@@ -9,56 +9,9 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra;
 
-[DesignerGenerated()]
 public partial class frmITR7U_24 : Form
 {
 	private string ITRDetailsTag;
-
-	private DataTable dtER_Expenses;
-
-	private DataTable dtER_OthInc;
-
-	private DataTable dtEC_CapitalExp;
-
-	private DataTable dtEC_OthInc;
-
-	private DataTable dtAI_OthInc;
-
-	private DataTable dtBS_OthRes;
-
-	private DataTable dtSTCG_LandDed;
-
-	private DataTable dtSTCG_Land;
-
-	private DataTable dtSTCG_2a;
-
-	private DataTable dtLTCG_2a;
-
-	private DataTable dtLTCG_10dDed;
-
-	private DataTable dtLTCG_2dDed;
-
-	private DataTable dtLTCG_DeemedInc;
-
-	private DataTable dtLTCG_Improve;
-
-	private DataTable dtLTCG_Land;
-
-	private DataTable dtLTCG_LandDed;
-
-	private DataTable dtSTCG_6FDed;
-
-	private DataTable dtSTCG_DeemedCG;
-
-	private DataTable dtBP_IncCredited;
-
-	private DataTable dtBP_Exempt;
-
-	private DataTable dtBP_Expendebited;
-
-	internal virtual TextBox txtITRDetails { get; set; }
-
-	internal virtual SheetView sprITRDetails_Sheet1 { get; set; }
 
 	/// <summary>
 	/// Fills the detail grid from the DataTable that matches ITRDetailsTag, then sets the total to

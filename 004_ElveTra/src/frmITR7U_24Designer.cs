@@ -1,6 +1,5 @@
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7U_24 : global::System.Windows.Forms.Form
     {
         /// <summary>

@@ -5,7 +5,6 @@ namespace ElveTra;
 
 public partial class frmITR7U_24 : System.Windows.Forms.Form
 {
-    private int i;
 
     private void ImportScheduleOS(ref BriteRex.API21.ITR7U_24MainJson.ITR7Json ITR7)
     {

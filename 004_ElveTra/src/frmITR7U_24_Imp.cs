@@ -5,7 +5,7 @@ using System.Data;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Runtime.CompilerServices;
-using BriteRex.API21.ITR7U_24MainJson;
+using static BriteRex.API21.ITR7U_24MainJson;
 using SaleofLandBuildLtcgTypeJson = BriteRex.API21.ITR7U_24MainJson.ITR7Json.ScheduleCGJson.LongTermCapGainJson.SaleofLandBuildJson.SaleofLandBuildLtcgTypeJson;
 using CostOfImprovementsDtlsJson = BriteRex.API21.ITR7U_24MainJson.ITR7Json.ScheduleCGJson.LongTermCapGainJson.SaleofLandBuildJson.SaleofLandBuildLtcgTypeJson.CostOfImprovementsJson.CostOfImprovementsDtlsJson;
 using ExemptionOrDednUs54DtlsJson = BriteRex.API21.ITR7U_24MainJson.ITR7Json.ScheduleCGJson.ExemptionOrDednUs54Json.ExemptionOrDednUs54DtlsJson;
@@ -19,11 +19,6 @@ namespace ElveTra
 
     public partial class frmITR7U_24
     {
-        private DataTable dtLTCG_2a;
-        private DataTable dtLTCG_DeemedInc;
-        private DataTable dtLTCG_Improve;
-        private DataTable dtLTCG_Land;
-        private DataTable dtLTCG_LandDed;
 
         /// <summary>
         /// Fills the long-term capital gains grids, text boxes and detail tables from an imported

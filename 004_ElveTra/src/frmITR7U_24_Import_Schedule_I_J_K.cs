@@ -2,11 +2,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_24 : System.Windows.Forms.Form
     {
-        /// <summary>
-        /// Shared row cursor for every grid loaded below; each section resets it to 0 before use,
-        /// so its value after one section must not be relied on in the next.
-        /// </summary>
-        private int i = 0;
 
         /// <summary>
         /// Copies the Schedule I, D, IA, DA and J data of a parsed return into the form's grids and

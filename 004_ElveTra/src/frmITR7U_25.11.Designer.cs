@@ -7,7 +7,6 @@ using ElveTra.My;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7U_25 : System.Windows.Forms.Form
     {
         [System.Runtime.CompilerServices.AccessedThroughProperty("cboFreshRegGrantedUs12AA")]

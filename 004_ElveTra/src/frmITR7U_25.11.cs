@@ -25,7 +25,6 @@ namespace ElveTra
 		#region "Variables"
 
 		FarPoint.Win.Spread.CellType.MultiColumnComboBoxCellType mcbBusinessCode = new FarPoint.Win.Spread.CellType.MultiColumnComboBoxCellType();
-		private bool blnDoNotRoundChallan = false;
 
 		private DataTable dtTaxDetails = new DataTable(); //'Stores Tax Computation
 		private DataTable dtAssesseeInfo = new DataTable(); //'Stores Assessee Information

@@ -1,6 +1,5 @@
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7U_25 : System.Windows.Forms.Form
     {
         internal virtual System.Windows.Forms.TextBox txtTotAmtDepositedBack { get; set; }
@@ -123,8 +122,6 @@ namespace ElveTra
 
         internal virtual System.Windows.Forms.Label Label811 { get; set; }
 
-        internal virtual System.Windows.Forms.TextBox txtTotalVDABP { get; set; }
-
         internal virtual System.Windows.Forms.Label Label812 { get; set; }
 
         private FarPoint.Win.Spread.FpSpread _sprVDA;
@@ -151,8 +148,6 @@ namespace ElveTra
                 }
             }
         }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprVDA_Sheet1 { get; set; }
 
         internal virtual System.Windows.Forms.Label Label369 { get; set; }
 

@@ -1,3 +1,4 @@
+using VB = Microsoft.VisualBasic.Conversion;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.Office.Interop.Word;
@@ -9,7 +10,6 @@ using Font = System.Drawing.Font;
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7U_25 : System.Windows.Forms.Form
     {
 

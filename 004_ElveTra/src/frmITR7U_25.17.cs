@@ -6,22 +6,15 @@ using OpenQA.Selenium;
 using OpenQA.Selenium.Chrome;
 using OpenQA.Selenium.Support.UI;
 using BriteRex.API21;
-using InputByKeystrokes;
 using Newtonsoft.Json;
-using review;
 using System.Security.Policy;
-using BriteRex.APIUtility;
 using System.IO;
 using System.IO.Compression;
-using TouchlessLib;
 using Microsoft.Office.Interop.Word;
 using OpenQA.Selenium.Support.Extensions;
 using Syncfusion.DocIO;
 using Syncfusion.DocIO.DLS;
 using OpenQA.Selenium.Interactions;
-using Montrose.Framework.FormKeyboard;
-using OpenQA.Selenium.DevTools.V85.Page;
-using Interop.SHDocVw;
 using mshtml;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
@@ -292,7 +285,7 @@ namespace ElveTra
             objJson = JsonConvert.DeserializeObject<ITR7U_25MainJson>(File.ReadAllText(FileName));
             if (Information.IsNothing(objJson.ITR.ITR7))
             {
-                DORLETIAMod1.ShowErrorMessage("Please select ITR-7 Json file.");
+                TPITRMod1.ShowErrorMessage("Please select ITR-7 Json file.");
                 return;
             }
 

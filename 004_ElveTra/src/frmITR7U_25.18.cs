@@ -10,11 +10,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25
     {
-        /// <summary>
-        /// Row counter shared by the grid loops below. Each block resets it to 0 before filling its
-        /// grid.
-        /// </summary>
-        private int i;
 
 #region Import From JSON
 

@@ -167,8 +167,6 @@ namespace ElveTra
 		[AccessedThroughProperty("Label909")]
 		private Label _Label909;
 
-		private DataTable dtAssesseeInfo;
-
 		internal virtual FpSpread sprITRUTxPayment
 		{
 			get

@@ -26,23 +26,6 @@ namespace ElveTra
             }
         }
 
-        private void sprSchER_ButtonClicked(object sender, FarPoint.Win.Spread.EditorNotifyEventArgs e)
-        {
-            // Only the "Cheque no/DD No" column opens the lookup. A button in any other column
-            // does nothing here.
-            if (sprSchER.ActiveSheet.GetColumnLabel(e.Row, e.Column) == "Cheque no/DD No")
-            {
-                int row = 0;
-                FarPoint.Win.Spread.FpSpread spread = sprSchER;
-                // PassValue takes the grid by ref and may replace it, so the field is reassigned
-                // from the local copy afterwards. The returned row is where the active cell lands.
-                row = gobALS.frmAddressLookup.PassValue(e.Row, ref spread);
-                sprSchER = spread;
-                sprSchER.ShowRow(0, e.Row, FarPoint.Win.Spread.VerticalPosition.Top);
-                sprSchER.ActiveSheet.SetActiveCell(row, 2);
-            }
-        }
-
 
 
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
@@ -55,11 +38,6 @@ namespace ElveTra
             ITR7UForm.FormulaRow = sprOtherAudit.ActiveSheet.ActiveRowIndex;
             ITR7UForm.FormulaCol = sprOtherAudit.ActiveSheet.ActiveColumnIndex;
             ITR7UForm.SchColEnter(sprOtherAudit.ActiveSheet.Cells[e.NewRow, 2]);
-        }
-        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-        private void lblDITLogin_Click(object sender, System.EventArgs e)
-        {
-            GetAssetFile();
         }
     }
 }

@@ -4,7 +4,7 @@ using System.Windows.Forms;
 using BriteRex.API21;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR7U_25MainJson;
+using static BriteRex.API21.ITR7U_25MainJson;
 using FarPoint.Win.Spread;
 
 namespace ElveTra

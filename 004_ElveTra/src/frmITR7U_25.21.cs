@@ -7,7 +7,6 @@ using BriteRex.API21;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7U_25 : Form
     {
         /// <summary>

@@ -9,23 +9,10 @@ using Newtonsoft.Json;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7U_25 : Form
     {
-        /// <summary>
-        /// Collects the other-income lines of the application schedule for later saving. Each row
-        /// is tagged with the assessee number, the assessment year, the description "ER_OthInc" and
-        /// the type "ITR-7". Rows are only ever appended here.
-        /// </summary>
-        System.Data.DataTable dtER_OthInc;
-
-        internal virtual SheetView sprSchER_Sheet1 { get; set; }
-
-        internal virtual System.Windows.Forms.TextBox txtTotalVDACG { get; set; }
         internal virtual System.Windows.Forms.TextBox txtTotalVDABP { get; set; }
         internal virtual SheetView sprVDA_Sheet1 { get; set; }
-
-        internal virtual SheetView SprScheduleR_Sheet1 { get; set; }
 
         /// <summary>
         /// Writes VDA detail rows into sprVDA_Sheet1 from row 0 downward, overwriting any rows

@@ -5,11 +5,9 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
 using System.Windows.Forms;
-using ElveTra.Properties;
 
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR7U_25 : Form
 	{
 

@@ -1,10 +1,7 @@
 using FarPoint.Win;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.Design;
-using FarPoint.Win.Spread.JSONSerializer;
 using FarPoint.Win.Spread.Model;
-using FarPoint.Win.Spread.UpgradeWizard;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System.Collections;
@@ -16,7 +13,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25 : Form
     {
-        private int i;
 
         private void ImportScheduleSH(
           ref BriteRex.API21.ITR7U_25MainJson.ITR7Json ITR7)

@@ -15,10 +15,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25 : Form
     {
-        private int i;
-        private DataTable dtAI_OthInc;
-        private DataTable dtLTCG_10dDed;
-        private DataTable dtLTCG_2dDed;
 
         /// <summary>
         /// Adds one row per exemption entry to the capital gains deduction table that strTag

@@ -1,4 +1,3 @@
-using ACLPRO_New.GalreRenDAL;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.Model;
 using System.Data;
@@ -14,28 +13,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25 : Form
     {
-
-        /// <summary>
-        /// Shared loop counter for the income-credited total. It is a field, not a local, so after
-        /// the loop it still holds the row count of dtBP_IncCredited.
-        /// </summary>
-        private int i;
-        /// <summary>
-        /// Detail rows for income credited to profit and loss under other heads. This method adds
-        /// to the table but never clears it, so existing rows stay in it.
-        /// </summary>
-        private DataTable dtBP_IncCredited;
-
-        /// <summary>
-        /// Detail rows for exempt income. This method clears the table before it refills it.
-        /// </summary>
-        private DataTable dtBP_Exempt;
-        /// <summary>
-        /// Detail rows for expenses debited to profit and loss under other heads. This method
-        /// clears the table before it refills it, so both expense groups end up in one fresh set of
-        /// rows.
-        /// </summary>
-        private DataTable dtBP_Expendebited;
 
         #region Import
 

@@ -5,21 +5,13 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
-using BriteRex.API21.ITR7U_25MainJson;
+using static BriteRex.API21.ITR7U_25MainJson;
 using static ElveTra.TPITRMod1;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7U_25 : System.Windows.Forms.Form
     {
-        private string ITRDetailsTag;
-
-        private int i;
-
-        private System.Data.DataTable dtBS_OthRes;
-
-        internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
 
         internal virtual FarPoint.Win.Spread.FpSpread sprIncChargebleIT3 { get; set; }
 
@@ -28,8 +20,6 @@ namespace ElveTra
         internal virtual TextBox txtSITAXTotal { get; set; }
 
         internal virtual TextBox txtSchdSITotal { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprBalanceSheet_Sheet1 { get; set; }
 
         /// <summary>
         /// Copies Part A balance sheet figures into column 6 of the balance sheet grid at fixed row

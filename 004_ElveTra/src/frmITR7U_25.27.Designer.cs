@@ -314,10 +314,6 @@ namespace ElveTra {
             sprSchITR2FA4_Sheet1.SetActiveCell(e.Row, 2);
         }
 
-        private void sprExmpIncomeUS1021_MouseHover(object sender, EventArgs e) {
-            TPITRMod1.activeSpread = this.sprExmpIncomeUS1021;
-        }
-
         private void sprExmptIncomeUS1023C_MouseHover(object sender, EventArgs e) {
             TPITRMod1.activeSpread = this.sprExmptIncomeUS1023C;
         }

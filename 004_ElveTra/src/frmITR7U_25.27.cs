@@ -2,9 +2,6 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
-using static ElveTra.CommonUtilities;
-using static ElveTra.Module_General_Subs;
-using static ElveTra.Module_ReadJson;
 using FarPoint.Win.Spread.CellType;
 
 namespace ElveTra

@@ -9,7 +9,6 @@ namespace ElveTra;
 
 public partial class frmITR7U_25 : System.Windows.Forms.Form
 {
-    private int i;
 
     private void GeneratePartA_GEN2(ref ITR7U_25MainJson.ITR7Json ITR7)
     {

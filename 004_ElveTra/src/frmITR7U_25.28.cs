@@ -3,20 +3,15 @@ using System.Windows.Forms;
 using System.Xml.Serialization;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using ProfessionalAccounting;
 using Syncfusion.DocIO;
 using Syncfusion.DocIO.DLS;
 using System.Data.Common;
 using Microsoft.Office.Interop.Word;
 using System.Net.Mail;
 using FarPoint.Win.Spread.CellType;
-using static BriteRex.API21.ITR7_AY25.ITR7Json.PartAGENJson;
-using static ElveTra.GlobalVar;
 using System.Runtime.InteropServices.Expando;
 using FarPoint.Win.Spread;
-using BriteRex.API21.ITR7U_25MainJson;
-using static BriteRex.API21.ITR7_AY25.ITR7Json.PartAGENJson.SchedulePartA_GENJson.RefundJson.BankDtlsJson;
-using static BriteRex.API21.ITR7_AY25.ITR7Json.PartAGENJson.SchedulePartA_GENJson;
+using static BriteRex.API21.ITR7U_25MainJson;
 using ElvaTec;
 
 

@@ -4,29 +4,8 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-	[global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR7U_25 : System.Windows.Forms.Form
 	{
-		internal virtual System.Windows.Forms.MaskedTextBox mskDate {get; set;}
-		internal virtual System.Windows.Forms.TextBox txtVerfPlace {get; set;}
-		internal virtual System.Windows.Forms.TextBox txtVerfPAN {get; set;}
-		internal virtual System.Windows.Forms.TextBox txtFatherName {get; set;}
-		internal virtual System.Windows.Forms.TextBox txtFullName {get; set;}
-		internal virtual FarPoint.Win.Spread.SheetView sprAdvanceTax_Sheet1 {get; set;}
-		internal virtual System.Windows.Forms.TextBox txtSellerTDS {get; set;}
-		internal virtual System.Windows.Forms.TextBox txtTDS16A {get; set;}
-		internal virtual FarPoint.Win.Spread.SheetView sprTCS_Sheet1 {get; set;}
-		internal virtual System.Windows.Forms.TextBox txtTotalTCS {get; set;}
-		internal virtual FarPoint.Win.Spread.SheetView sprTDS16A_Sheet1 {get; set;}
-		internal virtual FarPoint.Win.Spread.SheetView sprTDS26QB_Sheet1 {get; set;}
-		internal virtual System.Windows.Forms.ComboBox cboCapacity {get; set;}
-		internal virtual FarPoint.Win.Spread.SheetView spr115BBI_Sheet1 {get; set;}
-
-		/// <summary>
-		/// Shared row cursor reused by every import loop; each loop resets it before use, so its
-		/// value between imports is meaningless.
-		/// </summary>
-		int i;
 
 
 		private void ImportSchedule115BBI(ref BriteRex.API21.ITR7U_25MainJson.ITR7Json ITR7)

@@ -12,7 +12,6 @@ using static ElveTra.My.MyProject;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7U_25 : Form
     {
         /// <summary>

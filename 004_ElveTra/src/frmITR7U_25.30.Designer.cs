@@ -10,8 +10,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25 : System.Windows.Forms.Form
     {
-        private int i;
-        private System.Data.DataTable dtAI_OthInc;
 
         /// <summary>
         /// Method for Schedule LA ET VC of ITR 

@@ -1,5 +1,4 @@
 using System;
-using DITUtility.UtilityFunctions;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.IO;

@@ -5,18 +5,8 @@ namespace ElveTra
     using Microsoft.VisualBasic;
     using Microsoft.VisualBasic.CompilerServices;
 
-    [DesignerGenerated()]
     public partial class frmITR7U_25 : Form
     {
-        private int i;
-        internal virtual TextBox txtTotalCGSTCG { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCGLand_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCG_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprLTCGLand_Sheet1 { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprLTCG_Sheet1 { get; set; }
-        internal virtual TextBox txtTotalLTCG { get; set; }
-        internal virtual TextBox txtTotLTCGAF23July { get; set; }
-        internal virtual TextBox txtTotLTCGBF23July { get; set; }
 
         private void sprLTCG_Change(object sender, FarPoint.Win.Spread.ChangeEventArgs e)
         {

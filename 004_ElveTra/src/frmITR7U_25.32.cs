@@ -11,7 +11,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR7U_25 : Form
     {
         private bool blnLoadFormITR;
@@ -28,103 +27,11 @@ namespace ElveTra
 
         private string strefilingPwd;
 
-        private string ITRDetailsTag;
-
-        internal virtual TextBox txtAssesseeName { get; set; }
-
-        internal virtual TextBox txtPAN { get; set; }
-
-        internal virtual MaskedTextBox mskDOB { get; set; }
-
-        internal virtual ComboBox cboReturnCode { get; set; }
-
-        internal virtual ComboBox cboReturnFurnished { get; set; }
-
-        internal virtual ComboBox cboReturnType { get; set; }
-
-        internal virtual MaskedTextBox mskRetDate { get; set; }
-
-        internal virtual TextBox txtSurcharge { get; set; }
-
-        internal virtual TextBox txtCurrentYearLoss { get; set; }
-
-        internal virtual TextBox txtProfitGains { get; set; }
-
-        internal virtual TextBox txtGrossTotalIncome { get; set; }
-
-        internal virtual TextBox txtIncChargbleTotal { get; set; }
-
         internal virtual TextBox txtIncomFromOtherSources { get; set; }
 
         internal virtual TextBox txtHPIncome { get; set; }
 
         internal virtual TextBox txtGrossIncome { get; set; }
-
-        internal virtual ComboBox cboAuditYesNo { get; set; }
-
-        internal virtual Label lblFillFrom { get; set; }
-
-        internal virtual TextBox txtSchPTIIncome { get; set; }
-
-        internal virtual TextBox txtSchPTITDS { get; set; }
-
-        internal virtual FarPoint.Win.Spread.FpSpread sprPTI { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprPTI_Sheet1 { get; set; }
-
-        internal virtual TextBox txtTotSurcharge { get; set; }
-
-        internal virtual TextBox txtSurcharge25 { get; set; }
-
-        internal virtual TextBox txtSchAITotal { get; set; }
-
-        internal virtual TextBox txtSchAIInterest { get; set; }
-
-        internal virtual TextBox txtSchAIDivident { get; set; }
-
-        internal virtual TextBox txtSchAICommission { get; set; }
-
-        internal virtual TextBox txtSchAIRent { get; set; }
-
-        internal virtual TextBox txtSchAIIncidental { get; set; }
-
-        internal virtual TextBox txtSchAIMainObject { get; set; }
-
-        internal virtual TextBox txtSchAIOthers { get; set; }
-
-        internal virtual TabPage TabPage22 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchER_Sheet1 { get; set; }
-
-        internal virtual TextBox txtOtherDonation { get; set; }
-
-        internal virtual TextBox txtGrantsReceivedFormGovt { get; set; }
-
-        internal virtual TextBox txtGrantsReceivedFromCompanie { get; set; }
-
-        internal virtual TextBox txtOthCurpusTotal { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprOtherAudit_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprMember_Sheet1 { get; set; }
-
-        internal virtual TextBox txtSpecificGrants { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprRegApprUnderITADtls_Sheet1 { get; set; }
-
-        internal virtual ComboBox cboSecExemptionClaimed { get; set; }
-
-        internal virtual TextBox txtSchAINetConsdrnTrnsfrCapAsst { get; set; }
-
-        internal virtual GroupBox grbITRDetails { get; set; }
-
-        internal virtual TextBox txtPassThroughIncome { get; set; }
-
-        internal virtual TextBox txtPartB1CGe { get; set; }
-
-        internal virtual TextBox txt7Total { get; set; }
-
-        internal virtual TextBox txtPreYrAggrIncome { get; set; }
 
         [MethodImpl(MethodImplOptions.NoInlining | MethodImplOptions.NoOptimization)]
         private void cboReturnType_SelectedIndexChanged(object sender, EventArgs e)
@@ -362,16 +269,6 @@ namespace ElveTra
             // The current-year loss is subtracted after the floor at zero, so the gross total
             // income shown can still be negative.
             txtGrossTotalIncome.Text = Conversions.ToString(Conversion.Val(txtIncChargbleTotal.Text) - Conversion.Val(txtCurrentYearLoss.Text));
-        }
-
-        private void sprOtherAudit_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
-        {
-            if (e.AdvanceNext)
-            {
-                FarPoint.Win.Spread.SheetView sheetView = sprOtherAudit_Sheet1;
-                FarPoint.Win.Spread.SheetView sheetView2 = sheetView;
-                sheetView.RowCount = checked(sheetView2.RowCount + 1);
-            }
         }
 
         private void sprMember_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)

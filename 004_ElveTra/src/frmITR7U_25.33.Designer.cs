@@ -10,7 +10,6 @@ namespace ElveTra;
 
 public partial class frmITR7U_25 : Form
 {
-	private int i;
 
     private void sprSchIA_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
     {

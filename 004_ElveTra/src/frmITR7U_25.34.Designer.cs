@@ -7,7 +7,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25 : System.Windows.Forms.Form
     {
-        private int i;
 
         private void txtIncomeChargeable11B_TextChanged(object sender, EventArgs e)
         {

@@ -7,7 +7,6 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7U_25 : Form
     {
         /// <summary>

@@ -10,9 +10,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25 : Form
     {
-        private int i;
-
-        private DataTable dtBS_OthRes;
 
         private void GeneratePatA_BS(ref BriteRex.API21.ITR7U_25MainJson.ITR7Json ITR7)
         {

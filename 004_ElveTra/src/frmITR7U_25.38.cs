@@ -12,7 +12,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25 : Form
     {
-        private int i;
 
         /// <summary>
         /// Builds a fresh ScheduleOA on the return passed by reference, replacing any earlier one,

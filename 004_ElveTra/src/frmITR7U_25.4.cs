@@ -2,17 +2,13 @@ using System;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 
-using ExcelAutomation;
 
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
 using Newtonsoft.Json.Linq;
 
-using GalreRen2025.ITR7U;
 
-using static ElveTra.ModuleGeneral;
-using static ElveTra.ModuleGeneralPartA;
 
 namespace ElveTra
 {

@@ -9,11 +9,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25 : Form
     {
-        /// <summary>
-        /// This is a form-level loop counter shared by both loops in GenerateScheduleFSI, so its
-        /// value after a call is NonEmptyRowCount.
-        /// </summary>
-        private int i;
 
         /// <summary>
         /// This fills the deemed-income schedule from the first seven rows of column 1 of the grid,

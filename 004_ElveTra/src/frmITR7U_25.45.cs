@@ -12,11 +12,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25 : System.Windows.Forms.Form
     {
-        /// <summary>
-        /// Shared loop counter for all four schedule loops. Each loop resets it to 0 before
-        /// starting, so the loops must stay sequential.
-        /// </summary>
-        private int i;
 
         /// <summary>
         /// Builds the IT, TDS2, TDS3 and TCS schedules of ITR7 from their grids. A schedule object

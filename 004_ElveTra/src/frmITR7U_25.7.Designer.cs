@@ -5,7 +5,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7U_25 : Form
     {
         [global::System.Runtime.CompilerServices.AccessedThroughProperty("cmdDetailsOfCoOwner")]

@@ -5,27 +5,6 @@ namespace ElveTra
 {
 	public partial class frmITR7U_25 : System.Windows.Forms.Form
 	{
-		private DataTable dtER_Expenses;
-		private DataTable dtER_OthInc;
-		private DataTable dtEC_CapitalExp;
-		private DataTable dtEC_OthInc;
-		private DataTable dtAI_OthInc;
-		private DataTable dtBS_OthRes;
-		private DataTable dtSTCG_LandDed;
-		private DataTable dtSTCG_Land;
-		private DataTable dtSTCG_2a;
-		private DataTable dtLTCG_2a;
-		private DataTable dtLTCG_10dDed;
-		private DataTable dtLTCG_2dDed;
-		private DataTable dtLTCG_DeemedInc;
-		private DataTable dtLTCG_Improve;
-		private DataTable dtLTCG_Land;
-		private DataTable dtLTCG_LandDed;
-		private DataTable dtSTCG_6FDed;
-		private DataTable dtSTCG_DeemedCG;
-		private DataTable dtBP_IncCredited;
-		private DataTable dtBP_Exempt;
-		private DataTable dtBP_Expendebited;
 		/// <summary>
 		/// Loads one DataTable per schedule from IT_TablePrint. "Saved" fetches the stored rows for
 		/// the current assessee and year. Any other mode builds empty tables with the same columns,

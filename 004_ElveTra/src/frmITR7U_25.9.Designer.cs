@@ -4,7 +4,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7U_25 : System.Windows.Forms.Form
     {
 
@@ -31,6 +30,7 @@ namespace ElveTra
         [global::System.Diagnostics.DebuggerStepThrough()]
         private void InitializeComponent()
         {
+            InitializeComponentViewCreate();
             TabPage22 = new System.Windows.Forms.TabPage();
             Label419 = new System.Windows.Forms.Label();
             Label612 = new System.Windows.Forms.Label();
@@ -576,6 +576,7 @@ namespace ElveTra
             TabPage22.ResumeLayout(false);
             TabPage22.PerformLayout();
             this.ResumeLayout(false);
+            InitializeComponentView();
         }
 
         private System.Windows.Forms.Label _Label419;

@@ -7,7 +7,6 @@ namespace ElveTra
 {
 	public partial class frmITR7U_25 : System.Windows.Forms.Form
 	{
-		private int i;
 		/// <summary>
 		/// Fills the pass-through income grid from SchedulePTI. Each fund or trust entry can
 		/// produce several rows, one per income head with a non-zero amount, and each row repeats

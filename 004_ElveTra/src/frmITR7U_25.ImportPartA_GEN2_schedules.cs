@@ -6,11 +6,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25 : System.Windows.Forms.Form
     {
-        /// <summary>
-        /// Shared row cursor for every grid loop below. Each loop must set it back to 0 first, or
-        /// it would start writing where the previous grid stopped.
-        /// </summary>
-        private int i;
 
         private void ImportSchedulePartA_Gen2(ref BriteRex.API21.ITR7U_25MainJson.ITR7Json ITR7)
         {

@@ -5,7 +5,7 @@ using System.Security.Cryptography;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
-using BriteRex.API21.ITR7U_25MainJson;
+using static BriteRex.API21.ITR7U_25MainJson;
 using BriteRex.API21;
 
 namespace ElveTra

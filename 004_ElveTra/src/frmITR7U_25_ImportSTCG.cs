@@ -2,10 +2,9 @@ using Microsoft.VisualBasic.CompilerServices;
 using System.Data;
 using System.Data.OleDb;
 using System.Windows.Forms;
-using BriteRex.API21.ITR7U_25MainJson;
+using static BriteRex.API21.ITR7U_25MainJson;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocIO;
-using FarPoint.Win.Spread.DrawingSpace;
 using Microsoft.VisualBasic;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread;
@@ -14,11 +13,6 @@ namespace ElveTra
 {
     public partial class frmITR7U_25 : System.Windows.Forms.Form
     {
-        private DataTable dtSTCG_LandDed;
-        private DataTable dtSTCG_Land;
-        private DataTable dtSTCG_2a;
-        private DataTable dtSTCG_6FDed;
-        private DataTable dtSTCG_DeemedCG;
 
         /// <summary>
         /// Loads the short-term capital gains schedule of the imported return into the STCG grids,

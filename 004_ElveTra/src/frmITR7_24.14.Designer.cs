@@ -6,8 +6,6 @@ using Microsoft.VisualBasic.CompilerServices;
 using System.Data;
 using System.Drawing;
 using System.Windows.Forms;
-using DITAddIns;
-using DITUtility.AddIns;
 
 namespace ElveTra
 {

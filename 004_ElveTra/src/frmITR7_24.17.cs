@@ -7,7 +7,7 @@ using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
 using Syncfusion.DocIO.DLS;
 using Word = Microsoft.Office.Interop.Word;
-using BriteRex.API21.ITR7_24MainJson;
+using static BriteRex.API21.ITR7_24MainJson;
 using System.Security.Cryptography;
 using System.ComponentModel;
 using Syncfusion.Pdf.Interactive;

@@ -7,7 +7,7 @@ using Syncfusion.DocIO.DLS;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
-using BriteRex.API21.ITR7_24MainJson;
+using static BriteRex.API21.ITR7_24MainJson;
 using static BriteRex.API21.ITR7_24MainJson.ITR7Json.PARTA_BSJson.SourcesOfFundJson.OwnFundJson;
 
 using static ElveTra.TPITRMod1;

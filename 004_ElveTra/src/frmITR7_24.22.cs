@@ -1,8 +1,6 @@
 #pragma warning disable
 using System.Windows.Forms;
-using DigiBanking;
 using FarPoint.Win.Spread.CellType;
-using FarPoint.Win.Spread.UndoRedo;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Microsoft.Win32;
@@ -12,10 +10,8 @@ using OpenQA.Selenium;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
 using Syncfusion.Pdf;
-using GalreRen2022_2023_20;
 using ElveTra;
 using BriteRex.API21;
-using static GalreRen2022_2023_20.cls_BriteRexR_AY2024_25;
 
 namespace ElveTra
 {

@@ -11,7 +11,7 @@ using MySql.Data.MySqlClient;
 using FarPoint.Win.Spread.CellType;
 using mshtml;
 using Newtonsoft.Json;
-using BriteRex.API21.ITR7_24MainJson;
+using static BriteRex.API21.ITR7_24MainJson;
 using Microsoft.Office.Interop;
 using OpenQA.Selenium;
 using OpenQA.Selenium.Interactions;

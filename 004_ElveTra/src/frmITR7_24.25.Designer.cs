@@ -6,7 +6,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7_24 : System.Windows.Forms.Form
     {
         private void mnuPrint_Click(object sender, System.EventArgs e)

@@ -1,4 +1,4 @@
-using BriteRex.API21.ITR7_24MainJson;
+using static BriteRex.API21.ITR7_24MainJson;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System;

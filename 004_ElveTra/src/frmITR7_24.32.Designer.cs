@@ -4,7 +4,7 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR7_24MainJson;
+using static BriteRex.API21.ITR7_24MainJson;
 
 namespace ElveTra
 {

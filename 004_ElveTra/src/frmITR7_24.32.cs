@@ -11,7 +11,6 @@ using SchedulePTIDtlsJson = BriteRex.API21.ITR7_24MainJson.ITR7Json.SchedulePTIJ
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR7_24 : Form
     {
         /// <summary>

@@ -13,7 +13,6 @@ using ElvaTec;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7_24 : System.Windows.Forms.Form
     {
         /// <summary>

@@ -3,7 +3,7 @@ using System.Collections.Generic;
 using System.Linq;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR7_24MainJson;
+using static BriteRex.API21.ITR7_24MainJson;
 
 namespace ElveTra
 {

@@ -293,8 +293,6 @@ namespace ElveTra
                 }
             }
         }
-
-        internal virtual FarPoint.Win.Spread.SheetView spr115BBI_Sheet1 { get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)] set; }
         
         private FarPoint.Win.Spread.FpSpread _SprScheduleR;
 

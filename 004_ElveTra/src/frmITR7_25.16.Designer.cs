@@ -7,31 +7,7 @@ using ElveTra;
 using System.Data.SqlClient;
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR7_25 : System.Windows.Forms.Form {
-
-        private string ITRDetailsTag;
-        private System.Data.DataTable dtER_Expenses;
-        private System.Data.DataTable dtER_OthInc;
-        private System.Data.DataTable dtEC_CapitalExp;
-        private System.Data.DataTable dtEC_OthInc;
-        private System.Data.DataTable dtAI_OthInc;
-        private System.Data.DataTable dtBS_OthRes;
-        private System.Data.DataTable dtSTCG_LandDed;
-        private System.Data.DataTable dtSTCG_Land;
-        private System.Data.DataTable dtSTCG_2a;
-        private System.Data.DataTable dtLTCG_2a;
-        private System.Data.DataTable dtLTCG_10dDed;
-        private System.Data.DataTable dtLTCG_2dDed;
-        private System.Data.DataTable dtLTCG_DeemedInc;
-        private System.Data.DataTable dtLTCG_Improve;
-        private System.Data.DataTable dtLTCG_Land;
-        private System.Data.DataTable dtLTCG_LandDed;
-        private System.Data.DataTable dtSTCG_6FDed;
-        private System.Data.DataTable dtSTCG_DeemedCG;
-        private System.Data.DataTable dtBP_IncCredited;
-        private System.Data.DataTable dtBP_Exempt;
-        private System.Data.DataTable dtBP_Expendebited;
         private void ITRDetailsLoad()
         {
             if (Operators.CompareString(ITRDetailsTag, "BP_IncCredited", false) != 0 & Operators.CompareString(ITRDetailsTag, "BP_Expendebited", false) != 0)
@@ -345,8 +321,5 @@ namespace ElveTra
 
             sprITRDetails_Change(null, null);
         }
-        internal virtual System.Windows.Forms.TextBox txtITRDetails { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprITRDetails_Sheet1 { get; set; }
     }
 }

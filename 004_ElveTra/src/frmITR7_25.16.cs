@@ -20,8 +20,6 @@ namespace ElveTra
 	public partial class frmITR7_25 : System.Windows.Forms.Form
 	{
 		private bool blnSaveReturn;
-		private System.Data.DataTable dtAssesseeInfo;
-		private System.Collections.ArrayList ArrPartBT1AppItem;
         private void sprSchKPartB_Change(System.Object sender, FarPoint.Win.Spread.ChangeEventArgs e)
 		{
 

@@ -18,7 +18,7 @@ namespace ElveTra
             // the error is shown and no control on the form is touched.
             if (Microsoft.VisualBasic.Information.IsNothing(_JsonData.ITR.ITR7))
             {
-                ElvaTec.TPITRMod1.ShowErrorMessage("Please select ITR-7 Json file.");
+                TPITRMod1.ShowErrorMessage("Please select ITR-7 Json file.");
             }
             else
             {

@@ -8,11 +8,6 @@ namespace ElveTra
 {
     public partial class frmITR7_25 : Form
     {
-        /// <summary>
-        /// Row cursor shared by every grid loop in this method, so it is reset to 0 before each
-        /// grid is filled.
-        /// </summary>
-        private int i;
 
         /// <summary>
         /// Copies the general section of a loaded ITR-7 return into the form controls and grids.

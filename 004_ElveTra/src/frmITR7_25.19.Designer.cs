@@ -9,7 +9,6 @@ namespace ElveTra
 {
 	public partial class frmITR7_25 : System.Windows.Forms.Form
 	{
-		int i;
 		private void ImportScheduleSH(ref ITR7_25MainJson.ITR7Json ITR7)
 		{
 			if (!(ITR7.ScheduleSH is null))

@@ -1,17 +1,12 @@
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System;
-using BriteRex.API21.ITR7_25MainJson;
+using static BriteRex.API21.ITR7_25MainJson;
 
 namespace ElveTra
 {
 	public partial class frmITR7_25 : System.Windows.Forms.Form
 	{
-		/// <summary>
-		/// Shared row cursor for every grid loop in this method; each block resets it to 0 before
-		/// filling its own grid.
-		/// </summary>
-		private int i;
 
         /// <summary>
         /// Copies the general-information section of the filing object into the form controls and
@@ -47,7 +42,7 @@ namespace ElveTra
 					cboAnnualReceipt.Text = Conversions.ToString(Interaction.IIf(Operators.CompareString(ITR7.PartA_GEN2.OtherDetailsFor7.OtherDetailsUs2_15.ActivityRendering2_15, "Y", false) == 0, "Yes", "No"));
 					// Only overwrites the text when a value is present, so a null leaves the
 					// previous contents of the box.
-					if(ITR7.PartA_GEN2.OtherDetailsFor7.OtherDetailsUs2_15.PercntAnyTrade is not null)
+					if(ITR7.PartA_GEN2.OtherDetailsFor7.OtherDetailsUs2_15.PercntAnyTrade != null)
 					{
 					    txtPercntAnyTrade.Text = Conversions.ToString(ITR7.PartA_GEN2.OtherDetailsFor7.OtherDetailsUs2_15.PercntAnyTrade);
 					}
@@ -174,7 +169,7 @@ namespace ElveTra
 					{
 						sprAuditDetails_Sheet1.Cells[i, 10].Text = AuditDtls.AudFrmAadhaar;
 					}
-					if ((AuditDtls.AckNumAudtRpt is not null))
+					if ((AuditDtls.AckNumAudtRpt != null))
 					{
 						sprAuditDetails_Sheet1.Cells[i, 11].Text = Conversions.ToString(AuditDtls.AckNumAudtRpt);
 					}

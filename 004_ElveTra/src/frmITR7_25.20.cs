@@ -4,7 +4,6 @@ using ElvaTec;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread.Model;
-using FarPoint.Win.Spread.UndoRedo;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
@@ -18,7 +17,6 @@ namespace ElveTra
 {
 	public partial class frmITR7_25 : System.Windows.Forms.Form
 	{
-		int i;
 
 		/// <summary>
 		/// Fills the Schedule I, D, IA, DA and J grids from an already-deserialised return, one

@@ -15,36 +15,14 @@ using Syncfusion.DocIO.DLS;
 
 using Newtonsoft.Json;
 using BriteRex.API21;
-using BriteRex.API21.ITR7_25MainJson;
+using static BriteRex.API21.ITR7_25MainJson;
 
 #endregion
 
 namespace ElveTra
 {
-    [Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7_25 : System.Windows.Forms.Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprSchER_Sheet1
-        {
-            get;set;
-        }
-        internal virtual System.Windows.Forms.TextBox txtTotalVDACG
-        {
-            get; set;
-        }
-        internal virtual System.Windows.Forms.TextBox txtTotalVDABP
-        {
-            get; set;
-        }
-        internal virtual FarPoint.Win.Spread.SheetView sprVDA_Sheet1
-        {
-            get; set;
-        }
-        internal virtual FarPoint.Win.Spread.SheetView SprScheduleR_Sheet1
-        {
-            get; set;
-        }
-        private DataTable dtER_OthInc;
 
 
         #region "Import VDA Schedule"

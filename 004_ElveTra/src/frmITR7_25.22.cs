@@ -4,29 +4,12 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
-using BriteRex.API21.ITR7_25MainJson;
+using static BriteRex.API21.ITR7_25MainJson;
 
 namespace ElveTra
 {
     public partial class frmITR7_25 : System.Windows.Forms.Form
     {
-        internal virtual TextBox txtTotalCGSTCG { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCGLand_Sheet1 { get; set; }
-
-        internal virtual TextBox txtSTCGSpecialRateIndiaDTAA { get; set; }
-
-        internal virtual TextBox txtSTCGNotChargeableToTaxDTAA { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCG4_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSTCG_Sheet1 { get; set; }
-
-        private System.Data.DataTable dtSTCG_LandDed;
-        private System.Data.DataTable dtSTCG_Land;
-        private System.Data.DataTable dtSTCG_2a;
-        private System.Data.DataTable dtSTCG_6FDed;
-        private System.Data.DataTable dtSTCG_DeemedCG;
 
         /// <summary>
         /// This method fills the short-term gain grids and appends rows to the detail tables. It

@@ -9,7 +9,6 @@ namespace ElveTra
         private string streReturnFileIntimation;
         private string strAckDate;
         private string strefilingPwd;
-        private string ITRDetailsTag;
 
         private void cboReturnType_SelectedIndexChanged(object sender, System.EventArgs e)
         {

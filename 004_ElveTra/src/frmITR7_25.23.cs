@@ -3,49 +3,13 @@ using System.Data;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR7_25MainJson;
+using static BriteRex.API21.ITR7_25MainJson;
 
 namespace ElveTra
 {
 
     public partial class frmITR7_25 : Form
     {
-        int i;
-
-        private DataTable dtAI_OthInc;
-
-        private DataTable dtLTCG_10dDed;
-
-        private DataTable dtLTCG_2dDed;
-
-        internal virtual TextBox txtHousePropIncome { get; set; }
-
-        internal virtual FarPoint.Win.Spread.FpSpread sprHouseProperty { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprHouseProperty_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprTenantDetails_Sheet1 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprITR2CoOwnerProp_Sheet1 { get; set; }
-
-        internal virtual TextBox txtSchAITotal { get; set; }
-
-        internal virtual TextBox txtSchAIAgri { get; set; }
-
-        internal virtual TextBox txtSchAIInterest { get; set; }
-
-        internal virtual TextBox txtSchAIDivident { get; set; }
-
-        internal virtual TextBox txtSchAICommission { get; set; }
-
-        internal virtual TextBox txtSchAIRent { get; set; }
-
-
-        internal virtual TextBox txtSchAIIncidental { get; set; }
-
-        internal virtual TextBox txtSchAIMainObject { get; set; }
-
-        internal virtual TextBox txtSchAIOthers { get; set; }
 
         internal virtual FarPoint.Win.Spread.SheetView sprSchduleIE3_Sheet1 { get; set; }
 
@@ -62,18 +26,6 @@ namespace ElveTra
         internal virtual TextBox txtAppIncTwrdsObjInstn { get; set; }
 
         internal virtual TextBox txtAccmltnOfInc { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprSchduleIE4_Sheet1 { get; set; }
-
-        internal virtual ComboBox cboIE2AnyIncomeTaxable { get; set; }
-
-        internal virtual TextBox txtSchAINetConsdrnTrnsfrCapAsst { get; set; }
-
-        internal virtual TextBox txtPassThroughIncome { get; set; }
-
-        internal virtual TextBox txtIE4GrossAnnualReceipt { get; set; }
-
-        internal virtual FarPoint.Win.Spread.SheetView sprHPInterest_Sheet1 { get; set; }
 
         private void ImportCGDeduction(string strTag, ref object ITR3)
         {
@@ -258,7 +210,7 @@ namespace ElveTra
                         sprHouseProperty_Sheet1.Cells[2, HPSNo + 1].Text = TPITRMod1.DecodeState(HPSRow.AddressDetailWithZipCode.StateCode);
                         // A null pin code leaves the pin cell unchanged rather than writing an
                         // empty string.
-                        if ((HPSRow.AddressDetailWithZipCode.PinCode is not null))
+                        if ((HPSRow.AddressDetailWithZipCode.PinCode != null))
                             sprHouseProperty_Sheet1.Cells[3, HPSNo + 1].Text = Convert.ToString(HPSRow.AddressDetailWithZipCode.PinCode);
 
                         // Only the exact uppercase "YES" counts as co-owned. The comparison is

@@ -6,7 +6,6 @@ using System.Windows.Forms;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7_25 : System.Windows.Forms.Form
     {
         private void sprSchER_Change(object sender, FarPoint.Win.Spread.ChangeEventArgs e)

@@ -18,12 +18,6 @@ using Syncfusion.Pdf;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
 using BriteRex.API21;
-using static ElveTra.Package;
-using static ElveTra.Server;
-using static ElveTra.Settings;
-using static ElveTra.Support;
-using static ElveTra.Report;
-using static ElveTra.UploadITR;
 using System.Diagnostics.Eventing.Reader;
 using System.Security.Policy;
 using static ElveTra.TPITRMod1;
@@ -35,8 +29,6 @@ namespace ElveTra
     public partial class frmITR7_25 : Form
     {
         private string ITRDetailsTag;
-        private int i;
-        private DataTable dtBS_OthRes;
 
         private void ImportScheduleSI(ref BriteRex.API21.ITR7_25MainJson.ITR7Json ITR7)
         {

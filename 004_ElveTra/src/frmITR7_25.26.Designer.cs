@@ -4,15 +4,12 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
 using System.Security.Cryptography;
-using BriteRex.API21.ITR7_25MainJson;
+using static BriteRex.API21.ITR7_25MainJson;
 
 namespace ElveTra
 {
     public partial class frmITR7_25
     {
-
-        private int i;
-        private System.Data.DataTable dtBS_OthRes;
 
 
         private void GeneratePatA_BS(ref ITR7Json ITR7)

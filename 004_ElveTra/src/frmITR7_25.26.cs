@@ -8,7 +8,7 @@ using OpenQA.Selenium.Firefox;
 using Syncfusion.DocIO.DLS;
 using Syncfusion.DocToPDFConverter;
 using BriteRex.API21;
-using BriteRex.API21.ITR7_25MainJson;
+using static BriteRex.API21.ITR7_25MainJson;
 
 namespace ElveTra
 {

@@ -6,8 +6,6 @@ namespace ElveTra
 {
     public partial class frmITR7_25 : System.Windows.Forms.Form
     {
-        private int i;
-        private System.Data.DataTable dtAI_OthInc;
 
         private void GenerateSchedule_LA_ET_VC(ref BriteRex.API21.ITR7_25MainJson.ITR7Json ITR7)
         {

@@ -14,9 +14,7 @@ namespace ElveTra
 {
 	public partial class frmITR7_25 : Form
 	{
-		private bool blnSaveReturn;
 		private string strFileName;
-		private string ITRDetailsTag;
 		private bool blnMMR;
 
 		/// <summary>

@@ -13,7 +13,6 @@ namespace ElveTra;
 
 public partial class frmITR7_25 : Form
 {
-	private bool blnSaveReturn;
 
 	private void ImportJson10b(string FileName)
 	{

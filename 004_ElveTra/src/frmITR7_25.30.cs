@@ -5,13 +5,12 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using static ElveTra.TPITRMod1;
-using BriteRex.API21.ITR7_25MainJson;
+using static BriteRex.API21.ITR7_25MainJson;
 
 namespace ElveTra
 {
     public partial class frmITR7_25 : Form
     {
-        private int i;
 
         /// <summary>
         /// Fills ITR7.PartA_GEN2 from the form. ITR7 must already exist, because only PartA_GEN2 is

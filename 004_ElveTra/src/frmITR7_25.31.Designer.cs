@@ -10,7 +10,6 @@ namespace ElveTra;
 
 public partial class frmITR7_25 : Form
 {
-    private int i;
 
     private void GenerateSchedule_IT_TDS2_TDS3_TCS(ref BriteRex.API21.ITR7_25MainJson.ITR7Json ITR7)
     {

@@ -9,7 +9,6 @@ namespace ElveTra
 {
 	public partial class frmITR7_25 : System.Windows.Forms.Form
 	{
-		private int i;
 		private void sprScheduleD_Change(object sender, FarPoint.Win.Spread.ChangeEventArgs e)
 		{
 			txtTotAmountAppliedPY.Text = Conversions.ToString(0);

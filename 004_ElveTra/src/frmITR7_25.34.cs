@@ -10,7 +10,6 @@ namespace ElveTra
 {
     public partial class frmITR7_25 : Form
     {
-        private int i;
 
         private void sprLTCG_Change(object sender, ChangeEventArgs e)
         {

@@ -10,7 +10,6 @@ namespace ElveTra
 {
     public partial class frmITR7_25 : Form
     {
-        private string ITRDetailsTag;
         /// <summary>
         /// Rebuilds the capital-gain loss set-off grid from the CGSetoff records of the current
         /// assessee and assessment year. With no records, only the cleared cells change.

@@ -1,7 +1,5 @@
 using ElvaTec;
-using DITUtility.DataToJson;
 using FarPoint.Win.Spread.CellType;
-using FH.ServiceLayer.custom;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Syncfusion.DocIO.DLS;
@@ -12,13 +10,9 @@ using System.Collections.Generic;
 using System.Windows.Forms;
 using BriteRex;
 using BriteRex.API21;
-using BriteRex.API21.ITR1_25MainJson;
-using static ElvaTec.DataToJson.DataToJSON;
+using static BriteRex.API21.ITR1_25MainJson;
 using Syncfusion.DocIO;
-using static ElvaTec.GenXMLAllFormMethods.AllMethods;
 using Newtonsoft.Json;
-using BriteRex.API19.Validations.common;
-using BriteRex.API21.common;
 using FarPoint.Win.Spread;
 
 

@@ -12,102 +12,13 @@ using System.Linq;
 using Newtonsoft.Json;
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7_25 : Form
     {
-        private int i;
-        internal virtual TextBox txtIncCharge115BBI { get; set; }
-        internal virtual TextBox txtFCorpusFundDonationOther80G2b { get; set; }
-        internal virtual SheetView sprSchER_Sheet1 { get; set; }
 
         internal virtual FarPoint.Win.Spread.FpSpread sprFirm { get; set; }
         internal virtual FarPoint.Win.Spread.FpSpread sprUnlisted { get; set; }
         internal virtual SheetView sprSchduleIE4_Sheet1 { get; set; }
-        internal virtual SheetView sprschJB_Sheet1 { get; set; }
-        internal virtual SheetView sprSchjA2_Sheet1 { get; set; }
-        internal virtual TextBox txtFCorpusFundDonation { get; set; }
-        internal virtual TextBox txtFCorpusFundDonationUS80G2b { get; set; }
-
-        internal virtual SheetView sprSTCG4_Sheet1 { get; set; }
-        internal virtual SheetView sprDeduct9_Sheet1 { get; set; }
-        internal virtual TextBox txtTotAmountNotAppliedCurrAY { get; set; }
-        internal virtual TextBox txtAccumulate15 { get; set; }
-
-        internal virtual FarPoint.Win.Spread.FpSpread sprSchDA { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprSchIA { get; set; }
-        internal virtual FarPoint.Win.Spread.FpSpread sprVDA { get; set; }
-        internal virtual TextBox txtIncExp1BUS80G { get; set; }
-        internal virtual TextBox txtIncExp3BUS80G { get; set; }
-        internal virtual TextBox txt7Total { get; set; }
-        internal virtual TextBox txtAmtDsllwblUs111RWS40AIA { get; set; }
-        internal virtual TextBox txtAmtExemption11D2017 { get; set; }
-        internal virtual TextBox txtTotalAddition { get; set; }
-        internal virtual TextBox txtBusinessTrustIncome { get; set; }
-        internal virtual CheckBox chkAuto6 { get; set; }
-        internal virtual TextBox txtTotalDed { get; set; }
-        internal virtual TextBox txtIncomeChargeableUs12 { get; set; }
-        internal virtual TextBox txtIncomeExemptionUs11 { get; set; }
-        internal virtual TextBox txtAmtAccumulated112 { get; set; }
-        internal virtual TextBox txtIncomeChargeable11B { get; set; }
-        internal virtual TextBox txtIncomeHeldUnderTrust { get; set; }
-        internal virtual TextBox txtAmtAccumulatedAmtTotal { get; set; }
-        internal virtual TextBox txtAmtAppliedSpecifiedMode { get; set; }
-        internal virtual TextBox txtRepaymentOfLoan { get; set; }
-        internal virtual TextBox txtCorpusNotExemption { get; set; }
-        internal virtual TextBox txtCorpusDonationUS80G { get; set; }
-        internal virtual TextBox txtCorpusOtherThan80G { get; set; }
-        internal virtual TextBox txtVoluntryCorpus { get; set; }
-        internal virtual TextBox txtAmtDeemedToBeApplied { get; set; }
-        internal virtual TextBox txtAmtApplied { get; set; }
-        internal virtual TextBox txtPartB312 { get; set; }
-        internal virtual TextBox txtPartB313 { get; set; }
-        internal virtual TextBox txtPartB310 { get; set; }
-        internal virtual TextBox txtPartB311 { get; set; }
-        internal virtual TextBox txtPartB37iiie { get; set; }
-        internal virtual TextBox txtT3LTCGDTAA { get; set; }
-        internal virtual TextBox txtT3LTCG20Per { get; set; }
-        internal virtual TextBox txtT3LTCG10Per { get; set; }
-        internal virtual TextBox txtT3STCGDTAA { get; set; }
-        internal virtual TextBox txtT3STCGApp { get; set; }
-        internal virtual TextBox txtT3STCG30Per { get; set; }
-        internal virtual TextBox txtT3STCG15Per { get; set; }
-        internal virtual TextBox txtPartB39 { get; set; }
-        internal virtual TextBox txtPartB37v { get; set; }
-        internal virtual TextBox txtPartB38 { get; set; }
-        internal virtual TextBox txtPartB37iv { get; set; }
-        internal virtual TextBox txtPartB37iiia { get; set; }
-        internal virtual TextBox txtPartB37i { get; set; }
-        internal virtual TextBox txtPartB37iiib { get; set; }
-        internal virtual TextBox txtPartB37iiic { get; set; }
-        internal virtual TextBox txtPartB37ii { get; set; }
-        internal virtual TextBox txtPartB34v { get; set; }
-        internal virtual TextBox txtPartB34iv { get; set; }
-        internal virtual TextBox txtSumPartB36 { get; set; }
-        internal virtual TextBox txttotalPartB34vi { get; set; }
-        internal virtual TextBox txtPartB34iii { get; set; }
-        internal virtual TextBox txtPartB35 { get; set; }
-        internal virtual TextBox txtPartB33vii { get; set; }
-        internal virtual TextBox txtPartB34ii { get; set; }
-        internal virtual TextBox txtPartB34i { get; set; }
-        internal virtual TextBox txttotalPartB33x { get; set; }
-        internal virtual TextBox txtPartB33ix { get; set; }
-        internal virtual TextBox txtPartB33viii { get; set; }
-        internal virtual TextBox txtPartB33ii { get; set; }
-        internal virtual TextBox txtPartB33v { get; set; }
-        internal virtual TextBox txtPartB33vi { get; set; }
-        internal virtual TextBox txtPartB33iii { get; set; }
-        internal virtual TextBox txtPartB33iv { get; set; }
-        internal virtual TextBox txtPartB33i { get; set; }
-        internal virtual TextBox txtPartB32 { get; set; }
-        internal virtual TextBox txtPartB31 { get; set; }
         internal virtual SheetView spr115BBI_Sheet1 { get; set; }
-        internal virtual TextBox txtIE4GrossAnnualReceipt { get; set; }
-        internal virtual TextBox txtExmpnotallowIT { get; set; }
-        internal virtual TextBox txtIncTaxAct { get; set; }
-        internal virtual SheetView Sprform10bb_Sheet1 { get; set; }
-
-        internal virtual TextBox txtT3LTCG125Per { get; set; }
-        internal virtual TextBox txtT3STCG20Per { get; set; }
 
         private void txtIncomeChargeable11B_TextChanged(object sender, EventArgs e)
         {

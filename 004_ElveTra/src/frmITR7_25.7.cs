@@ -61,8 +61,6 @@ namespace ElveTra
         [global::System.Runtime.CompilerServices.AccessedThroughProperty("Label885")]
         private Label _Label885;
 
-        private DataTable dtAssesseeInfo;
-
         /// <summary>
         /// Setting this property unhooks the handler from the previous text box before hooking it
         /// to the new one, so a handler is never attached twice or left on a discarded control.

@@ -10,13 +10,6 @@ namespace ElveTra
 {
     public partial class frmITR7_25 : Form
     {
-        private int i;
-
-        private DataTable dtBP_IncCredited;
-
-        private DataTable dtBP_Exempt;
-
-        private DataTable dtBP_Expendebited;
 
         /// <summary>
         /// Copies Schedule BP from an imported ITR-7 JSON object into the grid sprSchBP_Sheet1 and

@@ -5,17 +5,12 @@ using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using BriteRex.API21;
-using BriteRex.API21.ITR7_25MainJson;
+using static BriteRex.API21.ITR7_25MainJson;
 
 namespace ElveTra
 {
     public partial class frmITR7_25
     {
-        /// <summary>
-        /// This field is the row index shared by the grouping loop and the clearing loop. Both
-        /// loops reset it to zero before use.
-        /// </summary>
-        private int i;
 
         /// <summary>
         /// Copies the seven deemed and excess income figures from column 1 of the 115BBI grid, rows

@@ -9,7 +9,6 @@ namespace ElveTra
 	public partial class frmITR7_25
 		: Form
 	{
-		private int i;
 
         /// <summary>
         /// Pressing forward past the last row appends an empty row, so the grid grows as entries

@@ -1,3 +1,4 @@
+using Interaction = Microsoft.VisualBasic.Interaction;
 using System;
 using System.ComponentModel;
 using System.Data;
@@ -11,10 +12,7 @@ using Newtonsoft.Json.Linq;
 using OpenQA.Selenium;
 using OpenQA.Selenium.Interactions;
 using ElveTra.My;
-using ElveTra.NET5;
-using ElveTra.VisualBasic;
 using static ElveTra.TPITRMod1;
-using static ElveTra.TPITRMod1.Required_Variables_in_ITR70_Changelog;
 
 namespace ElveTra
 {

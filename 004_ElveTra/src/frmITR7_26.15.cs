@@ -18,7 +18,6 @@ namespace ElveTra
 {
     public partial class frmITR7_26 : System.Windows.Forms.Form
     {
-        private bool blnSaveReturn;
 
         DataTable dtAssesseeInfo;
 

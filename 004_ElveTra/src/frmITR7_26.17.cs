@@ -8,7 +8,6 @@ namespace ElveTra
 {
 	public partial class frmITR7_26 : System.Windows.Forms.Form
 	{
-		int i;
 		/// <summary>
 		/// Copies the saved Part A general-information data into the form controls and grids.
 		/// Fields behind a null or format check keep whatever the control already held when the

@@ -4,7 +4,6 @@ namespace ElveTra
 {
     public partial class frmITR7_26 : System.Windows.Forms.Form
     {
-        private int i;
 
         private void ImportSchedulePartA_Gen2(ref BriteRex.API21.ITR7_26MainJson.ITR7Json ITR7)
         {

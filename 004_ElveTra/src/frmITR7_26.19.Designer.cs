@@ -2,7 +2,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
 using System.Windows.Forms;
-using BriteRex.API21.ITR7_26MainJson;
+using static BriteRex.API21.ITR7_26MainJson;
 
 namespace ElveTra
 {

@@ -162,7 +162,7 @@ namespace ElveTra
                             // fair-market-value row, and only when a full consideration is
                             // present.
                             dtLTCG_2a.Clear();
-                            if (ITR7.ScheduleCG.LongTermCapGain.SlumpSaleInLtcgDtls.SlumpSaleInLtcg.FullConsideration is not null)
+                            if (ITR7.ScheduleCG.LongTermCapGain.SlumpSaleInLtcgDtls.SlumpSaleInLtcg.FullConsideration != null)
                             {
                                 DataRow dr = dtLTCG_2a.NewRow();
 

@@ -10,8 +10,6 @@ namespace ElveTra
     public partial class frmITR7_26 : Form
     {
 
-        private DataTable dtER_OthInc;
-
         private void ImportScheduleVDA(ref BriteRex.API21.ITR7_26MainJson.ITR7Json ITR7)
         {
             short iRow = 0;

@@ -9,24 +9,8 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[DesignerGenerated()]
 	public partial class frmITR7_26 : Form
 	{
-
-		internal virtual TextBox txtHousePropIncome { get; set; }
-		internal virtual FarPoint.Win.Spread.FpSpread sprHouseProperty { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprHouseProperty_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprTenantDetails_Sheet1 { get; set; }
-		internal virtual FarPoint.Win.Spread.SheetView sprITR2CoOwnerProp_Sheet1 { get; set; }
-		internal virtual TextBox txtSchAITotal { get; set; }
-		internal virtual TextBox txtSchAIAgri { get; set; }
-		internal virtual TextBox txtSchAIInterest { get; set; }
-		internal virtual TextBox txtSchAIDivident { get; set; }
-		internal virtual TextBox txtSchAICommission { get; set; }
-		internal virtual TextBox txtSchAIRent { get; set; }
-		internal virtual TextBox txtSchAIIncidental { get; set; }
-		internal virtual TextBox txtSchAIMainObject { get; set; }
-		internal virtual TextBox txtSchAIOthers { get; set; }
 		internal virtual FarPoint.Win.Spread.SheetView sprSchduleIE3_Sheet1 { get; set; }
 		internal virtual TextBox txtArrearRent25B { get; set; }
 		internal virtual TextBox txtIE2TotRcptVoluntaryContr { get; set; }
@@ -36,16 +20,7 @@ namespace ElveTra
 		internal virtual TextBox txtAppIncTwrdsObjInstn { get; set; }
 		internal virtual TextBox txtAccmltnOfInc { get; set; }
 		internal virtual FarPoint.Win.Spread.SheetView sprSchduleIE4_Sheet1 { get; set; }
-		internal virtual ComboBox cboIE2AnyIncomeTaxable { get; set; }
-		internal virtual TextBox txtSchAINetConsdrnTrnsfrCapAsst { get; set; }
-		internal virtual TextBox txtPassThroughIncome { get; set; }
-		internal virtual TextBox txtIE4GrossAnnualReceipt { get; set; }
 		internal virtual FarPoint.Win.Spread.SheetView sprHPInterest_Sheet1 { get; set; }
-
-		int i;
-		DataTable dtAI_OthInc;
-		DataTable dtLTCG_10dDed;
-		DataTable dtLTCG_2dDed;
 
 		private void ImportCGDeduction(string strTag, ref object ITR3)
 		{

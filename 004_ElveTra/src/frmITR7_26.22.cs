@@ -4,18 +4,13 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using Microsoft.VisualBasic;
-using BriteRex.API21.ITR7_26MainJson;
+using static BriteRex.API21.ITR7_26MainJson;
 using Information = Microsoft.VisualBasic.Information;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7_26 : Form
     {
-        int i;
-        DataTable dtBP_IncCredited;
-        DataTable dtBP_Exempt;
-        DataTable dtBP_Expendebited;
 
         /// <summary>
         /// Copies the CorpScheduleBP section of the imported return into the schedule and set-off

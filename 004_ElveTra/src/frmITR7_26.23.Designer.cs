@@ -7,7 +7,6 @@ namespace ElveTra
 {
     public partial class frmITR7_26 : System.Windows.Forms.Form
     {
-        private int i;
 
         private void ImportScheduleSH(ref ITR7_26MainJson.ITR7Json ITR7)
         {

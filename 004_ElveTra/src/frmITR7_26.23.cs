@@ -8,19 +8,12 @@ using static ElveTra.TPITRMod1;
 
 namespace ElveTra
 {
-    [DesignerGenerated]
     public partial class frmITR7_26 : Form
     {
-        internal virtual FarPoint.Win.Spread.SheetView sprCurrYearSetoff_Sheet1 { get; set; }
         internal virtual FarPoint.Win.Spread.FpSpread sprIncChargebleIT3 { get; set; }
         internal virtual FarPoint.Win.Spread.SheetView sprIncChargebleIT3_Sheet1 { get; set; }
         internal virtual TextBox txtSITAXTotal { get; set; }
         internal virtual TextBox txtSchdSITotal { get; set; }
-        internal virtual FarPoint.Win.Spread.SheetView sprBalanceSheet_Sheet1 { get; set; }
-
-        private string ITRDetailsTag;
-        private int i;
-        private DataTable dtBS_OthRes;
 
         /// <summary>
         /// Loads the special-rate income schedule into sprIncChargebleIT3, one grid row per

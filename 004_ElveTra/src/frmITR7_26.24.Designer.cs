@@ -6,7 +6,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace ElveTra
 {
-	[Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
 	public partial class frmITR7_26 : System.Windows.Forms.Form
 	{
 		private void sprSchER_Change(Object sender, FarPoint.Win.Spread.ChangeEventArgs e)

@@ -1,8 +1,6 @@
 using System.Windows.Forms;
-using Commonfunctions;
 using FarPoint.Win.Spread;
 using ElvaTec;
-using ITR4_2024_File;
 using MySql.Data.MySqlClient;
 using Newtonsoft.Json;
 using System.IO.Compression;
@@ -12,17 +10,11 @@ using System.Xml.XPath;
 using formField = global::Microsoft.Office.Interop.Word.FormField;
 using System.Data.SqlClient;
 using System.Data.SqlTypes;
-using clsEncDec = ElveTra.clsEncDec;
-using ITR7 = ElveTra.ITR7;
-using T_26 = ElveTra.T_26;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using TINNET;
-using ElveTra.Properties;
 
 namespace ElveTra
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class frmITR7_26 : System.Windows.Forms.Form
     {
 

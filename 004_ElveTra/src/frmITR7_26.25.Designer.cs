@@ -11,9 +11,7 @@ namespace ElveTra
 {
     public partial class frmITR7_26 : System.Windows.Forms.Form
     {
-        private bool blnSaveReturn;
         private string strFileName;
-        private string ITRDetailsTag;
         private bool blnMMR;
 
         private void sprDtlsEquityShareEndPrvYr_Advance(object sender, AdvanceEventArgs e)

@@ -3,11 +3,7 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using FarPoint.Win.Spread;
-using GalrerenAPI8.PANAPI;
 using Newtonsoft.Json;
-using GalrerenAPI8;
-using GalreRen.ITRNew.TIN;
-using GalreRen.ITRNew.CommonFormFeatures;
 
 namespace ElveTra
 {

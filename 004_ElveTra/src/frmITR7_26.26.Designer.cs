@@ -9,7 +9,6 @@ namespace ElveTra
 {
     public partial class frmITR7_26 : Form
     {
-        private int i;
 
         private void GeneratePartA_GEN2(ref BriteRex.API21.ITR7_26MainJson.ITR7Json ITR7)
         {

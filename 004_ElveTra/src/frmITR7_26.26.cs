@@ -6,7 +6,7 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR7_26MainJson;
+using static BriteRex.API21.ITR7_26MainJson;
 using ElveTra;
 
 namespace ElveTra

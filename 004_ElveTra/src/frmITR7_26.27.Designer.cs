@@ -6,8 +6,6 @@ namespace ElveTra
 {
     public partial class frmITR7_26 : System.Windows.Forms.Form
     {
-        private int i;
-        private System.Data.DataTable dtBS_OthRes;
 
         private void GeneratePatA_BS(ref BriteRex.API21.ITR7_26MainJson.ITR7Json ITR7)
         {

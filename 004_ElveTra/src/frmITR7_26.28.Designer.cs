@@ -8,7 +8,6 @@ namespace ElveTra
 {
     public partial class frmITR7_26 : Form
     {
-        private int i;
 
         private void sprLTCGLand_Change(object sender, FarPoint.Win.Spread.ChangeEventArgs e)
         {

@@ -12,7 +12,6 @@ namespace ElveTra
 {
     public partial class frmITR7_26 : Form
     {
-        private string ITRDetailsTag;
 
         private void CGIntraSetoff()
         {

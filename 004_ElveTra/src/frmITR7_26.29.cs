@@ -26,8 +26,6 @@ namespace ElveTra
 
 		private string strefilingPwd;
 
-		private string ITRDetailsTag;
-
 		private void cboReturnType_SelectedIndexChanged(object sender, EventArgs e)
 		{
 			streReturnFile = TPITRMod1.DBPath + "\\ITR\\ITR-7 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY;

@@ -10,7 +10,6 @@ using MySql.Data.MySqlClient;
 using OpenQA.Selenium;
 using OpenQA.Selenium.Chrome;
 using OpenQA.Selenium.Support.UI;
-using ElveTra.Properties;
 
 namespace ElveTra;
 

@@ -7,7 +7,6 @@ namespace ElveTra
 {
 	public partial class frmITR7_26 : Form
 	{
-		private int i;
 
 		private void GenerateSchedule_IT_TDS2_TDS3_TCS(ref global::BriteRex.API21.ITR7_26MainJson.ITR7Json ITR7)
 		{

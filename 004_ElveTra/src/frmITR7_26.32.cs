@@ -7,7 +7,7 @@ using System.Drawing.Text;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using BriteRex.API21;
-using BriteRex.API21.ITR7_26MainJson;
+using static BriteRex.API21.ITR7_26MainJson;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 

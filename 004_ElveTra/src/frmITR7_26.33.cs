@@ -15,7 +15,6 @@ using ITR7Json = BriteRex.API21.ITR7_26MainJson.ITR7Json;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7_26 : Form
     {
         /// <summary>

@@ -13,9 +13,6 @@ namespace ElveTra
 {
 	public partial class frmITR7_26 : global::System.Windows.Forms.Form
 	{
-		private int i;
-
-		private DataTable dtAI_OthInc;
 		/// <summary>
 		/// Fills SchedulePP (13A only), ScheduleET (13B only) and ScheduleVC (always) from the LA
 		/// and ET grids and the VC text boxes. ScheduleVC is replaced on every call, even when

@@ -1,7 +1,6 @@
 #pragma warning disable 0105
 using System;
 using System.Collections.Generic;
-using FarPoint.Excel;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using Microsoft.VisualBasic;

@@ -9,10 +9,8 @@ using static BriteRex.API21.ITR7_26MainJson.ITR7Json;
 
 namespace ElveTra
 {
-    [DesignerGenerated()]
     public partial class frmITR7_26 : Form
     {
-        int i;
 
         /// <summary>
         /// Rebuilds the whole ScheduleOA on each call, so any values an earlier call left on

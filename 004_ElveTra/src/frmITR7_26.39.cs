@@ -5,15 +5,12 @@ using System.Windows.Forms;
 using FarPoint.Win.Spread;
 using FarPoint.Win.Spread.CellType;
 using FarPoint.Win.Spread.Model;
-using FarPoint.Win.Spread.UndoRedo;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using Newtonsoft.Json;
 using OpenQA.Selenium;
 using OpenQA.Selenium.Support.UI;
 using Syncfusion.DocIO.DLS;
-using static ElveTra.mdlMain;
-using Application = Syncfusion.DocIO.DLS.Application;
 
 namespace ElveTra
 {

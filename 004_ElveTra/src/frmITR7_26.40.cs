@@ -4,13 +4,12 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BriteRex.API21.ITR7_26MainJson;
+using static BriteRex.API21.ITR7_26MainJson;
 
 namespace ElveTra;
 
 public partial class frmITR7_26 : Form
 {
-	private int i;
 
 	/// <summary>
 	/// Copies the seven deemed-income rows from column 1 of the grid as they stand. Total is taken

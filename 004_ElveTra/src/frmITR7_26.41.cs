@@ -2,7 +2,6 @@ namespace ElveTra
 {
     public partial class frmITR7_26 : System.Windows.Forms.Form
     {
-        private int i;
 
         private void sprSchIA_Advance(object sender, FarPoint.Win.Spread.AdvanceEventArgs e)
         {

@@ -14,7 +14,6 @@ namespace ElveTra
 {
 	public partial class frmITR7_26 : Form
 	{
-		private int i;
 
 		private void txtIncomeChargeable11B_TextChanged(object sender, EventArgs e)
 		{
@@ -184,17 +183,17 @@ namespace ElveTra
 		private void sprVDA_MouseDown(object sender, MouseEventArgs e)
 		{
 			// Records which grid was clicked last so shared commands act on that grid.
-			DORLETIAMod1.activeSpread = sprVDA;
+			TPITRMod1.activeSpread = sprVDA;
 		}
 
 		private void sprSchIA_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = sprSchIA;
+			TPITRMod1.activeSpread = sprSchIA;
 		}
 
 		private void sprSchDA_MouseDown(object sender, MouseEventArgs e)
 		{
-			DORLETIAMod1.activeSpread = sprSchDA;
+			TPITRMod1.activeSpread = sprSchDA;
 		}
 
 		private void txtCorpusDonationUS80G_TextChanged_1(object sender, EventArgs e)

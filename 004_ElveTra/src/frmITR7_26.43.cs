@@ -8,7 +8,6 @@ namespace ElveTra
 {
     public partial class frmITR7_26 : System.Windows.Forms.Form
     {
-        int i;
         /// <summary>
         /// Rebuilds every Schedule D total from zero on each cell change, so the text boxes never
         /// carry a stale sum; each total box is both accumulator and result.

@@ -31,8 +31,6 @@ namespace ElveTra
         [AccessedThroughProperty("Label667")]
         private Label _Label667;
 
-        private DataTable dtAssesseeInfo;
-
         internal virtual Label Label858
         {
             get

@@ -6,8 +6,6 @@ namespace ElveTra
 	using FarPoint.Win.Spread;
 	using Microsoft.VisualBasic;
 	using Microsoft.VisualBasic.CompilerServices;
-	using ElveTra.BaseClasses;
-	using ElveTra.MainForm;
 
 	public partial class frmITR7_26 : System.Windows.Forms.Form
 	{

@@ -8,15 +8,6 @@ namespace ElveTra;
 
 public partial class frmITR7_26 : Form
 {
-	private DataTable dtSTCG_LandDed;
-
-	private DataTable dtSTCG_Land;
-
-	private DataTable dtSTCG_2a;
-
-	private DataTable dtSTCG_6FDed;
-
-	private DataTable dtSTCG_DeemedCG;
 
 	/// <summary>
 	/// Copies the short-term capital gains part of an imported ITR-7 return into the land grid

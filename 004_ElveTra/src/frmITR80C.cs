@@ -30,7 +30,7 @@ namespace ElveTra
         private void frm888_Load(object sender, EventArgs e)
         {
             Control argobjMain = Panel1;
-            DORLETIAMod1.TextBackColor(ref argobjMain);
+            TPITRMod1.TextBackColor(ref argobjMain);
             Panel1 = (Panel)argobjMain;
             LoadSignatoryName();
             // Subscribed only after LoadSignatoryName binds the data, so the selection changes
@@ -49,12 +49,12 @@ namespace ElveTra
                 grpUploadXML.Size = new System.Drawing.Size(703, 59);
                 grpSignatory.Location = new System.Drawing.Point(15, 108);
                 grpSignatory.Size = new System.Drawing.Size(700, 58);
-                txtXmlPath.Text = DORLETIAMod1.strITRFile;
+                txtXmlPath.Text = TPITRMod1.strITRFile;
                 // The stored path is only parsed when it ends in ".xml" (case-sensitive);
                 // otherwise ItrFormDetail keeps whatever value it had before.
-                if ((DORLETIAMod1.strITRFile ?? "") != (null ?? "") && DORLETIAMod1.strITRFile.EndsWith(".xml"))
+                if ((TPITRMod1.strITRFile ?? "") != (null ?? "") && TPITRMod1.strITRFile.EndsWith(".xml"))
                 {
-                    ItrFormDetail = SDU.GetFormDetails(DORLETIAMod1.strITRFile);
+                    ItrFormDetail = SDU.GetFormDetails(TPITRMod1.strITRFile);
                 }
             }
         }

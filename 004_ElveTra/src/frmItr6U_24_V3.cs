@@ -233,6 +233,7 @@ namespace ElveTra
 			this.dtOL_RecOth = new DataTable();
 			this.dtOL_Payment = new DataTable();
 			this.intM = 0;
+			InitializeState();
 			// The tables and flags are set before InitializeComponent, so they already exist when
 			// designer-wired handlers first fire.
 			this.InitializeComponent();

@@ -73,7 +73,7 @@ namespace ElveTra
 			this.sprOI.Location = new System.Drawing.Point(90, 157);
 			this.sprOI.Margin = new System.Windows.Forms.Padding(4);
 			this.sprOI.Name = "sprOI";
-			this.sprOI.RightToLeft = System.Windows.Forms.RightToLeft.No;
+			((System.Windows.Forms.Control)this.sprOI).RightToLeft = System.Windows.Forms.RightToLeft.No;
 			this.sprOI.Sheets.AddRange(new FarPoint.Win.Spread.SheetView[] {this.sprOI_Sheet1});
 			this.sprOI.Size = new System.Drawing.Size(1385, 1262);
 			this.sprOI.TabIndex = 112;
@@ -1688,15 +1688,5 @@ namespace ElveTra
 			this.PerformLayout();
 
 		}
-
-		internal Panel Panel1;
-		internal FarPoint.Win.Spread.FpSpread sprOI;
-		internal FarPoint.Win.Spread.SheetView sprOI_Sheet1;
-		internal Label lblname;
-		internal Label Label4;
-		internal Label Label3;
-		internal Label Label2;
-		internal Label Label1;
-		internal Button btnOk;
 	}
 }

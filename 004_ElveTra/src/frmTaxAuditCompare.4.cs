@@ -1,4 +1,5 @@
 #pragma warning disable CS1912
+using Interaction = Microsoft.VisualBasic.Interaction;
 using FarPoint.Win.Spread;
 using Newtonsoft.Json.Linq;
 using OpenQA.Selenium;
@@ -11,7 +12,6 @@ using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using GalreRenFileVB201920;
 
 namespace ElveTra
 {

@@ -8,10 +8,7 @@ using System.Windows.Forms;
 using OpenQA.Selenium;
 using OpenQA.Selenium.Support.Events;
 using BriteRex.API21;
-using BriteRex.API21.ITR2U_24MainJson.ITRJson;
-using static ElveTra.ITRMod21.ITRAPIMod21;
-using static ElveTra.ITRMod21.TPITRMod1;
-using static ElveTra.ITRMod21.Validationss;
+using static BriteRex.API21.ITR2U_24MainJson.ITRJson;
 namespace ElveTra
 {
     public partial class frmITR2U_24 : System.Windows.Forms.Form

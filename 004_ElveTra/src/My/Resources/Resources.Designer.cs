@@ -93,5 +93,15 @@ namespace ElveTra.My.Resources {
                 return ((System.Drawing.Bitmap)(obj));
             }
         }
+        
+        /// <summary>
+        ///   Looks up a localized resource of type System.Drawing.Bitmap.
+        /// </summary>
+        internal static System.Drawing.Bitmap GalreRen11__1116_11 {
+            get {
+                object obj = ResourceManager.GetObject("GalreRen11 (1116)11", resourceCulture);
+                return ((System.Drawing.Bitmap)(obj));
+            }
+        }
     }
 }

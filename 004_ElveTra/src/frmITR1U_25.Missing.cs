@@ -1,0 +1,31 @@
+// Members that frmITR1U_25's files name and that no file of this part (nor a form of the same return in
+// another year) holds: the handlers are empty, the jobs report that their code is missing, the controls
+// are declared so that the view creates them.
+namespace ElveTra
+{
+    public partial class frmITR1U_25
+    {
+        // Called in this form; no file of the part holds its body.
+        private dynamic FillFromDataBase(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR1U_25.FillFromDataBase");
+            return false;
+        }
+
+        // Named by the control's property (or a call) in this form; no file of the part holds its body.
+        private void ITR1_Load(object sender, global::System.EventArgs e)
+        {
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic WordPopulation(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR1U_25.WordPopulation");
+            return false;
+        }
+
+        internal global::FarPoint.Win.Spread.FpSpread sprDeduction_Sheet1Ref;
+
+        internal global::FarPoint.Win.Spread.FpSpread sprOS_Sheet1Ref;
+    }
+}

@@ -1,0 +1,61 @@
+// Members that frmITR1_24's files name and that no file of this part (nor a form of the same return in
+// another year) holds: the handlers are empty, the jobs report that their code is missing, the controls
+// are declared so that the view creates them.
+namespace ElveTra
+{
+    public partial class frmITR1_24
+    {
+        // Called in this form; no file of the part holds its body.
+        private dynamic ConnectDB(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR1_24.ConnectDB");
+            return false;
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic DataUpload(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR1_24.DataUpload");
+            return false;
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic FillFromDataBase(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR1_24.FillFromDataBase");
+            return false;
+        }
+
+        // Named by the control's property (or a call) in this form; no file of the part holds its body.
+        private void ITR1_Load(object sender, global::System.EventArgs e)
+        {
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic InitializeFormControls(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR1_24.InitializeFormControls");
+            return false;
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic SaveITR2024(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR1_24.SaveITR2024");
+            return false;
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic WordPopulation(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR1_24.WordPopulation");
+            return false;
+        }
+
+        internal global::System.Windows.Forms.ComboBox cboResidentialStatus;
+
+        internal global::System.Windows.Forms.MaskedTextBox mskChequeIssueDate;
+
+        internal global::FarPoint.Win.Spread.SheetView sprDTAA_Sheet1;
+    }
+}

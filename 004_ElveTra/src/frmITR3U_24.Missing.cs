@@ -1,0 +1,78 @@
+// Members that frmITR3U_24's files name and that no file of this part (nor a form of the same return in
+// another year) holds: the handlers are empty, the jobs report that their code is missing, the controls
+// are declared so that the view creates them.
+namespace ElveTra
+{
+    public partial class frmITR3U_24
+    {
+        // Called in this form; no file of the part holds its body.
+        private dynamic CheckJsonFileForValidation(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR3U_24.CheckJsonFileForValidation");
+            return false;
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic FillfromDataBase(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR3U_24.FillfromDataBase");
+            return false;
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic GenerateJSon(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR3U_24.GenerateJSon");
+            return false;
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic WordITRV_Preview(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR3U_24.WordITRV_Preview");
+            return false;
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic WordPopulation(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR3U_24.WordPopulation");
+            return false;
+        }
+
+        // Named by the control's property (or a call) in this form; no file of the part holds its body.
+        private void frmITR3_Load(object sender, global::System.EventArgs e)
+        {
+        }
+
+        // Named by the control's property (or a call) in this form; no file of the part holds its body.
+        private void sprBusinessActivity_SubEditorOpening(object sender, global::System.EventArgs e)
+        {
+        }
+
+        // Named by the control's property (or a call) in this form; no file of the part holds its body.
+        private void sprCGDeduction115F_Change(object sender, global::System.EventArgs e)
+        {
+        }
+
+        // Named by the control's property (or a call) in this form; no file of the part holds its body.
+        private void sprCGDeduction54F_Change(object sender, global::System.EventArgs e)
+        {
+        }
+
+        // Named by the control's property (or a call) in this form; no file of the part holds its body.
+        private void sprManu_Ac_Ind_Change(object sender, global::System.EventArgs e)
+        {
+        }
+
+        // Named by the control's property (or a call) in this form; no file of the part holds its body.
+        private void txtPartBDeductionAllowable_TextChanged(object sender, global::System.EventArgs e)
+        {
+        }
+
+        // Named by the control's property (or a call) in this form; no file of the part holds its body.
+        private void txtTotalDeduction54_TextChanged(object sender, global::System.EventArgs e)
+        {
+        }
+    }
+}

@@ -1,0 +1,41 @@
+// Members that frmITR4_25's files name and that no file of this part (nor a form of the same return in
+// another year) holds: the handlers are empty, the jobs report that their code is missing, the controls
+// are declared so that the view creates them.
+namespace ElveTra
+{
+    public partial class frmITR4_25
+    {
+        // Called in this form; no file of the part holds its body.
+        private dynamic FillfromDataBase(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR4_25.FillfromDataBase");
+            return false;
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic ImportJSon(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR4_25.ImportJSon");
+            return false;
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic WordITRV_Preview(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR4_25.WordITRV_Preview");
+            return false;
+        }
+
+        // Called in this form; no file of the part holds its body.
+        private dynamic WordPopulation(params object[] args)
+        {
+            TPITRMod1.JobNotInPart("frmITR4_25.WordPopulation");
+            return false;
+        }
+
+        // Named by the control's property (or a call) in this form; no file of the part holds its body.
+        private void frmITR4S_Load(object sender, global::System.EventArgs e)
+        {
+        }
+    }
+}

@@ -36,7 +36,7 @@ Partial Public Class frmBulkITR1
             ' characters of strAY. For example, PAN cell P and strAY starting "AAAA" give
             ' "<folder>\P1OAAAA.xml". Two rows with the same PAN write the same path, and the
             ' later row replaces the earlier file.
-            strFileName = strFilePath & "\" & sprITR_Sheet1.Cells(intRow, 5).Text & "1O" & Left(strAY, 4) & ".xml"
+            strFileName = strFilePath & "\" & sprITR_Sheet1.Cells(intRow, 5).Text & "1O" & Microsoft.VisualBasic.Left(strAY, 4) & ".xml"
 
             ' UTF8Encoding(False) writes UTF-8 without a byte order mark. An existing file at this
             ' path is replaced.

@@ -249,7 +249,7 @@ ERR1:
         Else
             sprIncChargebleIT3_Sheet1.Cells(M, enumScheduleIT3.Description).Text = "111A (STCG on shares where STT paid)"
             sprIncChargebleIT3_Sheet1.Cells(M, enumScheduleIT3.Rate).Text = 0.15
-            sprIncChargebleIT3_Sheet1.Cells(M, eSheduleIT3.Tax).Text = STCGIncome
+            sprIncChargebleIT3_Sheet1.Cells(M, enumScheduleIT3.Tax).Text = STCGIncome
             sprIncChargebleIT3_Sheet1.Cells(M, enumScheduleIT3.Tax).Text = 0
             M = M + 1
 

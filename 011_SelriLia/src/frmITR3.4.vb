@@ -29,15 +29,15 @@ Partial Public Class frmITR3
             ' PAN, "_ITR-2_", the first four characters of the assessment year and "_N_0001". For
             ' example, an AY of "2017-18" gives "<PAN>_ITR-2_2017_N_0001".
             If chkERI.Checked = True Then
-                objOpenFileDialog.FileName = txtPAN.Text & "_ITR-2_" & Left(txtAY.Text, 4) & "_N_0001"
+                objOpenFileDialog.FileName = txtPAN.Text & "_ITR-2_" & Microsoft.VisualBasic.Left(txtAY.Text, 4) & "_N_0001"
             ElseIf cboFormType.SelectedIndex = 1 Then
-                objOpenFileDialog.FileName = txtPAN.Text & "2R" & Left(txtAY.Text, 4)
+                objOpenFileDialog.FileName = txtPAN.Text & "2R" & Microsoft.VisualBasic.Left(txtAY.Text, 4)
             ElseIf cboFormType.SelectedIndex = 2 Then
-                objOpenFileDialog.FileName = txtPAN.Text & "2I" & Left(txtAY.Text, 4)
+                objOpenFileDialog.FileName = txtPAN.Text & "2I" & Microsoft.VisualBasic.Left(txtAY.Text, 4)
             ElseIf cboFormType.SelectedIndex = 3 Then
-                objOpenFileDialog.FileName = txtPAN.Text & "2D" & Left(txtAY.Text, 4)
+                objOpenFileDialog.FileName = txtPAN.Text & "2D" & Microsoft.VisualBasic.Left(txtAY.Text, 4)
             Else
-                objOpenFileDialog.FileName = txtPAN.Text & "2" & Left(txtAY.Text, 4)
+                objOpenFileDialog.FileName = txtPAN.Text & "2" & Microsoft.VisualBasic.Left(txtAY.Text, 4)
 
             End If
             'Save
@@ -94,7 +94,7 @@ Partial Public Class frmITR3
         objXMLWriter.WriteElementString(strITRFormName & "Description", "For Indls and HUFs partners in firms and not having any proprietorship")
         ' Only the first four characters of the assessment year are written, so "2017-18" becomes
         ' "2017".
-        objXMLWriter.WriteElementString(strITRFormName & "AssessmentYear", Left(txtAY.Text, 4))
+        objXMLWriter.WriteElementString(strITRFormName & "AssessmentYear", Microsoft.VisualBasic.Left(txtAY.Text, 4))
         objXMLWriter.WriteElementString(strITRFormName & "SchemaVer", "Ver1.0")
         objXMLWriter.WriteElementString(strITRFormName & "FormVer", "Ver1.1")
         objXMLWriter.WriteEndElement() 'close Form_ITR2
@@ -1116,7 +1116,7 @@ Partial Public Class frmITR3
                 ' A blank year defaults to the year before the start of the assessment year:
                 ' "2017-18" gives 2016.
                 If sprTDS16A_Sheet1.Cells(iCntr1, 3).Text = "" Then
-                    objXMLWriter.WriteElementString(strITRFormName & "DeductedYr", Val(Left(strAY, 4)) - 1)
+                    objXMLWriter.WriteElementString(strITRFormName & "DeductedYr", Val(Microsoft.VisualBasic.Left(strAY, 4)) - 1)
 
                 Else
                     ' A filled year is written from the cell value as it stands, without Val.
@@ -1152,7 +1152,7 @@ Partial Public Class frmITR3
                 If sprTDS26QB_Sheet1.Cells(iCntr1, 3).Text = "" Then
                     ' Same default as ScheduleTDS2: the year before the start of the assessment
                     ' year.
-                    objXMLWriter.WriteElementString(strITRFormName & "DeductedYr", Val(Left(strAY, 4)) - 1)
+                    objXMLWriter.WriteElementString(strITRFormName & "DeductedYr", Val(Microsoft.VisualBasic.Left(strAY, 4)) - 1)
 
                 Else
                     objXMLWriter.WriteElementString(strITRFormName & "DeductedYr", sprTDS26QB_Sheet1.Cells(iCntr1, 3).Value)

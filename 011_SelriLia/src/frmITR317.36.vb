@@ -208,7 +208,7 @@ Partial Public Class frmITR317
                             End If
                         Case "Proviso112Applicable"
                             If objChildxmlnode.HasChildNodes Then
-                                For s = 0 To objChildxmlnode.ChildNodes.Count - 1
+                                For s As Integer = 0 To objChildxmlnode.ChildNodes.Count - 1
                                     Dim objChildxmlnode1 As Xml.XmlNode = Nothing
                                     objChildxmlnode1 = objChildxmlnode.ChildNodes(s)
                                     If Not objChildxmlnode1 Is Nothing Then

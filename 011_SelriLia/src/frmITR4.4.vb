@@ -197,7 +197,7 @@ Partial Public Class frmITR4
                     textWriter.WriteElementString(STRVAR & "SectionClmd", Trim(sprSTCG3_Sheet1.Cells(I, 1).Text))
                     ' Only the first four characters are kept, so "2019-20" is written as "2019";
                     ' text shorter than four characters is written whole.
-                    textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Left(sprSTCG3_Sheet1.Cells(I, 2).Text, 4))
+                    textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Microsoft.VisualBasic.Left(sprSTCG3_Sheet1.Cells(I, 2).Text, 4))
                     textWriter.WriteElementString(STRVAR & "AmtUtilized", Val(sprSTCG3_Sheet1.Cells(I, 3).Value))
                     textWriter.WriteElementString(STRVAR & "AmtUnutilized", Val(sprSTCG3_Sheet1.Cells(I, 4).Value))
                     textWriter.WriteEndElement()
@@ -214,7 +214,7 @@ SKIP3:
                             textWriter.WriteStartElement(STRVAR & "UnutilizedCgPrvYrDtlsConst")
                             textWriter.WriteElementString(STRVAR & "PrvYrInWhichAsstTrnsfrd", sprSTCG3_Sheet1.Cells(I, 0).Text)
                             textWriter.WriteElementString(STRVAR & "SectionClmd", "54B")
-                            textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Left(sprSTCG3_Sheet1.Cells(I, 2).Text, 4))
+                            textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Microsoft.VisualBasic.Left(sprSTCG3_Sheet1.Cells(I, 2).Text, 4))
                             textWriter.WriteElementString(STRVAR & "AmtUtilized", Val(sprSTCG3_Sheet1.Cells(I, 3).Value))
                             textWriter.WriteElementString(STRVAR & "AmtUnutilized", Val(sprSTCG3_Sheet1.Cells(I, 4).Value))
                             textWriter.WriteEndElement() 'Unutilized
@@ -238,7 +238,7 @@ SKIP3:
                 textWriter.WriteElementString(STRVAR & "CountryCode", sprSTCG4_Sheet1.Cells(I, 1).Text)
                 textWriter.WriteElementString(STRVAR & "DTAAarticle", Trim(sprSTCG4_Sheet1.Cells(I, 2).Text))
                 ' Only the first character of the text is kept, so "Yes" becomes "Y".
-                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Left(sprSTCG4_Sheet1.Cells(I, 3).Text, 1))
+                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Microsoft.VisualBasic.Left(sprSTCG4_Sheet1.Cells(I, 3).Text, 1))
                 textWriter.WriteElementString(STRVAR & "ItemNoincl", Trim(sprSTCG4_Sheet1.Cells(I, 4).Text))
                 textWriter.WriteElementString(STRVAR & "DTAAamt", Val(sprSTCG4_Sheet1.Cells(I, 5).Value))
                 StrTaxAddto = StrTaxAddto + Val(sprSTCG4_Sheet1.Cells(I, 5).Value)
@@ -543,7 +543,7 @@ SKIP3:
                         textWriter.WriteStartElement(STRVAR & "UnutilizedCgPrvYrDtls")
                         textWriter.WriteElementString(STRVAR & "PrvYrInWhichAsstTrnsfrd", Trim(sprDeduct8_Sheet1.Cells(I, 0).Text))
                         textWriter.WriteElementString(STRVAR & "SectionClmd", Trim(sprDeduct8_Sheet1.Cells(I, 1).Text))
-                        textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Left(sprDeduct8_Sheet1.Cells(I, 2).Text, 4))
+                        textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Microsoft.VisualBasic.Left(sprDeduct8_Sheet1.Cells(I, 2).Text, 4))
                         textWriter.WriteElementString(STRVAR & "AmtUtilized", Val(sprDeduct8_Sheet1.Cells(I, 3).Value))
                         textWriter.WriteElementString(STRVAR & "AmtUnutilized", Val(sprDeduct8_Sheet1.Cells(I, 4).Value))
                         textWriter.WriteEndElement()
@@ -561,7 +561,7 @@ SKIP4:
                             textWriter.WriteStartElement(STRVAR & "UnutilizedCgPrvYrDtlsConst")
                             textWriter.WriteElementString(STRVAR & "PrvYrInWhichAsstTrnsfrd", sprDeduct8_Sheet1.Cells(I, 0).Text)
                             textWriter.WriteElementString(STRVAR & "SectionClmd", "54B")
-                            textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Left(sprDeduct8_Sheet1.Cells(I, 2).Text, 4))
+                            textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Microsoft.VisualBasic.Left(sprDeduct8_Sheet1.Cells(I, 2).Text, 4))
                             textWriter.WriteElementString(STRVAR & "AmtUtilized", Val(sprDeduct8_Sheet1.Cells(I, 3).Value))
                             textWriter.WriteElementString(STRVAR & "AmtUnutilized", Val(sprDeduct8_Sheet1.Cells(I, 4).Value))
                             textWriter.WriteEndElement() 'Unutilized
@@ -582,7 +582,7 @@ SKIP4:
                 textWriter.WriteElementString(STRVAR & "CountryName", sprDeduct9_Sheet1.Cells(I, 0).Text)
                 textWriter.WriteElementString(STRVAR & "CountryCode", sprDeduct9_Sheet1.Cells(I, 1).Text)
                 textWriter.WriteElementString(STRVAR & "DTAAarticle", sprDeduct9_Sheet1.Cells(I, 2).Text)
-                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Left(sprDeduct9_Sheet1.Cells(I, 3).Text, 1))
+                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Microsoft.VisualBasic.Left(sprDeduct9_Sheet1.Cells(I, 3).Text, 1))
                 textWriter.WriteElementString(STRVAR & "ItemNoincl", sprDeduct9_Sheet1.Cells(I, 4).Text)
                 textWriter.WriteElementString(STRVAR & "DTAAamt", Val(sprDeduct9_Sheet1.Cells(I, 5).Value))
                 textWriter.WriteEndElement()

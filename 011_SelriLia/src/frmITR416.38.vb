@@ -180,7 +180,7 @@ Partial Public Class frmITR416
                         Case "NRISecur115AD"
                             If GrandChildNode.HasChildNodes Then
                                 Dim g6 As System.Xml.XmlNode
-                                For s = 0 To GrandChildNode.ChildNodes.Count - 1
+                                For s As Integer = 0 To GrandChildNode.ChildNodes.Count - 1
                                     g6 = GrandChildNode.ChildNodes(s)
 
                                     If g6 Is Nothing Then Continue For

@@ -464,7 +464,7 @@ Partial Public Class frmITR416
         Dim oWord As Word.Selection
         oWord = ITRDoc.ActiveWindow.Selection
         ' Moves the selection to the first section so Word opens at the top of the return.
-        oWord.GoTo(What:=Word.WdGoToItem.wdGoToSection, Direction:=Word.WdGoToDirection.wdGoToFirst)
+        oWord.GoTo(What:=Word.WdGoToItem.wdGoToSection, Which:=Word.WdGoToDirection.wdGoToFirst)
 
         wordApp.Visible = True
 

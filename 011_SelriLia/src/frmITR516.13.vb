@@ -120,7 +120,7 @@ Partial Public Class frmITR516
         ImportPartA_GEN1()
         ImportPartA_GEN2()
         ImportPARTA_BS()
-        ImportPartA_PL()
+        ImportPartA_PL(XmlDoc, strVar, "PARTA_PL", nsmgr)
         ImportPartA_OI()
         ImportPARTA_QD()
         ImportVerification_HP()

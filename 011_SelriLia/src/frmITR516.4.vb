@@ -196,7 +196,7 @@ Partial Public Class frmITR516
                     textWriter.WriteElementString(strVar & "PrvYrInWhichAsstTrnsfrd", Trim(sprSTCG3_Sheet1.Cells(I, 0).Text))
                     textWriter.WriteElementString(strVar & "SectionClmd", Trim(sprSTCG3_Sheet1.Cells(I, 1).Text))
                     ' Only the first four characters are kept, so "2015-16" is written as "2015".
-                    textWriter.WriteElementString(strVar & "YrInWhichAssetAcq", Left(sprSTCG3_Sheet1.Cells(I, 2).Text, 4))
+                    textWriter.WriteElementString(strVar & "YrInWhichAssetAcq", Microsoft.VisualBasic.Left(sprSTCG3_Sheet1.Cells(I, 2).Text, 4))
                     textWriter.WriteElementString(strVar & "AmtUtilized", Val(sprSTCG3_Sheet1.Cells(I, 3).Value))
                     textWriter.WriteElementString(strVar & "AmtUnutilized", Val(sprSTCG3_Sheet1.Cells(I, 4).Value))
                     textWriter.WriteEndElement()
@@ -222,7 +222,7 @@ Partial Public Class frmITR516
                 textWriter.WriteElementString(strVar & "CountryCode", sprSTCG4_Sheet1.Cells(I, 1).Text)
                 textWriter.WriteElementString(strVar & "DTAAarticle", Trim(sprSTCG4_Sheet1.Cells(I, 2).Text))
                 ' Only the first character is kept, so "Yes" becomes "Y" and "No" becomes "N".
-                textWriter.WriteElementString(strVar & "TaxRescertifiedFlag", Left(sprSTCG4_Sheet1.Cells(I, 3).Text, 1))
+                textWriter.WriteElementString(strVar & "TaxRescertifiedFlag", Microsoft.VisualBasic.Left(sprSTCG4_Sheet1.Cells(I, 3).Text, 1))
                 textWriter.WriteElementString(strVar & "ItemNoincl", Trim(sprSTCG4_Sheet1.Cells(I, 4).Text))
                 textWriter.WriteElementString(strVar & "DTAAamt", Val(sprSTCG4_Sheet1.Cells(I, 5).Value))
                 ' The sum uses the same Val as DTAAamt, so before rounding the total always equals
@@ -441,7 +441,7 @@ Partial Public Class frmITR516
                     textWriter.WriteStartElement(strVar & "UnutilizedCgPrvYrDtls")
                     textWriter.WriteElementString(strVar & "PrvYrInWhichAsstTrnsfrd", Trim(sprDeduct8_Sheet1.Cells(I, 0).Text))
                     textWriter.WriteElementString(strVar & "SectionClmd", Trim(sprDeduct8_Sheet1.Cells(I, 1).Text))
-                    textWriter.WriteElementString(strVar & "YrInWhichAssetAcq", Left(sprDeduct8_Sheet1.Cells(I, 2).Text, 4))
+                    textWriter.WriteElementString(strVar & "YrInWhichAssetAcq", Microsoft.VisualBasic.Left(sprDeduct8_Sheet1.Cells(I, 2).Text, 4))
                     textWriter.WriteElementString(strVar & "AmtUtilized", Val(sprDeduct8_Sheet1.Cells(I, 3).Value))
                     textWriter.WriteElementString(strVar & "AmtUnutilized", Val(sprDeduct8_Sheet1.Cells(I, 4).Value))
                     textWriter.WriteEndElement()
@@ -462,7 +462,7 @@ Partial Public Class frmITR516
                 textWriter.WriteElementString(strVar & "CountryName", sprDeduct9_Sheet1.Cells(IntCount2, 0).Text)
                 textWriter.WriteElementString(strVar & "CountryCode", sprDeduct9_Sheet1.Cells(IntCount2, 1).Text)
                 textWriter.WriteElementString(strVar & "DTAAarticle", sprDeduct9_Sheet1.Cells(IntCount2, 2).Text)
-                textWriter.WriteElementString(strVar & "TaxRescertifiedFlag", Left(sprDeduct9_Sheet1.Cells(IntCount2, 3).Text, 1))
+                textWriter.WriteElementString(strVar & "TaxRescertifiedFlag", Microsoft.VisualBasic.Left(sprDeduct9_Sheet1.Cells(IntCount2, 3).Text, 1))
                 textWriter.WriteElementString(strVar & "ItemNoincl", sprDeduct9_Sheet1.Cells(IntCount2, 4).Text)
                 textWriter.WriteElementString(strVar & "DTAAamt", Val(sprDeduct9_Sheet1.Cells(IntCount2, 5).Value))
                 textWriter.WriteEndElement()

@@ -29,10 +29,10 @@ Partial Public Class frmITR517
 
         ' The leading "//" finds the first CorpScheduleBP anywhere in the document. If there is
         ' none, the screen is left unchanged.
-        Dim ele As Xml.XmlNode = XmlDoc.SelectSingleNode("//" & strVar & "CorpScheduleBP", nsmgr)
+        Dim ele As XmlNode = XmlDoc.SelectSingleNode("//" & strVar & "CorpScheduleBP", nsmgr)
         If ele Is Nothing Then Exit Sub
         If ele.HasChildNodes Then
-            For Each chld0 As Xml.XmlNode In ele.ChildNodes
+            For Each chld0 As XmlNode In ele.ChildNodes
                 If chld0 Is Nothing = False Then
                     ' Every occurrence of strVar is removed from the node name before matching,
                     ' the same text the XPath above puts in front of the section name. Elements
@@ -44,7 +44,7 @@ Partial Public Class frmITR517
                             ' runs over that node and ignores it. Only named child elements are
                             ' read.
                             If chld0.HasChildNodes Then
-                                For Each chld1 As Xml.XmlNode In chld0.ChildNodes
+                                For Each chld1 As XmlNode In chld0.ChildNodes
                                     If chld1 Is Nothing = False Then
                                         Select Case chld1.Name.Replace(strVar, "")
                                             Case "ProfBfrTaxPL"
@@ -66,7 +66,7 @@ Partial Public Class frmITR517
                                                 ' parent element decides which block a name lands
                                                 ' in.
                                                 If chld1.HasChildNodes Then
-                                                    For Each chld2 As Xml.XmlNode In chld1.ChildNodes
+                                                    For Each chld2 As XmlNode In chld1.ChildNodes
                                                         Select Case chld2.Name.Replace(strVar, "")
                                                             Case "Salary"
                                                                 sprSchBP_Sheet1.Cells(4, svCol).Text = Val(chld2.InnerText)
@@ -92,7 +92,7 @@ Partial Public Class frmITR517
                                                     ' for each IncCredPL element, so a second IncCredPL
                                                     ' writes over the rows of the first from the top.
                                                     Dim Cnt As Integer = 0
-                                                    For Each chld2 As Xml.XmlNode In chld1.ChildNodes
+                                                    For Each chld2 As XmlNode In chld1.ChildNodes
                                                         Select Case chld2.Name.Replace(strVar, "")
                                                             Case "FirmShareInc"
                                                                 ' Row 10 is not written by this import; these two
@@ -106,8 +106,8 @@ Partial Public Class frmITR517
                                                                 '---> OperatingRevenue Grid <---
                                                                 If Cnt >= sprBP1_Sheet1.RowCount - 1 Then sprBP1_Sheet1.RowCount += 1
                                                                 If chld2.HasChildNodes Then
-                                                                    Dim swp As Xml.XmlNode = chld2
-                                                                    For Each ele2 As Xml.XmlNode In swp.ChildNodes
+                                                                    Dim swp As XmlNode = chld2
+                                                                    For Each ele2 As XmlNode In swp.ChildNodes
                                                                         Select Case ele2.Name.Replace(strVar, "")
                                                                             Case "OperatingRevenueName"
                                                                                 ' Name and amount are copied as raw text without
@@ -138,7 +138,7 @@ Partial Public Class frmITR517
                                                 sprSchBP_Sheet1.Cells(15, svCol).Text = Val(chld1.InnerText)
                                             Case "ExpDebToPLOthHeadDtls"
                                                 If chld1.HasChildNodes Then
-                                                    For Each chld2 As Xml.XmlNode In chld1.ChildNodes
+                                                    For Each chld2 As XmlNode In chld1.ChildNodes
                                                         Select Case chld2.Name.Replace(strVar, "")
                                                             Case "Salary"
                                                                 sprSchBP_Sheet1.Cells(16, svCol).Text = Val(chld2.InnerText)
@@ -167,7 +167,7 @@ Partial Public Class frmITR517
 
                                             Case "DepreciationAllowITAct32"
                                                 If chld1.HasChildNodes Then
-                                                    For Each chld2 As Xml.XmlNode In chld1.ChildNodes
+                                                    For Each chld2 As XmlNode In chld1.ChildNodes
                                                         Select Case chld2.Name.Replace(strVar, "")
                                                             Case "DepreciationAllowUs32_1_ii"
                                                                 ' Row 25 is not written here, and the three
@@ -258,7 +258,7 @@ Partial Public Class frmITR517
 
                                             Case "DeductUs35AC"
                                                 If chld1.HasChildNodes Then
-                                                    For Each chld2 As Xml.XmlNode In chld1.ChildNodes
+                                                    For Each chld2 As XmlNode In chld1.ChildNodes
                                                         Select Case chld2.Name.Replace(strVar, "")
                                                             Case "DebPL35ACAmt"
                                                                 ' Rows 48 to 50 hold the DeductUs35AC breakdown; row
@@ -284,7 +284,7 @@ Partial Public Class frmITR517
                                                 sprSchBP_Sheet1.Cells(53, svCol).Text = Val(chld1.InnerText)
                                             Case "DeemedProfitBusUs"
                                                 If chld1.HasChildNodes Then
-                                                    For Each chld2 As Xml.XmlNode In chld1.ChildNodes
+                                                    For Each chld2 As XmlNode In chld1.ChildNodes
                                                         Select Case chld2.Name.Replace(strVar, "")
                                                             Case "Section44AD"
                                                                 ' The deemed-profit sections fill rows 55 to 65,
@@ -340,7 +340,7 @@ Partial Public Class frmITR517
                             End If
                         Case "SpecBusinessInc"
                             If chld0.HasChildNodes Then
-                                For Each chld1 As Xml.XmlNode In chld0.ChildNodes
+                                For Each chld1 As XmlNode In chld0.ChildNodes
                                     If chld1 Is Nothing = False Then
                                         Select Case chld1.Name.Replace(strVar, "")
 
@@ -366,7 +366,7 @@ Partial Public Class frmITR517
                             End If
                         Case "IncSpecifiedBusiness"
                             If chld0.HasChildNodes Then
-                                For Each chld1 As Xml.XmlNode In chld0.ChildNodes
+                                For Each chld1 As XmlNode In chld0.ChildNodes
                                     If chld1 Is Nothing = False Then
                                         Select Case chld1.Name.Replace(strVar, "")
 
@@ -401,7 +401,7 @@ Partial Public Class frmITR517
                             txtNetTotalFromBP.Text = Val(chld0.InnerText)
                         Case "BusSetoffCurrYr"
                             If chld0.HasChildNodes Then
-                                For Each chld1 As Xml.XmlNode In chld0.ChildNodes
+                                For Each chld1 As XmlNode In chld0.ChildNodes
                                     If chld1 Is Nothing = False Then
                                         Select Case chld1.Name.Replace(strVar, "")
                                             Case "LossSetOffOnBusLoss"
@@ -411,7 +411,7 @@ Partial Public Class frmITR517
                                                 sprBPSetOff_Sheet1.Cells(3, 3).Text = chld1.InnerText
                                             Case "SpeculativeInc"
                                                 If chld1.HasChildNodes Then
-                                                    For Each chld2 As Xml.XmlNode In chld1.ChildNodes
+                                                    For Each chld2 As XmlNode In chld1.ChildNodes
                                                         Select Case chld2.Name.Replace(strVar, "")
                                                             Case "IncOfCurYrUnderThatHead"
                                                                 ' Rows 4 and 5 of sprBPSetOff take SpeculativeInc
@@ -428,7 +428,7 @@ Partial Public Class frmITR517
                                                 End If
                                             Case "SpecifiedInc"
                                                 If chld1.HasChildNodes Then
-                                                    For Each chld2 As Xml.XmlNode In chld1.ChildNodes
+                                                    For Each chld2 As XmlNode In chld1.ChildNodes
                                                         Select Case chld2.Name.Replace(strVar, "")
                                                             Case "IncOfCurYrUnderThatHead"
                                                                 sprBPSetOff_Sheet1.Cells(5, 2).Text = Val(chld2.InnerText)

@@ -170,7 +170,7 @@ Partial Public Class frmITR517
                     textWriter.WriteElementString(strVar + "SectionClmd", Trim(sprSTCG3_Sheet1.Cells(i, 1).Text))
                     ' Only the first four characters of the acquisition year text are kept.
                     ' Shorter text is written whole.
-                    textWriter.WriteElementString(strVar + "YrInWhichAssetAcq", Left(sprSTCG3_Sheet1.Cells(i, 2).Text, 4))
+                    textWriter.WriteElementString(strVar + "YrInWhichAssetAcq", Microsoft.VisualBasic.Left(sprSTCG3_Sheet1.Cells(i, 2).Text, 4))
                     textWriter.WriteElementString(strVar + "AmtUtilized", Val(sprSTCG3_Sheet1.Cells(i, 3).Value))
                     textWriter.WriteElementString(strVar + "AmtUnutilized", Val(sprSTCG3_Sheet1.Cells(i, 4).Value))
 
@@ -194,7 +194,7 @@ Partial Public Class frmITR517
                 textWriter.WriteElementString(strVar + "DTAAarticle", Trim(sprSTCG4_Sheet1.Cells(i, 2).Text))
                 ' Only the first character of the cell text is written, so "Yes" becomes "Y" and
                 ' an empty cell gives an empty element.
-                textWriter.WriteElementString(strVar + "TaxRescertifiedFlag", Left(sprSTCG4_Sheet1.Cells(i, 3).Text, 1))
+                textWriter.WriteElementString(strVar + "TaxRescertifiedFlag", Microsoft.VisualBasic.Left(sprSTCG4_Sheet1.Cells(i, 3).Text, 1))
                 textWriter.WriteElementString(strVar + "ItemNoincl", Trim(sprSTCG4_Sheet1.Cells(i, 4).Text))
                 textWriter.WriteElementString(strVar + "DTAAamt", Val(sprSTCG4_Sheet1.Cells(i, 5).Value))
                 ' The total adds the unrounded amounts and is rounded only once, at the end. For
@@ -396,7 +396,7 @@ Partial Public Class frmITR517
 
                     textWriter.WriteElementString(strVar + "PrvYrInWhichAsstTrnsfrd", Trim(sprDeduct8_Sheet1.Cells(i, 0).Text))
                     textWriter.WriteElementString(strVar + "SectionClmd", Trim(sprDeduct8_Sheet1.Cells(i, 1).Text))
-                    textWriter.WriteElementString(strVar + "YrInWhichAssetAcq", Left(sprDeduct8_Sheet1.Cells(i, 2).Text, 4))
+                    textWriter.WriteElementString(strVar + "YrInWhichAssetAcq", Microsoft.VisualBasic.Left(sprDeduct8_Sheet1.Cells(i, 2).Text, 4))
                     textWriter.WriteElementString(strVar + "AmtUtilized", Val(sprDeduct8_Sheet1.Cells(i, 3).Value))
                     textWriter.WriteElementString(strVar + "AmtUnutilized", Val(sprDeduct8_Sheet1.Cells(i, 4).Value))
 
@@ -417,7 +417,7 @@ Partial Public Class frmITR517
                 textWriter.WriteElementString(strVar + "CountryName", sprDeduct9_Sheet1.Cells(i, 0).Text)
                 textWriter.WriteElementString(strVar + "CountryCode", sprDeduct9_Sheet1.Cells(i, 1).Text)
                 textWriter.WriteElementString(strVar + "DTAAarticle", sprDeduct9_Sheet1.Cells(i, 2).Text)
-                textWriter.WriteElementString(strVar + "TaxRescertifiedFlag", Left(sprDeduct9_Sheet1.Cells(i, 3).Text, 1))
+                textWriter.WriteElementString(strVar + "TaxRescertifiedFlag", Microsoft.VisualBasic.Left(sprDeduct9_Sheet1.Cells(i, 3).Text, 1))
                 textWriter.WriteElementString(strVar + "ItemNoincl", sprDeduct9_Sheet1.Cells(i, 4).Text)
                 textWriter.WriteElementString(strVar + "DTAAamt", Val(sprDeduct9_Sheet1.Cells(i, 5).Value))
                 textWriter.WriteEndElement()

@@ -173,7 +173,7 @@ Partial Public Class frmITR6
                     textWriter.WriteElementString(STRVAR & "SectionClmd", Trim(sprSTCG3_Sheet1.Cells(I, 1).Text))
                     ' Only the first four characters of the year text are kept, so "2015-16"
                     ' becomes "2015".
-                    textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Left(sprSTCG3_Sheet1.Cells(I, 2).Text, 4))
+                    textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Microsoft.VisualBasic.Left(sprSTCG3_Sheet1.Cells(I, 2).Text, 4))
                     textWriter.WriteElementString(STRVAR & "AmtUtilized", Val(sprSTCG3_Sheet1.Cells(I, 3).Value))
                     textWriter.WriteElementString(STRVAR & "AmtUnutilized", Val(sprSTCG3_Sheet1.Cells(I, 4).Value))
                     textWriter.WriteEndElement()
@@ -194,7 +194,7 @@ Partial Public Class frmITR6
                 textWriter.WriteElementString(STRVAR & "DTAAarticle", Trim(sprSTCG4_Sheet1.Cells(I, 2).Text))
                 ' Only the first character is written, so "Yes" becomes "Y" and "No" becomes "N".
                 ' A blank cell writes an empty element.
-                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Left(sprSTCG4_Sheet1.Cells(I, 3).Text, 1))
+                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Microsoft.VisualBasic.Left(sprSTCG4_Sheet1.Cells(I, 3).Text, 1))
                 textWriter.WriteElementString(STRVAR & "ItemNoincl", Trim(sprSTCG4_Sheet1.Cells(I, 4).Text))
                 textWriter.WriteElementString(STRVAR & "DTAAamt", Val(sprSTCG4_Sheet1.Cells(I, 5).Value))
                 TotalAmtTaxUsDTAAStcg += Val(sprSTCG4_Sheet1.Cells(I, 5).Value)
@@ -368,7 +368,7 @@ Partial Public Class frmITR6
                     textWriter.WriteStartElement(STRVAR & "UnutilizedCgPrvYrDtls")
                     textWriter.WriteElementString(STRVAR & "PrvYrInWhichAsstTrnsfrd", Trim(sprDeduct7_Sheet1.Cells(I, 0).Text))
                     textWriter.WriteElementString(STRVAR & "SectionClmd", Trim(sprDeduct7_Sheet1.Cells(I, 1).Text))
-                    textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Left(sprDeduct7_Sheet1.Cells(I, 2).Text, 4))
+                    textWriter.WriteElementString(STRVAR & "YrInWhichAssetAcq", Microsoft.VisualBasic.Left(sprDeduct7_Sheet1.Cells(I, 2).Text, 4))
                     textWriter.WriteElementString(STRVAR & "AmtUtilized", Val(sprDeduct7_Sheet1.Cells(I, 3).Value))
                     textWriter.WriteElementString(STRVAR & "AmtUnutilized", Val(sprDeduct7_Sheet1.Cells(I, 4).Value))
                     textWriter.WriteEndElement()
@@ -386,7 +386,7 @@ Partial Public Class frmITR6
                 textWriter.WriteElementString(STRVAR & "CountryName", sprDeduct8_Sheet1.Cells(K, 0).Text)
                 textWriter.WriteElementString(STRVAR & "CountryCode", sprDeduct8_Sheet1.Cells(K, 1).Text)
                 textWriter.WriteElementString(STRVAR & "DTAAarticle", sprDeduct8_Sheet1.Cells(K, 2).Text)
-                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Left(sprDeduct8_Sheet1.Cells(K, 3).Text, 1))
+                textWriter.WriteElementString(STRVAR & "TaxRescertifiedFlag", Microsoft.VisualBasic.Left(sprDeduct8_Sheet1.Cells(K, 3).Text, 1))
                 textWriter.WriteElementString(STRVAR & "ItemNoincl", sprDeduct8_Sheet1.Cells(K, 4).Text)
                 textWriter.WriteElementString(STRVAR & "DTAAamt", Val(sprDeduct8_Sheet1.Cells(K, 5).Value))
                 textWriter.WriteEndElement()

@@ -15,6 +15,7 @@ Partial Class frmMain
     End Sub
 
     'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -156,4 +157,5 @@ Partial Class frmMain
     Friend WithEvents ITR6ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ITR7ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lblMessage As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
 End Class

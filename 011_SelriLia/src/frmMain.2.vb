@@ -111,7 +111,42 @@ Public Class frmMain
         End If
 
         ' The match is case-sensitive and unknown values open no form.
-        Select Case args(4).ToString()
+        OpenReturnForm(args(4).ToString())
+
+
+    End Sub
+
+    Private Sub GetSharedFolderPath()
+
+        Dim dtOptions As New DataTable
+        strsql = "Select * from ITOptions"
+        dtOptions = GetTable(strsql)
+        If dtOptions.Rows.Count > 0 Then
+
+            If dtOptions.Select("KeyName ='SaveFileDB'").Length > 0 Then
+                If dtOptions.Select("KeyName = 'SaveFileDB'")(0).Item("KeyValue").ToString = "Yes" Then
+                    ' This only sets the flag, so a "No" here never clears a value already set.
+                    blnSaveinDB = True
+                End If
+
+            End If
+
+            If dtOptions.Select("KeyName ='SharedFolder'").Length > 0 Then
+                DBPath = dtOptions.Select("KeyName = 'SharedFolder'")(0).Item("KeyValue")
+            End If
+        End If
+
+        ' A missing, empty or inaccessible shared folder falls back to ITRWord under the startup
+        ' folder.
+        If Not FileIO.FileSystem.DirectoryExists(DBPath) Then
+            DBPath = Application.StartupPath & "\ITRWord"
+        End If
+
+    End Sub
+
+    ' Opens the return form for the return type and year, from the command line or the Form menu.
+    Private Sub OpenReturnForm(ByVal strReturn As String)
+        Select Case strReturn
 
             Case "ITR-1"
                 frmITR1.MdiParent = Me
@@ -195,36 +230,11 @@ Public Class frmMain
                 frmBulkITR1.MdiParent = Me
                 frmBulkITR1.Show()
         End Select
-
-
     End Sub
 
-    Private Sub GetSharedFolderPath()
-
-        Dim dtOptions As New DataTable
-        strsql = "Select * from ITOptions"
-        dtOptions = GetTable(strsql)
-        If dtOptions.Rows.Count > 0 Then
-
-            If dtOptions.Select("KeyName ='SaveFileDB'").Length > 0 Then
-                If dtOptions.Select("KeyName = 'SaveFileDB'")(0).Item("KeyValue").ToString = "Yes" Then
-                    ' This only sets the flag, so a "No" here never clears a value already set.
-                    blnSaveinDB = True
-                End If
-
-            End If
-
-            If dtOptions.Select("KeyName ='SharedFolder'").Length > 0 Then
-                DBPath = dtOptions.Select("KeyName = 'SharedFolder'")(0).Item("KeyValue")
-            End If
-        End If
-
-        ' A missing, empty or inaccessible shared folder falls back to ITRWord under the startup
-        ' folder.
-        If Not FileIO.FileSystem.DirectoryExists(DBPath) Then
-            DBPath = Application.StartupPath & "\ITRWord"
-        End If
-
+    Private Sub mnuITR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuITR1.Click, ITR2ToolStripMenuItem.Click, ITR3ToolStripMenuItem.Click, ITR4ToolStripMenuItem.Click, ITR4sToolStripMenuItem.Click, ITR5ToolStripMenuItem.Click, ITR6ToolStripMenuItem.Click, ITR7ToolStripMenuItem.Click
+        OpenReturnForm(UCase(CType(sender, ToolStripMenuItem).Text))
     End Sub
+
 
 End Class

@@ -171,8 +171,8 @@ Public Class XMLValidation
         Mtreader = New XmlTextReader(strFilePath)
 
         Mreader = New XmlValidatingReader(Mtreader)
-        ' With no resolver, external references in the XML are not fetched.
-        Mreader.XmlResolver = Nothing
+        ' A resolver of Nothing here leaves the schemas above unused under Mono (every element is reported as
+        ' having no schema information), so the reader keeps its default resolver.
 
         Mreader.Schemas.Add(MySchemaCollection)
         Mreader.ValidationType = ValidationType.Schema

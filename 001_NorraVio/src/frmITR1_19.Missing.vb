@@ -7,8 +7,4 @@ Partial Public Class frmITR1_19
     Private Sub PopulateWordAcknowledgement()
         Throw New NotImplementedException("PopulateWordAcknowledgement of frmITR1_19 is not in this code.")
     End Sub
-
-    Private Sub PopulateWordPartA()
-        Throw New NotImplementedException("PopulateWordPartA of frmITR1_19 is not in this code.")
-    End Sub
 End Class

@@ -72,7 +72,7 @@ Partial Public Class frmITR1_20
     End Sub
 
     ' Taken from 001_NorraVio/src/frmITR1U_20.15.vb: this form calls it and has no copy of its own.
-    Private Sub cboSevenProvo_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboSevenProvo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboSevenProvo.SelectedIndexChanged
         'To disable all filed which not 
         If cboSevenProvo.Text = "Yes" Then
             cboDiposited1Crore.Enabled = True
@@ -98,7 +98,7 @@ Partial Public Class frmITR1_20
     End Sub
 
     ' Taken from 001_NorraVio/src/frmITR1U_20.15.vb: this form calls it and has no copy of its own.
-    Private Sub sprSchDI_Advance(sender As Object, e As FarPoint.Win.Spread.AdvanceEventArgs)
+    Private Sub sprSchDI_Advance(sender As Object, e As FarPoint.Win.Spread.AdvanceEventArgs) Handles sprSchDI.Advance
         'To Insert New Row 
         If e.AdvanceNext = True Then
             sprSchDI_Sheet1.RowCount += 1
@@ -106,7 +106,7 @@ Partial Public Class frmITR1_20
     End Sub
 
     ' Taken from 001_NorraVio/src/frmITR1U_20.15.vb: this form calls it and has no copy of its own.
-    Private Sub sprSchDI_Change(sender As Object, e As FarPoint.Win.Spread.ChangeEventArgs)
+    Private Sub sprSchDI_Change(sender As Object, e As FarPoint.Win.Spread.ChangeEventArgs) Handles sprSchDI.Change
 
         ' Both schedule DI totals are rebuilt from columns 1 and 2 of every non-empty row.
         txtEligibleAmountDedTotal.Text = 0
@@ -118,7 +118,7 @@ Partial Public Class frmITR1_20
     End Sub
 
     ' Taken from 001_NorraVio/src/frmITR1U_20.15.vb: this form calls it and has no copy of its own.
-    Private Sub txtHlthInsPremParentsSrCtzn_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtHlthInsPremParentsSrCtzn_TextChanged(sender As Object, e As EventArgs) Handles txtHlthInsPremParentsSrCtzn.TextChanged, txtPrevHlthChckUpParentsSrCtzn.TextChanged, txtMedicalExpParentsSrCtzn.TextChanged
         ' For senior parents, medical expenditure is added and the total is capped at 50000.
         If Val(txtPrevHlthChckUpParentsSrCtzn.Text) >= 5001 Then txtPrevHlthChckUpParentsSrCtzn.Text = 5000
         txtParentsSeniorCitizen.Text = Val(txtHlthInsPremParentsSrCtzn.Text) + Val(txtPrevHlthChckUpParentsSrCtzn.Text) + Val(txtMedicalExpParentsSrCtzn.Text)
@@ -126,7 +126,7 @@ Partial Public Class frmITR1_20
     End Sub
 
     ' Taken from 001_NorraVio/src/frmITR1U_20.15.vb: this form calls it and has no copy of its own.
-    Private Sub txtHlthInsPremParents_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtHlthInsPremParents_TextChanged(sender As Object, e As EventArgs) Handles txtHlthInsPremParents.TextChanged, txtPrevHlthChckUpParents.TextChanged
         ' This follows the same order as self and family: the check-up is capped at 5000, then the
         ' total at 25000.
         If Val(txtPrevHlthChckUpParents.Text) >= 5001 Then txtPrevHlthChckUpParents.Text = 5000
@@ -135,7 +135,7 @@ Partial Public Class frmITR1_20
     End Sub
 
     ' Taken from 001_NorraVio/src/frmITR1U_20.15.vb: this form calls it and has no copy of its own.
-    Private Sub txtHlthInsPremSlfFamSrCtzn_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtHlthInsPremSlfFamSrCtzn_TextChanged(sender As Object, e As EventArgs) Handles txtHlthInsPremSlfFamSrCtzn.TextChanged, txtPrevHlthChckUpSlfFamSrCtzn.TextChanged, txtMedicalExpSlfFamSrCtzn.TextChanged
         ' The senior citizen version also adds medical expenditure and allows up to 50000 instead
         ' of 25000.
         If Val(txtPrevHlthChckUpSlfFamSrCtzn.Text) >= 5001 Then txtPrevHlthChckUpSlfFamSrCtzn.Text = 5000
@@ -144,7 +144,7 @@ Partial Public Class frmITR1_20
     End Sub
 
     ' Taken from 001_NorraVio/src/frmITR1U_20.15.vb: this form calls it and has no copy of its own.
-    Private Sub txtSelfAndFamily_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtSelfAndFamily_TextChanged(sender As Object, e As EventArgs) Handles txtSelfAndFamily.TextChanged, txtSelfAndFamilySeniorCitizen.TextChanged, txtParents.TextChanged, txtParentsSeniorCitizen.TextChanged
         txtEligibleAmountOfDedn.Text = Val(txtSelfAndFamily.Text) + Val(txtSelfAndFamilySeniorCitizen.Text) + Val(txtParents.Text) + Val(txtParentsSeniorCitizen.Text)
         ' The gross total income limit is applied before the 100000 ceiling. For example, category
         ' totals of 25000 + 50000 + 25000 + 50000 = 150000 with gross total income of 80000 give

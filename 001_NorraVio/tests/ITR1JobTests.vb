@@ -28,8 +28,8 @@ Public Class ITR1JobTests
         Using cn As New MySqlConnection(ConnStr)
             cn.Open()
             Using cmd As New MySqlCommand("DELETE FROM AssesseeInfo WHERE AssesseeNo=@no; DELETE FROM TaxDetails WHERE AssesseeNo=@no; " &
-                "INSERT INTO AssesseeInfo (AssesseeNo, FirstName, LastName, AssesseeName, PAN, DOB, Sex, PAFlat, PARoad, PATown, PAState, PAPin, PAMobileNo, eFileMail, status) " &
-                "VALUES (@no, 'Mira', 'Rao', 'Mira Rao', 'AQRPR4321M', '01/04/1975', 'Female', '4', 'Hill Road', 'Nagpur', 'Maharashtra', '440001', '9822000000', 'mira@example.com', 'Individual'); " &
+                "INSERT INTO AssesseeInfo (AssesseeNo, FirstName, LastName, AssesseeName, PAN, DOB, Sex, PAFlat, PARoad, PATown, PAState, PAPin, PAMobileNo, eFileMail, status, ResidentialStatus, AssDirector) " &
+                "VALUES (@no, 'Mira', 'Rao', 'Mira Rao', 'AQRPR4321M', '01/04/1975', 'Female', '4', 'Hill Road', 'Nagpur', 'Maharashtra', '440001', '9822000000', 'mira@example.com', 'Individual', 'Resident', 'No'); " &
                 "INSERT INTO TaxDetails (TaxRowId, AY, AssesseeNo, SalIncome, OthIncome) VALUES (@no, '2019-20', @no, 500000, 12000);", cn)
                 cmd.Parameters.AddWithValue("@no", TestAssessee)
                 cmd.ExecuteNonQuery()
@@ -70,5 +70,136 @@ Public Class ITR1JobTests
         Assert.Equal("AQRPR4321M", strPan)
         Assert.NotEqual("-", strDigest)
         Assert.NotEqual("", strDigest)
+    End Sub
+
+    ''' <summary>Closes each message box the job shows (they are modal), keeping its text, until the timer is stopped.</summary>
+    Private Shared Function DismissMessages(lstText As List(Of String)) As System.Windows.Forms.Timer
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler tmr.Tick, Sub()
+                                 For Each frmOpen As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
+                                     If frmOpen.Modal Then
+                                         lstText.Add(String.Join(" ", frmOpen.Controls.Cast(Of System.Windows.Forms.Control)().Select(Function(c) c.Text)))
+                                         frmOpen.Close()
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
+    ''' <summary>
+    ''' The jobs read their schema and template, and write their documents, beside the running exe
+    ''' (Application.StartupPath, here the test host): the shipped folder is put there for the test and removed after.
+    ''' </summary>
+    Private Shared Function PlaceBesideHost(strFolder As String) As String
+        Dim strTarget As String = Path.Combine(System.Windows.Forms.Application.StartupPath, strFolder)
+        Directory.CreateDirectory(strTarget)
+        Dim strShipped As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, strFolder)
+        If Directory.Exists(strShipped) Then
+            For Each strFile As String In Directory.GetFiles(strShipped)
+                File.Copy(strFile, Path.Combine(strTarget, Path.GetFileName(strFile)), True)
+            Next
+        End If
+        Return strTarget
+    End Function
+
+    <Fact>
+    Public Sub Save_WritesTheReturnThatTheNextLoadReadsBack()
+        Dim strShared As String = Path.Combine(Path.GetTempPath(), "NorraVioShared")
+        Directory.CreateDirectory(strShared)
+        Using cn As New MySqlConnection(ConnStr)
+            cn.Open()
+            Using cmd As New MySqlCommand("DELETE FROM ITOptions WHERE KeyName='SharedFolder'; INSERT INTO ITOptions (KeyName, KeyValue) VALUES ('SharedFolder', @path);", cn)
+                cmd.Parameters.AddWithValue("@path", strShared)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Try
+            Dim frm = OpenForm()
+            Run(frm, "ITR1_Load", frm, EventArgs.Empty)
+            Ctl(frm, "txtMobileNo1").Text = "9811111111"
+            Run(frm, "PicSave_Click", frm, EventArgs.Empty)
+            Assert.Equal("Form Saved", Ctl(frm, "lblFillFrom").Text)
+
+            Dim frmAgain = New NorraVio.frmITR1_19()
+            Run(frmAgain, "ITR1_Load", frmAgain, EventArgs.Empty)
+            Assert.Equal("Filled from Saved Data", Ctl(frmAgain, "lblFillFrom").Text)
+            Assert.Equal("9811111111", Ctl(frmAgain, "txtMobileNo1").Text)
+        Finally
+            Using cn As New MySqlConnection(ConnStr)
+                cn.Open()
+                Using cmd As New MySqlCommand("DELETE FROM ITOptions WHERE KeyName='SharedFolder'", cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Directory.Delete(strShared, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ValidateData_ListsTheBlankFieldsOfTheReturn()
+        Dim frm = OpenForm()
+        Run(frm, "ITR1_Load", frm, EventArgs.Empty)
+        Run(frm, "CheckXMLFileForValidation", CShort(0))
+        Dim sprValidation = CType(Ctl(frm, "sprValidation"), FarPoint.Win.Spread.FpSpread)
+        Dim lstRows As New List(Of String)
+        For intRow As Integer = 0 To sprValidation.Sheets(0).NonEmptyRowCount - 1
+            lstRows.Add(sprValidation.Sheets(0).Cells(intRow, 0).Text & sprValidation.Sheets(0).Cells(intRow, 1).Text)
+        Next
+        Assert.Contains(lstRows, Function(s) s.Contains("Area or Locality should not be Blank"))
+        Assert.DoesNotContain(lstRows, Function(s) s.Contains("PAN should not be Blank"))
+    End Sub
+
+    <Fact>
+    Public Sub GeneratedReturn_PassesTheSchemaThatTheValidationLoads()
+        Dim frm = OpenForm()
+        Run(frm, "ITR1_Load", frm, EventArgs.Empty)
+        Dim strFile As String = Path.Combine(Path.GetTempPath(), "ITR-1 schema " & TestAssessee & ".xml")
+        Run(frm, "GenerateXML", strFile)
+        Dim lstMessages As New List(Of String)
+        Dim strSchemas As String = PlaceBesideHost("DITSchema")
+        Dim tmr = DismissMessages(lstMessages)
+        Dim objValidation As New NorraVio.XMLValidation
+        Try
+            objValidation.ITRSelection("1", strFile)
+        Finally
+            tmr.Stop()
+            Directory.Delete(strSchemas, True)
+        End Try
+        Assert.True(objValidation.blnValidFile, File.ReadAllText(Path.Combine(Path.GetTempPath(), "Validation Error.txt")))
+        Assert.Single(lstMessages)
+    End Sub
+
+    <Fact>
+    Public Sub Preview_WritesTheReturnsFiguresIntoTheWordTemplate()
+        Dim frm = OpenForm()
+        Run(frm, "ITR1_Load", frm, EventArgs.Empty)
+        Ctl(frm, "txtCity").Text = "Nagpur East"
+        Dim strTemplates As String = PlaceBesideHost("Report")
+        Dim strWord As String = PlaceBesideHost("ITRWord")
+        Dim strText As String
+        Try
+            Run(frm, "PopulateWordPartA")
+            Using zip = System.IO.Compression.ZipFile.OpenRead(Path.Combine(strWord, "AQRPR4321MITR2 AY 2019-20.docx")), rdr As New StreamReader(zip.GetEntry("word/document.xml").Open())
+                strText = rdr.ReadToEnd()
+            End Using
+        Finally
+            Directory.Delete(strTemplates, True)
+            Directory.Delete(strWord, True)
+        End Try
+        Assert.Contains("AQRPR4321M", strText)
+        Assert.Contains("Nagpur East", strText)
+        Assert.Contains("Mira Rao", strText)
+    End Sub
+
+    <Fact>
+    Public Sub HealthInsuranceEdit_CarriesTheCappedAmountInto80DOfTheReturn()
+        Dim frm As New NorraVio.frmITR1_20()
+        Ctl(frm, "txtGrossTotalIncome").Text = "500000"
+        Ctl(frm, "txtHlthInsPremParentsSrCtzn").Text = "60000"
+        Assert.Equal("50000", Ctl(frm, "txtParentsSeniorCitizen").Text)
+        Assert.Equal("50000", Ctl(frm, "txtEligibleAmountOfDedn").Text)
+        Ctl(frm, "txtHealthInsPremSlfFam").Text = "20000"
+        Assert.Equal("70000", Ctl(frm, "txtEligibleAmountOfDedn").Text)
     End Sub
 End Class

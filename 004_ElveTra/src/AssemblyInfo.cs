@@ -15,3 +15,6 @@ using System.Runtime.CompilerServices;
 // The assembly version has the format "{Major}.{Minor}.{Build}.{Revision}".
 
 [assembly: AssemblyVersion("26.3.0.8")]
+
+// The tests set the module's settings (database, assessee, year) as frmMain does.
+[assembly: InternalsVisibleTo("ElveTra.Tests")]

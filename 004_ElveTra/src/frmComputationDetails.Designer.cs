@@ -129,7 +129,7 @@ namespace ElveTra
             _Number955.VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Top;
             this.sprComputationReport.NamedStyles.AddRange(new FarPoint.Win.Spread.NamedStyle[] { _Color379, _Text575, _Text699, _Mask750, _ComboEx796, _Percent883, _Number955 });
             this.sprComputationReport.RetainSelectionBlock = false;
-            ((System.Windows.Forms.Control)this.sprComputationReport).RightToLeft = System.Windows.Forms.RightToLeft.No;
+            this.sprComputationReport.RightToLeft = System.Windows.Forms.RightToLeft.No;
             this.sprComputationReport.Sheets.AddRange(new FarPoint.Win.Spread.SheetView[] { this.sprComputationReport_Sheet1 });
             this.sprComputationReport.Size = new Size(782, 662);
             this.sprComputationReport.TabIndex = 118;

@@ -6,18 +6,6 @@ namespace ElveTra
     public partial class frmITR1_25
     {
         // Called in this form; no file of the part holds its body.
-        private dynamic FillFromDataBase(params object[] args)
-        {
-            TPITRMod1.JobNotInPart("frmITR1_25.FillFromDataBase");
-            return false;
-        }
-
-        // Named by the control's property (or a call) in this form; no file of the part holds its body.
-        private void ITR1_Load(object sender, global::System.EventArgs e)
-        {
-        }
-
-        // Called in this form; no file of the part holds its body.
         private dynamic WordPopulation(params object[] args)
         {
             TPITRMod1.JobNotInPart("frmITR1_25.WordPopulation");

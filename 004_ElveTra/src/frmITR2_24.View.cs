@@ -1630,6 +1630,7 @@ namespace ElveTra
             sprSchdT.Name = "sprSchdT";
             sprSchdT.Location = new global::System.Drawing.Point(10, 1162);
             sprSchdT.Size = new global::System.Drawing.Size(1000, 200);
+            sprSchdT.Sheets.AddRange(new global::FarPoint.Win.Spread.SheetView[] { new global::FarPoint.Win.Spread.SheetView() });
             sprITR2SchdTR.Name = "sprITR2SchdTR";
             sprITR2SchdTR.Location = new global::System.Drawing.Point(10, 1370);
             sprITR2SchdTR.Size = new global::System.Drawing.Size(1000, 200);
@@ -4423,6 +4424,7 @@ namespace ElveTra
             FpSpread1.Name = "FpSpread1";
             FpSpread1.Location = new global::System.Drawing.Point(10, 302);
             FpSpread1.Size = new global::System.Drawing.Size(1000, 200);
+            FpSpread1.Sheets.AddRange(new global::FarPoint.Win.Spread.SheetView[] { new global::FarPoint.Win.Spread.SheetView() });
             sprTCS.Name = "sprTCS";
             sprTCS.Location = new global::System.Drawing.Point(10, 510);
             sprTCS.Size = new global::System.Drawing.Size(1000, 200);
@@ -4568,6 +4570,7 @@ namespace ElveTra
             cboITRDueDate.Name = "cboITRDueDate";
             cboITRDueDate.Location = new global::System.Drawing.Point(880, 1508);
             cboITRDueDate.Size = new global::System.Drawing.Size(120, 22);
+            cboITRDueDate.Items.AddRange(new object[] { "31/07/2024", "31/10/2024", "30/11/2024" });
             Label477.Name = "Label477";
             Label477.Text = "Label477";
             Label477.Location = new global::System.Drawing.Point(10, 1536);

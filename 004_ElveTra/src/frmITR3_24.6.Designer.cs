@@ -269,7 +269,7 @@ namespace ElveTra
             this.sprIncChargebleIT3.FileDialogStart = FarPoint.Win.Spread.FileDialogStart.Current;
             this.sprIncChargebleIT3.Location = new System.Drawing.Point(21, 391);
             this.sprIncChargebleIT3.Name = "sprIncChargebleIT3";
-            this.sprIncChargebleIT3.RightToLeft = false;
+            this.sprIncChargebleIT3.RightToLeft = System.Windows.Forms.RightToLeft.No;
             this.sprIncChargebleIT3.Sheets.AddRange(new FarPoint.Win.Spread.SheetView[] {
             this.sprIncChargebleIT3_Sheet1});
             this.sprIncChargebleIT3.Size = new System.Drawing.Size(148, 41);
@@ -345,7 +345,7 @@ namespace ElveTra
             this.sprTDS26QB.Font = new System.Drawing.Font("Courier New", 9.0F);
             this.sprTDS26QB.Location = new System.Drawing.Point(29, 701);
             this.sprTDS26QB.Name = "sprTDS26QB";
-            this.sprTDS26QB.RightToLeft = false;
+            this.sprTDS26QB.RightToLeft = System.Windows.Forms.RightToLeft.No;
             this.sprTDS26QB.Sheets.AddRange(new FarPoint.Win.Spread.SheetView[] {
             this.sprTDS26QB_Sheet1});
             this.sprTDS26QB.Size = new System.Drawing.Size(623, 69);
@@ -374,7 +374,7 @@ namespace ElveTra
             this.sprCGSetOffLOsses.Font = new System.Drawing.Font("Courier New", 9.0F);
             this.sprCGSetOffLOsses.Location = new System.Drawing.Point(19, 270);
             this.sprCGSetOffLOsses.Name = "sprCGSetOffLOsses";
-            this.sprCGSetOffLOsses.RightToLeft = false;
+            this.sprCGSetOffLOsses.RightToLeft = System.Windows.Forms.RightToLeft.No;
             this.sprCGSetOffLOsses.Sheets.AddRange(new FarPoint.Win.Spread.SheetView[] {
             this.sprCGSetOffLOsses_Sheet1});
             this.sprCGSetOffLOsses.Size = new System.Drawing.Size(747, 131);
@@ -488,7 +488,7 @@ namespace ElveTra
             this.sprSTCG4.Font = new System.Drawing.Font("Courier New", 9.0F);
             this.sprSTCG4.Location = new System.Drawing.Point(5, 5);
             this.sprSTCG4.Name = "sprSTCG4";
-            this.sprSTCG4.RightToLeft = false;
+            this.sprSTCG4.RightToLeft = System.Windows.Forms.RightToLeft.No;
             this.sprSTCG4.Sheets.AddRange(new FarPoint.Win.Spread.SheetView[] {
             this.sprSTCG4_Sheet1});
             this.sprSTCG4.Size = new System.Drawing.Size(206, 29);
@@ -501,7 +501,7 @@ namespace ElveTra
             this.sprDeduct9.FileDialogStart = FarPoint.Win.Spread.FileDialogStart.Current;
             this.sprDeduct9.Location = new System.Drawing.Point(308, 43);
             this.sprDeduct9.Name = "sprDeduct9";
-            this.sprDeduct9.RightToLeft = false;
+            this.sprDeduct9.RightToLeft = System.Windows.Forms.RightToLeft.No;
             this.sprDeduct9.Sheets.AddRange(new FarPoint.Win.Spread.SheetView[] {
             this.sprDeduct9_Sheet1});
             this.sprDeduct9.Size = new System.Drawing.Size(221, 23);
@@ -563,7 +563,7 @@ namespace ElveTra
             this.sprOS2.Font = new System.Drawing.Font("Courier New", 9.0F);
             this.sprOS2.Location = new System.Drawing.Point(87, 626);
             this.sprOS2.Name = "sprOS2";
-            this.sprOS2.RightToLeft = false;
+            this.sprOS2.RightToLeft = System.Windows.Forms.RightToLeft.No;
             this.sprOS2.Sheets.AddRange(new FarPoint.Win.Spread.SheetView[] {
             this.sprOS2_Sheet1});
             this.sprOS2.Size = new System.Drawing.Size(110, 35);

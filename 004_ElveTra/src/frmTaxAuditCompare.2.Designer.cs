@@ -73,7 +73,7 @@ namespace ElveTra
 			this.sprOI.Location = new System.Drawing.Point(90, 157);
 			this.sprOI.Margin = new System.Windows.Forms.Padding(4);
 			this.sprOI.Name = "sprOI";
-			((System.Windows.Forms.Control)this.sprOI).RightToLeft = System.Windows.Forms.RightToLeft.No;
+			this.sprOI.RightToLeft = System.Windows.Forms.RightToLeft.No;
 			this.sprOI.Sheets.AddRange(new FarPoint.Win.Spread.SheetView[] {this.sprOI_Sheet1});
 			this.sprOI.Size = new System.Drawing.Size(1385, 1262);
 			this.sprOI.TabIndex = 112;

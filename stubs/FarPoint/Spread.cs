@@ -138,7 +138,6 @@ namespace FarPoint.Win.Spread
         public ScrollTipPolicy ScrollTipPolicy { get; set; }
         public bool MoveActiveOnFocus { get; set; } = true;
         public int HorizontalScrollBarHeight { get; set; } = 16;
-        public new bool RightToLeft { get; set; }
         public VScrollBar VerticalScrollBar => vbar;
 
         public void BeginInit() { }

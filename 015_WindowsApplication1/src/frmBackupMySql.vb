@@ -40,23 +40,23 @@ Public Class frmBackupMySql
         6, "", "", TaskScheduler._TASK_LOGON_TYPE.TASK_LOGON_NONE, Type.Missing)
         ' Releases each COM wrapper until its count reaches zero, object by object and the
         ' scheduler last. DoEvents keeps the window responsive meanwhile.
-        Do While (System.Runtime.InteropServices.Marshal.ReleaseComObject(objFolder) <> 0)
+        Do While (System.Runtime.InteropServices.Marshal.IsComObject(objFolder) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(objFolder) <> 0)
             System.Windows.Forms.Application.DoEvents()
         Loop
         objFolder = Nothing
-        Do While (System.Runtime.InteropServices.Marshal.ReleaseComObject(objTrigger) <> 0)
+        Do While (System.Runtime.InteropServices.Marshal.IsComObject(objTrigger) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(objTrigger) <> 0)
             System.Windows.Forms.Application.DoEvents()
         Loop
         objTrigger = Nothing
-        Do While (System.Runtime.InteropServices.Marshal.ReleaseComObject(objAction) <> 0)
+        Do While (System.Runtime.InteropServices.Marshal.IsComObject(objAction) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(objAction) <> 0)
             System.Windows.Forms.Application.DoEvents()
         Loop
         objAction = Nothing
-        Do While (System.Runtime.InteropServices.Marshal.ReleaseComObject(objTask) <> 0)
+        Do While (System.Runtime.InteropServices.Marshal.IsComObject(objTask) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(objTask) <> 0)
             System.Windows.Forms.Application.DoEvents()
         Loop
         objTask = Nothing
-        Do While (System.Runtime.InteropServices.Marshal.ReleaseComObject(objScheduler) <> 0)
+        Do While (System.Runtime.InteropServices.Marshal.IsComObject(objScheduler) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(objScheduler) <> 0)
             System.Windows.Forms.Application.DoEvents()
         Loop
         objScheduler = Nothing

@@ -1201,7 +1201,9 @@ ErrHand:
         End Select
         Dim selectedFile As String = "\AuditReportSchema\" & strFileName
         If myXML = "" Then
-            Call Shell(Application.StartupPath & "\TaxPro XML Validator.exe " & selectedFile, AppWinStyle.MaximizedFocus)
+            ' The exe's name holds spaces: it is quoted so that the whole path names the program, and joined with the
+            ' system's separator so that the started program finds its own folder and .config under Mono.
+            Call Shell("""" & IO.Path.Combine(Application.StartupPath, "TaxPro XML Validator.exe") & """ " & selectedFile, AppWinStyle.MaximizedFocus)
         Else
             Dim obj As New XMLValidation()
             obj.SchemaValidation(myXML, Application.StartupPath & selectedFile.ToString())

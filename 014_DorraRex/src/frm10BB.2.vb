@@ -561,7 +561,7 @@ Partial Public Class frm10BB
             ' The form is cleared before import so that fields missing from the JSON do not keep
             ' earlier values.
             ClearDetails()
-            ImportJson(OpenFile.FileName)
+            Import22Json(OpenFile.FileName)
         End If
 
     End Sub

@@ -3,10 +3,50 @@ Imports FarPoint.Win.Spread
 Partial Public Class frm10BB
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        InitializeComponent()
+        ' Joined to the main window before it is shown, as frm10B is: Mono hangs when a shown form is made an MDI child.
+        MdiParent = frmMainForm
+    End Sub
+
+    ''' <summary>
+    ''' Fills the assessee and the auditors from the database, as frm10B_Load does, then the draft saved
+    ''' for this assessee and year (in the database through clsSaveXMLtoDB, or the file in the audit-report folder).
+    ''' </summary>
+    Private Sub frm10BB_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.WindowState = FormWindowState.Maximized
+        btnSave.BackgroundImage = btnViolet.BackgroundImage
+        btnGenerateJson.BackgroundImage = btnViolet.BackgroundImage
+        btnImportXML.BackgroundImage = btnViolet.BackgroundImage
+        btnClose.BackgroundImage = btnViolet.BackgroundImage
+        cboAY.Text = strAY
+
+        If dtAssessee.Rows.Count > 0 Then
+            txtName.Text = dtAssessee.Rows(0).Item("AssesseeName").ToString
+            txtPAN.Text = dtAssessee.Rows(0).Item("PAN").ToString
+            txtPlace.Text = dtAssessee.Rows(0).Item("PATown").ToString
+        End If
+        txtdate.Text = Format(Date.Now, "dd/MM/yyyy")
+
+        CboCAName.Items.Clear()
+        For Each r As DataRow In GetTable("Select col17 From Master Where Description='Auditor' and col17<>''").Rows
+            CboCAName.Items.Add(r("col17").ToString)
+        Next
+        If CboCAName.Items.Count > 0 Then CboCAName.SelectedIndex = 0
+
+        strSavedFile = strSharedFolderPath & "\TaxProAuditReport\10BB" & txtPAN.Text & "-" & strAY & "-" & intAssesseeNo.ToString & ".json"
+        If blnSaveinDB Then
+            Dim dbase As New clsSaveXMLtoDB
+            dbase.openDBfiles("Form10BB", ".json")
+            If dbase.isfileAvailable Then Import22Json(dbase.sFilePath)
+        ElseIf IO.File.Exists(strSavedFile) Then
+            Import22Json(strSavedFile)
+        End If
+        blnSave = False
+    End Sub
+
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If txtPAN.Text <> "" Then
-            ' The form has no Load that sets the draft path, so it is built here as frm10BBAY2023 builds it.
-            If strSavedFile = "" Then strSavedFile = strSharedFolderPath & "\TaxProAuditReport\10BB" & txtPAN.Text & "-" & strAY & "-" & intAssesseeNo.ToString & ".json"
             blnSave = True
             GenerateJsonFile(strSavedFile)
             SaveUDIN(txtUdin3CB.Text, txtPAN.Text, CboCAName.Text, txtmembership.Text, "")

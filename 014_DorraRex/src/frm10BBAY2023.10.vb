@@ -409,6 +409,8 @@ Partial Public Class frm10BBAY2023
 
     Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
         Me.Cursor = Cursors.WaitCursor
+        ' Print runs the same preview as frm10B's Print does.
+        Preview10BB()
     End Sub
 
 

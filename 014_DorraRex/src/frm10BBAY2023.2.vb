@@ -12,6 +12,10 @@ Partial Public Class frm10BBAY2023
 
     Public Sub New()
         InitializeComponent()
+        ' Joined to the main window before it is shown, as frm10B is: Mono hangs when a shown form is made an MDI child.
+        MdiParent = frmMainForm
+        ' Maximized in Load: under Mono an MDI child that also sizes itself to its content (AutoSize) is resized without end.
+        AutoSize = False
     End Sub
 
     'Form overrides dispose to clean up the component list.

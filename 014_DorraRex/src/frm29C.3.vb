@@ -137,7 +137,7 @@ Partial Public Class frm29C
         If blnSave = True Then
             If blnSaveinDB = True Then
                 Dim objSaveXML As New clsSaveXMLtoDB
-                objSaveXML.savefilestoDB("Form29C", strFileName)
+                objSaveXML.savefilestoDB("Form29C", strF)
             End If
         Else
             ShowMessage("Json File Generated Successfully")

@@ -138,7 +138,9 @@ Partial Public Class frm6B
         Dim FilePath As String = "AuditReportSchema\FORM6B\Form6B.xsd"
         ' Shell starts the validator with the schema path and returns at once, so this handler
         ' never sees the validation result.
-        Shell(Application.StartupPath & "\TaxPro XML Validator.exe " & FilePath, AppWinStyle.MaximizedFocus)
+        ' The exe's name holds spaces: it is quoted so that the whole path names the program, and joined with the
+        ' system's separator so that the started program finds its own folder and .config under Mono.
+        Shell("""" & IO.Path.Combine(Application.StartupPath, "TaxPro XML Validator.exe") & """ " & FilePath, AppWinStyle.MaximizedFocus)
 
     End Sub
     ''' <summary>

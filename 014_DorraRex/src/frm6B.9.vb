@@ -20,6 +20,15 @@ Partial Public Class frm6B
         End If
     End Sub
 
+    Private Sub cbo3ii_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo3ii.SelectedIndexChanged
+        If cbo3ii.SelectedIndex = 1 Then
+            txt3iii.Enabled = True
+        Else
+            txt3iii.Enabled = False
+            txt3iii.Text = ""
+        End If
+    End Sub
+
     Private Sub cbo15b_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo15b.SelectedIndexChanged
         If cbo15b.SelectedIndex = 1 Then
             txt15b.Enabled = True

@@ -716,7 +716,8 @@ Partial Class frmBalanceSheet_PL
         Me.pnlDepreciation1.Location = New System.Drawing.Point(7, 10)
         Me.pnlDepreciation1.Margin = New System.Windows.Forms.Padding(2, 4, 2, 4)
         Me.pnlDepreciation1.Name = "pnlDepreciation1"
-        Me.pnlDepreciation1.Size = New System.Drawing.Size(65535, 381)
+        ' 65535 wide is more than libgdiplus paints (GDI+ GenericError): the panel is as wide as the form shows it.
+        Me.pnlDepreciation1.Size = New System.Drawing.Size(1300, 381)
         Me.pnlDepreciation1.TabIndex = 274
         '
         'lbldepnote

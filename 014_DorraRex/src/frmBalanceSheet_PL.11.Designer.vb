@@ -560,7 +560,8 @@ Partial Class frmBalanceSheet_PL
         Me.pnlDepreciation2.Location = New System.Drawing.Point(6, 427)
         Me.pnlDepreciation2.Margin = New System.Windows.Forms.Padding(2, 4, 2, 4)
         Me.pnlDepreciation2.Name = "pnlDepreciation2"
-        Me.pnlDepreciation2.Size = New System.Drawing.Size(65535, 337)
+        ' 65535 wide is more than libgdiplus paints (GDI+ GenericError): the panel is as wide as the form shows it.
+        Me.pnlDepreciation2.Size = New System.Drawing.Size(1300, 337)
         Me.pnlDepreciation2.TabIndex = 275
         '
         'Label1

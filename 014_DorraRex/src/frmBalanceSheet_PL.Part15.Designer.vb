@@ -100,6 +100,19 @@ Partial Class frmBalanceSheet_PL
         CType(Me.sprBSDetails, System.ComponentModel.ISupportInitialize).EndInit()
         Me.grbBSDetail.ResumeLayout(False)
         Me.grbBSDetail.PerformLayout()
+        ' The firm and company sheets, the individual P & L and the depreciation chart keep their rows, labels and
+        ' formulas in the form's resources (Models), which this code lacks: each gets the rows and columns its code reads.
+        Me.sprBSFirm_Sheet1.ColumnCount = 8
+        Me.sprBSFirm_Sheet1.RowCount = 128
+        Me.sprPLFirm_Sheet1.ColumnCount = 8
+        Me.sprPLFirm_Sheet1.RowCount = 164
+        Me.sprBSComp_Sheet1.ColumnCount = 8
+        Me.sprBSComp_Sheet1.RowCount = 186
+        Me.sprPLComp_Sheet1.ColumnCount = 8
+        Me.sprPLComp_Sheet1.RowCount = 174
+        Me.sprPLAccountInd_Sheet1.ColumnCount = 8
+        Me.sprPLAccountInd_Sheet1.RowCount = 155
+        Me.sprDepChart_Sheet1.ColumnCount = 27
         CType(Me.sprPLFirm_Sheet1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.sprPLFirm, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.sprPLComp_Sheet1, System.ComponentModel.ISupportInitialize).EndInit()

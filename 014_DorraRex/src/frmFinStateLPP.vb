@@ -54,6 +54,8 @@ Partial Public Class frmFinStateLPP
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' Joined to the main window before it is shown, as frm10B is: Mono hangs when a shown form is made an MDI child.
+        MdiParent = frmMainForm
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -4,8 +4,8 @@ Imports Xunit
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' A database of the tests' own on this machine's MariaDB (tax/tax on 127.0.0.1), with the tables the tested
-''' jobs read and write (Data\schema.sql) and one assessee, and the program's globals set as frmMainForm_Load
+''' A database of the tests' own on this machine's MariaDB (tax/tax on 127.0.0.1), with the main program's tables
+''' (015's WindowsApplication1.MariaDB.sql) and one assessee, and the program's globals set as frmMainForm_Load
 ''' sets them from "Financial Desktop.exe 2024-25 1 ...". Message boxes the jobs show are closed as they open.
 ''' </summary>
 Public Module Assessee
@@ -16,9 +16,9 @@ Public Module Assessee
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-IN")
         Using cn As New MySqlConnection("Server=127.0.0.1;Uid=tax;Pwd=tax;")
             cn.Open()
-            Dim sql As String = "DROP DATABASE IF EXISTS " & Db & "; CREATE DATABASE " & Db & "; USE " & Db & "; " &
-                File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "schema.sql")) &
-                "INSERT INTO AssesseeInfo (AssesseeNo, AssesseeName, PAN, Status, OfficeName) VALUES (1, 'Test Assessee', 'ABCPT1234K', @status, 'Test Office');"
+            Call New MySqlCommand("DROP DATABASE IF EXISTS " & Db & "; CREATE DATABASE " & Db & "; USE " & Db & ";", cn).ExecuteNonQuery()
+            Call New MySqlScript(cn, File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "015_WindowsApplication1", "src", "Database", "WindowsApplication1.MariaDB.sql"))).Execute()
+            Dim sql As String = "INSERT INTO AssesseeInfo (AssesseeNo, AssesseeName, PAN, Status, OfficeName, PATown, PADistrict) VALUES (1, 'Test Assessee', 'ABCPT1234K', @status, 'Test Office', 'Pune', 'Pune');"
             Using cmd As New MySqlCommand(sql, cn)
                 cmd.Parameters.AddWithValue("@status", status)
                 cmd.ExecuteNonQuery()

@@ -223,17 +223,17 @@ namespace ElveTra
                 switch (ai["EmpCat"].ToString())
                 {
                     case "PSU":
-                        cboEmployerCategory.Text = "Public Sector Unit";
+                        cboEmployerCategory.Text = "Public Sector Unit : PSU";
                         break;
                     case "NA":
-                        cboEmployerCategory.Text = "Not Applicable";
+                        cboEmployerCategory.Text = "Not Applicable : NA";
                         break;
                     default:
                         cboEmployerCategory.Text = ai["EmpCat"].ToString();
                         break;
                 }
                 if (cboEmployerCategory.Text == "")
-                    cboEmployerCategory.Text = "Not Applicable";
+                    cboEmployerCategory.Text = "Not Applicable : NA";
                 txtMobileNo1.Text = ai["PAMobileNo"].ToString();
                 txtEmail.Text = Strings.Trim(ai["eFileMail"].ToString());
                 strefilingPwd = ai["eFilePwd"].ToString();

@@ -2298,7 +2298,7 @@ namespace ElveTra
 			}
 
 			// With intButton 0, only a clean result is reported and computed. A validation run
-			// with errors falls through to the last branch and jumps to tab 10.
+			// with errors falls through to the last branch and jumps to the validation tab.
 			if (blnDataVali & intButton == 0)
 			{
 				Interaction.MsgBox("Data Validation Successfully.");
@@ -2309,7 +2309,7 @@ namespace ElveTra
 				// The file has already been written before this method runs on a save, so the
 				// message reports it was generated even though errors exist.
 				Interaction.MsgBox("Json file Generated in " + filePath + " but Error found During Validation.", MsgBoxStyle.Critical);
-				ITRTab.SelectTab(10);
+				ITRTab.SelectTab(TabPage7);
 			}
 			else if (blnDataVali & intButton == 1)
 			{
@@ -2336,7 +2336,7 @@ namespace ElveTra
 			}
 			else
 			{
-				ITRTab.SelectTab(10);
+				ITRTab.SelectTab(TabPage7);
 			}
 
 		}
@@ -3548,22 +3548,22 @@ namespace ElveTra
                 }
                 if (Operators.CompareString(cboReturnType.Text, "Revised", false) == 0)
                 {
-                    strPath = (TPITRMod1.DBPath + "\\ITR\\ITR-4S " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "R");
+                    strPath = (TPITRMod1.DBPath + "\\ITR\\ITR-1 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "R");
                 }
 
                 else if (Operators.CompareString(cboReturnType.Text, "Rectification", false) == 0)
                 {
-                    strPath = (TPITRMod1.DBPath + "\\ITR\\ITR-4S " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "I");
+                    strPath = (TPITRMod1.DBPath + "\\ITR\\ITR-1 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "I");
                 }
 
                 else if (Operators.CompareString(cboReturnType.Text, "Defective Return u/s139(9)", false) == 0)
                 {
-                    strPath = (TPITRMod1.DBPath + "\\ITR\\ITR-4S " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "D");
+                    strPath = (TPITRMod1.DBPath + "\\ITR\\ITR-1 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "D");
                 }
 
                 else
                 {
-                    strPath = (TPITRMod1.DBPath + "\\ITR\\ITR-4S " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY);
+                    strPath = (TPITRMod1.DBPath + "\\ITR\\ITR-1 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY);
                 }
                 string strFolder = TPITRMod1.DBPath + "\\ITR";
                 if ( ! Microsoft.VisualBasic.FileIO.FileSystem.DirectoryExists(strFolder))
@@ -3581,7 +3581,7 @@ namespace ElveTra
                 if (TPITRMod1.blnSaveinDB)
                 {
                     var objsavedb = new clsSaveXMLtoDB();
-                    objsavedb.savefilestoDB("ITR4", strPath);
+                    objsavedb.savefilestoDB("ITR1", strPath);
                 }
                 lblFillFrom.Text = "Form Saved";
                 lblFillFrom.ForeColor = Color.Red;
@@ -3591,7 +3591,7 @@ namespace ElveTra
             {
                 ProjectData.SetProjectError(exc);
                 Exception ex = exc;
-                string strFunctionName = "frmITR4S - PicSave_Click";
+                string strFunctionName = "frmITR1 - PicSave_Click";
                 ClsError.LogError(ref strFunctionName);
                 ClsError.ReportErrors();
                 ProjectData.ClearProjectError();
@@ -3601,10 +3601,10 @@ namespace ElveTra
 		[MethodImpl(MethodImplOptions.NoInlining | MethodImplOptions.NoOptimization)]
 		private void cboReturnType_SelectedIndexChanged(object sender, EventArgs e)
 		{
-			streReturnFile = TPITRMod1.DBPath + @"\ITR\ITR-4S " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY;
-			streReturnFileRevised = TPITRMod1.DBPath + @"\ITR\ITR-4S " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "R";
-			streReturnFileIntimation = TPITRMod1.DBPath + @"\ITR\ITR-4S " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "I";
-			streReturnFileDefective = TPITRMod1.DBPath + @"\ITR\ITR-4S " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "D";
+			streReturnFile = TPITRMod1.DBPath + @"\ITR\ITR-1 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY;
+			streReturnFileRevised = TPITRMod1.DBPath + @"\ITR\ITR-1 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "R";
+			streReturnFileIntimation = TPITRMod1.DBPath + @"\ITR\ITR-1 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "I";
+			streReturnFileDefective = TPITRMod1.DBPath + @"\ITR\ITR-1 " + Conversions.ToString(TPITRMod1.intAssesseeNo) + " " + TPITRMod1.strAY + "D";
 			txtAcknowNo.Text = strAckNo;
 			txtRetDate.Text = strAckDate;
 			
@@ -3698,7 +3698,7 @@ namespace ElveTra
         private void picValidateJson_Click(object sender, EventArgs e)
         {
             var objValidateJson = new JsonValidationSW();
-            objValidateJson.ITRSelection("4", "");
+            objValidateJson.ITRSelection("1", "");
         }
     }
 }

@@ -6,20 +6,6 @@ namespace ElveTra
     public partial class frmITR4_25
     {
         // Called in this form; no file of the part holds its body.
-        private dynamic FillfromDataBase(params object[] args)
-        {
-            TPITRMod1.JobNotInPart("frmITR4_25.FillfromDataBase");
-            return false;
-        }
-
-        // Called in this form; no file of the part holds its body.
-        private dynamic ImportJSon(params object[] args)
-        {
-            TPITRMod1.JobNotInPart("frmITR4_25.ImportJSon");
-            return false;
-        }
-
-        // Called in this form; no file of the part holds its body.
         private dynamic WordITRV_Preview(params object[] args)
         {
             TPITRMod1.JobNotInPart("frmITR4_25.WordITRV_Preview");
@@ -31,11 +17,6 @@ namespace ElveTra
         {
             TPITRMod1.JobNotInPart("frmITR4_25.WordPopulation");
             return false;
-        }
-
-        // Named by the control's property (or a call) in this form; no file of the part holds its body.
-        private void frmITR4S_Load(object sender, global::System.EventArgs e)
-        {
         }
     }
 }

@@ -746,7 +746,7 @@ namespace ElveTra
             chkERI.Location = new global::System.Drawing.Point(590, 148);
             chkERI.Size = new global::System.Drawing.Size(150, 22);
             cboReturnCode.Name = "cboReturnCode";
-            cboReturnCode.Items.AddRange(new object[] { "", "17-Revised Return-139(5)", "17", "18", "11-On or Before due date-139(1)", "12-After due date-139(4)", "13-In Response to Notice-u/s 142(1)", "14-In Response to Notice-u/s 148", "16-Response to Notice-u/s 153C r/w153A", "18-Response to Notice-u/s 139(9)", "19-Modified Return-92CD", "20-u/s 119(2)(b)", "15-In Response to Notice-u/s 153A", "119(2)(b)" });
+            cboReturnCode.Items.AddRange(new object[] { "11-On or Before due date-139(1)", "12-After due date-139(4)", "13-In Response to Notice-u/s 142(1)", "14-In Response to Notice-u/s 148", "17-Revised Return-139(5)", "18-Response to Notice-u/s 139(9)", "20-u/s 119(2)(b)", "16-Response to Notice-u/s 153C r/w153A" });
             cboReturnCode.Location = new global::System.Drawing.Point(750, 148);
             cboReturnCode.Size = new global::System.Drawing.Size(120, 22);
             _Label28.Name = "Label28";
@@ -1718,7 +1718,7 @@ namespace ElveTra
             Label163.Location = new global::System.Drawing.Point(10, 946);
             Label163.Size = new global::System.Drawing.Size(150, 20);
             cboEmployerCategory.Name = "cboEmployerCategory";
-            cboEmployerCategory.Items.AddRange(new object[] { "Central Government", "State Government", "Public Sector Unit", "Pensioners", "Others", "Not Applicable" });
+            cboEmployerCategory.Items.AddRange(new object[] { "Central Government : CGOV", "State Government : SGOV", "Public Sector Unit : PSU", "Pensioners - Central Government : PE", "Pensioners - State Government : PESG", "Pensioners - Public sector undertaking : PEPS", "Pensioners - Others : PEO", "Others : OTH", "Not Applicable : NA" });
             cboEmployerCategory.Location = new global::System.Drawing.Point(170, 946);
             cboEmployerCategory.Size = new global::System.Drawing.Size(120, 22);
             Label164.Name = "Label164";

@@ -57,18 +57,18 @@ namespace ElveTra.Tests
             return form;
         }
 
-        private static object Run(Form form, string method, params object[] args)
+        internal static object Run(Form form, string method, params object[] args)
         {
             return form.GetType().GetMethod(method, BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public).Invoke(form, args);
         }
 
-        private static Control Ctl(Form form, string name)
+        internal static Control Ctl(Form form, string name)
         {
             return form.Controls.Find(name, true)[0];
         }
 
         // Closes each modal message the job shows, keeping its text.
-        private static Timer DismissMessages(List<string> messages)
+        internal static Timer DismissMessages(List<string> messages)
         {
             var tmr = new Timer { Interval = 200 };
             tmr.Tick += (s, e) =>
@@ -88,7 +88,7 @@ namespace ElveTra.Tests
 
         // The shipped schema folder, put beside the running exe (here the test host), where JsonValidationSW looks.
         // Gives the folder to remove afterwards, or null where it is the shipped one.
-        private static string PlaceSchemaBesideHost()
+        internal static string PlaceSchemaBesideHost()
         {
             string target = Path.Combine(Application.StartupPath, "DITSchema");
             string shipped = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DITSchema");

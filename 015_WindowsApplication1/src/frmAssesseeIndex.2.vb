@@ -230,6 +230,8 @@ Partial Public Class frmAssesseeIndex
             Dim objTaxRateTable As New ClsCreateTable
             objTaxRateTable.TaxRateTable()
         End If
+        ' Read again: on a new database the rates exist only once TaxRateTable has written them.
+        dtTaxSlabAndRate = GetTable("Select * from TaxRate")
 
         grbNormal.Width = 920
         ' Index 0 always exists here, because both group branches add at least one item.

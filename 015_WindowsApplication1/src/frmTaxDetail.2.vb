@@ -42,7 +42,7 @@ Partial Public Class frmTaxDetail
     ''' When blnAdvTaxCalc is set, closing refreshes the advance tax figures and does not save or
     ''' reopen the assessee index.
     ''' </summary>
-    Private Sub frmTaxDetail_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmTaxDetail_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If blnAdvTaxCalc = True Then
             PopulateAdvTaxCalcDetails()
             ' Cleared here so the next close takes the save path.

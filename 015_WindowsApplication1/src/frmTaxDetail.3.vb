@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Partial Public Class frmTaxDetail
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmTaxDetail_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmTaxDetail_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Pressing Alt alone shows the key-hint buttons. btnPt4 to btnPt6 appear only when their
         ' matching form button is already visible.
         If e.KeyValue = Keys.Menu Then
@@ -166,7 +166,7 @@ Partial Public Class frmTaxDetail
     ''' <summary>
     ''' Escape closes the form without calling SaveData.
     ''' </summary>
-    Private Sub frmTaxDetail_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmTaxDetail_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If

@@ -21,7 +21,7 @@ Partial Public Class frmTaxDetail
 
 #Region "Form Events"
 
-    Private Sub frmTaxDetail_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub frmTaxDetail_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         DefaultSettings()
         ' blnFormLoad stays True until the statement of income has been shown.

@@ -158,9 +158,9 @@ Partial Public Class frmTaxDetail
     ''' </summary>
     Private ContextMenu As Short
     ''' <summary>
-    ''' This is Nothing until assigned, and its members cannot be read through it before then.
+    ''' The special-rate incomes and taxes of the last computation, read by the surcharge routines.
     ''' </summary>
-    Public SpecialRateTaxDetails As clsSpecialRateTaxDetails
+    Public SpecialRateTaxDetails As New clsSpecialRateTaxDetails
     Public dblRegularIncome As Double
     Public dblReliefForCompensation As Double
     Public dbl44ADIncomeForInterest As Double

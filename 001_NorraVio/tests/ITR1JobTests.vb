@@ -6,25 +6,31 @@ Imports Xunit
 ''' an assessee is written to the computation database, the module is connected as frmMain connects it,
 ''' and the form's jobs are called. The form's routines are private, so they are reached by reflection.
 ''' </summary>
+<Collection("Assessee 900101")>
 Public Class ITR1JobTests
-    Private Const ConnStr As String = "Server=127.0.0.1;Port=3306;Database=briterex;Uid=tax;Pwd=tax;"
-    Private Const TestAssessee As Integer = 900101
+    Friend Const ConnStr As String = "Server=127.0.0.1;Port=3306;Database=briterex;Uid=tax;Pwd=tax;"
+    Friend Const TestAssessee As Integer = 900101
     Private Shared ReadOnly ModType As Type = GetType(NorraVio.frmITR1_19).Assembly.GetType("NorraVio.TPITRMod1")
 
-    Private Shared Sub SetModule(strName As String, objValue As Object)
+    Friend Shared Sub SetModule(strName As String, objValue As Object)
         ModType.GetField(strName, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, objValue)
     End Sub
 
-    Private Shared Function Run(frm As Object, strMethod As String, ParamArray args As Object()) As Object
+    Friend Shared Function Run(frm As Object, strMethod As String, ParamArray args As Object()) As Object
         Return frm.GetType().GetMethod(strMethod, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(frm, args)
     End Function
 
-    Private Shared Function Ctl(frm As Object, strName As String) As System.Windows.Forms.Control
+    Friend Shared Function Ctl(frm As Object, strName As String) As System.Windows.Forms.Control
         Return CType(frm.GetType().GetProperty(strName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(frm), System.Windows.Forms.Control)
     End Function
 
     ''' <summary>An assessee with a computation for 2019-20, and the program connected to the database.</summary>
     Private Shared Function OpenForm() As NorraVio.frmITR1_19
+        ConnectAssessee()
+        Return New NorraVio.frmITR1_19()
+    End Function
+
+    Friend Shared Sub ConnectAssessee()
         Using cn As New MySqlConnection(ConnStr)
             cn.Open()
             Using cmd As New MySqlCommand("DELETE FROM AssesseeInfo WHERE AssesseeNo=@no; DELETE FROM TaxDetails WHERE AssesseeNo=@no; " &
@@ -41,8 +47,7 @@ Public Class ITR1JobTests
         SetModule("blnIsMySql", True)
         SetModule("strRegConnectionString", ConnStr)
         ModType.GetMethod("MakeConnection", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
-        Return New NorraVio.frmITR1_19()
-    End Function
+    End Sub
 
     <Fact>
     Public Sub LoadFillsFromComputation_PutsTheAssesseeOfTheDatabaseOnTheReturn()
@@ -201,5 +206,65 @@ Public Class ITR1JobTests
         Assert.Equal("50000", Ctl(frm, "txtEligibleAmountOfDedn").Text)
         Ctl(frm, "txtHealthInsPremSlfFam").Text = "20000"
         Assert.Equal("70000", Ctl(frm, "txtEligibleAmountOfDedn").Text)
+    End Sub
+    <Fact>
+    Public Sub ImportXML_ReadsTheGeneratedReturnIntoAFreshForm()
+        ' The program reads and writes dates as dd/MM/yyyy (its own UK_Culture), as under the Indian settings it runs with.
+        Dim objCulture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Dim frm = OpenForm()
+            Run(frm, "ITR1_Load", frm, EventArgs.Empty)
+            Ctl(frm, "txtAddress4").Text = "Civil Lines"
+            Ctl(frm, "txtSal").Text = "450000"
+            Dim strFile As String = Path.Combine(Path.GetTempPath(), "ITR-1 import " & TestAssessee & ".xml")
+            Run(frm, "GenerateXML", strFile)
+            Dim frmImport As New NorraVio.frmITR1_19()
+            Run(frmImport, "ClearForm")
+            Run(frmImport, "ImportITRReturn", strFile)
+            Assert.Equal("AQRPR4321M", Ctl(frmImport, "txtPAN").Text)
+            Assert.Equal("Rao", Ctl(frmImport, "txtLastName").Text)
+            Assert.Equal("Civil Lines", Ctl(frmImport, "txtAddress4").Text)
+            Assert.Equal("01/04/1975", Ctl(frmImport, "mskDOB").Text)
+            Assert.Equal("450000", Ctl(frmImport, "txtSal").Text)
+            Assert.Equal(Ctl(frm, "txtGrossTotalIncome").Text, Ctl(frmImport, "txtGrossTotalIncome").Text)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = objCulture
+        End Try
+    End Sub
+    <Fact>
+    Public Sub ValidateXMLWithNoFile_StartsTheValidatorOnTheSchemaOfTheReturn()
+        SetModule("strAY", "2019-20")
+        Dim strExe As String = Path.Combine(System.Windows.Forms.Application.StartupPath, "GalreRen XML Validator.exe")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GalreRen XML Validator.exe"), strExe, True)
+        Dim strArgs As String() = {}, intPid As Integer = 0
+        Try
+            Dim frm As New NorraVio.frmITR1_19()
+            Run(frm, "picValidateXML_Click", frm, EventArgs.Empty)
+            ' The validator is a program of its own: it is found among the processes by its command line.
+            For intTry As Integer = 1 To 50
+                For Each strProc As String In Directory.GetDirectories("/proc")
+                    Dim intId As Integer
+                    If Integer.TryParse(Path.GetFileName(strProc), intId) AndAlso File.Exists(strProc & "/cmdline") Then
+                        Dim strLine As String = ""
+                        Try
+                            strLine = File.ReadAllText(strProc & "/cmdline")
+                        Catch ex As IOException
+                        End Try
+                        If strLine.Contains("GalreRen XML Validator.exe") Then strArgs = strLine.Split(ChrW(0)) : intPid = intId
+                    End If
+                Next
+                If intPid <> 0 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+        Finally
+            If intPid <> 0 Then Process.GetProcessById(intPid).Kill()
+            Threading.Thread.Sleep(300)
+            File.Delete(strExe)
+        End Try
+        ' One argument for the program's path with its spaces, one for the schema.
+        Dim intExe As Integer = Array.FindIndex(strArgs, Function(a) a.EndsWith("GalreRen XML Validator.exe"))
+        Assert.True(intExe > 0, String.Join("|", strArgs))
+        Assert.Equal("\DITSchema\ITR-1_2019_Main.xsd", strArgs(intExe + 1))
     End Sub
 End Class

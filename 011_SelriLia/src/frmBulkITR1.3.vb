@@ -31,7 +31,7 @@ Partial Public Class frmBulkITR1
 
         ' Column 7 is DOB. The returned text must match a Case label below exactly, or the general
         ' limits apply.
-        sprITR_Sheet1.Cells(intRow, 77).Text = Me.CheckSeniorCitizen(strAY, sprITR_Sheet1.Cells(intRow, 7).Text)
+        sprITR_Sheet1.Cells(intRow, 77).Text = Me.CheckSeniorCitizen(Microsoft.VisualBasic.Left(strAY, 4), sprITR_Sheet1.Cells(intRow, 7).Text)
 
         Dim dblSlab2Amount As Long = 1000000
         Dim dblSlab2Rate As Double = 0.3
@@ -162,9 +162,7 @@ Partial Public Class frmBulkITR1
         ' Ordering by MainGoods keeps rows of the same goods adjacent, which the grouping below
         ' relies on.
         strSql = "select * from GSTRate order by MainGoods"
-        Dim da As New SqlDataAdapter(strSql, cnTPIT)
-        Dim dt As New DataTable
-        da.Fill(dt)
+        Dim dt As DataTable = Connect.GetTable(strSql)
         Dim intCol As Short
         Dim boolFound As Boolean
         Dim i As Integer

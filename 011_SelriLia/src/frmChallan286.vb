@@ -134,7 +134,7 @@ L1:
         Dim tblChallanList As New DataTable
         ' The list is limited to the current assessee, challan type 286 and the selected A.Y.,
         ' with quotes in the A.Y. doubled.
-        strsql = "Select * From [Challan]  Where AssesseeNo=" & intAssesseeNo.ToString & " And ChallanNo='286' And AY ='" & cboAY.Text.Replace("'", "''") & "'"
+        strsql = "Select * From Challan  Where AssesseeNo=" & intAssesseeNo.ToString & " And ChallanNo='286' And AY ='" & cboAY.Text.Replace("'", "''") & "'"
         tblChallanList = Connect.GetTable(strsql)
         cboChallanList.Items.Clear()
         For intL As Integer = 0 To tblChallanList.Rows.Count - 1

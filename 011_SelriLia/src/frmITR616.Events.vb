@@ -383,4 +383,96 @@ ErrHand:
         If pnlOLRecOth.Visible Then pnlOLRecOth.BringToFront()
     End Sub
 
+    ' From frmITR6 (001, frmITR6.70.vb).
+    Private Sub sprOL_ButtonClicked(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles sprOL.ButtonClicked
+        ' Only rows 7, 9 and 17 open a detail panel. Those rows hold totals that the sale,
+        ' other-receipt and payment grids write back.
+        Select Case e.Row
+            Case 7
+                pnlOlSale.Visible = True
+                ' Each panel is placed at a fixed offset below the top of sprOL (0, 80 or 120
+                ' pixels). It stays visible until its own close button is clicked.
+                pnlOlSale.Top = sprOL.Top
+            Case 9
+                pnlOLRecOth.Visible = True
+                pnlOLRecOth.Top = sprOL.Top + 80
+            Case 17
+                pnlOLPayment.Visible = True
+                pnlOLPayment.Top = sprOL.Top + 120
+        End Select
+    End Sub
+
+    ' From frmITR6 (001, frmITR6.70.vb).
+    Private Sub sprOL_Change(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.ChangeEventArgs) Handles sprOL.Change
+        ' Each edit re-derives all subtotals in column 2 from scratch. Row 3 = rows 1+2, row 10 =
+        ' rows 5 to 9, row 11 = rows 3+10, row 18 = rows 13 to 17, row 22 = rows 20+21, and row 23
+        ' = rows 18+22. For example, rows 1 = 100 and 2 = 50 give row 3 = 150.
+        sprOL_Sheet1.Cells(3, 2).Value = Val(sprOL_Sheet1.Cells(1, 2).Value) + Val(sprOL_Sheet1.Cells(2, 2).Value)
+        sprOL_Sheet1.Cells(10, 2).Value = Val(sprOL_Sheet1.Cells(5, 2).Value) + Val(sprOL_Sheet1.Cells(6, 2).Value) + Val(sprOL_Sheet1.Cells(7, 2).Value) + Val(sprOL_Sheet1.Cells(8, 2).Value) + Val(sprOL_Sheet1.Cells(9, 2).Value)
+        ' Must follow the lines for rows 3 and 10, because it reads the values just written there.
+        ' Row 23 likewise needs rows 18 and 22 set first.
+        sprOL_Sheet1.Cells(11, 2).Value = Val(sprOL_Sheet1.Cells(3, 2).Value) + Val(sprOL_Sheet1.Cells(10, 2).Value)
+        sprOL_Sheet1.Cells(18, 2).Value = Val(sprOL_Sheet1.Cells(13, 2).Value) + Val(sprOL_Sheet1.Cells(14, 2).Value) + Val(sprOL_Sheet1.Cells(15, 2).Value) + Val(sprOL_Sheet1.Cells(16, 2).Value) + Val(sprOL_Sheet1.Cells(17, 2).Value)
+        sprOL_Sheet1.Cells(22, 2).Value = Val(sprOL_Sheet1.Cells(20, 2).Value) + Val(sprOL_Sheet1.Cells(21, 2).Value)
+        sprOL_Sheet1.Cells(23, 2).Value = Val(sprOL_Sheet1.Cells(18, 2).Value) + Val(sprOL_Sheet1.Cells(22, 2).Value)
+    End Sub
+
+    ' From frmITR6 (001, frmITR6.70.vb).
+    Private Sub sprOLPayment_Change(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.ChangeEventArgs) Handles sprOLPayment.Change
+        Dim intCnt As Short
+        ' Reset to 0 so the sum is rebuilt on every change instead of adding onto the previous
+        ' total. Val treats text without a leading number as 0.
+        sprOL_Sheet1.Cells(17, 2).Value = 0
+        ' The counter is Short, so a grid with more than 32767 rows would overflow it.
+        For intCnt = 0 To sprOLPayment_Sheet1.NonEmptyRowCount - 1
+            sprOL_Sheet1.Cells(17, 2).Value = Val(sprOL_Sheet1.Cells(17, 2).Value) + Val(sprOLPayment_Sheet1.Cells(intCnt, 1).Value)
+        Next
+    End Sub
+
+    ' From frmITR6 (001, frmITR6.70.vb).
+    Private Sub sprOLRecOth_Change(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.ChangeEventArgs) Handles sprOLRecOth.Change
+        Dim intCnt As Short
+        sprOL_Sheet1.Cells(9, 2).Value = 0
+        For intCnt = 0 To sprOLRecOth_Sheet1.NonEmptyRowCount - 1
+            sprOL_Sheet1.Cells(9, 2).Value = Val(sprOL_Sheet1.Cells(9, 2).Value) + Val(sprOLRecOth_Sheet1.Cells(intCnt, 1).Value)
+        Next
+    End Sub
+
+    ' From frmITR6 (001, frmITR6.70.vb).
+    Private Sub sprOlSale_Change(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.ChangeEventArgs) Handles sprOlSale.Change
+        Dim intCnt As Short
+        sprOL_Sheet1.Cells(7, 2).Value = 0
+        For intCnt = 0 To sprOlSale_Sheet1.NonEmptyRowCount - 1
+            sprOL_Sheet1.Cells(7, 2).Value = Val(sprOL_Sheet1.Cells(7, 2).Value) + Val(sprOlSale_Sheet1.Cells(intCnt, 1).Value)
+        Next
+    End Sub
+
+    ' From frmITR6 (001, frmITR6.70.vb).
+    Private Sub sprKeyPersons_ComboCloseUp(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles sprKeyPersons.ComboCloseUp
+        Dim str As String
+        With sprKeyPersons_Sheet1
+            ' Combo entries of the form "A - B" are split on hyphens. The trimmed part before the
+            ' first hyphen stays in column 8, and the part after it goes to column 9. Any further
+            ' hyphen pieces are dropped. Text without a hyphen is left unchanged.
+            If .Cells(e.Row, 8).Text.Contains("-") Then
+                str = .Cells(e.Row, 8).Text
+                .Cells(e.Row, 8).Text = Trim(Split(str, "-")(0))
+                .Cells(e.Row, 9).Text = Trim(Split(str, "-")(1))
+            End If
+        End With
+    End Sub
+
+    ' From frmITR6 (001, frmITR6.70.vb).
+    Private Sub sprShareHolder_ComboCloseUp(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles sprShareHolder.ComboCloseUp
+        Dim str As String
+        With sprShareHolder_Sheet1
+            ' Same split as in the key persons grid, on columns 7 and 8.
+            If .Cells(e.Row, 7).Text.Contains("-") Then
+                str = .Cells(e.Row, 7).Text
+                .Cells(e.Row, 7).Text = Trim(Split(str, "-")(0))
+                .Cells(e.Row, 8).Text = Trim(Split(str, "-")(1))
+            End If
+        End With
+    End Sub
+
 End Class

@@ -229,6 +229,9 @@ Public Class frmMain
             Case "ITR1Bulk"
                 frmBulkITR1.MdiParent = Me
                 frmBulkITR1.Show()
+            Case "Challan"
+                frmChallan286.MdiParent = Me
+                frmChallan286.Show()
         End Select
     End Sub
 

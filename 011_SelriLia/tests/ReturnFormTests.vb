@@ -19,6 +19,7 @@ Public Class ReturnFormTests
             Dim script As New MySqlScript(cn, File.ReadAllText(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", "..", "015_WindowsApplication1", "src", "Database", "WindowsApplication1.MariaDB.sql")))
             AddHandler script.Error, Sub(s, e) e.Ignore = True
             script.Execute()
+            Call New MySqlScript(cn, File.ReadAllText(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", "src", "Database", "SelriLia.MariaDB.sql"))).Execute()
             ' The forms name this table in another case than the schema does.
             Try
                 Call New MySqlCommand("CREATE OR REPLACE VIEW capitalGain AS SELECT * FROM CapitalGain", cn).ExecuteNonQuery()
@@ -173,6 +174,78 @@ Public Class ReturnFormTests
             frm.txtTotalTaxesPaid.Text = "41003"
             Assert.Equal("9000", frm.txtTaxPayable.Text)
             Assert.Equal("0", frm.txtRefund.Text)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+    ' A return written by the form is imported into a fresh form (the import job after its file dialog):
+    ' the figures come from the file, not from the computation.
+    <Fact>
+    Public Sub ITR4_WrittenReturn_IsImportedIntoAFreshForm()
+        Dim frm As frmITR416 = OpenITR416()
+        frm.txtFirstName.Text = "Ravindra"
+        frm.txtMobileNo1.Text = "9820012345"
+        ClickJob(frm, "PicSave_Click")
+        frm.Close()
+        Dim strImport As String = Path.Combine(strShared, "import.xml")
+        File.Copy(strSaved, strImport, True)
+        File.Delete(strSaved)
+        Dim frmNew As New frmITR416
+        frmNew.Show()
+        Try
+            Assert.Equal("Ravi", frmNew.txtFirstName.Text)
+            frmNew.GetType().GetMethod("ClearForm", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frmNew, Nothing)
+            frmNew.GetType().GetMethod("ImportFromXML", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frmNew, New Object() {strImport})
+            Assert.Equal("Ravindra", frmNew.txtFirstName.Text)
+            Assert.Equal("ABCPS1234K", frmNew.txtPAN.Text)
+            Assert.Equal("9820012345", frmNew.txtMobileNo1.Text)
+        Finally
+            frmNew.Close()
+        End Try
+    End Sub
+    ' The bulk ITR-1 sheet opens on the database and works out each row's tax as the row is edited.
+    <Fact>
+    Public Sub BulkITR1_RowTax_FollowsTheEnteredFigures()
+        ' Dates are entered day first, as the program runs (LANG=en_IN).
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-IN")
+        OpenITR416().Close()
+        Dim frm As New frmBulkITR1
+        frm.Show()
+        Try
+            frm.sprITR_Sheet1.Cells(0, 7).Text = "15/08/1975"
+            frm.sprITR_Sheet1.Cells(0, 27).Value = 700000
+            frm.sprITR_Sheet1.Cells(0, 31).Value = 150000
+            frm.sprITR_Sheet1.Cells(0, 63).Value = 40000
+            frm.GetType().GetMethod("SalaryTaxCalculation", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, New Object() {0L})
+            Assert.Equal(550000.0, Val(frm.sprITR_Sheet1.Cells(0, 50).Value))
+            Assert.Equal(35000.0, Val(frm.sprITR_Sheet1.Cells(0, 51).Value))
+            Assert.Equal(36050.0, Val(frm.sprITR_Sheet1.Cells(0, 56).Value))
+            Assert.Equal("Tax Refundable", frm.sprITR_Sheet1.Cells(0, 26).Text)
+            Assert.Equal(3950.0, Val(frm.sprITR_Sheet1.Cells(0, 65).Value))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    ' A challan 286 saved on the form is listed again for the assessee and year.
+    <Fact>
+    Public Sub Challan286_Saved_IsListed()
+        ' Dates are entered day first, as the program runs (LANG=en_IN).
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-IN")
+        OpenITR416().Close()
+        ' The settings that frmMain reads beside the exe (the challan's print margins).
+        If TPITRMod1.dsApplicationSetting.Tables.Count = 0 Then TPITRMod1.dsApplicationSetting.ReadXml(Path.Combine(AppContext.BaseDirectory, "ApplicationSetting.xml"))
+        Dim frm As New frmChallan286
+        frm.Show()
+        Try
+            frm.mskChallanDate.Text = "15/03/2016"
+            frm.txtIncomeTax.Text = "12000"
+            frm.txtPenalty.Text = "500"
+            Assert.Equal("12500", frm.txtTotal.Text)
+            ClickJob(frm, "btnSave_Click")
+            Assert.Equal(1, frm.cboChallanList.Items.Count)
+            Assert.StartsWith("2016-17|15", frm.cboChallanList.Items(0).ToString())
+            Assert.Contains("|12500|", frm.cboChallanList.Items(0).ToString())
         Finally
             frm.Close()
         End Try

@@ -1110,6 +1110,9 @@ Partial Class frmFinalAccount
         Me.sprAccount1_Sheet1.DefaultStyleName = "Text2068"
         Me.sprAccount1_Sheet1.GrayAreaBackColor = System.Drawing.Color.Transparent
         Me.sprAccount1_Sheet1.Models = CType(resources.GetObject("sprAccount1_Sheet1.Models"), FarPoint.Win.Spread.SheetView.DocumentModels)
+        ' The sheet's layout was kept in the resource Models: eight columns as the code reads them (0 to 7).
+        Me.sprAccount1_Sheet1.ColumnCount = 8
+        Me.sprAccount1_Sheet1.RowCount = 10
         Me.sprAccount1_Sheet1.PrintInfo.Footer = ""
         Me.sprAccount1_Sheet1.PrintInfo.Header = ""
         Me.sprAccount1_Sheet1.PrintInfo.JobName = ""
@@ -1473,6 +1476,9 @@ Partial Class frmFinalAccount
         Me.sprAccount2_Sheet1.DefaultStyleName = "Text2068"
         Me.sprAccount2_Sheet1.GrayAreaBackColor = System.Drawing.Color.Transparent
         Me.sprAccount2_Sheet1.Models = CType(resources.GetObject("sprAccount2_Sheet1.Models"), FarPoint.Win.Spread.SheetView.DocumentModels)
+        ' The sheet's layout was kept in the resource Models: eight columns as the code reads them (0 to 7).
+        Me.sprAccount2_Sheet1.ColumnCount = 8
+        Me.sprAccount2_Sheet1.RowCount = 10
         Me.sprAccount2_Sheet1.PrintInfo.Footer = ""
         Me.sprAccount2_Sheet1.PrintInfo.Header = ""
         Me.sprAccount2_Sheet1.PrintInfo.JobName = ""

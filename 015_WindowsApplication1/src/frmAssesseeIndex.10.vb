@@ -99,8 +99,9 @@ Partial Public Class frmAssesseeIndex
                 End If
             Else
                 ' The MySQL backup utility is started without waiting, and the application then
-                ' exits.
-                Shell(Application.StartupPath & "\BriteRexMySQLBackup.exe ", AppWinStyle.NormalFocus)
+                ' exits. The path is joined with the system's separator: the backup program finds its
+                ' settings files beside the path it was started by.
+                Shell(Path.Combine(Application.StartupPath, "BriteRexMySQLBackup.exe"), AppWinStyle.NormalFocus)
             End If
         End If
         AddUpdateApplicationSetting("LastSeenDateTime", DateTime.Now)

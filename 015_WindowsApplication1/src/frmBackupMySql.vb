@@ -81,8 +81,9 @@ Public Class frmBackupMySql
         dsApplicationSettingBackup.Tables(0).WriteXml(Application.StartupPath & "\TaxPro IT 2015 Auto Backup.xml")
     End Sub
     Private Sub btnBackUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackUp.Click
-        ' Started without arguments, unlike the scheduled run.
-        Process.Start(Application.StartupPath & "\BriteRexMySQLBackup.exe")
+        ' Started without arguments, unlike the scheduled run. The path is joined with the system's
+        ' separator: the backup program finds its settings files beside the path it was started by.
+        Process.Start(Path.Combine(Application.StartupPath, "BriteRexMySQLBackup.exe"))
     End Sub
     Private Sub btnChangeBackUpPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeBackUpPath.Click
         MsgBox("Give the Path on which the Database Server is present.", MsgBoxStyle.Information)

@@ -58,6 +58,23 @@ namespace Microsoft.Office.Interop.Excel
             var bytes = File.ReadAllBytes(file);
             if (bytes.Length > 1 && bytes[0] == 'P' && bytes[1] == 'K') return new XLWorkbook(new MemoryStream(bytes));
             var wb = new XLWorkbook();
+            var html = Encoding.UTF8.GetString(bytes);
+            if (html.TrimStart('\uFEFF', ' ', '\r', '\n', '\t').StartsWith("<") && html.IndexOf("<table", StringComparison.OrdinalIgnoreCase) >= 0)
+            {   // an HTML table saved under an .xls name, as Excel opens it: one row per <tr>, one cell per <td>/<th>
+                var ws = wb.AddWorksheet(Path.GetFileNameWithoutExtension(file)); int r = 0;
+                foreach (System.Text.RegularExpressions.Match tr in System.Text.RegularExpressions.Regex.Matches(html, "<tr[^>]*>(.*?)</tr>", System.Text.RegularExpressions.RegexOptions.Singleline | System.Text.RegularExpressions.RegexOptions.IgnoreCase))
+                {
+                    r++; int c = 0;
+                    foreach (System.Text.RegularExpressions.Match td in System.Text.RegularExpressions.Regex.Matches(tr.Groups[1].Value, "<t[dh][^>]*>(.*?)</t[dh]>", System.Text.RegularExpressions.RegexOptions.Singleline | System.Text.RegularExpressions.RegexOptions.IgnoreCase))
+                    {
+                        c++;
+                        var t = System.Net.WebUtility.HtmlDecode(System.Text.RegularExpressions.Regex.Replace(td.Groups[1].Value, "<[^>]+>", ""));
+                        if (double.TryParse(t, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, out var n)) ws.Cell(r, c).Value = n;
+                        else if (t != "") ws.Cell(r, c).Value = t;
+                    }
+                }
+                return wb;
+            }
             using (var ms = new MemoryStream(bytes))
             using (var rd = file.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) || file.EndsWith(".txt", StringComparison.OrdinalIgnoreCase) ? ExcelReaderFactory.CreateCsvReader(ms) : ExcelReaderFactory.CreateReader(ms))
                 do
@@ -108,6 +125,7 @@ namespace Microsoft.Office.Interop.Excel
                 File.WriteAllText(file, Text(ws, '\t'), fmt == XlFileFormat.xlUnicodeText ? Encoding.Unicode : Encoding.Default);
             else if (fmt == XlFileFormat.xlCSV) File.WriteAllText(file, Text(ws, ','), Encoding.Default);
             else if (fmt == XlFileFormat.xlXMLSpreadsheet) File.WriteAllText(file, Xml(X), Encoding.UTF8);
+            else if (!System.Text.RegularExpressions.Regex.IsMatch(Path.GetExtension(file), @"^\.xl[st][xm]$", System.Text.RegularExpressions.RegexOptions.IgnoreCase)) File.WriteAllText(file, Xml(X), Encoding.UTF8); // an .xls keeps a format Excel opens under that name
             else { X.SaveAs(file); path = file; }
         }
         static string Text(IXLWorksheet ws, char sep)

@@ -8,6 +8,9 @@ Public Class AssesseeTests
         TestDatabase.Open()
         BriteRexMain.strAY = "2025-26"
         ' The hub's filters as its Load leaves them: every status, return and audit status.
+        ' Forms of its own: ones that an earlier test closed are not used again.
+        WindowsApplication1.My.MyProject.Forms.frmAssesseeIndex = Nothing
+        WindowsApplication1.My.MyProject.Forms.frmAssesseeDetails = Nothing
         Dim hub As frmAssesseeIndex = WindowsApplication1.My.MyProject.Forms.frmAssesseeIndex
         hub.cboStatus.SelectedIndex = 0
         hub.cboReturnFileStatus.SelectedIndex = 0
